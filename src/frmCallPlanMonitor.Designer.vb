@@ -1,0 +1,371 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCallPlanMonitor
+    Inherits xUi.BaseMonitor
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCallPlanMonitor))
+        Dim ButtonImageOptions1 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Dim ButtonImageOptions2 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Me.rluPaymentType = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.RepositoryItemDateEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemDateEdit()
+        Me.gcService = New DevExpress.XtraGrid.GridControl()
+        Me.gvService = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.DockManager1 = New DevExpress.XtraBars.Docking.DockManager(Me.components)
+        Me.ImageCollection1 = New DevExpress.Utils.ImageCollection(Me.components)
+        Me.pnlFilter = New DevExpress.XtraBars.Docking.DockPanel()
+        Me.DockPanel1_Container = New DevExpress.XtraBars.Docking.ControlContainer()
+        Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
+        Me.filterDate = New Belnorex.BelnorexFilterDate()
+        Me.filterSaleCategory = New Belnorex.BelnorexFilterList()
+        Me.filterSaleStatus = New Belnorex.BelnorexFilterList()
+        Me.chkSold = New DevExpress.XtraEditors.ToggleSwitch()
+        Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.lcgDate = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.lcgSale = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem4 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem3 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.pnlahFilter = New Belnorex.BelnorexDockPanelAutoHide(Me.components)
+        CType(Me.rluPaymentType, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemDateEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemDateEdit1.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gcService, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gvService, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DockManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImageCollection1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlFilter.SuspendLayout()
+        Me.DockPanel1_Container.SuspendLayout()
+        CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.LayoutControl1.SuspendLayout()
+        CType(Me.chkSold.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lcgDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lcgSale, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'rluPaymentType
+        '
+        Me.rluPaymentType.AutoHeight = False
+        Me.rluPaymentType.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.rluPaymentType.Name = "rluPaymentType"
+        Me.rluPaymentType.NullText = ""
+        '
+        'RepositoryItemDateEdit1
+        '
+        Me.RepositoryItemDateEdit1.AutoHeight = False
+        Me.RepositoryItemDateEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemDateEdit1.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.RepositoryItemDateEdit1.Mask.EditMask = "dd/MM/yy"
+        Me.RepositoryItemDateEdit1.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.RepositoryItemDateEdit1.Mask.UseMaskAsDisplayFormat = True
+        Me.RepositoryItemDateEdit1.Name = "RepositoryItemDateEdit1"
+        '
+        'gcService
+        '
+        Me.gcService.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gcService.Location = New System.Drawing.Point(308, 31)
+        Me.gcService.MainView = Me.gvService
+        Me.gcService.MenuManager = Me.BarManagerBase
+        Me.gcService.Name = "gcService"
+        Me.gcService.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemDateEdit1, Me.rluPaymentType})
+        Me.gcService.Size = New System.Drawing.Size(1263, 494)
+        Me.gcService.TabIndex = 0
+        Me.gcService.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gvService})
+        '
+        'gvService
+        '
+        Me.gvService.ColumnPanelRowHeight = 35
+        Me.gvService.GridControl = Me.gcService
+        Me.gvService.Name = "gvService"
+        Me.gvService.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
+        Me.gvService.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvService.OptionsDetail.EnableMasterViewMode = False
+        Me.gvService.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.AlwaysEnabled
+        Me.gvService.OptionsLayout.Columns.StoreAllOptions = True
+        Me.gvService.OptionsLayout.LayoutVersion = "5"
+        Me.gvService.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]
+        Me.gvService.OptionsMenu.ShowConditionalFormattingItem = True
+        Me.gvService.OptionsMenu.ShowFooterItem = True
+        Me.gvService.OptionsMenu.ShowGroupSummaryEditorItem = True
+        Me.gvService.OptionsView.ColumnAutoWidth = False
+        Me.gvService.OptionsView.ShowAutoFilterRow = True
+        Me.gvService.OptionsView.ShowFooter = True
+        Me.gvService.OptionsView.ShowGroupPanel = False
+        '
+        'DockManager1
+        '
+        Me.DockManager1.AutoHideSpeed = 300
+        Me.DockManager1.DockingOptions.HideImmediatelyOnAutoHide = True
+        Me.DockManager1.DockingOptions.ShowCaptionImage = True
+        Me.DockManager1.Form = Me
+        Me.DockManager1.Images = Me.ImageCollection1
+        Me.DockManager1.RootPanels.AddRange(New DevExpress.XtraBars.Docking.DockPanel() {Me.pnlFilter})
+        Me.DockManager1.TopZIndexControls.AddRange(New String() {"DevExpress.XtraBars.BarDockControl", "DevExpress.XtraBars.StandaloneBarDockControl", "System.Windows.Forms.StatusBar", "DevExpress.XtraBars.Ribbon.RibbonStatusBar", "DevExpress.XtraBars.Ribbon.RibbonControl"})
+        '
+        'ImageCollection1
+        '
+        Me.ImageCollection1.ImageStream = CType(resources.GetObject("ImageCollection1.ImageStream"), DevExpress.Utils.ImageCollectionStreamer)
+        Me.ImageCollection1.Images.SetKeyName(0, "funnel.png")
+        '
+        'pnlFilter
+        '
+        Me.pnlFilter.Controls.Add(Me.DockPanel1_Container)
+        Me.pnlFilter.Dock = DevExpress.XtraBars.Docking.DockingStyle.Left
+        Me.pnlFilter.FloatSize = New System.Drawing.Size(332, 505)
+        Me.pnlFilter.ID = New System.Guid("2074e486-6bf6-4f62-b70d-dfc17d0c80af")
+        Me.pnlFilter.ImageOptions.ImageIndex = 0
+        Me.pnlFilter.Location = New System.Drawing.Point(0, 31)
+        Me.pnlFilter.Name = "pnlFilter"
+        Me.pnlFilter.OriginalSize = New System.Drawing.Size(308, 200)
+        Me.pnlFilter.SavedSizeFactor = 0R
+        Me.pnlFilter.Size = New System.Drawing.Size(308, 494)
+        Me.pnlFilter.Text = "Filters"
+        '
+        'DockPanel1_Container
+        '
+        Me.DockPanel1_Container.AutoScroll = True
+        Me.DockPanel1_Container.Controls.Add(Me.LayoutControl1)
+        Me.DockPanel1_Container.Controls.Add(Me.TableLayoutPanel1)
+        Me.DockPanel1_Container.Location = New System.Drawing.Point(4, 24)
+        Me.DockPanel1_Container.Name = "DockPanel1_Container"
+        Me.DockPanel1_Container.Size = New System.Drawing.Size(299, 466)
+        Me.DockPanel1_Container.TabIndex = 0
+        '
+        'LayoutControl1
+        '
+        Me.LayoutControl1.Controls.Add(Me.filterDate)
+        Me.LayoutControl1.Controls.Add(Me.filterSaleCategory)
+        Me.LayoutControl1.Controls.Add(Me.filterSaleStatus)
+        Me.LayoutControl1.Controls.Add(Me.chkSold)
+        Me.LayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LayoutControl1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControl1.Name = "LayoutControl1"
+        Me.LayoutControl1.Root = Me.LayoutControlGroup1
+        Me.LayoutControl1.Size = New System.Drawing.Size(299, 466)
+        Me.LayoutControl1.TabIndex = 1
+        Me.LayoutControl1.Text = "LayoutControl1"
+        '
+        'filterDate
+        '
+        Me.filterDate.DateFilter = Belnorex.BelnorexFilterDate.FilterDateTypeEnum.SelectedNextYear
+        Me.filterDate.DateValue = ""
+        Me.filterDate.IsReadOnly = False
+        Me.filterDate.Location = New System.Drawing.Point(24, 49)
+        Me.filterDate.Name = "filterDate"
+        Me.filterDate.Size = New System.Drawing.Size(251, 73)
+        Me.filterDate.TabIndex = 4
+        '
+        'filterSaleCategory
+        '
+        Me.filterSaleCategory.IsReadOnly = False
+        Me.filterSaleCategory.Location = New System.Drawing.Point(24, 340)
+        Me.filterSaleCategory.MinimumSize = New System.Drawing.Size(0, 100)
+        Me.filterSaleCategory.Name = "filterSaleCategory"
+        Me.filterSaleCategory.Size = New System.Drawing.Size(251, 102)
+        Me.filterSaleCategory.TabIndex = 7
+        '
+        'filterSaleStatus
+        '
+        Me.filterSaleStatus.IsReadOnly = False
+        Me.filterSaleStatus.Location = New System.Drawing.Point(24, 219)
+        Me.filterSaleStatus.MinimumSize = New System.Drawing.Size(0, 100)
+        Me.filterSaleStatus.Name = "filterSaleStatus"
+        Me.filterSaleStatus.Size = New System.Drawing.Size(251, 101)
+        Me.filterSaleStatus.TabIndex = 6
+        '
+        'chkSold
+        '
+        Me.chkSold.EditValue = CType(True, Object)
+        Me.chkSold.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.chkSold.Location = New System.Drawing.Point(95, 175)
+        Me.chkSold.MenuManager = Me.BarManagerBase
+        Me.chkSold.Name = "chkSold"
+        Me.chkSold.Properties.OffText = "All"
+        Me.chkSold.Properties.OnText = "Sold Only"
+        Me.chkSold.Size = New System.Drawing.Size(180, 24)
+        Me.chkSold.StyleController = Me.LayoutControl1
+        Me.chkSold.TabIndex = 5
+        '
+        'LayoutControlGroup1
+        '
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lcgDate, Me.lcgSale})
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(299, 466)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'lcgDate
+        '
+        Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
+        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Title
+        Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.lcgDate.Location = New System.Drawing.Point(0, 0)
+        Me.lcgDate.Name = "lcgDate"
+        Me.lcgDate.Size = New System.Drawing.Size(279, 126)
+        Me.lcgDate.Text = "Date"
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.filterDate
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(255, 77)
+        Me.LayoutControlItem1.Text = "Date"
+        Me.LayoutControlItem1.TextLocation = DevExpress.Utils.Locations.Right
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'lcgSale
+        '
+        Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
+        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Title
+        Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2})
+        Me.lcgSale.Location = New System.Drawing.Point(0, 126)
+        Me.lcgSale.Name = "lcgSale"
+        Me.lcgSale.Size = New System.Drawing.Size(279, 320)
+        Me.lcgSale.Text = "Sale"
+        '
+        'LayoutControlItem4
+        '
+        Me.LayoutControlItem4.Control = Me.filterSaleCategory
+        Me.LayoutControlItem4.Location = New System.Drawing.Point(0, 149)
+        Me.LayoutControlItem4.Name = "LayoutControlItem4"
+        Me.LayoutControlItem4.Size = New System.Drawing.Size(255, 122)
+        Me.LayoutControlItem4.Text = "Sale Category"
+        Me.LayoutControlItem4.TextLocation = DevExpress.Utils.Locations.Right
+        Me.LayoutControlItem4.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem3
+        '
+        Me.LayoutControlItem3.Control = Me.filterSaleStatus
+        Me.LayoutControlItem3.Location = New System.Drawing.Point(0, 28)
+        Me.LayoutControlItem3.Name = "LayoutControlItem3"
+        Me.LayoutControlItem3.Size = New System.Drawing.Size(255, 121)
+        Me.LayoutControlItem3.Text = "Sale Status"
+        Me.LayoutControlItem3.TextLocation = DevExpress.Utils.Locations.Right
+        Me.LayoutControlItem3.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem2
+        '
+        Me.LayoutControlItem2.Control = Me.chkSold
+        Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem2.Name = "LayoutControlItem2"
+        Me.LayoutControlItem2.Size = New System.Drawing.Size(255, 28)
+        Me.LayoutControlItem2.Text = "Sale State"
+        Me.LayoutControlItem2.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TableLayoutPanel1.AutoSize = True
+        Me.TableLayoutPanel1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.TableLayoutPanel1.ColumnCount = 1
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 4
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(299, 0)
+        Me.TableLayoutPanel1.TabIndex = 0
+        '
+        'pnlahFilter
+        '
+        Me.pnlahFilter.DockPanel = Me.pnlFilter
+        Me.pnlahFilter.DockWhenClosed = DevExpress.XtraBars.Docking.DockingStyle.Left
+        '
+        'frmCallPlanMonitor
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1571, 551)
+        Me.Controls.Add(Me.gcService)
+        Me.Controls.Add(Me.pnlFilter)
+        Me.GridControl = Me.gcService
+        Me.HeaderTitle = "Agreement Monitor"
+        Me.IconPNG = Global.Belnorex.Resources.Images.AgreementMonitor16
+        Me.Name = "frmCallPlanMonitor"
+        Me.Text = "Vendor Service Monitor"
+        Me.Controls.SetChildIndex(Me.pnlFilter, 0)
+        Me.Controls.SetChildIndex(Me.gcService, 0)
+        CType(Me.rluPaymentType, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemDateEdit1.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemDateEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gcService, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gvService, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DockManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImageCollection1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlFilter.ResumeLayout(False)
+        Me.DockPanel1_Container.ResumeLayout(False)
+        Me.DockPanel1_Container.PerformLayout()
+        CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.LayoutControl1.ResumeLayout(False)
+        CType(Me.chkSold.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lcgDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lcgSale, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents gcService As DevExpress.XtraGrid.GridControl
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents pnlFilter As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents pnlahFilter As Belnorex.BelnorexDockPanelAutoHide
+    Friend WithEvents rluPaymentType As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemDateEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents ImageCollection1 As DevExpress.Utils.ImageCollection
+    Friend WithEvents gvService As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents filterDate As Belnorex.BelnorexFilterDate
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcgDate As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents filterSaleCategory As Belnorex.BelnorexFilterList
+    Friend WithEvents filterSaleStatus As Belnorex.BelnorexFilterList
+    Friend WithEvents chkSold As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents lcgSale As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+End Class

@@ -1,0 +1,52 @@
+Partial Class frmMain
+    Inherits xUi.BaseForm
+
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barMain As DevExpress.XtraBars.Bar
+    Friend WithEvents barStatus As DevExpress.XtraBars.Bar
+    Friend WithEvents mnuClient As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuSales As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuJob As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuDealers As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuDealerMonitor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuReports As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents GridCallbackManager1 As xUi.BelnorexGridNoteMonitor
+    Friend WithEvents mnuOptions As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents SkinMenu As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents CurrentUserLabel As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents VersionLabel As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents mnuHelp As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuFeedback As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuRequestSupport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ServerAddressLabel As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents mnuClientMonitor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTestOpenClient As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuMenu As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuLogout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuExit As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuViewSize As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents mnuAnnouncementMonitor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTestOpenSale As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuSaleMonitor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuSaleNew As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuUserMonitor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CurrentDealerLabel As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnSURawAdmin As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuSaleOpen As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents rtxtSaleOpen As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents mnuAbout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuJobMonitor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ReminderPanel As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents mnuReminderManager As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuClientNew As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuTabUseShortTitles As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuNoteActivity As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuClientOpen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuUserCurrentOpen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuSubscriptionReport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuInventory As DevExpress.XtraBars.BarSubItem
+End Class

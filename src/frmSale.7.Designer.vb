@@ -1,0 +1,73 @@
+Imports Belnorex.xUi
+Imports Belnorex.xBusiness
+Partial Class frmSale
+    Inherits xUi.BaseDetailForm
+    Implements Business.IAttachmentCollectionProvider
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents StandaloneBarDockControl2 As DevExpress.XtraBars.StandaloneBarDockControl
+    Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents layMain As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents ClientDisplay As Belnorex.xUi.BelnorexClientView
+    Friend WithEvents txtPONReference As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem29 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlGroup7 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem36 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem41 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dteSaleDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents BarSubItem3 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grdMaterial As Belnorex.xUi.BelnorexGridMaterial
+    Friend WithEvents beiMarketingFee As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarEditItem4 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents BarCheckItem1 As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarEditItem2 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents dteInstallDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtSaleComments As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtJobNote As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtJobDescription As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtMaterialCost As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dteCompletedDate As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtCurrentETA As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtStatus As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtQuotedPrice As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtType As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtActionCost As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtGrossMarginDifferential As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtProgressiveGrossMargin As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTotalCost As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtExpenseCost As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTechname As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GridAttachment1 As Belnorex.xUi.BelnorexGridAttachment
+    Friend WithEvents GridClientNotes As Belnorex.xUi.BelnorexGridNoteList
+    Friend WithEvents GridSaleNotes As Belnorex.xUi.BelnorexGridNoteList
+    Friend WithEvents GridJobNotes As Belnorex.xUi.BelnorexGridNoteList
+    Friend WithEvents txtAccountStatus As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInvoiceReference As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents luFinance As Belnorex.xUi.BelnorexLookupEdit
+    Friend WithEvents luDealerManager As Belnorex.xUi.BelnorexLookupEdit
+    Friend WithEvents luProjectCoordinator As Belnorex.xUi.BelnorexLookupEdit
+    Friend WithEvents txtMaxim As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents gridTasks As Belnorex.xUi.BelnorexGridItemValue
+    Friend WithEvents txtTRNReference As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtOrderNumber As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PritetroLinkEdit1 As Belnorex.xUi.PRITETROLinkEdit
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciInvoiceReference As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciMaxim As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+End Class

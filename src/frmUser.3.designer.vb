@@ -1,0 +1,4 @@
+Partial Class frmUser
+    Inherits Belnorex.xUi.BaseDetailForm
+
+End Class

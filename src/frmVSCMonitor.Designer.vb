@@ -1,0 +1,660 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmVSCMonitor
+    Inherits Belnorex.xUi.BaseMonitor
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmVSCMonitor))
+        Dim ButtonImageOptions1 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Dim ButtonImageOptions2 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Dim ButtonImageOptions3 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Dim ButtonImageOptions4 As DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions = New DevExpress.XtraEditors.ButtonsPanelControl.ButtonImageOptions()
+        Me.rluPaymentType = New DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit()
+        Me.RepositoryItemDateEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemDateEdit()
+        Me.gcCommission = New DevExpress.XtraGrid.GridControl()
+        Me.gvCommission = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.DockManager1 = New DevExpress.XtraBars.Docking.DockManager(Me.components)
+        Me.ImageCollection1 = New DevExpress.Utils.ImageCollection(Me.components)
+        Me.pnlFilter = New DevExpress.XtraBars.Docking.DockPanel()
+        Me.DockPanel1_Container = New DevExpress.XtraBars.Docking.ControlContainer()
+        Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
+        Me.chkServiceSubmitted = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkServiceReady = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkServiceCompleted = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkReversed = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkWithheld = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkHeld = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkProcessed = New DevExpress.XtraEditors.CheckEdit()
+        Me.chkReceipted = New DevExpress.XtraEditors.CheckEdit()
+        Me.filterDate = New Belnorex.BelnorexFilterDate()
+        Me.filterSaleCategory = New Belnorex.BelnorexFilterList()
+        Me.filterSaleStatus = New Belnorex.BelnorexFilterList()
+        Me.chkSold = New DevExpress.XtraEditors.ToggleSwitch()
+        Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.lcgDate = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.lcgSale = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem4 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem3 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem2 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.SplitterItem1 = New DevExpress.XtraLayout.SplitterItem()
+        Me.lcgCommission = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem5 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem6 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem7 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem8 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem9 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.lcgService = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.LayoutControlItem12 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem11 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.LayoutControlItem10 = New DevExpress.XtraLayout.LayoutControlItem()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.pnlahFilter = New Belnorex.BelnorexDockPanelAutoHide(Me.components)
+        CType(Me.rluPaymentType, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemDateEdit1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RepositoryItemDateEdit1.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gcCommission, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.gvCommission, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DockManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImageCollection1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlFilter.SuspendLayout()
+        Me.DockPanel1_Container.SuspendLayout()
+        CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.LayoutControl1.SuspendLayout()
+        CType(Me.chkServiceSubmitted.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkServiceReady.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkServiceCompleted.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkReversed.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkWithheld.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkHeld.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkProcessed.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkReceipted.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.chkSold.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lcgDate, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lcgSale, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SplitterItem1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lcgCommission, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem7, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem8, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.lcgService, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LayoutControlItem10, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'rluPaymentType
+        '
+        Me.rluPaymentType.AutoHeight = False
+        Me.rluPaymentType.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.rluPaymentType.Name = "rluPaymentType"
+        Me.rluPaymentType.NullText = ""
+        '
+        'RepositoryItemDateEdit1
+        '
+        Me.RepositoryItemDateEdit1.AutoHeight = False
+        Me.RepositoryItemDateEdit1.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.RepositoryItemDateEdit1.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.RepositoryItemDateEdit1.Mask.EditMask = "dd/MM/yy"
+        Me.RepositoryItemDateEdit1.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTimeAdvancingCaret
+        Me.RepositoryItemDateEdit1.Mask.UseMaskAsDisplayFormat = True
+        Me.RepositoryItemDateEdit1.Name = "RepositoryItemDateEdit1"
+        '
+        'gcCommission
+        '
+        Me.gcCommission.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gcCommission.Location = New System.Drawing.Point(308, 31)
+        Me.gcCommission.MainView = Me.gvCommission
+        Me.gcCommission.MenuManager = Me.BarManagerBase
+        Me.gcCommission.Name = "gcCommission"
+        Me.gcCommission.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemDateEdit1, Me.rluPaymentType})
+        Me.gcCommission.Size = New System.Drawing.Size(2379, 494)
+        Me.gcCommission.TabIndex = 0
+        Me.gcCommission.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gvCommission})
+        '
+        'gvCommission
+        '
+        Me.gvCommission.ColumnPanelRowHeight = 35
+        Me.gvCommission.GridControl = Me.gcCommission
+        Me.gvCommission.Name = "gvCommission"
+        Me.gvCommission.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
+        Me.gvCommission.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvCommission.OptionsDetail.EnableMasterViewMode = False
+        Me.gvCommission.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.CheckDefaultDetail
+        Me.gvCommission.OptionsLayout.Columns.StoreAllOptions = True
+        Me.gvCommission.OptionsLayout.LayoutVersion = "5"
+        Me.gvCommission.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]
+        Me.gvCommission.OptionsMenu.ShowConditionalFormattingItem = True
+        Me.gvCommission.OptionsMenu.ShowFooterItem = True
+        Me.gvCommission.OptionsMenu.ShowGroupSummaryEditorItem = True
+        Me.gvCommission.OptionsView.ColumnAutoWidth = False
+        Me.gvCommission.OptionsView.ShowAutoFilterRow = True
+        Me.gvCommission.OptionsView.ShowFooter = True
+        Me.gvCommission.OptionsView.ShowGroupPanel = False
+        '
+        'DockManager1
+        '
+        Me.DockManager1.AutoHideSpeed = 300
+        Me.DockManager1.DockingOptions.HideImmediatelyOnAutoHide = True
+        Me.DockManager1.DockingOptions.ShowCaptionImage = True
+        Me.DockManager1.Form = Me
+        Me.DockManager1.Images = Me.ImageCollection1
+        Me.DockManager1.RootPanels.AddRange(New DevExpress.XtraBars.Docking.DockPanel() {Me.pnlFilter})
+        Me.DockManager1.TopZIndexControls.AddRange(New String() {"DevExpress.XtraBars.BarDockControl", "DevExpress.XtraBars.StandaloneBarDockControl", "System.Windows.Forms.StatusBar", "DevExpress.XtraBars.Ribbon.RibbonStatusBar", "DevExpress.XtraBars.Ribbon.RibbonControl"})
+        '
+        'ImageCollection1
+        '
+        Me.ImageCollection1.ImageStream = CType(resources.GetObject("ImageCollection1.ImageStream"), DevExpress.Utils.ImageCollectionStreamer)
+        Me.ImageCollection1.Images.SetKeyName(0, "funnel.png")
+        '
+        'pnlFilter
+        '
+        Me.pnlFilter.Controls.Add(Me.DockPanel1_Container)
+        Me.pnlFilter.Dock = DevExpress.XtraBars.Docking.DockingStyle.Left
+        Me.pnlFilter.FloatSize = New System.Drawing.Size(332, 505)
+        Me.pnlFilter.ID = New System.Guid("2074e486-6bf6-4f62-b70d-dfc17d0c80af")
+        Me.pnlFilter.ImageOptions.ImageIndex = 0
+        Me.pnlFilter.Location = New System.Drawing.Point(0, 31)
+        Me.pnlFilter.Name = "pnlFilter"
+        Me.pnlFilter.OriginalSize = New System.Drawing.Size(308, 200)
+        Me.pnlFilter.SavedSizeFactor = 0.0R
+        Me.pnlFilter.Size = New System.Drawing.Size(308, 494)
+        Me.pnlFilter.Text = "Filters"
+        '
+        'DockPanel1_Container
+        '
+        Me.DockPanel1_Container.AutoScroll = True
+        Me.DockPanel1_Container.Controls.Add(Me.LayoutControl1)
+        Me.DockPanel1_Container.Controls.Add(Me.TableLayoutPanel1)
+        Me.DockPanel1_Container.Location = New System.Drawing.Point(4, 24)
+        Me.DockPanel1_Container.Name = "DockPanel1_Container"
+        Me.DockPanel1_Container.Size = New System.Drawing.Size(299, 466)
+        Me.DockPanel1_Container.TabIndex = 0
+        '
+        'LayoutControl1
+        '
+        Me.LayoutControl1.Controls.Add(Me.chkServiceSubmitted)
+        Me.LayoutControl1.Controls.Add(Me.chkServiceReady)
+        Me.LayoutControl1.Controls.Add(Me.chkServiceCompleted)
+        Me.LayoutControl1.Controls.Add(Me.chkReversed)
+        Me.LayoutControl1.Controls.Add(Me.chkWithheld)
+        Me.LayoutControl1.Controls.Add(Me.chkHeld)
+        Me.LayoutControl1.Controls.Add(Me.chkProcessed)
+        Me.LayoutControl1.Controls.Add(Me.chkReceipted)
+        Me.LayoutControl1.Controls.Add(Me.filterDate)
+        Me.LayoutControl1.Controls.Add(Me.filterSaleCategory)
+        Me.LayoutControl1.Controls.Add(Me.filterSaleStatus)
+        Me.LayoutControl1.Controls.Add(Me.chkSold)
+        Me.LayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LayoutControl1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControl1.Name = "LayoutControl1"
+        Me.LayoutControl1.Root = Me.LayoutControlGroup1
+        Me.LayoutControl1.Size = New System.Drawing.Size(299, 466)
+        Me.LayoutControl1.TabIndex = 1
+        Me.LayoutControl1.Text = "LayoutControl1"
+        '
+        'chkServiceSubmitted
+        '
+        Me.chkServiceSubmitted.EditValue = Nothing
+        Me.chkServiceSubmitted.Location = New System.Drawing.Point(95, 293)
+        Me.chkServiceSubmitted.MenuManager = Me.BarManagerBase
+        Me.chkServiceSubmitted.Name = "chkServiceSubmitted"
+        Me.chkServiceSubmitted.Properties.AllowGrayed = True
+        Me.chkServiceSubmitted.Properties.Caption = ""
+        Me.chkServiceSubmitted.Size = New System.Drawing.Size(19, 19)
+        Me.chkServiceSubmitted.StyleController = Me.LayoutControl1
+        Me.chkServiceSubmitted.TabIndex = 15
+        '
+        'chkServiceReady
+        '
+        Me.chkServiceReady.EditValue = Nothing
+        Me.chkServiceReady.Location = New System.Drawing.Point(189, 293)
+        Me.chkServiceReady.MenuManager = Me.BarManagerBase
+        Me.chkServiceReady.Name = "chkServiceReady"
+        Me.chkServiceReady.Properties.AllowGrayed = True
+        Me.chkServiceReady.Properties.Caption = ""
+        Me.chkServiceReady.Size = New System.Drawing.Size(24, 19)
+        Me.chkServiceReady.StyleController = Me.LayoutControl1
+        Me.chkServiceReady.TabIndex = 14
+        '
+        'chkServiceCompleted
+        '
+        Me.chkServiceCompleted.EditValue = Nothing
+        Me.chkServiceCompleted.Location = New System.Drawing.Point(95, 316)
+        Me.chkServiceCompleted.MenuManager = Me.BarManagerBase
+        Me.chkServiceCompleted.Name = "chkServiceCompleted"
+        Me.chkServiceCompleted.Properties.AllowGrayed = True
+        Me.chkServiceCompleted.Properties.Caption = ""
+        Me.chkServiceCompleted.Size = New System.Drawing.Size(19, 19)
+        Me.chkServiceCompleted.StyleController = Me.LayoutControl1
+        Me.chkServiceCompleted.TabIndex = 13
+        '
+        'chkReversed
+        '
+        Me.chkReversed.EditValue = Nothing
+        Me.chkReversed.Location = New System.Drawing.Point(95, 221)
+        Me.chkReversed.MenuManager = Me.BarManagerBase
+        Me.chkReversed.Name = "chkReversed"
+        Me.chkReversed.Properties.AllowGrayed = True
+        Me.chkReversed.Properties.Caption = ""
+        Me.chkReversed.Size = New System.Drawing.Size(19, 19)
+        Me.chkReversed.StyleController = Me.LayoutControl1
+        Me.chkReversed.TabIndex = 12
+        '
+        'chkWithheld
+        '
+        Me.chkWithheld.EditValue = Nothing
+        Me.chkWithheld.Location = New System.Drawing.Point(189, 198)
+        Me.chkWithheld.MenuManager = Me.BarManagerBase
+        Me.chkWithheld.Name = "chkWithheld"
+        Me.chkWithheld.Properties.AllowGrayed = True
+        Me.chkWithheld.Properties.Caption = ""
+        Me.chkWithheld.Size = New System.Drawing.Size(19, 19)
+        Me.chkWithheld.StyleController = Me.LayoutControl1
+        Me.chkWithheld.TabIndex = 11
+        '
+        'chkHeld
+        '
+        Me.chkHeld.EditValue = Nothing
+        Me.chkHeld.Location = New System.Drawing.Point(95, 198)
+        Me.chkHeld.MenuManager = Me.BarManagerBase
+        Me.chkHeld.Name = "chkHeld"
+        Me.chkHeld.Properties.AllowGrayed = True
+        Me.chkHeld.Properties.Caption = ""
+        Me.chkHeld.Size = New System.Drawing.Size(19, 19)
+        Me.chkHeld.StyleController = Me.LayoutControl1
+        Me.chkHeld.TabIndex = 10
+        '
+        'chkProcessed
+        '
+        Me.chkProcessed.EditValue = Nothing
+        Me.chkProcessed.Location = New System.Drawing.Point(189, 175)
+        Me.chkProcessed.MenuManager = Me.BarManagerBase
+        Me.chkProcessed.Name = "chkProcessed"
+        Me.chkProcessed.Properties.AllowGrayed = True
+        Me.chkProcessed.Properties.Caption = ""
+        Me.chkProcessed.Size = New System.Drawing.Size(19, 19)
+        Me.chkProcessed.StyleController = Me.LayoutControl1
+        Me.chkProcessed.TabIndex = 9
+        '
+        'chkReceipted
+        '
+        Me.chkReceipted.EditValue = Nothing
+        Me.chkReceipted.Location = New System.Drawing.Point(95, 175)
+        Me.chkReceipted.MenuManager = Me.BarManagerBase
+        Me.chkReceipted.Name = "chkReceipted"
+        Me.chkReceipted.Properties.AllowGrayed = True
+        Me.chkReceipted.Properties.Caption = ""
+        Me.chkReceipted.Size = New System.Drawing.Size(19, 19)
+        Me.chkReceipted.StyleController = Me.LayoutControl1
+        Me.chkReceipted.TabIndex = 8
+        '
+        'filterDate
+        '
+        Me.filterDate.DateFilter = Belnorex.BelnorexFilterDate.FilterDateTypeEnum.All
+        Me.filterDate.DateValue = ""
+        Me.filterDate.IsReadOnly = False
+        Me.filterDate.Location = New System.Drawing.Point(24, 49)
+        Me.filterDate.Name = "filterDate"
+        Me.filterDate.Size = New System.Drawing.Size(234, 73)
+        Me.filterDate.TabIndex = 4
+        '
+        'filterSaleCategory
+        '
+        Me.filterSaleCategory.IsReadOnly = False
+        Me.filterSaleCategory.Location = New System.Drawing.Point(24, 557)
+        Me.filterSaleCategory.MinimumSize = New System.Drawing.Size(0, 100)
+        Me.filterSaleCategory.Name = "filterSaleCategory"
+        Me.filterSaleCategory.Size = New System.Drawing.Size(234, 100)
+        Me.filterSaleCategory.TabIndex = 7
+        '
+        'filterSaleStatus
+        '
+        Me.filterSaleStatus.IsReadOnly = False
+        Me.filterSaleStatus.Location = New System.Drawing.Point(24, 432)
+        Me.filterSaleStatus.MinimumSize = New System.Drawing.Size(0, 100)
+        Me.filterSaleStatus.Name = "filterSaleStatus"
+        Me.filterSaleStatus.Size = New System.Drawing.Size(234, 100)
+        Me.filterSaleStatus.TabIndex = 6
+        '
+        'chkSold
+        '
+        Me.chkSold.EditValue = True
+        Me.chkSold.ImeMode = System.Windows.Forms.ImeMode.Off
+        Me.chkSold.Location = New System.Drawing.Point(95, 388)
+        Me.chkSold.MenuManager = Me.BarManagerBase
+        Me.chkSold.Name = "chkSold"
+        Me.chkSold.Properties.OffText = "All"
+        Me.chkSold.Properties.OnText = "Sold Only"
+        Me.chkSold.Size = New System.Drawing.Size(163, 24)
+        Me.chkSold.StyleController = Me.LayoutControl1
+        Me.chkSold.TabIndex = 5
+        '
+        'LayoutControlGroup1
+        '
+        Me.LayoutControlGroup1.EnableIndentsWithoutBorders = DevExpress.Utils.DefaultBoolean.[True]
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lcgDate, Me.lcgSale, Me.lcgCommission, Me.lcgService})
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(282, 681)
+        Me.LayoutControlGroup1.TextVisible = False
+        '
+        'lcgDate
+        '
+        Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
+        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Light
+        Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.lcgDate.Location = New System.Drawing.Point(0, 0)
+        Me.lcgDate.Name = "lcgDate"
+        Me.lcgDate.Size = New System.Drawing.Size(262, 126)
+        Me.lcgDate.Text = "Date"
+        '
+        'LayoutControlItem1
+        '
+        Me.LayoutControlItem1.Control = Me.filterDate
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(238, 77)
+        Me.LayoutControlItem1.Text = "Date"
+        Me.LayoutControlItem1.TextLocation = DevExpress.Utils.Locations.Left
+        Me.LayoutControlItem1.TextSize = New System.Drawing.Size(0, 0)
+        Me.LayoutControlItem1.TextVisible = False
+        '
+        'lcgSale
+        '
+        Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, False, True, Nothing, -1)})
+        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Light
+        Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2, Me.SplitterItem1})
+        Me.lcgSale.Location = New System.Drawing.Point(0, 339)
+        Me.lcgSale.Name = "lcgSale"
+        Me.lcgSale.Size = New System.Drawing.Size(262, 322)
+        Me.lcgSale.Text = "Sale"
+        '
+        'LayoutControlItem4
+        '
+        Me.LayoutControlItem4.Control = Me.filterSaleCategory
+        Me.LayoutControlItem4.Location = New System.Drawing.Point(0, 153)
+        Me.LayoutControlItem4.Name = "LayoutControlItem4"
+        Me.LayoutControlItem4.Size = New System.Drawing.Size(238, 120)
+        Me.LayoutControlItem4.Text = "Sale Category"
+        Me.LayoutControlItem4.TextLocation = DevExpress.Utils.Locations.Left
+        Me.LayoutControlItem4.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem3
+        '
+        Me.LayoutControlItem3.Control = Me.filterSaleStatus
+        Me.LayoutControlItem3.Location = New System.Drawing.Point(0, 28)
+        Me.LayoutControlItem3.Name = "LayoutControlItem3"
+        Me.LayoutControlItem3.Size = New System.Drawing.Size(238, 120)
+        Me.LayoutControlItem3.Text = "Sale Status"
+        Me.LayoutControlItem3.TextLocation = DevExpress.Utils.Locations.Left
+        Me.LayoutControlItem3.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem2
+        '
+        Me.LayoutControlItem2.Control = Me.chkSold
+        Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem2.Name = "LayoutControlItem2"
+        Me.LayoutControlItem2.Size = New System.Drawing.Size(238, 28)
+        Me.LayoutControlItem2.Text = "Sale State"
+        Me.LayoutControlItem2.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'SplitterItem1
+        '
+        Me.SplitterItem1.AllowHotTrack = True
+        Me.SplitterItem1.Location = New System.Drawing.Point(0, 148)
+        Me.SplitterItem1.Name = "SplitterItem1"
+        Me.SplitterItem1.Size = New System.Drawing.Size(238, 5)
+        '
+        'lcgCommission
+        '
+        Me.lcgCommission.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
+        Me.lcgCommission.BelnorexButtonVisible = True
+        Me.lcgCommission.GroupStyle = DevExpress.Utils.GroupStyle.Light
+        Me.lcgCommission.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.lcgCommission.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5, Me.LayoutControlItem6, Me.LayoutControlItem7, Me.LayoutControlItem8, Me.LayoutControlItem9})
+        Me.lcgCommission.LayoutMode = DevExpress.XtraLayout.Utils.LayoutMode.Flow
+        Me.lcgCommission.Location = New System.Drawing.Point(0, 126)
+        Me.lcgCommission.Name = "lcgCommission"
+        Me.lcgCommission.Size = New System.Drawing.Size(262, 118)
+        Me.lcgCommission.Text = "Vendor Commission"
+        '
+        'LayoutControlItem5
+        '
+        Me.LayoutControlItem5.Control = Me.chkReceipted
+        Me.LayoutControlItem5.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem5.Name = "LayoutControlItem5"
+        Me.LayoutControlItem5.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem5.Text = "Is Receipted:"
+        Me.LayoutControlItem5.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem6
+        '
+        Me.LayoutControlItem6.Control = Me.chkProcessed
+        Me.LayoutControlItem6.Location = New System.Drawing.Point(94, 0)
+        Me.LayoutControlItem6.Name = "LayoutControlItem6"
+        Me.LayoutControlItem6.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem6.Text = "Is Processed:"
+        Me.LayoutControlItem6.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem7
+        '
+        Me.LayoutControlItem7.Control = Me.chkHeld
+        Me.LayoutControlItem7.Location = New System.Drawing.Point(0, 23)
+        Me.LayoutControlItem7.Name = "LayoutControlItem7"
+        Me.LayoutControlItem7.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem7.Text = "Is Held:"
+        Me.LayoutControlItem7.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem8
+        '
+        Me.LayoutControlItem8.Control = Me.chkWithheld
+        Me.LayoutControlItem8.Location = New System.Drawing.Point(94, 23)
+        Me.LayoutControlItem8.Name = "LayoutControlItem8"
+        Me.LayoutControlItem8.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem8.Text = "Is Withheld:"
+        Me.LayoutControlItem8.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem9
+        '
+        Me.LayoutControlItem9.Control = Me.chkReversed
+        Me.LayoutControlItem9.Location = New System.Drawing.Point(0, 46)
+        Me.LayoutControlItem9.Name = "LayoutControlItem9"
+        Me.LayoutControlItem9.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem9.Text = "Is Reversed:"
+        Me.LayoutControlItem9.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'lcgService
+        '
+        Me.lcgService.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions4, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
+        Me.lcgService.BelnorexButtonVisible = True
+        Me.lcgService.GroupStyle = DevExpress.Utils.GroupStyle.Light
+        Me.lcgService.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.lcgService.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem12, Me.LayoutControlItem11, Me.LayoutControlItem10})
+        Me.lcgService.LayoutMode = DevExpress.XtraLayout.Utils.LayoutMode.Flow
+        Me.lcgService.Location = New System.Drawing.Point(0, 244)
+        Me.lcgService.Name = "lcgService"
+        Me.lcgService.Size = New System.Drawing.Size(262, 95)
+        Me.lcgService.Text = "Vendor Service"
+        '
+        'LayoutControlItem12
+        '
+        Me.LayoutControlItem12.Control = Me.chkServiceSubmitted
+        Me.LayoutControlItem12.Location = New System.Drawing.Point(0, 0)
+        Me.LayoutControlItem12.Name = "LayoutControlItem12"
+        Me.LayoutControlItem12.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem12.Text = "Is Submitted:"
+        Me.LayoutControlItem12.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem11
+        '
+        Me.LayoutControlItem11.Control = Me.chkServiceReady
+        Me.LayoutControlItem11.Location = New System.Drawing.Point(94, 0)
+        Me.LayoutControlItem11.Name = "LayoutControlItem11"
+        Me.LayoutControlItem11.OptionsToolTip.ToolTip = "Is Ready for Processing"
+        Me.LayoutControlItem11.Size = New System.Drawing.Size(99, 23)
+        Me.LayoutControlItem11.Text = "Is Ready:"
+        Me.LayoutControlItem11.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'LayoutControlItem10
+        '
+        Me.LayoutControlItem10.Control = Me.chkServiceCompleted
+        Me.LayoutControlItem10.Location = New System.Drawing.Point(0, 23)
+        Me.LayoutControlItem10.Name = "LayoutControlItem10"
+        Me.LayoutControlItem10.Size = New System.Drawing.Size(94, 23)
+        Me.LayoutControlItem10.Text = "Is Completed:"
+        Me.LayoutControlItem10.TextSize = New System.Drawing.Size(68, 13)
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TableLayoutPanel1.AutoSize = True
+        Me.TableLayoutPanel1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.TableLayoutPanel1.ColumnCount = 1
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 4
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(299, 0)
+        Me.TableLayoutPanel1.TabIndex = 0
+        '
+        'pnlahFilter
+        '
+        Me.pnlahFilter.DockPanel = Me.pnlFilter
+        Me.pnlahFilter.DockWhenClosed = DevExpress.XtraBars.Docking.DockingStyle.Left
+        '
+        'frmVSCMonitor
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(2687, 551)
+        Me.Controls.Add(Me.gcCommission)
+        Me.Controls.Add(Me.pnlFilter)
+        Me.GridControl = Me.gcCommission
+        Me.HeaderTitle = "Agreement Monitor"
+        Me.IconPNG = Belnorex.Resources.Images.AgreementMonitor16
+        Me.Name = "frmVSCMonitor"
+        Me.Text = "Vendor Commission Monitor"
+        Me.Controls.SetChildIndex(Me.pnlFilter, 0)
+        Me.Controls.SetChildIndex(Me.gcCommission, 0)
+        CType(Me.rluPaymentType, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemDateEdit1.CalendarTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RepositoryItemDateEdit1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gcCommission, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.gvCommission, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DockManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImageCollection1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlFilter.ResumeLayout(False)
+        Me.DockPanel1_Container.ResumeLayout(False)
+        Me.DockPanel1_Container.PerformLayout()
+        CType(Me.LayoutControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.LayoutControl1.ResumeLayout(False)
+        CType(Me.chkServiceSubmitted.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkServiceReady.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkServiceCompleted.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkReversed.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkWithheld.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkHeld.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkProcessed.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkReceipted.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.chkSold.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlGroup1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lcgDate, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lcgSale, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SplitterItem1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lcgCommission, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem7, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem8, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.lcgService, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LayoutControlItem10, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents gcCommission As DevExpress.XtraGrid.GridControl
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents pnlFilter As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents pnlahFilter As BelnorexDockPanelAutoHide
+    Friend WithEvents rluPaymentType As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemDateEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemDateEdit
+    Friend WithEvents ImageCollection1 As DevExpress.Utils.ImageCollection
+    Friend WithEvents gvCommission As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents filterDate As Belnorex.BelnorexFilterDate
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcgDate As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents filterSaleCategory As Belnorex.BelnorexFilterList
+    Friend WithEvents filterSaleStatus As Belnorex.BelnorexFilterList
+    Friend WithEvents chkSold As DevExpress.XtraEditors.ToggleSwitch
+    Friend WithEvents lcgSale As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SplitterItem1 As DevExpress.XtraLayout.SplitterItem
+    Friend WithEvents chkReversed As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkWithheld As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkHeld As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkProcessed As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkReceipted As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lcgCommission As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcgService As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents chkServiceSubmitted As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkServiceReady As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkServiceCompleted As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+End Class

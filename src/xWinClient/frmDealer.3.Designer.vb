@@ -1,0 +1,540 @@
+Namespace xWinClient
+Partial Public Class frmDealer
+    Inherits Belnorex.xUi.BaseDetailForm
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart2()
+        Dim LabelControlAppearanceObject1 As DevExpress.XtraEditors.LabelControlAppearanceObject = New DevExpress.XtraEditors.LabelControlAppearanceObject()
+        Dim LabelControlAppearanceObject2 As DevExpress.XtraEditors.LabelControlAppearanceObject = New DevExpress.XtraEditors.LabelControlAppearanceObject()
+        Dim EditorButtonImageOptions1 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
+        Dim SerializableAppearanceObject1 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject2 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject3 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject4 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDealer))
+        Dim EditorButtonImageOptions2 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
+        Dim SerializableAppearanceObject5 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject6 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject7 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject8 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SuperToolTip2 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem2 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem2 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim EditorButtonImageOptions3 As DevExpress.XtraEditors.Controls.EditorButtonImageOptions = New DevExpress.XtraEditors.Controls.EditorButtonImageOptions()
+        Dim SerializableAppearanceObject9 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject10 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject11 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SerializableAppearanceObject12 As DevExpress.Utils.SerializableAppearanceObject = New DevExpress.Utils.SerializableAppearanceObject()
+        Dim SuperToolTip4 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem4 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem4 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip8 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem8 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem8 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip10 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem10 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem10 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip11 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem11 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem11 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip17 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem17 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem17 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Dim SuperToolTip21 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
+        Dim ToolTipTitleItem21 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
+        Dim ToolTipItem21 As DevExpress.Utils.ToolTipItem = New DevExpress.Utils.ToolTipItem()
+        Me.luTelstraTPSAStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luTelstraTPSAStatus.Properties.NullText = ""
+        Me.luTelstraTPSAStatus.Size = New System.Drawing.Size(248, 20)
+        Me.luTelstraTPSAStatus.StyleController = Me.LayoutControl1
+        Me.luTelstraTPSAStatus.TabIndex = 138
+        Me.dteTelstraTDAExpiry.EditValue = Nothing
+        Me.dteTelstraTDAExpiry.Location = New System.Drawing.Point(522, 274)
+        Me.dteTelstraTDAExpiry.MenuManager = Me.basebarManager
+        Me.dteTelstraTDAExpiry.Name = "dteTelstraTDAExpiry"
+        Me.dteTelstraTDAExpiry.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dteTelstraTDAExpiry.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dteTelstraTDAExpiry.Size = New System.Drawing.Size(248, 20)
+        Me.dteTelstraTDAExpiry.StyleController = Me.LayoutControl1
+        Me.dteTelstraTDAExpiry.TabIndex = 137
+        Me.luTelstraTDAStatus.Location = New System.Drawing.Point(522, 250)
+        Me.luTelstraTDAStatus.MenuManager = Me.basebarManager
+        Me.luTelstraTDAStatus.Name = "luTelstraTDAStatus"
+        Me.luTelstraTDAStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luTelstraTDAStatus.Properties.NullText = ""
+        Me.luTelstraTDAStatus.Size = New System.Drawing.Size(248, 20)
+        Me.luTelstraTDAStatus.StyleController = Me.LayoutControl1
+        Me.luTelstraTDAStatus.TabIndex = 138
+        Me.txtP2PStatusComment.Location = New System.Drawing.Point(169, 274)
+        Me.txtP2PStatusComment.MenuManager = Me.basebarManager
+        Me.txtP2PStatusComment.Name = "txtP2PStatusComment"
+        Me.txtP2PStatusComment.Size = New System.Drawing.Size(182, 20)
+        Me.txtP2PStatusComment.StyleController = Me.LayoutControl1
+        Me.txtP2PStatusComment.TabIndex = 139
+        Me.luTelstraTPSNAStatus.Location = New System.Drawing.Point(522, 529)
+        Me.luTelstraTPSNAStatus.MenuManager = Me.basebarManager
+        Me.luTelstraTPSNAStatus.Name = "luTelstraTPSNAStatus"
+        Me.luTelstraTPSNAStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luTelstraTPSNAStatus.Properties.NullText = ""
+        Me.luTelstraTPSNAStatus.Size = New System.Drawing.Size(248, 20)
+        Me.luTelstraTPSNAStatus.StyleController = Me.LayoutControl1
+        Me.luTelstraTPSNAStatus.TabIndex = 136
+        Me.dteTelstraTPSNAExpiry.EditValue = Nothing
+        Me.dteTelstraTPSNAExpiry.Location = New System.Drawing.Point(522, 553)
+        Me.dteTelstraTPSNAExpiry.MenuManager = Me.basebarManager
+        Me.dteTelstraTPSNAExpiry.Name = "dteTelstraTPSNAExpiry"
+        Me.dteTelstraTPSNAExpiry.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dteTelstraTPSNAExpiry.Properties.CalendarTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.dteTelstraTPSNAExpiry.Size = New System.Drawing.Size(248, 20)
+        Me.dteTelstraTPSNAExpiry.StyleController = Me.LayoutControl1
+        Me.dteTelstraTPSNAExpiry.TabIndex = 133
+        Me.txtP2PTerms.Location = New System.Drawing.Point(169, 370)
+        Me.txtP2PTerms.MenuManager = Me.basebarManager
+        Me.txtP2PTerms.Name = "txtP2PTerms"
+        Me.txtP2PTerms.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.txtP2PTerms.Properties.ReadOnly = True
+        Me.txtP2PTerms.Size = New System.Drawing.Size(182, 20)
+        Me.txtP2PTerms.StyleController = Me.LayoutControl1
+        Me.txtP2PTerms.TabIndex = 130
+        Me.txtP2PSignedOn.Location = New System.Drawing.Point(169, 346)
+        Me.txtP2PSignedOn.MenuManager = Me.basebarManager
+        Me.txtP2PSignedOn.Name = "txtP2PSignedOn"
+        Me.txtP2PSignedOn.Properties.DisplayFormat.FormatString = "dd-MMM-yy HH:mm"
+        Me.txtP2PSignedOn.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.DateTime
+        Me.txtP2PSignedOn.Properties.ReadOnly = True
+        Me.txtP2PSignedOn.Size = New System.Drawing.Size(182, 20)
+        Me.txtP2PSignedOn.StyleController = Me.LayoutControl1
+        Me.txtP2PSignedOn.TabIndex = 129
+        Me.txtP2PSignedBy.Location = New System.Drawing.Point(169, 322)
+        Me.txtP2PSignedBy.MenuManager = Me.basebarManager
+        Me.txtP2PSignedBy.Name = "txtP2PSignedBy"
+        Me.txtP2PSignedBy.Properties.ReadOnly = True
+        Me.txtP2PSignedBy.Size = New System.Drawing.Size(182, 20)
+        Me.txtP2PSignedBy.StyleController = Me.LayoutControl1
+        Me.txtP2PSignedBy.TabIndex = 128
+        Me.luP2PExperience.Location = New System.Drawing.Point(169, 298)
+        Me.luP2PExperience.MenuManager = Me.basebarManager
+        Me.luP2PExperience.Name = "luP2PExperience"
+        Me.luP2PExperience.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luP2PExperience.Properties.NullText = ""
+        Me.luP2PExperience.Size = New System.Drawing.Size(182, 20)
+        Me.luP2PExperience.StyleController = Me.LayoutControl1
+        Me.luP2PExperience.TabIndex = 86
+        Me.luP2PStatus.Location = New System.Drawing.Point(169, 250)
+        Me.luP2PStatus.MenuManager = Me.basebarManager
+        Me.luP2PStatus.Name = "luP2PStatus"
+        Me.luP2PStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luP2PStatus.Properties.NullText = ""
+        Me.luP2PStatus.Size = New System.Drawing.Size(182, 20)
+        Me.luP2PStatus.StyleController = Me.LayoutControl1
+        Me.luP2PStatus.TabIndex = 127
+        Me.gridBand.BarManager = Me.basebarManager
+        Me.gridBand.Collection = Nothing
+        Me.gridBand.CustomisationKey = "frmDealer-Band"
+        Me.gridBand.DataType = Nothing
+        Me.gridBand.IsReadOnly = False
+        Me.gridBand.Location = New System.Drawing.Point(24, 217)
+        Me.gridBand.Name = "gridBand"
+        Me.gridBand.ShowEmptyGridText = DevExpress.Utils.DefaultBoolean.[True]
+        Me.gridBand.ShowRefreshButton = False
+        Me.gridBand.Size = New System.Drawing.Size(1220, 467)
+        Me.gridBand.TabIndex = 122
+        Me.luTechnicalManager.Location = New System.Drawing.Point(1032, 98)
+        Me.luTechnicalManager.MenuManager = Me.basebarManager
+        Me.luTechnicalManager.Name = "luTechnicalManager"
+        Me.luTechnicalManager.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luTechnicalManager.Properties.NullText = "Unassigned"
+        Me.luTechnicalManager.Size = New System.Drawing.Size(212, 20)
+        Me.luTechnicalManager.StyleController = Me.LayoutControl1
+        Me.luTechnicalManager.TabIndex = 121
+        Me.luBusinessManager.Location = New System.Drawing.Point(1032, 146)
+        Me.luBusinessManager.MenuManager = Me.basebarManager
+        Me.luBusinessManager.Name = "luBusinessManager"
+        Me.luBusinessManager.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luBusinessManager.Properties.NullText = "Unassigned"
+        Me.luBusinessManager.Size = New System.Drawing.Size(212, 20)
+        Me.luBusinessManager.StyleController = Me.LayoutControl1
+        Me.luBusinessManager.TabIndex = 120
+        Me.luSalesSolutionsManager.Location = New System.Drawing.Point(1032, 74)
+        Me.luSalesSolutionsManager.MenuManager = Me.basebarManager
+        Me.luSalesSolutionsManager.Name = "luSalesSolutionsManager"
+        Me.luSalesSolutionsManager.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luSalesSolutionsManager.Properties.NullText = "Unassigned"
+        Me.luSalesSolutionsManager.Size = New System.Drawing.Size(212, 20)
+        Me.luSalesSolutionsManager.StyleController = Me.LayoutControl1
+        Me.luSalesSolutionsManager.TabIndex = 119
+        Me.luPaymentStatus.Location = New System.Drawing.Point(718, 217)
+        Me.luPaymentStatus.MenuManager = Me.basebarManager
+        Me.luPaymentStatus.Name = "luPaymentStatus"
+        Me.luPaymentStatus.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luPaymentStatus.Properties.NullText = "Unassigned"
+        Me.luPaymentStatus.Size = New System.Drawing.Size(526, 20)
+        Me.luPaymentStatus.StyleController = Me.LayoutControl1
+        Me.luPaymentStatus.TabIndex = 118
+        Me.luReportingGroup.Location = New System.Drawing.Point(1032, 50)
+        Me.luReportingGroup.MenuManager = Me.basebarManager
+        Me.luReportingGroup.Name = "luReportingGroup"
+        Me.luReportingGroup.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luReportingGroup.Properties.NullText = "Unassigned"
+        Me.luReportingGroup.Size = New System.Drawing.Size(212, 20)
+        Me.luReportingGroup.StyleController = Me.LayoutControl1
+        Me.luReportingGroup.TabIndex = 117
+        Me.txtAccountingName.Location = New System.Drawing.Point(157, 217)
+        Me.txtAccountingName.MenuManager = Me.basebarManager
+        Me.txtAccountingName.Name = "txtAccountingName"
+        Me.txtAccountingName.Size = New System.Drawing.Size(424, 20)
+        Me.txtAccountingName.StyleController = Me.LayoutControl1
+        Me.txtAccountingName.TabIndex = 116
+        Me.luDealerPrincipal.Location = New System.Drawing.Point(620, 144)
+        Me.luDealerPrincipal.MenuManager = Me.basebarManager
+        Me.luDealerPrincipal.Name = "luDealerPrincipal"
+        Me.luDealerPrincipal.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luDealerPrincipal.Properties.NullText = "Unassigned"
+        Me.luDealerPrincipal.Size = New System.Drawing.Size(251, 20)
+        Me.luDealerPrincipal.StyleController = Me.LayoutControl1
+        Me.luDealerPrincipal.TabIndex = 113
+        Me.luAccountsOfficer.Location = New System.Drawing.Point(620, 96)
+        Me.luAccountsOfficer.MenuManager = Me.basebarManager
+        Me.luAccountsOfficer.Name = "luAccountsOfficer"
+        Me.luAccountsOfficer.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luAccountsOfficer.Properties.NullText = "Unassigned"
+        Me.luAccountsOfficer.Size = New System.Drawing.Size(251, 20)
+        Me.luAccountsOfficer.StyleController = Me.LayoutControl1
+        Me.luAccountsOfficer.TabIndex = 112
+        Me.luSalesCoordinator.Location = New System.Drawing.Point(620, 120)
+        Me.luSalesCoordinator.MenuManager = Me.basebarManager
+        Me.luSalesCoordinator.Name = "luSalesCoordinator"
+        Me.luSalesCoordinator.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luSalesCoordinator.Properties.NullText = "Unassigned"
+        Me.luSalesCoordinator.Size = New System.Drawing.Size(251, 20)
+        Me.luSalesCoordinator.StyleController = Me.LayoutControl1
+        Me.luSalesCoordinator.TabIndex = 111
+        Me.Contact2PositionEdit.Location = New System.Drawing.Point(142, 424)
+        Me.Contact2PositionEdit.Name = "Contact2PositionEdit"
+        Me.Contact2PositionEdit.Properties.MaxLength = 50
+        Me.Contact2PositionEdit.Size = New System.Drawing.Size(265, 20)
+        Me.Contact2PositionEdit.StyleController = Me.LayoutControl1
+        Me.Contact2PositionEdit.TabIndex = 18
+        Me.Contact1PositionEdit.EditValue = ""
+        Me.Contact1PositionEdit.Location = New System.Drawing.Point(154, 292)
+        Me.Contact1PositionEdit.Name = "Contact1PositionEdit"
+        Me.Contact1PositionEdit.Properties.MaxLength = 50
+        Me.Contact1PositionEdit.Size = New System.Drawing.Size(265, 20)
+        Me.Contact1PositionEdit.StyleController = Me.LayoutControl1
+        Me.Contact1PositionEdit.TabIndex = 13
+        Me.Contact2EmailEdit.Location = New System.Drawing.Point(142, 496)
+        Me.Contact2EmailEdit.Name = "Contact2EmailEdit"
+        Me.Contact2EmailEdit.Properties.MaxLength = 250
+        Me.Contact2EmailEdit.Properties.SingleClick = False
+        Me.Contact2EmailEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
+        Me.Contact2EmailEdit.Size = New System.Drawing.Size(265, 20)
+        Me.Contact2EmailEdit.StyleController = Me.LayoutControl1
+        Me.Contact2EmailEdit.TabIndex = 21
+        Me.Contact1EmailEdit.Location = New System.Drawing.Point(154, 364)
+        Me.Contact1EmailEdit.Name = "Contact1EmailEdit"
+        Me.Contact1EmailEdit.Properties.MaxLength = 250
+        Me.Contact1EmailEdit.Properties.SingleClick = False
+        Me.Contact1EmailEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
+        Me.Contact1EmailEdit.Size = New System.Drawing.Size(265, 20)
+        Me.Contact1EmailEdit.StyleController = Me.LayoutControl1
+        Me.Contact1EmailEdit.TabIndex = 16
+        Me.txtTPSACode.Location = New System.Drawing.Point(1032, 122)
+        Me.txtTPSACode.MenuManager = Me.basebarManager
+        Me.txtTPSACode.Name = "txtTPSACode"
+        Me.txtTPSACode.Size = New System.Drawing.Size(212, 20)
+        Me.txtTPSACode.StyleController = Me.LayoutControl1
+        Me.txtTPSACode.TabIndex = 110
+        Me.txtOnlineServicesCode.Location = New System.Drawing.Point(1032, 98)
+        Me.txtOnlineServicesCode.MenuManager = Me.basebarManager
+        Me.txtOnlineServicesCode.Name = "txtOnlineServicesCode"
+        Me.txtOnlineServicesCode.Size = New System.Drawing.Size(212, 20)
+        Me.txtOnlineServicesCode.StyleController = Me.LayoutControl1
+        Me.txtOnlineServicesCode.TabIndex = 109
+        Me.txtPremiseCode.Location = New System.Drawing.Point(1032, 74)
+        Me.txtPremiseCode.MenuManager = Me.basebarManager
+        Me.txtPremiseCode.Name = "txtPremiseCode"
+        Me.txtPremiseCode.Size = New System.Drawing.Size(212, 20)
+        Me.txtPremiseCode.StyleController = Me.LayoutControl1
+        Me.txtPremiseCode.TabIndex = 108
+        Me.picLogo.Location = New System.Drawing.Point(1041, 250)
+        Me.picLogo.MenuManager = Me.basebarManager
+        Me.picLogo.Name = "picLogo"
+        Me.picLogo.Properties.PictureStoreMode = DevExpress.XtraEditors.Controls.PictureStoreMode.Image
+        Me.picLogo.Size = New System.Drawing.Size(191, 150)
+        Me.picLogo.StyleController = Me.LayoutControl1
+        Me.picLogo.TabIndex = 106
+        Me.adrPostal.IsReadOnly = False
+        Me.adrPostal.LabelAppearance = LabelControlAppearanceObject1
+        Me.adrPostal.Location = New System.Drawing.Point(526, 322)
+        Me.adrPostal.MinimumSize = New System.Drawing.Size(360, 0)
+        Me.adrPostal.Name = "adrPostal"
+        Me.adrPostal.Size = New System.Drawing.Size(487, 78)
+        Me.adrPostal.TabIndex = 104
+        Me.adrPostal.Text = "Postal Address:"
+        Me.StoreEmailTextEdit.Location = New System.Drawing.Point(169, 487)
+        Me.StoreEmailTextEdit.MenuManager = Me.basebarManager
+        Me.StoreEmailTextEdit.Name = "StoreEmailTextEdit"
+        Me.StoreEmailTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.StoreEmailTextEdit.StyleController = Me.LayoutControl1
+        Me.StoreEmailTextEdit.TabIndex = 99
+        Me.StoreFaxTextEdit.Location = New System.Drawing.Point(169, 463)
+        Me.StoreFaxTextEdit.MenuManager = Me.basebarManager
+        Me.StoreFaxTextEdit.Name = "StoreFaxTextEdit"
+        Me.StoreFaxTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.StoreFaxTextEdit.StyleController = Me.LayoutControl1
+        Me.StoreFaxTextEdit.TabIndex = 98
+        Me.StorePhoneTextEdit.Location = New System.Drawing.Point(169, 439)
+        Me.StorePhoneTextEdit.MenuManager = Me.basebarManager
+        Me.StorePhoneTextEdit.Name = "StorePhoneTextEdit"
+        Me.StorePhoneTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.StorePhoneTextEdit.StyleController = Me.LayoutControl1
+        Me.StorePhoneTextEdit.TabIndex = 97
+        Me.adrAddress.IsReadOnly = False
+        Me.adrAddress.LabelAppearance = LabelControlAppearanceObject2
+        Me.adrAddress.Location = New System.Drawing.Point(36, 322)
+        Me.adrAddress.MinimumSize = New System.Drawing.Size(360, 0)
+        Me.adrAddress.Name = "adrAddress"
+        Me.adrAddress.Size = New System.Drawing.Size(486, 78)
+        Me.adrAddress.TabIndex = 103
+        Me.adrAddress.Text = "Street Address:"
+        Me.StorePositionTextEdit.Location = New System.Drawing.Point(169, 415)
+        Me.StorePositionTextEdit.MenuManager = Me.basebarManager
+        Me.StorePositionTextEdit.Name = "StorePositionTextEdit"
+        Me.StorePositionTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.StorePositionTextEdit.StyleController = Me.LayoutControl1
+        Me.StorePositionTextEdit.TabIndex = 96
+        Me.StoreContactTextEdit.Location = New System.Drawing.Point(169, 391)
+        Me.StoreContactTextEdit.MenuManager = Me.basebarManager
+        Me.StoreContactTextEdit.Name = "StoreContactTextEdit"
+        Me.StoreContactTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.StoreContactTextEdit.StyleController = Me.LayoutControl1
+        Me.StoreContactTextEdit.TabIndex = 95
+        Me.PurchasingEmailTextEdit.Location = New System.Drawing.Point(169, 652)
+        Me.PurchasingEmailTextEdit.MenuManager = Me.basebarManager
+        Me.PurchasingEmailTextEdit.Name = "PurchasingEmailTextEdit"
+        Me.PurchasingEmailTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.PurchasingEmailTextEdit.StyleController = Me.LayoutControl1
+        Me.PurchasingEmailTextEdit.TabIndex = 94
+        Me.PurchasingFaxTextEdit.Location = New System.Drawing.Point(169, 628)
+        Me.PurchasingFaxTextEdit.MenuManager = Me.basebarManager
+        Me.PurchasingFaxTextEdit.Name = "PurchasingFaxTextEdit"
+        Me.PurchasingFaxTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.PurchasingFaxTextEdit.StyleController = Me.LayoutControl1
+        Me.PurchasingFaxTextEdit.TabIndex = 93
+        Me.PurchasingPhoneTextEdit.Location = New System.Drawing.Point(169, 604)
+        Me.PurchasingPhoneTextEdit.MenuManager = Me.basebarManager
+        Me.PurchasingPhoneTextEdit.Name = "PurchasingPhoneTextEdit"
+        Me.PurchasingPhoneTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.PurchasingPhoneTextEdit.StyleController = Me.LayoutControl1
+        Me.PurchasingPhoneTextEdit.TabIndex = 92
+        Me.PurchasingPositionTextEdit.Location = New System.Drawing.Point(169, 580)
+        Me.PurchasingPositionTextEdit.MenuManager = Me.basebarManager
+        Me.PurchasingPositionTextEdit.Name = "PurchasingPositionTextEdit"
+        Me.PurchasingPositionTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.PurchasingPositionTextEdit.StyleController = Me.LayoutControl1
+        Me.PurchasingPositionTextEdit.TabIndex = 91
+        Me.PurchasingContactTextEdit.Location = New System.Drawing.Point(169, 556)
+        Me.PurchasingContactTextEdit.MenuManager = Me.basebarManager
+        Me.PurchasingContactTextEdit.Name = "PurchasingContactTextEdit"
+        Me.PurchasingContactTextEdit.Size = New System.Drawing.Size(1063, 20)
+        Me.PurchasingContactTextEdit.StyleController = Me.LayoutControl1
+        Me.PurchasingContactTextEdit.TabIndex = 90
+        Me.grdDealer.Location = New System.Drawing.Point(24, 217)
+        Me.grdDealer.MainView = Me.grdvDealer
+        Me.grdDealer.Name = "grdDealer"
+        Me.grdDealer.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.rluDealerGroup})
+        Me.grdDealer.Size = New System.Drawing.Size(1220, 467)
+        Me.grdDealer.TabIndex = 79
+        Me.grdDealer.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdvDealer})
+        Me.grdvDealer.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colDealerGroup, Me.colDealerCode})
+        Me.grdvDealer.FocusRectStyle = DevExpress.XtraGrid.Views.Grid.DrawFocusRectStyle.RowFocus
+        Me.grdvDealer.GridControl = Me.grdDealer
+        Me.grdvDealer.Name = "grdvDealer"
+        Me.grdvDealer.OptionsDetail.EnableMasterViewMode = False
+        Me.grdvDealer.OptionsSelection.EnableAppearanceFocusedCell = False
+        Me.grdvDealer.OptionsSelection.MultiSelect = True
+        Me.grdvDealer.OptionsView.NewItemRowPosition = DevExpress.XtraGrid.Views.Grid.NewItemRowPosition.Top
+        Me.grdvDealer.OptionsView.ShowButtonMode = DevExpress.XtraGrid.Views.Base.ShowButtonModeEnum.ShowOnlyInEditor
+        Me.grdvDealer.OptionsView.ShowGroupPanel = False
+        Me.colDealerGroup.Caption = "Partner Group"
+        Me.colDealerGroup.Name = "colDealerGroup"
+        Me.colDealerGroup.ToolTip = "In this section you can add the parter to partner groups that have been created."
+        Me.colDealerGroup.Visible = True
+        Me.colDealerGroup.VisibleIndex = 0
+        Me.colDealerCode.Caption = "Code"
+        Me.colDealerCode.Name = "colDealerCode"
+        Me.rluDealerGroup.AutoHeight = False
+        Me.rluDealerGroup.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Delete, "", -1, True, True, True, EditorButtonImageOptions1, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject1, SerializableAppearanceObject2, SerializableAppearanceObject3, SerializableAppearanceObject4, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.[Default])})
+        Me.rluDealerGroup.Name = "rluDealerGroup"
+        Me.btnUserRefresh.AutoWidthInLayoutControl = True
+        Me.btnUserRefresh.ImageOptions.SvgImage = CType(resources.GetObject("btnUserRefresh.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.btnUserRefresh.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.btnUserRefresh.Location = New System.Drawing.Point(1168, 449)
+        Me.btnUserRefresh.Name = "btnUserRefresh"
+        Me.btnUserRefresh.Size = New System.Drawing.Size(64, 22)
+        Me.btnUserRefresh.StyleController = Me.LayoutControl1
+        Me.btnUserRefresh.TabIndex = 63
+        Me.btnUserRefresh.Text = "Refresh"
+        Me.btnAddUser.AutoWidthInLayoutControl = True
+        Me.btnAddUser.ImageOptions.SvgImage = CType(resources.GetObject("btnAddUser.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
+        Me.btnAddUser.ImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
+        Me.btnAddUser.Location = New System.Drawing.Point(36, 449)
+        Me.btnAddUser.Name = "btnAddUser"
+        Me.btnAddUser.Size = New System.Drawing.Size(114, 22)
+        Me.btnAddUser.StyleController = Me.LayoutControl1
+        Me.btnAddUser.TabIndex = 61
+        Me.btnAddUser.Text = "New Contact/User"
+        Me.txtBankAccountNumber.Location = New System.Drawing.Point(621, 322)
+        Me.txtBankAccountNumber.Name = "txtBankAccountNumber"
+        Me.txtBankAccountNumber.Size = New System.Drawing.Size(611, 20)
+        Me.txtBankAccountNumber.StyleController = Me.LayoutControl1
+        Me.txtBankAccountNumber.TabIndex = 59
+        Me.txtBankBSB.Location = New System.Drawing.Point(169, 322)
+        Me.txtBankBSB.Name = "txtBankBSB"
+        Me.txtBankBSB.Size = New System.Drawing.Size(315, 20)
+        Me.txtBankBSB.StyleController = Me.LayoutControl1
+        Me.txtBankBSB.TabIndex = 58
+        Me.txtBankAccountName.Location = New System.Drawing.Point(169, 298)
+        Me.txtBankAccountName.Name = "txtBankAccountName"
+        Me.txtBankAccountName.Size = New System.Drawing.Size(1063, 20)
+        Me.txtBankAccountName.StyleController = Me.LayoutControl1
+        Me.txtBankAccountName.TabIndex = 57
+        Me.txtBankName.Location = New System.Drawing.Point(169, 274)
+        Me.txtBankName.Name = "txtBankName"
+        Me.txtBankName.Size = New System.Drawing.Size(1063, 20)
+        Me.txtBankName.StyleController = Me.LayoutControl1
+        Me.txtBankName.TabIndex = 56
+        Me.luDealerAdd.Location = New System.Drawing.Point(594, 217)
+        Me.luDealerAdd.Name = "luDealerAdd"
+        Me.luDealerAdd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "Add", -1, True, True, False, EditorButtonImageOptions2, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject5, SerializableAppearanceObject6, SerializableAppearanceObject7, SerializableAppearanceObject8, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.[Default])})
+        Me.luDealerAdd.Properties.NullText = ""
+        Me.luDealerAdd.Size = New System.Drawing.Size(650, 22)
+        Me.luDealerAdd.StyleController = Me.LayoutControl1
+        ToolTipTitleItem2.Text = "Partner - Add User"
+        ToolTipItem2.LeftIndent = 6
+        ToolTipItem2.Text = "When you add a user to this section, the user will only be able to see clients, sales, jobs from this partner."
+        SuperToolTip2.Items.Add(ToolTipTitleItem2)
+        SuperToolTip2.Items.Add(ToolTipItem2)
+        Me.luDealerAdd.SuperTip = SuperToolTip2
+        Me.luDealerAdd.TabIndex = 54
+        Me.luCategoryAdd.Location = New System.Drawing.Point(122, 217)
+        Me.luCategoryAdd.Name = "luCategoryAdd"
+        Me.luCategoryAdd.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo), New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Glyph, "Add", -1, True, True, False, EditorButtonImageOptions3, New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.None), SerializableAppearanceObject9, SerializableAppearanceObject10, SerializableAppearanceObject11, SerializableAppearanceObject12, "", Nothing, Nothing, DevExpress.Utils.ToolTipAnchor.[Default])})
+        Me.luCategoryAdd.Properties.NullText = ""
+        Me.luCategoryAdd.Size = New System.Drawing.Size(370, 22)
+        Me.luCategoryAdd.StyleController = Me.LayoutControl1
+        ToolTipTitleItem4.Text = "Partner Category - Add User"
+        ToolTipItem4.LeftIndent = 6
+        ToolTipItem4.Text = "When you add a user to this section it will allow them to see anything that is within this partner category."
+        SuperToolTip4.Items.Add(ToolTipTitleItem4)
+        SuperToolTip4.Items.Add(ToolTipItem4)
+        Me.luCategoryAdd.SuperTip = SuperToolTip4
+        Me.luCategoryAdd.TabIndex = 53
+        Me.lstDealer.Location = New System.Drawing.Point(496, 261)
+        Me.lstDealer.Name = "lstDealer"
+        Me.lstDealer.Size = New System.Drawing.Size(748, 423)
+        Me.lstDealer.StyleController = Me.LayoutControl1
+        Me.lstDealer.TabIndex = 52
+        Me.lstCategory.Location = New System.Drawing.Point(24, 261)
+        Me.lstCategory.Name = "lstCategory"
+        Me.lstCategory.Size = New System.Drawing.Size(468, 423)
+        Me.lstCategory.StyleController = Me.LayoutControl1
+        Me.lstCategory.TabIndex = 51
+        Me.luPartnerSupportManager.AllowHtmlTextInToolTip = DevExpress.Utils.DefaultBoolean.[True]
+        Me.luPartnerSupportManager.Location = New System.Drawing.Point(1032, 122)
+        Me.luPartnerSupportManager.Name = "luPartnerSupportManager"
+        Me.luPartnerSupportManager.Properties.AllowNullInput = DevExpress.Utils.DefaultBoolean.[True]
+        Me.luPartnerSupportManager.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.luPartnerSupportManager.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Fullname", "Name", 300, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.[Default], DevExpress.Data.ColumnSortOrder.Ascending, DevExpress.Utils.DefaultBoolean.[Default])})
+        Me.luPartnerSupportManager.Properties.DisplayMember = "Fullname"
+        Me.luPartnerSupportManager.Properties.NullText = "Unassigned"
+        Me.luPartnerSupportManager.Properties.ValueMember = "This"
+        Me.luPartnerSupportManager.Size = New System.Drawing.Size(212, 20)
+        Me.luPartnerSupportManager.StyleController = Me.LayoutControl1
+        ToolTipTitleItem8.Text = "Account Manager"
+        ToolTipItem8.LeftIndent = 6
+        ToolTipItem8.Text = "This is used to assign a person that is the primary contact for the partner and their staff. This person may oversee sales and service work and will not be a part of the partner's company."
+        SuperToolTip8.Items.Add(ToolTipTitleItem8)
+        SuperToolTip8.Items.Add(ToolTipItem8)
+        Me.luPartnerSupportManager.SuperTip = SuperToolTip8
+        Me.luPartnerSupportManager.TabIndex = 4
+        Me.luPartnerSupportManager.ToolTip = "Select the account manager if the branch/partner has someone within the main bra" &
+    "nch who looks after them. " & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Note: This person will get immediate access to all of this branch" &
+    "/partner's files in BMS."
+        Me.btnPRITETRONew.ImageOptions.Image = CType(resources.GetObject("btnPRITETRONew.ImageOptions.Image"), System.Drawing.Image)
+        Me.btnPRITETRONew.Location = New System.Drawing.Point(1051, 217)
+        Me.btnPRITETRONew.Name = "btnPRITETRONew"
+        Me.btnPRITETRONew.Size = New System.Drawing.Size(193, 22)
+        Me.btnPRITETRONew.StyleController = Me.LayoutControl1
+        ToolTipTitleItem10.Text = "Create NEW TBS Pricing Tool"
+        ToolTipItem10.LeftIndent = 6
+        ToolTipItem10.Text = "This button is clicked to create a new pricing tool to link to the partner. "
+        SuperToolTip10.Items.Add(ToolTipTitleItem10)
+        SuperToolTip10.Items.Add(ToolTipItem10)
+        Me.btnPRITETRONew.SuperTip = SuperToolTip10
+        Me.btnPRITETRONew.TabIndex = 48
+        Me.btnPRITETRONew.Text = "Create NEW TBS Pricing Tool"
+        Me.btnPRITETROUpdate.Location = New System.Drawing.Point(24, 217)
+        Me.btnPRITETROUpdate.Name = "btnPRITETROUpdate"
+        Me.btnPRITETROUpdate.Size = New System.Drawing.Size(301, 22)
+        Me.btnPRITETROUpdate.StyleController = Me.LayoutControl1
+        ToolTipTitleItem11.Text = "Update TBS Pricing Tools"
+        ToolTipItem11.LeftIndent = 6
+        ToolTipItem11.Text = "This button is clicked as the final set to creating the link between the partner and the TBS Pricing Tool that they will be using. "
+        SuperToolTip11.Items.Add(ToolTipTitleItem11)
+        SuperToolTip11.Items.Add(ToolTipItem11)
+        Me.btnPRITETROUpdate.SuperTip = SuperToolTip11
+        Me.btnPRITETROUpdate.TabIndex = 46
+        Me.btnPRITETROUpdate.Text = "Update TBS Pricing Tools linked to this Partner"
+        Me.GridAttachment1.DetailItem = Nothing
+        Me.GridAttachment1.IsReadOnly = False
+        Me.GridAttachment1.Location = New System.Drawing.Point(24, 217)
+        Me.GridAttachment1.Name = "GridAttachment1"
+        Me.GridAttachment1.Size = New System.Drawing.Size(1220, 467)
+        Me.GridAttachment1.TabIndex = 31
+        Me.DealerCodeEdit.Location = New System.Drawing.Point(1032, 50)
+        Me.DealerCodeEdit.Name = "DealerCodeEdit"
+        Me.DealerCodeEdit.Properties.MaxLength = 50
+        Me.DealerCodeEdit.Size = New System.Drawing.Size(212, 20)
+        Me.DealerCodeEdit.StyleController = Me.LayoutControl1
+        ToolTipTitleItem17.Text = "Partner Carrier Code"
+        ToolTipItem17.LeftIndent = 6
+        ToolTipItem17.Text = "This field is more specific to if the partner is a carrier partner and this would be their carriers id code for the partner."
+        SuperToolTip17.Items.Add(ToolTipTitleItem17)
+        SuperToolTip17.Items.Add(ToolTipItem17)
+        Me.DealerCodeEdit.SuperTip = SuperToolTip17
+        Me.DealerCodeEdit.TabIndex = 1
+        Me.DealerCodeEdit.ToolTip = "Type in the carrier code. If you are a telecommunications partner you might have " &
+    "different codes for each branch/partner. "
+        Me.OfficeEmailEdit.EditValue = ""
+        Me.OfficeEmailEdit.Location = New System.Drawing.Point(157, 265)
+        Me.OfficeEmailEdit.Name = "OfficeEmailEdit"
+        Me.OfficeEmailEdit.Properties.MaxLength = 250
+        Me.OfficeEmailEdit.Properties.SingleClick = False
+        Me.OfficeEmailEdit.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
+        Me.OfficeEmailEdit.Size = New System.Drawing.Size(868, 20)
+        Me.OfficeEmailEdit.StyleController = Me.LayoutControl1
+        Me.OfficeEmailEdit.TabIndex = 11
+        Me.CommentsEdit.Location = New System.Drawing.Point(24, 217)
+        Me.CommentsEdit.Name = "CommentsEdit"
+        Me.CommentsEdit.Size = New System.Drawing.Size(1220, 467)
+        Me.CommentsEdit.StyleController = Me.LayoutControl1
+        ToolTipTitleItem21.Text = "General Information"
+        ToolTipItem21.LeftIndent = 6
+        ToolTipItem21.Text = "In this section you can add any partner/branch related information. This could be anything that is specific to this partner."
+        SuperToolTip21.Items.Add(ToolTipTitleItem21)
+        SuperToolTip21.Items.Add(ToolTipItem21)
+        Me.CommentsEdit.SuperTip = SuperToolTip21
+        Me.CommentsEdit.TabIndex = 28
+        Me.GridNotes1.Collection = Nothing
+        Me.GridNotes1.IsReadOnly = False
+        Me.GridNotes1.Location = New System.Drawing.Point(24, 217)
+        Me.GridNotes1.MinimumSize = New System.Drawing.Size(430, 0)
+        Me.GridNotes1.Name = "GridNotes1"
+        Me.GridNotes1.Size = New System.Drawing.Size(1220, 467)
+        Me.GridNotes1.TabIndex = 29
+        Me.ACNEdit.Location = New System.Drawing.Point(157, 96)
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,6 @@
+Namespace xWinClient
+Partial Class frmDealer
+    Inherits xUi.BaseDetailForm
+
+End Class
+End Namespace
