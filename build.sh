@@ -3,7 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 for p in stubs/DevExpress/Data/DevExpress.Data.vbproj stubs/DevExpress/Win/DevExpress.Win.vbproj \
-         stubs/BmsServer/BmsServer.vbproj src/Belnorex.vbproj tests/Belnorex.Tests/Belnorex.Tests.vbproj; do
+         stubs/BmsServer/BmsServer.vbproj stubs/Other/Other.vbproj src/Belnorex.vbproj tests/Belnorex.Tests/Belnorex.Tests.vbproj; do
 	dotnet build "$p" -nologo -v q -clp:ErrorsOnly
 done
 if [ "${1:-}" = "test" ]; then

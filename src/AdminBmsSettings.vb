@@ -9,35 +9,35 @@ Imports Belnorex.xUi
 Public Class AdminBmsSettings
     Inherits AdminBase
 
-    Private CurrentSetting As Setting
+    Private CurrentSetting As Data.Objects.Setting
 
     Private Sub AdminBmsSettings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         SetSession(CreateSession)
         CurrentSetting = Session.GetSetting
 
-        txtTax.Bind(CurrentSetting, Setting.Fields.CurrentTaxRate)
-        txtMaxUpload.Bind(CurrentSetting, Setting.Fields.MaxFileSizeUploadMb)
-        txtNoteLock.Bind(CurrentSetting, Setting.Fields.NoteAutoLockDayCount)
-        txtServer.Bind(CurrentSetting, Setting.Fields.TBSPricingToolServer)
-        txtDomain.Bind(CurrentSetting, Setting.Fields.TBSPricingToolServerDomain)
-        txtUsername.Bind(CurrentSetting, Setting.Fields.TBSPricingToolServerUsername)
-        txtPassword.Bind(CurrentSetting, Setting.Fields.TBSPricingToolServerPassword)
-        txtImport.Bind(CurrentSetting, Setting.Fields.TBSPricingToolImportFolder)
-        chkTBSImportPrice.Bind(CurrentSetting, Setting.Fields.TBSAllowImportPartsPrices)
-        chkAutoRegister.Bind(CurrentSetting, Setting.Fields.AutoAuthoriseClientHardware)
-        txtAnnouncement.Bind(CurrentSetting, Setting.Fields.AnnouncementText)
-        txtAnnouncementImportant.Bind(CurrentSetting, Setting.Fields.AnnouncementImportantText)
-        txtShell.Bind(CurrentSetting, Setting.Fields.TBSPricingToolShellPath)
-        btneOEMPart.Bind(CurrentSetting, Setting.Fields.TBSOEMPart, xUtils.BindType.PersistentObject)
-        txtInactivityClosureTime.Bind(CurrentSetting, Setting.Fields.FileInactivityClosureTime)
-        txtInactivityWarningTime.Bind(CurrentSetting, Setting.Fields.FileInactivityWarningTime)
+        txtTax.Bind(CurrentSetting, Data.Objects.Setting.Fields.CurrentTaxRate)
+        txtMaxUpload.Bind(CurrentSetting, Data.Objects.Setting.Fields.MaxFileSizeUploadMb)
+        txtNoteLock.Bind(CurrentSetting, Data.Objects.Setting.Fields.NoteAutoLockDayCount)
+        txtServer.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSPricingToolServer)
+        txtDomain.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSPricingToolServerDomain)
+        txtUsername.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSPricingToolServerUsername)
+        txtPassword.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSPricingToolServerPassword)
+        txtImport.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSPricingToolImportFolder)
+        chkTBSImportPrice.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSAllowImportPartsPrices)
+        chkAutoRegister.Bind(CurrentSetting, Data.Objects.Setting.Fields.AutoAuthoriseClientHardware)
+        txtAnnouncement.Bind(CurrentSetting, Data.Objects.Setting.Fields.AnnouncementText)
+        txtAnnouncementImportant.Bind(CurrentSetting, Data.Objects.Setting.Fields.AnnouncementImportantText)
+        txtShell.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSPricingToolShellPath)
+        btneOEMPart.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSOEMPart, xUtils.BindType.PersistentObject)
+        txtInactivityClosureTime.Bind(CurrentSetting, Data.Objects.Setting.Fields.FileInactivityClosureTime)
+        txtInactivityWarningTime.Bind(CurrentSetting, Data.Objects.Setting.Fields.FileInactivityWarningTime)
         ' The designer leaves Session as Nothing, so the part editors get this control's session
         ' here.
         btneOEMPart.Properties.Session = Session
-        btneCommissionPart.Bind(CurrentSetting, Setting.Fields.TBSCommissionPart, xUtils.BindType.PersistentObject)
+        btneCommissionPart.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSCommissionPart, xUtils.BindType.PersistentObject)
         btneCommissionPart.Properties.Session = Session
-        luVendor.Bind(CurrentSetting, Setting.Fields.TBSVendor, xUtils.BindType.LookupKey)
-        txtNoteNotificationTemplateId.Bind(CurrentSetting, Setting.Fields.NoteNotificationTemplateId)
+        luVendor.Bind(CurrentSetting, Data.Objects.Setting.Fields.TBSVendor, xUtils.BindType.LookupKey)
+        txtNoteNotificationTemplateId.Bind(CurrentSetting, Data.Objects.Setting.Fields.NoteNotificationTemplateId)
 
         SetupLookupEdit(Of Vendor)(luVendor)
     End Sub

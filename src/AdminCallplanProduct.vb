@@ -214,7 +214,7 @@ Public Class AdminCallplanProduct
 			dlg.AddExtension = True
 			If dlg.ShowDialog() = DialogResult.OK Then
 				Try
-					wb.SaveDocument(dlg.FileName, DocumentFormat.Xlsx)
+					wb.SaveDocument(dlg.FileName, DevExpress.Spreadsheet.DocumentFormat.Xlsx)
 				Catch ex As Exception
 					XtraMessageBox.Show("Error Occured: " & ex.ToSummaryMessage)
 				End Try

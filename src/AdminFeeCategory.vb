@@ -1,3 +1,4 @@
+Imports Belnorex.Extensions
 Public Class AdminFeeCategory
 
     Private fCollection As DevExpress.Xpo.XPCollection

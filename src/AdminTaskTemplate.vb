@@ -1,7 +1,7 @@
 Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports Belnorex.Data.Objects
-Imports Belnorex.Extensions.BindingUiExtensions
+Imports Belnorex.Extensions
 Imports Belnorex.xUtils
 Public Class AdminTaskTemplate
     Inherits AdminBase

@@ -95,7 +95,8 @@ Public Class LoginController
             End If
             HideStatus()
             HostForm.DialogResult = Result
-            HostForm.Close()
+            ' Under Mono setting DialogResult closes the modal form at once, and its FormClosing clears HostForm.
+            HostForm?.Close()
 
             End If
     End Sub
@@ -201,7 +202,7 @@ Public Class LoginController
 
 
     Private Sub fLoginControl_ConfigureServersRequested()
-
+        CurrentPage = PageEnum.ConfigureForm
     End Sub
 
     Private Sub fLoginControl_ForgotPassword(Username As String, Server As IRemoteSiteSetting)

@@ -226,7 +226,7 @@ Public Class Program
 
 	Private Shared Sub RunBMS(ByVal openargs() As String)
 		BmsErrorReport.InitialiseWinForms(BmsErrorReport.AppTypeEnum.Win)
-		OpenArgs = openargs
+		Program.OpenArgs = openargs
 
 		MainContext = SynchronizationContext.Current
 
@@ -270,6 +270,9 @@ Public Class Program
 			' rerun works with the client current at that point.
 			Using CurrentBmsClient
 				MainForm = New frmMain()
+				RpcServer = New ClientRpcServer()
+				AddHandler RpcServer.ProcessUrl, AddressOf RpcServer_ProcessUrl
+				RpcServer.Start()
 
 				'Replace splash screen with startup form
 				'Dont remove this, it is from the original code and is needed for the splashwindow on startup
@@ -286,6 +289,11 @@ Public Class Program
 														 End Sub)
 													 Catch ex As Exception
 													 End Try
+													 ' A launch link kept by this instance opens its record once the main form shows.
+													 If Not String.IsNullOrEmpty(UrlToProcess) Then
+														 RpcServer_ProcessUrl(Nothing, UrlToProcess)
+														 UrlToProcess = String.Empty
+													 End If
 												 End Sub
 				Application.Run(MainForm)
 				If Not MainForm.IsDisposed Then

@@ -58,7 +58,7 @@ Public Class UserPortalAnnouncementDetailedWidget
         Announcement = Await Session.GetObjectByKeyAsync(Of Announcement)(AnnouncementId)
         ' Reads Content once on a worker thread and discards it, so any loading it triggers runs
         ' before the UI thread assigns RtfText.
-        If Announcement IsNot Nothing Then Await Task.Run(Sub() Dim x = Announcement.Content)
+        If Announcement IsNot Nothing Then Await Task.Run(Function() Announcement.Content)
         ' If no announcement matches the key, the loading panel stays up and the header and
         ' content stay hidden.
         If Announcement IsNot Nothing Then

@@ -200,7 +200,7 @@ Public Class UserPortalUserDetailedWidget
 
         Dim str As String = ""
 
-        str += chars.Item(ran(chars.Length))
+        str += chars.Chars(ran(chars.Length))
         str += adj(ran(adj.Length))
         str += (noun(ran(noun.Length)).ToCamelCase)
         str += (Date.Now.Second.ToString.PadLeft(2, "0"c))

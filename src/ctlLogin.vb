@@ -72,7 +72,7 @@ Public Class ctlLogin
   End Sub
 
   Public Overrides Function GetPreferredSize(ByVal proposedSize As System.Drawing.Size) As System.Drawing.Size
-    Dim s As Drawing.Size = MyBase.GetPreferredSize(proposedSize)
+    Dim s As System.Drawing.Size = MyBase.GetPreferredSize(proposedSize)
     Return s
   End Function
 
@@ -122,7 +122,7 @@ Public Class ctlLogin
       Cursor.Current = Cursors.AppStarting
       ' Lets the busy cursor show before the browser starts.
       Application.DoEvents()
-      Process.Start("https://portal.example/login/resetpassword")
+      RaiseEvent ForgotPassword(txtUsername.EditValue, Program.CurrentServerSetting)
     Catch ex As Exception
 
     Finally

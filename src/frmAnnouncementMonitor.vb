@@ -403,7 +403,7 @@ Public Class frmAnnouncementMonitor
             ' The announcement is exported to an in-memory PDF and opened in the viewer.
             Using Stream = New IO.MemoryStream
                 ShownAnnouncement.ExportToPDF(Stream)
-                xUi.DefaultFormHandler.Handler.OpenForm(Of frmPdfViewer)(False, Nothing, , Stream, True)
+                xUi.DefaultFormHandler.Handler.OpenForm(Of frmPdfViewer)(False, Nothing, xUi.FormHandlerBase.OpenFormType.Undefined, Stream, True)
             End Using
         End If
     End Sub

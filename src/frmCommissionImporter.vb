@@ -108,7 +108,7 @@ Public Class frmCommissionImporter
             ' piece is trimmed before matching. With nothing checked, no case matches and no sheet
             ' is processed.
             Dim values() As String = Me.CheckedComboBoxEdit1.Properties.GetCheckedItems().ToString().Split(",")
-            For Each val In values
+            For Each val As String In values
                 Select Case val.Trim
                     Case "BASE_REM"
                         importer.ProcessBaseRemSheet = True

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraBars
-Imports belnoRex = Belnorex.Extensions.ExtensionModule
+Imports belnoRexExtensionModule = Belnorex.Extensions.ExtensionModule
 Imports Belnorex.Extensions
 Imports Belnorex.xUi
 Imports Belnorex.Data.Objects

@@ -13,13 +13,6 @@ Imports Belnorex.Utils
 Partial Public Class frmJob
     Inherits BaseDetailForm
 
-    Public ReadOnly Property Job As Job
-        Get
-            ' Returns Nothing when BaseObject is Nothing. Any other non-Job object throws
-            ' InvalidCastException.
-            Return CType(BaseObject, Job)
-        End Get
-    End Property
 
     Protected Overrides Sub BindControls()
         ' One mask instance is shared by every currency editor below, so changing it here changes

@@ -41,17 +41,6 @@ Partial Public Class frmMain
 
 #Region " Form Events "
 
-	Class Resolution
-		Public Title As String
-		Public Width As Integer
-		Public Height As Integer
-		Sub New(ByVal Width As Integer, ByVal Height As Integer, ByVal Ratio As String, ByVal Title As String)
-			Me.Width = Width
-			Me.Height = Height
-			Me.Title = Title
-		End Sub
-	End Class
-
 
 
 	Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -117,13 +106,13 @@ Partial Public Class frmMain
 					 With ServerTooltipArgs
 						 .AllowHtmlText = DefaultBoolean.True
 						 .Title.Text = "Server Information"
-						 Dim contents = New Text.StringBuilder()
+						 Dim contents = New System.Text.StringBuilder()
 						 Dim ServerVersion = CommunicationModule.CurrentBmsClient.ServerVersion(ClientModule.ClientId)
 						 contents.AppendLine($"Version: {ServerVersion.Major}.{ServerVersion.Minor}.{ServerVersion.Build}")
 						 .Contents.Text = contents.ToString()
 					 End With
 
-					 UIThreadInvoke(Me, Sub()
+					 UIThreadInvoke(Sub()
 
 											End Sub)
 

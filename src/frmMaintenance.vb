@@ -272,7 +272,7 @@ Public Class frmMaintenance
                 ' Codes are tried longest-first so the most specific prefix wins. Descending
                 ' string order puts "063" ahead of "06", so a BSB of "063019" takes the bank
                 ' mapped to "063" rather than "06".
-                For Each Suburb In AbbreviationHash.Keys.OrderByDescending(Function(p) p).ToList
+                For Each Suburb As String In AbbreviationHash.Keys.OrderByDescending(Function(p) p).ToList
                     Dim ThisBSBCode = Suburb
                     If ThisBSBCode.Length = 1 Then ThisBSBCode = "0" & Suburb
                     If BSB.StartsWith(ThisBSBCode) Then

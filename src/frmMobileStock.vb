@@ -93,7 +93,7 @@ Public Class frmMobileStock
 
         ' The callback can arrive after the form has closed. It then returns without touching any
         ' controls.
-        View.LoadAsync(New Helpers.AsyncLoadObjectsCallback(Sub(results, ex)
+        View.LoadAsync(New DevExpress.Xpo.Helpers.AsyncLoadObjectsCallback(Sub(results, ex)
                                                                 If Disposing Or IsDisposed Then Exit Sub
                                                                 pnlLoading.Hide()
                                                                 dockMain.Show()

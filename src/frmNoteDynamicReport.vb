@@ -28,7 +28,7 @@ Public Class frmNoteDynamicReport
 
     End Sub
 
-    Private CustomField As Dictionary(Of String, String)
+    Private CustomField As New Dictionary(Of String, String)
 
     Private Sub comboChartType_SelectedIndexChanged(sender As Object, e As EventArgs) Handles comboChartType.SelectedIndexChanged
         ChartControl1.SeriesTemplate.ChangeView(CType(comboChartType.SelectedItem, DevExpress.XtraCharts.ViewType))
@@ -128,11 +128,11 @@ Public Class frmNoteDynamicReport
         Handles BarButtonItem3.ItemClick
         Dim stream = New System.IO.MemoryStream()
         Try
-            ChartControl1.ExportToImage(stream, Drawing.Imaging.ImageFormat.Emf)
+            ChartControl1.ExportToImage(stream, System.Drawing.Imaging.ImageFormat.Emf)
             ' The export leaves the position at the end; without rewinding, the Metafile would
             ' read from the end of the stream.
             stream.Seek(0, System.IO.SeekOrigin.Begin)
-            Dim metafile = New Drawing.Imaging.Metafile(stream)
+            Dim metafile = New System.Drawing.Imaging.Metafile(stream)
             ClipboardMetafileHelper.PutEnhMetafileOnClipboard(MyBase.Handle, metafile)
         Finally
             ' Runs even if the export throws, so the stream is always closed.
@@ -144,7 +144,7 @@ Public Class frmNoteDynamicReport
         Handles BarButtonItem5.ItemClick
         ' Centres the field list on the form: with a form 827 wide and a list 200 wide, x = 313.5,
         ' which CInt rounds to 314.
-        PivotGridControl1.FieldsCustomization(PointToScreen(New Drawing.Point(CInt(Width / 2 - PivotGridControl1.CustomizationFormBounds.Width / 2), CInt(Height / 2 - PivotGridControl1.CustomizationFormBounds.Height / 2))))
+        PivotGridControl1.FieldsCustomization(PointToScreen(New System.Drawing.Point(CInt(Width / 2 - PivotGridControl1.CustomizationFormBounds.Width / 2), CInt(Height / 2 - PivotGridControl1.CustomizationFormBounds.Height / 2))))
     End Sub
 
     Private Sub btnDisplayChart_DownChanged(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisplayChart.DownChanged

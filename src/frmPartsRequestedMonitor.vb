@@ -29,7 +29,7 @@ Public Class frmPartsRequestedMonitor
     Dim SelectedItems As New List(Of ViewRecord)
 
     Private btnOpenPO As BelnorexBarItem(Of BarButtonItem)
-    Private btnNewPO As BelnorexBarItem(Of BarButtonItem)
+    Private btnNewPO As New BelnorexBarItem(Of BarButtonItem)
     Private btnSetStock As BelnorexBarItem(Of BarButtonItem)
 
     Public Overrides Function MonitorType() As Type

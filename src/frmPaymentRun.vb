@@ -84,11 +84,12 @@ Public Class frmPaymentRun
     End Sub
 
     Public Overrides Function Save() As Boolean
-        ShowBusyOverlay(Me, False)
+        ExtensionModule.ShowBusyOverlay(Me, False)
         Dim count As Integer = Me.SelectedSaleCommissionForPaymentRun.Count
         Dim isnew = PaymentRun.IsNew
         Dim process = PaymentRun.IsProcessed
         Dim result = MyBase.Save()
+        ExtensionModule.HideBusyOverlay(Me)
         Return result
     End Function
 
@@ -235,12 +236,12 @@ Public Class frmPaymentRun
     End Sub
 
     Private Async Sub LoadPaymentRunData()
-        ShowBusyOverlay(gcSupplierPayments, True)
+        ExtensionModule.ShowBusyOverlay(gcSupplierPayments, True)
         Dim t = Task.Run(Function() GetSupplierPayments())
         Await t
         ' The task has completed here, so Result does not block.
         gcSupplierPayments.DataSource = t.Result
-        HideBusyOverlay(gcSupplierPayments)
+        ExtensionModule.HideBusyOverlay(gcSupplierPayments)
     End Sub
 
     Private Function GetSupplierPayments() As XPView

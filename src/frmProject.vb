@@ -66,7 +66,7 @@ Public Class frmProject
             grdNote.Collection = Project.Notes
             BelnorexGridProjectTask1.Collection = Project.Tasks
             ' Keep these paths in step with the nested column bindings in BindControls.
-            EnsureDisplayable(Project.Sales, Sale.Fields.Dealer.TradingName, Sale.Fields.Client.TradingName, Sale.Fields.Category.Title, Sale.Fields.Status.Title, Sale.Fields.Client.Address)
+            ExtensionModule.EnsureDisplayable(Project.Sales, Sale.Fields.Dealer.TradingName, Sale.Fields.Client.TradingName, Sale.Fields.Category.Title, Sale.Fields.Status.Title, Sale.Fields.Client.Address)
 
             ' The sale notes and attachments tabs are filled here only when a primary sale exists;
             ' later primary changes arrive through Project_PropertyChanged.

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
 Partial Class frmSale
-    Inherits BaseDetailForm
+    Inherits xUi.BaseDetailForm
 
 #Region " Windows Form Designer generated code "
     'Required by the Windows Form Designer

@@ -126,7 +126,7 @@ Partial Public Class frmSale
 
 					Case 3 ' RDP 
 						' The predicate compares each open form's ToolInfo with this tool.
-						DefaultFormHandler.Handler.OpenForm(Of frmPritetroRDP)(True, Function(form As frmPritetroRDP) toolInfo = form.ToolInfo,
+						DefaultFormHandler.Handler.OpenForm(Of frmPritetroRDP)(True, Function(form As frmPritetroRDP) toolInfo = form.QuoteTool,
 																			FormHandlerBase.OpenFormType.OpenNewForm, toolInfo, New FormActionCollection)
 
 					Case 6 ' Installed application - Shell exec on the install

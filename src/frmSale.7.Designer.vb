@@ -2,13 +2,13 @@ Imports Belnorex.xUi
 Imports Belnorex.xBusiness
 Partial Class frmSale
     Inherits xUi.BaseDetailForm
-    Implements Business.IAttachmentCollectionProvider
+    Implements IAttachmentCollectionProvider
     Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents StandaloneBarDockControl2 As DevExpress.XtraBars.StandaloneBarDockControl
     Friend WithEvents RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
     Friend WithEvents layMain As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents ClientDisplay As Belnorex.xUi.BelnorexClientView
+    Friend WithEvents ClientDisplay As Belnorex.BelnorexClientView
     Friend WithEvents txtPONReference As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LayoutControlItem29 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
@@ -22,7 +22,7 @@ Partial Class frmSale
     Friend WithEvents BarSubItem3 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents grdMaterial As Belnorex.xUi.BelnorexGridMaterial
+    Friend WithEvents grdMaterial As Belnorex.BelnorexGridMaterial
     Friend WithEvents beiMarketingFee As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
     Friend WithEvents BarEditItem4 As DevExpress.XtraBars.BarEditItem
@@ -49,10 +49,10 @@ Partial Class frmSale
     Friend WithEvents txtTotalCost As DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtExpenseCost As DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtTechname As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents GridAttachment1 As Belnorex.xUi.BelnorexGridAttachment
-    Friend WithEvents GridClientNotes As Belnorex.xUi.BelnorexGridNoteList
-    Friend WithEvents GridSaleNotes As Belnorex.xUi.BelnorexGridNoteList
-    Friend WithEvents GridJobNotes As Belnorex.xUi.BelnorexGridNoteList
+    Friend WithEvents GridAttachment1 As Belnorex.BelnorexGridAttachment
+    Friend WithEvents GridClientNotes As Belnorex.BelnorexGridNoteList
+    Friend WithEvents GridSaleNotes As Belnorex.BelnorexGridNoteList
+    Friend WithEvents GridJobNotes As Belnorex.BelnorexGridNoteList
     Friend WithEvents txtAccountStatus As DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtInvoiceReference As DevExpress.XtraEditors.TextEdit
     Friend WithEvents luFinance As Belnorex.xUi.BelnorexLookupEdit

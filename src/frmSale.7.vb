@@ -273,7 +273,7 @@ Partial Public Class frmSale
                                                                     ' An open form matches only when both
                                                                     ' SecondaryOrderID and quote number match the linked
                                                                     ' tool.
-                                                                    Return item.ToolInfo.SecondaryOrderID = Tool.SecondaryOrderID AndAlso item.ToolInfo.PritetroQuoteNumber = Tool.QuoteNumber
+                                                                    Return item.QuoteTool.SecondaryOrderID = Tool.SecondaryOrderID AndAlso item.QuoteTool.PritetroQuoteNumber = Tool.QuoteNumber
                                                                 End Function,
                                                                 FormHandlerBase.OpenFormType.MDIChild,
                                                                 Tool.ToQuoteToolInfo,

@@ -434,7 +434,7 @@ Partial Public Class frmSale
             adornerCloseButton.Name = "btnAdornerClose"
             adornerCloseButton.Text = "Close"
             adornerCloseButton.ImageOptions.SvgImage = Belnorex.Resources.Images.CancelSvg
-            adornerCloseButton.ImageOptions.SvgImageSize = New Drawing.Size(24, 24)
+            adornerCloseButton.ImageOptions.SvgImageSize = New System.Drawing.Size(24, 24)
             AddHandler adornerCloseButton.Click, Sub(o, a)
                                                      AdornerUIManager1.ShowGuides = DefaultBoolean.False
                                                  End Sub

@@ -27,6 +27,8 @@ Imports DevExpress.Data.Helpers
 Imports DevExpress.XtraEditors.Controls
 Imports Belnorex.Resources
 Imports Belnorex.xUtils
+Imports DevExpress.Xpo
+Imports DevExpress.XtraEditors
 
 Public Class frmSaleMonitor
     Inherits Belnorex.xUi.BaseMonitor

@@ -34,6 +34,13 @@ Public Class StartupManager
     Sub Start(ByVal HostForm As Form)
         Me.HostForm = HostForm
         Trace.WriteLine("Startup Manager Start")
+        ' A close asked for while the launch links were processed is raised once the host form exists.
+        If CloseRequested Then
+            HostForm.Invoke(Sub()
+                                RaiseEvent CloseApplication()
+                            End Sub)
+            Return
+        End If
         ' The continuation runs whether StartInternal succeeds or fails. Reading t.Exception marks
         ' a failure as observed, but nothing here reports it.
         Task.Run(AddressOf StartInternal).ContinueWith(
@@ -48,6 +55,7 @@ Public Class StartupManager
         InitialiseCoreSettingsPriorToFormShown()
     End Sub
     Public Shared HasStartupInitialised As Boolean = False
+    Private CloseRequested As Boolean
 
     Private Sub InitialiseCoreSettingsPriorToFormShown()
         'Startup initialiser
@@ -60,9 +68,7 @@ Public Class StartupManager
         ' True means another running instance took the launch link, so this instance asks to
         ' close.
         If ProcessOpenArgs() Then
-            HostForm.Invoke(Sub()
-                                RaiseEvent CloseApplication()
-                            End Sub)
+            CloseRequested = True
         End If
         'register form handler
         DefaultFormHandler.RegisterHandler(New FormHandler)
@@ -197,6 +203,9 @@ Public Class StartupManager
 
     Private Sub LoadSettings()
         Settings = XmlClientSettingStore.Load(Path.Combine(DataPathsModule.GetBaseStoragePath(), "pririVel.settingdata"))
+        ' The server text "debug" logs in to the BMS server on this machine, if the server list has one.
+        LocalServer = Server.FindLocal(Settings.RemoteHosts)
+        LocalRemoteHost = LocalServer?.Site
     End Sub
 
     Public Shared Sub LoadAppearanceSettings()
@@ -212,7 +221,8 @@ Public Class StartupManager
                 FontSize = 11
         End Select
         ' This is valid only before the process creates its first window; a later call throws.
-        Application.SetCompatibleTextRenderingDefault(False)
+        If Not HasStartupInitialised Then Application.SetCompatibleTextRenderingDefault(False)
+        HasStartupInitialised = True
         WindowsFormsSettings.SetDPIAware()
         WindowsFormsSettings.EnableFormSkins()
         DevExpress.XtraEditors.WindowsFormsSettings.DefaultLookAndFeel.SetSkinStyle("Office 2016 Colorful")

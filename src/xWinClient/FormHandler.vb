@@ -144,9 +144,9 @@ Public Class FormHandler
     End Function
 
     Public Overrides Sub OpenForm(ByVal Form As System.Windows.Forms.Form, ByVal OpenMode As OpenFormType)
-        ' Only ShowDialog passes True. Every other OpenFormType value takes the same non-modal
-        ' path.
-        Program.OpenForm(Form, OpenMode = OpenFormType.ShowDialog)
+        ' Only MDIChild passes True (a tab of the main window). Every other OpenFormType value takes
+        ' the same non-modal path as a window of its own.
+        Program.OpenForm(Form, OpenMode = OpenFormType.MDIChild)
     End Sub
     Public Overrides ReadOnly Property OpenForms As Generic.IEnumerable(Of System.Windows.Forms.Form)
         Get

@@ -3,11 +3,11 @@ Partial Class frmClient
      Inherits Belnorex.xUi.BaseDetailForm
 
     Friend WithEvents ACNEdit As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents BelnorexClientJob1 As Belnorex.xWinClient.BelnorexClientJob
+    Friend WithEvents BelnorexClientJob1 As Belnorex.BelnorexClientJob
     Friend WithEvents txtEmployees As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents txtYearEstablished As DevExpress.XtraEditors.SpinEdit
-    Friend WithEvents adrStreet As Belnorex.xWinClient.BelnorexAddress
-    Friend WithEvents adrPostal As Belnorex.xWinClient.BelnorexAddress
+    Friend WithEvents adrStreet As Belnorex.BelnorexAddress
+    Friend WithEvents adrPostal As Belnorex.BelnorexAddress
     Friend WithEvents Contact1DisplayNameEdit As DevExpress.XtraEditors.ButtonEdit
     Friend WithEvents tabGeneral As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem

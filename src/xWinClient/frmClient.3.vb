@@ -26,8 +26,8 @@ Namespace xWinClient
 
         Protected Overrides Sub BindControls()
             Bind(Me, NameOf(HeaderDetailTitle), Fields.TradingName)
-            Bind(luElteraIndustry, New OperandProperty("SectorEltera"), BindType.Auto)
-            Bind(luElteraBusinessUnit, New OperandProperty("ElteraBusinessUnit"), BindType.Auto)
+            Bind(luTelstraIndustry, New OperandProperty("SectorEltera"), BindType.Auto)
+            Bind(luTelstraBusinessUnit, New OperandProperty("ElteraBusinessUnit"), BindType.Auto)
             Bind(luCompanyType, New OperandProperty("CompanyType"), BindType.Auto)
             Bind(TradingNameEdit, Fields.TradingName)
             Bind(LegalNameEdit, Fields.LegalName)
@@ -134,9 +134,9 @@ Namespace xWinClient
 
 
         Protected Overrides Sub SetupLookups()
-            SetupLookupEditAsync(Of EntityElteraBusinessUnit)(luElteraBusinessUnit, Nothing, False, False, False)
+            SetupLookupEditAsync(Of EntityElteraBusinessUnit)(luTelstraBusinessUnit, Nothing, False, False, False)
             SetupLookupEditAsync(Of EntityCompanyType)(luCompanyType, Nothing, False, False, False)
-            SetupLookupEditAsync(Of EntitySectorEltera)(luElteraIndustry, Nothing, False, False, False)
+            SetupLookupEditAsync(Of EntitySectorEltera)(luTelstraIndustry, Nothing, False, False, False)
             SetupLookupEditAsync(Of Vendor)(VendorEdit, Nothing, False, True, False)
             SetupLookupEditAsync(Of EntitySector)(SectorEdit, Nothing, False, False, False)
             SetupLookupEditAsync(Of EntityIndustry)(IndustryEdit, Nothing, False, False, False)

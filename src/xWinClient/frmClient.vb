@@ -33,8 +33,8 @@ Partial Public Class frmClient
     Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents txtCIDN As DevExpress.XtraEditors.TextEdit
     Friend WithEvents lciCIDN As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents luElteraIndustry As DevExpress.XtraEditors.LookUpEdit
-    Friend WithEvents luElteraBusinessUnit As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents luTelstraIndustry As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents luTelstraBusinessUnit As DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem45 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents luCompanyType As DevExpress.XtraEditors.LookUpEdit

@@ -13,6 +13,7 @@ Imports Belnorex.Data.Objects
 Imports Belnorex.Helpers
 Imports Belnorex.Importer
 Imports Belnorex.xUi
+Imports System.ComponentModel
 Imports System.IO
 Imports System.Reflection
 Imports System.Text

@@ -261,7 +261,7 @@ Namespace xWinClient
     Private Sub grdvDealer_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles grdvDealer.PopupMenuShowing
       If e.MenuType = GridMenuType.Row And e.HitInfo.InRow Then
         If grdvDealer.GetSelectedRows.Length > 0 Then
-          DirectCast(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Delete", Sub() DeleteSelectedDealerGroups()))
+          DirectCast(e.Menu, DXSubMenuItem).Items.Add(New DXMenuItem("Delete", Sub() DeleteSelectedDealerGroupMemberships()))
         End If
       End If
     End Sub
@@ -386,17 +386,17 @@ Namespace xWinClient
       SetupUserLookup(luAccountsOfficer)
       ' The list is filtered from this partner's Users collection, so only its own users with the
       ' flag are offered.
-      luAccountsOfficer.Properties.DataSource = New XPCollection(Of User)(Dealer.Users, User.Fields.IsAccountsOfficer = ToOperandValue(True))
+      luAccountsOfficer.Properties.DataSource = New XPCollection(Of User)(Dealer.Users, User.Fields.IsAccountsOfficer = True.ToOperandValue)
     End Sub
 
     Private Sub RefreshDealerPrincipalLookup()
       SetupUserLookup(luDealerPrincipal)
-      luDealerPrincipal.Properties.DataSource = New XPCollection(Of User)(Dealer.Users, User.Fields.IsDealerPrincipal = ToOperandValue(True))
+      luDealerPrincipal.Properties.DataSource = New XPCollection(Of User)(Dealer.Users, User.Fields.IsDealerPrincipal = True.ToOperandValue)
     End Sub
 
     Private Sub RefreshSalesCoordinatorLookup()
       SetupUserLookup(luSalesCoordinator)
-      luSalesCoordinator.Properties.DataSource = New XPCollection(Of User)(Dealer.Users, User.Fields.IsSalesCoordinator = ToOperandValue(True))
+      luSalesCoordinator.Properties.DataSource = New XPCollection(Of User)(Dealer.Users, User.Fields.IsSalesCoordinator = True.ToOperandValue)
     End Sub
 
     Private Sub RepositoryItemButtonEdit1_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick

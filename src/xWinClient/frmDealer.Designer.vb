@@ -21,7 +21,7 @@ Partial Class frmDealer
     Friend WithEvents ABNEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents Contact2AltPhoneEdit As DevExpress.XtraEditors.TextEdit
     Friend WithEvents Contact2PhoneEdit As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents GridNotes1 As Belnorex.xWinClient.BelnorexGridNoteList
+    Friend WithEvents GridNotes1 As Belnorex.BelnorexGridNoteList
     Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents VendorGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents VendorGridView As DevExpress.XtraGrid.Views.Grid.GridView
@@ -44,7 +44,7 @@ Partial Class frmDealer
     Friend WithEvents colVendorAction As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents VendorAction As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
     Friend WithEvents VendorNewEditor As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
-    Friend WithEvents GridAttachment1 As Belnorex.xWinClient.BelnorexGridAttachment
+    Friend WithEvents GridAttachment1 As Belnorex.BelnorexGridAttachment
     Friend WithEvents UserGrid As DevExpress.XtraGrid.GridControl
     Friend WithEvents UserGridView As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents colPosition As DevExpress.XtraGrid.Columns.GridColumn

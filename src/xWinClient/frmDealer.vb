@@ -21,7 +21,6 @@ Namespace xWinClient
 Partial Public Class frmDealer
     Inherits BaseDetailForm
 
-    Public Property Dealer As Dealer
 
     Public Sub New(detailItem As Data.Objects.BaseObject)
         MyBase.New(detailItem)
@@ -185,7 +184,7 @@ Partial Public Class frmDealer
     Private Sub gridBand_MasterRowGetChildList(sender As Object, e As MasterRowGetChildListEventArgs)
         ' Rows that are not template assignments get no child list. A row whose template is
         ' Nothing gets a Nothing child list.
-        Dim obj As Data.XPO.XPLiteObject = gridBand.GridView.GetRow(e.RowHandle)
+        Dim obj As Data.Objects.BaseObject = gridBand.GridView.GetRow(e.RowHandle)
 
         Dim assignment As DealerBandTemplateAssignment = TryCast(obj, DealerBandTemplateAssignment)
         If assignment IsNot Nothing Then

@@ -7,7 +7,6 @@ Partial Public Class frmDealer
 
 #Region "Form Fields"
 
-    Public Property Dealer As Dealer
 
 
 #End Region

@@ -27,7 +27,7 @@ Partial Class frmDealerBandMonitor
         Me.gvBand = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.FlyoutPanel1 = New DevExpress.Utils.FlyoutPanel()
         Me.FlyoutPanelControl1 = New DevExpress.Utils.FlyoutPanelControl()
-        Me.AdminDealerBandCategory1 = New Belnorex.xWinClient.AdminDealerBandCategory()
+        Me.AdminDealerBandCategory1 = New Belnorex.AdminDealerBandCategory()
         Me.btnCloseCategoryEditor = New DevExpress.XtraEditors.SimpleButton()
         CType(Me.gcBand, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gvBand, System.ComponentModel.ISupportInitialize).BeginInit()

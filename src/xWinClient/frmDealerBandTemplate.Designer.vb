@@ -24,9 +24,9 @@ Partial Class frmDealerBandTemplate
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
-        Me.gridDealers = New Belnorex.xWinClient.BelnorexGrid()
+        Me.gridDealers = New Belnorex.BelnorexGrid()
         Me.luGroup = New Belnorex.xUi.BelnorexLookupEdit()
-        Me.gridBand = New Belnorex.xWinClient.BelnorexGrid()
+        Me.gridBand = New Belnorex.BelnorexGrid()
         Me.txtTitle = New DevExpress.XtraEditors.TextEdit()
         Me.Root = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.LayoutControlItem1 = New DevExpress.XtraLayout.LayoutControlItem()
@@ -214,7 +214,7 @@ Partial Class frmDealerBandTemplate
 
     Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
     Friend WithEvents Root As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents gridBand As Belnorex.xWinClient.BelnorexGrid
+    Friend WithEvents gridBand As Belnorex.BelnorexGrid
     Friend WithEvents txtTitle As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents luGroup As xUi.BelnorexLookupEdit
@@ -223,7 +223,7 @@ Partial Class frmDealerBandTemplate
     Friend WithEvents tabDealersAssigned As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents tabBandAssignments As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents lciBandAssignments As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents gridDealers As Belnorex.xWinClient.BelnorexGrid
+    Friend WithEvents gridDealers As Belnorex.BelnorexGrid
     Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
 
 End Class

@@ -84,19 +84,19 @@ Partial Class frmSupplier
         Me.colEffectiveTill = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
         Me.txtDefaultMultiplier = New DevExpress.XtraEditors.TextEdit()
-        Me.BelnorexAddress2 = New Belnorex.xWinClient.BelnorexAddress()
-        Me.BelnorexAddress1 = New Belnorex.xWinClient.BelnorexAddress()
+        Me.BelnorexAddress2 = New Belnorex.BelnorexAddress()
+        Me.BelnorexAddress1 = New Belnorex.BelnorexAddress()
         Me.luStatus = New Belnorex.xUi.BelnorexLookupEdit()
         Me.luCategory = New Belnorex.xUi.BelnorexLookupEdit()
-        Me.gridContact = New Belnorex.xWinClient.BelnorexGridContact()
-        Me.adrMain = New Belnorex.xWinClient.BelnorexAddress()
+        Me.gridContact = New Belnorex.BelnorexGridContact()
+        Me.adrMain = New Belnorex.BelnorexAddress()
         Me.txtAlert = New DevExpress.XtraEditors.MemoEdit()
         Me.txtWebsitePassword = New DevExpress.XtraEditors.TextEdit()
         Me.txtWebsiteUsername = New DevExpress.XtraEditors.TextEdit()
         Me.txtWebsite = New DevExpress.XtraEditors.HyperLinkEdit()
         Me.txtComment = New DevExpress.XtraEditors.MemoEdit()
-        Me.BelnorexGridAttachment1 = New Belnorex.xWinClient.BelnorexGridAttachment()
-        Me.BelnorexGridNote1 = New Belnorex.xWinClient.BelnorexGridNoteList()
+        Me.BelnorexGridAttachment1 = New Belnorex.BelnorexGridAttachment()
+        Me.BelnorexGridNote1 = New Belnorex.BelnorexGridNoteList()
         Me.txtTradingName = New DevExpress.XtraEditors.TextEdit()
         Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
         Me.lciTradingName = New DevExpress.XtraLayout.LayoutControlItem()
@@ -1184,7 +1184,7 @@ Partial Class frmSupplier
     Friend WithEvents txtTradingName As DevExpress.XtraEditors.TextEdit
     Friend WithEvents lciTradingName As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents BelnorexGridAttachment1 As BelnorexGridAttachment
-    Friend WithEvents BelnorexGridNote1 As Belnorex.xWinClient.BelnorexGridNoteList
+    Friend WithEvents BelnorexGridNote1 As Belnorex.BelnorexGridNoteList
     Friend WithEvents tgMain As DevExpress.XtraLayout.TabbedControlGroup
     Friend WithEvents tabNote As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
@@ -1202,16 +1202,16 @@ Partial Class frmSupplier
     Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents txtAlert As DevExpress.XtraEditors.MemoEdit
     Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents adrMain As Belnorex.xWinClient.BelnorexAddress
+    Friend WithEvents adrMain As Belnorex.BelnorexAddress
     Friend WithEvents tabContact As DevExpress.XtraLayout.LayoutControlGroup
-    Friend WithEvents gridContact As Belnorex.xWinClient.BelnorexGridContact
+    Friend WithEvents gridContact As Belnorex.BelnorexGridContact
     Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents luStatus As Belnorex.xUi.BelnorexLookupEdit
     Friend WithEvents luCategory As Belnorex.xUi.BelnorexLookupEdit
     Friend WithEvents lciCategory As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents lciStatus As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents BelnorexAddress2 As Belnorex.xWinClient.BelnorexAddress
-    Friend WithEvents BelnorexAddress1 As Belnorex.xWinClient.BelnorexAddress
+    Friend WithEvents BelnorexAddress2 As Belnorex.BelnorexAddress
+    Friend WithEvents BelnorexAddress1 As Belnorex.BelnorexAddress
     Friend WithEvents tabAddress As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem

@@ -1,0 +1,70 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Data.Filtering
+
+Namespace Data.Objects
+	<Persistent("tblAnnouncementCategory")>
+	Public Class AnnouncementCategory
+		Inherits BaseObject
+		Public Sub New(session As Session)
+			MyBase.New(session)
+		End Sub
+		Private fBackgroundColor As Integer
+		Public Property BackgroundColor As Integer
+			Get
+				Return fBackgroundColor
+			End Get
+			Set(value As Integer)
+				SetPropertyValue(NameOf(BackgroundColor), fBackgroundColor, value)
+			End Set
+		End Property
+		Private fForegroundColor As Integer
+		Public Property ForegroundColor As Integer
+			Get
+				Return fForegroundColor
+			End Get
+			Set(value As Integer)
+				SetPropertyValue(NameOf(ForegroundColor), fForegroundColor, value)
+			End Set
+		End Property
+		Private fTitle As String
+		Public Property Title As String
+			Get
+				Return fTitle
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Title), fTitle, value)
+			End Set
+		End Property
+		Public Shadows Class FieldsClass
+			Inherits BaseObject.FieldsClass
+			Public Sub New()
+				MyBase.New()
+			End Sub
+			Public Sub New(propertyName As String)
+				MyBase.New(propertyName)
+			End Sub
+			Public ReadOnly Property BackgroundColor As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(BackgroundColor)))
+				End Get
+			End Property
+			Public ReadOnly Property ForegroundColor As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(ForegroundColor)))
+				End Get
+			End Property
+			Public ReadOnly Property Title As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Title)))
+				End Get
+			End Property
+		End Class
+		Private Shared _fields As FieldsClass
+		Public Shared Shadows ReadOnly Property Fields As FieldsClass
+			Get
+				If _fields Is Nothing Then _fields = New FieldsClass()
+				Return _fields
+			End Get
+		End Property
+	End Class
+End Namespace

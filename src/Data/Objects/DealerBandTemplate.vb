@@ -1,0 +1,67 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Data.Filtering
+
+Namespace Data.Objects
+	<Persistent("tblDealerBandTemplate")>
+	Public Class DealerBandTemplate
+		Inherits BaseObject
+		Public Sub New(session As Session)
+			MyBase.New(session)
+		End Sub
+		<Association("DealerBandTemplate-Assignments")>
+		Public ReadOnly Property Assignments As XPCollection(Of DealerBandAssignment)
+			Get
+				Return GetCollection(Of DealerBandAssignment)(NameOf(Assignments))
+			End Get
+		End Property
+		Private fGroup As DealerBandCategoryGroupEnum
+		Public Property Group As DealerBandCategoryGroupEnum
+			Get
+				Return fGroup
+			End Get
+			Set(value As DealerBandCategoryGroupEnum)
+				SetPropertyValue(NameOf(Group), fGroup, value)
+			End Set
+		End Property
+		Private fTitle As String
+		Public Property Title As String
+			Get
+				Return fTitle
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Title), fTitle, value)
+			End Set
+		End Property
+		Public Shadows Class FieldsClass
+			Inherits BaseObject.FieldsClass
+			Public Sub New()
+				MyBase.New()
+			End Sub
+			Public Sub New(propertyName As String)
+				MyBase.New(propertyName)
+			End Sub
+			Public ReadOnly Property Assignments As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Assignments)))
+				End Get
+			End Property
+			Public ReadOnly Property Group As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Group)))
+				End Get
+			End Property
+			Public ReadOnly Property Title As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Title)))
+				End Get
+			End Property
+		End Class
+		Private Shared _fields As FieldsClass
+		Public Shared Shadows ReadOnly Property Fields As FieldsClass
+			Get
+				If _fields Is Nothing Then _fields = New FieldsClass()
+				Return _fields
+			End Get
+		End Property
+	End Class
+End Namespace

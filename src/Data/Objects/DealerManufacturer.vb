@@ -1,0 +1,57 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Data.Filtering
+
+Namespace Data.Objects
+	<Persistent("tblDealerManufacturer")>
+	Public Class DealerManufacturer
+		Inherits BaseObject
+		Public Sub New(session As Session)
+			MyBase.New(session)
+		End Sub
+		Private fTBSVendorID As Integer
+		Public Property TBSVendorID As Integer
+			Get
+				Return fTBSVendorID
+			End Get
+			Set(value As Integer)
+				SetPropertyValue(NameOf(TBSVendorID), fTBSVendorID, value)
+			End Set
+		End Property
+		Private fTitle As String
+		Public Property Title As String
+			Get
+				Return fTitle
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Title), fTitle, value)
+			End Set
+		End Property
+		<Association("QuoteTool-Manufacturers")>
+		Public ReadOnly Property QuoteTools As XPCollection(Of QuoteTool)
+			Get
+				Return GetCollection(Of QuoteTool)(NameOf(QuoteTools))
+			End Get
+		End Property
+		Public Shadows Class FieldsClass
+			Inherits BaseObject.FieldsClass
+			Public Sub New()
+				MyBase.New()
+			End Sub
+			Public Sub New(propertyName As String)
+				MyBase.New(propertyName)
+			End Sub
+			Public ReadOnly Property Title As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Title)))
+				End Get
+			End Property
+		End Class
+		Private Shared _fields As FieldsClass
+		Public Shared Shadows ReadOnly Property Fields As FieldsClass
+			Get
+				If _fields Is Nothing Then _fields = New FieldsClass()
+				Return _fields
+			End Get
+		End Property
+	End Class
+End Namespace

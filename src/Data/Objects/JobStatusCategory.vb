@@ -1,0 +1,57 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Data.Filtering
+
+Namespace Data.Objects
+	<Persistent("tblJobStatusCategory")>
+	Public Class JobStatusCategory
+		Inherits BaseObject
+		Public Sub New(session As Session)
+			MyBase.New(session)
+		End Sub
+		Private fOrder As Integer
+		Public Property Order As Integer
+			Get
+				Return fOrder
+			End Get
+			Set(value As Integer)
+				SetPropertyValue(NameOf(Order), fOrder, value)
+			End Set
+		End Property
+		<Association("JobStatusCategory-Statuses")>
+		Public ReadOnly Property Statuses As XPCollection(Of JobStatus)
+			Get
+				Return GetCollection(Of JobStatus)(NameOf(Statuses))
+			End Get
+		End Property
+		Private fTitle As String
+		Public Property Title As String
+			Get
+				Return fTitle
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Title), fTitle, value)
+			End Set
+		End Property
+		Public Shadows Class FieldsClass
+			Inherits BaseObject.FieldsClass
+			Public Sub New()
+				MyBase.New()
+			End Sub
+			Public Sub New(propertyName As String)
+				MyBase.New(propertyName)
+			End Sub
+			Public ReadOnly Property Order As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Order)))
+				End Get
+			End Property
+		End Class
+		Private Shared _fields As FieldsClass
+		Public Shared Shadows ReadOnly Property Fields As FieldsClass
+			Get
+				If _fields Is Nothing Then _fields = New FieldsClass()
+				Return _fields
+			End Get
+		End Property
+	End Class
+End Namespace

@@ -1,0 +1,60 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Data.Filtering
+
+Namespace Data.Objects
+	<Persistent("tblProduct")>
+	Public Class Product
+		Inherits BaseObject
+		Public Sub New(session As Session)
+			MyBase.New(session)
+		End Sub
+		Private fDescription As String
+		Public Property Description As String
+			Get
+				Return fDescription
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Description), fDescription, value)
+			End Set
+		End Property
+		Private fProductGroup As ProductGroup
+		Public Property ProductGroup As ProductGroup
+			Get
+				Return fProductGroup
+			End Get
+			Set(value As ProductGroup)
+				SetPropertyValue(NameOf(ProductGroup), fProductGroup, value)
+			End Set
+		End Property
+		Private fTitle As String
+		Public Property Title As String
+			Get
+				Return fTitle
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Title), fTitle, value)
+			End Set
+		End Property
+		Public Shadows Class FieldsClass
+			Inherits BaseObject.FieldsClass
+			Public Sub New()
+				MyBase.New()
+			End Sub
+			Public Sub New(propertyName As String)
+				MyBase.New(propertyName)
+			End Sub
+			Public ReadOnly Property Description As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Description)))
+				End Get
+			End Property
+		End Class
+		Private Shared _fields As FieldsClass
+		Public Shared Shadows ReadOnly Property Fields As FieldsClass
+			Get
+				If _fields Is Nothing Then _fields = New FieldsClass()
+				Return _fields
+			End Get
+		End Property
+	End Class
+End Namespace

@@ -1,0 +1,66 @@
+Imports DevExpress.Xpo
+Imports DevExpress.Data.Filtering
+
+Namespace Data.Objects
+	<Persistent("tblTaskProcessItem")>
+	Public Class TaskProcessItem
+		Inherits BaseObject
+		Public Sub New(session As Session)
+			MyBase.New(session)
+		End Sub
+		Private fOrderIndex As Integer
+		Public Property OrderIndex As Integer
+			Get
+				Return fOrderIndex
+			End Get
+			Set(value As Integer)
+				SetPropertyValue(NameOf(OrderIndex), fOrderIndex, value)
+			End Set
+		End Property
+		Private fProcess As TaskProcess
+		<Association("TaskProcess-Items")>
+		Public Property Process As TaskProcess
+			Get
+				Return fProcess
+			End Get
+			Set(value As TaskProcess)
+				SetPropertyValue(NameOf(Process), fProcess, value)
+			End Set
+		End Property
+		Private fTitle As String
+		Public Property Title As String
+			Get
+				Return fTitle
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(Title), fTitle, value)
+			End Set
+		End Property
+		Public Shadows Class FieldsClass
+			Inherits BaseObject.FieldsClass
+			Public Sub New()
+				MyBase.New()
+			End Sub
+			Public Sub New(propertyName As String)
+				MyBase.New(propertyName)
+			End Sub
+			Public ReadOnly Property OrderIndex As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(OrderIndex)))
+				End Get
+			End Property
+			Public ReadOnly Property Title As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(Title)))
+				End Get
+			End Property
+		End Class
+		Private Shared _fields As FieldsClass
+		Public Shared Shadows ReadOnly Property Fields As FieldsClass
+			Get
+				If _fields Is Nothing Then _fields = New FieldsClass()
+				Return _fields
+			End Get
+		End Property
+	End Class
+End Namespace

@@ -1,0 +1,112 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports Belnorex.Communication
+Imports Belnorex.Core.Setting
+Imports Belnorex.Core.Licensing
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Starts the BMS server stand-in on free loopback ports, with one user who may log in, for the
+' tests of one collection; the client's own files go to a folder of the fixture's.
+Public Class BmsServerFixture
+	Implements IDisposable
+
+	Public Const UserName As String = "admin"
+	Public Const Password As String = "Secret-123"
+	Public ReadOnly Folder As String
+	Public ReadOnly SettingsPort As Integer
+	Public ReadOnly HttpPort As Integer
+	Private ReadOnly Server As Process
+
+	Public Sub New()
+		Folder = Path.Combine(Path.GetTempPath(), "bmstest-" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(Folder)
+		Environment.SetEnvironmentVariable("BELNOREX_DATA", Path.Combine(Folder, "client"))
+		SettingsPort = FreePort()
+		HttpPort = FreePort()
+		Dim settings As New XElement("BmsServerSettings",
+			New XElement("SettingsPort", SettingsPort), New XElement("HttpPort", HttpPort), New XElement("LiteHttpPort", FreePort()),
+			New XElement("DataFolder", Path.Combine(Folder, "data")), New XElement("AutoAuthoriseClientHardware", True))
+		settings.Save(SettingsFile)
+		Using addUser = Process.Start(ServerStart("--add-user " & UserName & " " & Password & " Admin"))
+			addUser.WaitForExit()
+			If addUser.ExitCode <> 0 Then Throw New InvalidOperationException("BmsServer --add-user failed")
+		End Using
+		Using trust = Process.Start(New ProcessStartInfo("cert-sync", "--quiet --user " & Path.Combine(Folder, "data", "server-cert.pem")) With {.UseShellExecute = False})
+			trust.WaitForExit()
+		End Using
+		Server = Process.Start(ServerStart(String.Empty))
+		Server.BeginOutputReadLine()
+		For i = 1 To 100
+			Try
+				Using client As New WebClient
+					client.DownloadString($"http://127.0.0.1:{HttpPort}/ip")
+				End Using
+				Exit For
+			Catch ex As WebException
+				Threading.Thread.Sleep(100)
+			End Try
+		Next
+	End Sub
+
+	Private ReadOnly Property SettingsFile As String
+		Get
+			Return Path.Combine(Folder, "server.xml")
+		End Get
+	End Property
+
+	' The server address as a user types it.
+	Public ReadOnly Property ServerText As String
+		Get
+			Return "localhost:" & SettingsPort
+		End Get
+	End Property
+
+	Public Function Site() As MemoryRemoteSiteSetting
+		Return New MemoryRemoteSiteSetting With {.Title = "Test", .DbCode = "TEST",
+			.Http = New RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = HttpPort},
+			.LiteHttp = New RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = HttpPort}}
+	End Function
+
+	' Logs in as the program does after the login page (this computer is authorised at once).
+	Public Function Login() As BmsClient
+		Dim site = Me.Site()
+		Call New BmsClient(site).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", UserName, Password, 0)
+		CurrentBmsClient = New BmsClient(site, UserName, Password, Nothing)
+		Return CurrentBmsClient
+	End Function
+
+	Private Function ServerStart(arguments As String) As ProcessStartInfo
+		Dim root = AppDomain.CurrentDomain.BaseDirectory
+		Do Until Directory.Exists(Path.Combine(root, "stubs"))
+			root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
+		Loop
+		Dim exe = Path.Combine(root, "stubs", "BmsServer", "bin", "Debug", "BmsServer.exe")
+		Return New ProcessStartInfo("mono", $"""{exe}"" --settings ""{SettingsFile}"" {arguments}") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+	End Function
+
+	Private Shared Function FreePort() As Integer
+		Dim listener As New TcpListener(IPAddress.Loopback, 0)
+		listener.Start()
+		Dim port = CType(listener.LocalEndpoint, IPEndPoint).Port
+		listener.Stop()
+		Return port
+	End Function
+
+	Public Sub Dispose() Implements IDisposable.Dispose
+		CurrentBmsClient?.Dispose()
+		CurrentBmsClient = Nothing
+		If Not Server.HasExited Then Server.Kill()
+		Server.Dispose()
+		Try
+			Directory.Delete(Folder, True)
+		Catch ex As IOException
+		End Try
+	End Sub
+End Class
+
+<CollectionDefinition("server")>
+Public Class ServerCollection
+	Implements ICollectionFixture(Of BmsServerFixture)
+End Class
