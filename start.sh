@@ -9,7 +9,11 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/8080) 2>/dev/null; then
 	mono "$bin/BmsServer.exe" >> "$bin/server-console.log" 2>&1 &
 	for _ in $(seq 50); do (exec 3<>/dev/tcp/127.0.0.1/8080) 2>/dev/null && break; sleep 0.2; done
 fi
-# The server makes a self-signed certificate at its first start; Mono must trust it.
-cert-sync --quiet --user "$bin/data/server-cert.pem"
+# The server makes a self-signed certificate at its first start; Mono must trust it. cert-sync
+# replaces the user's store, so the system's authorities go in with it.
+if [ "$bin/data/server-cert.pem" -nt "$bin/data/trusted.pem" ]; then
+	cat /etc/ssl/certs/ca-certificates.crt "$bin/data/server-cert.pem" > "$bin/data/trusted.pem"
+	cert-sync --quiet --user "$bin/data/trusted.pem"
+fi
 client=src/bin/Debug/Belnorex.exe
 if [ -n "${DISPLAY:-}" ]; then exec mono "$client" "$@"; else exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$client" "$@"; fi

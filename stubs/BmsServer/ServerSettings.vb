@@ -9,7 +9,7 @@ Public Class ServerSettings
 	Public Property DataFolder As String = "data"
 	Public Property CommunicationUser As String = "<COMMUNICATION_USER>"
 	Public Property CommunicationPassword As String = "<COMMUNICATION_PASSWORD>"
-	Public Property AutoAuthoriseClientHardware As Boolean = False
+	Public Property AutoAuthoriseClientHardware As Boolean = True
 	Public Property ExpectedClientVersion As String = "1.0.0.0"
 	Public Property ClientUpdateFile As String = "BmsSetup.exe"
 

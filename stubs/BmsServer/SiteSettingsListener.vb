@@ -37,8 +37,11 @@ Public Class SiteSettingsListener
 		Dim rsa As New RSACryptoServiceProvider(2048)
 		Dim serial = Guid.NewGuid().ToByteArray()
 		serial(0) = CByte(serial(0) And &H7F)
+		' Each certificate gets a name of its own, so that trust stores (which file certificates by
+		' a hash of the name) keep every one made on this machine apart.
+		Dim name = $"CN=localhost, OU={New Guid(serial):N}"
 		Dim builder As New MonoX509.X509CertificateBuilder(3) With {
-			.SerialNumber = serial, .IssuerName = "CN=localhost", .SubjectName = "CN=localhost",
+			.SerialNumber = serial, .IssuerName = name, .SubjectName = name,
 			.NotBefore = DateTime.UtcNow.AddDays(-1), .NotAfter = DateTime.UtcNow.AddYears(10),
 			.SubjectPublicKey = rsa, .Hash = "SHA256"}
 		builder.Extensions.Add(New MonoX509.Extensions.BasicConstraintsExtension() With {.CertificateAuthority = True})

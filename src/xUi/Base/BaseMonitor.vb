@@ -206,6 +206,8 @@ Namespace xUi
 				For Each field In RequiredFields
 					If Not view.Properties.Cast(Of ViewProperty).Any(Function(p) p.Name = field.PropertyName) Then view.AddProperty(field.PropertyName, field.PropertyName)
 				Next
+				' fetched here, so a failing query shows the message below
+				view.Reload()
 				Dim old = _CurrentData
 				_CurrentData = view
 				GridControl.DataSource = view

@@ -17,6 +17,7 @@ Public Class BmsServerFixture
 	Public ReadOnly Folder As String
 	Public ReadOnly SettingsPort As Integer
 	Public ReadOnly HttpPort As Integer
+	Public ReadOnly UserId As Integer
 	Private ReadOnly Server As Process
 
 	Public Sub New()
@@ -30,10 +31,15 @@ Public Class BmsServerFixture
 			New XElement("DataFolder", Path.Combine(Folder, "data")), New XElement("AutoAuthoriseClientHardware", True))
 		settings.Save(SettingsFile)
 		Using addUser = Process.Start(ServerStart("--add-user " & UserName & " " & Password & " Admin"))
+			Dim output = addUser.StandardOutput.ReadToEnd()
 			addUser.WaitForExit()
 			If addUser.ExitCode <> 0 Then Throw New InvalidOperationException("BmsServer --add-user failed")
+			UserId = CInt(Text.RegularExpressions.Regex.Match(output, "\(ID (\d+)\)").Groups(1).Value)
 		End Using
-		Using trust = Process.Start(New ProcessStartInfo("cert-sync", "--quiet --user " & Path.Combine(Folder, "data", "server-cert.pem")) With {.UseShellExecute = False})
+		' cert-sync replaces the user's store, so the system's authorities go in with the server's certificate.
+		Dim trusted = Path.Combine(Folder, "trusted.pem")
+		File.WriteAllText(trusted, File.ReadAllText("/etc/ssl/certs/ca-certificates.crt") & File.ReadAllText(Path.Combine(Folder, "data", "server-cert.pem")))
+		Using trust = Process.Start(New ProcessStartInfo("cert-sync", "--quiet --user " & trusted) With {.UseShellExecute = False})
 			trust.WaitForExit()
 		End Using
 		Server = Process.Start(ServerStart(String.Empty))
@@ -69,16 +75,28 @@ Public Class BmsServerFixture
 			.LiteHttp = New RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = HttpPort}}
 	End Function
 
-	' Logs in as the program does after the login page (this computer is authorised at once).
+	' Registers this computer for the user (the server authorises it at once).
+	Public Sub RegisterComputer()
+		Call New BmsClient(Site()).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", UserName, Password, 0)
+	End Sub
+
+	' Logs in as the program does after the login page.
 	Public Function Login() As BmsClient
-		Dim site = Me.Site()
-		Call New BmsClient(site).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", UserName, Password, 0)
-		CurrentBmsClient = New BmsClient(site, UserName, Password, Nothing)
+		RegisterComputer()
+		CurrentBmsClient = New BmsClient(Site(), UserName, Password, Nothing)
 		Return CurrentBmsClient
 	End Function
 
+	' Makes the server forget every registered computer.
+	Public Sub ForgetComputers()
+		RegisterComputer()
+		Using client = New BmsClient(Site(), UserName, Password, Nothing)
+			client.DataStore.ExecuteNonQuery("DELETE FROM tblUserHardware", Nothing)
+		End Using
+	End Sub
+
 	Private Function ServerStart(arguments As String) As ProcessStartInfo
-		Dim root = AppDomain.CurrentDomain.BaseDirectory
+		Dim root = Path.GetDirectoryName(GetType(BmsServerFixture).Assembly.Location)
 		Do Until Directory.Exists(Path.Combine(root, "stubs"))
 			root = Path.GetDirectoryName(root.TrimEnd(Path.DirectorySeparatorChar))
 		Loop
