@@ -259,7 +259,8 @@ Public Class BelnorexFilterDate
 			Case FilterDateTypeEnum.Year
 				fromDate = New Date(CInt(numYear.Value), 1, 1) : toDate = fromDate.AddYears(1)
 			Case FilterDateTypeEnum.FinYear, FilterDateTypeEnum.FinancialYear
-				fromDate = New Date(CInt(numYear.Value) - 1, 7, 1) : toDate = fromDate.AddYears(1)
+				' the financial year is named by the year it starts in (as Date.FinancialYear)
+				fromDate = New Date(CInt(numYear.Value), 7, 1) : toDate = fromDate.AddYears(1)
 			Case FilterDateTypeEnum.Period, FilterDateTypeEnum.CustomRange
 				fromDate = dteFrom.Value.Date : toDate = dteTo.Value.Date.AddDays(1)
 			Case FilterDateTypeEnum.SelectedNextYear
