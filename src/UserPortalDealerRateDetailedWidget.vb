@@ -167,7 +167,19 @@ Public Class UserPortalDealerRateDetailedWidget : Inherits UserPortalBaseWidget
     Private Async Sub LoadData()
         ' Every load shows the busy overlay and then hides it again.
         Me.ShowBusyOverlay(True)
-
+        ' The band templates assigned to the user's dealer, each with its bands keyed by ID.
+        Dim rows As New List(Of DealerBandTemplateAssignmentInfo)
+        Dim dealer = Session.GetCurrentUser()?.Dealer
+        If dealer IsNot Nothing Then
+            For Each assignment In dealer.BandAssignments.Where(Function(a) a.Template IsNot Nothing)
+                Dim template As New DealerBandTemplateInfo With {.Title = assignment.Template.Title}
+                For Each band In assignment.Template.Assignments
+                    template.Assignments.Add(band.ID, band)
+                Next
+                rows.Add(New DealerBandTemplateAssignmentInfo With {.EffectiveFrom = assignment.EffectiveFrom, .EffectiveTill = assignment.EffectiveTill.GetValueOrDefault(), .Template = template})
+            Next
+        End If
+        gridBand.GridControl.DataSource = rows
         Me.HideBusyOverlay()
     End Sub
 End Class

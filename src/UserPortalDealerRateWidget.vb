@@ -68,5 +68,12 @@ Public Class UserPortalDealerRateWidget
     End Sub
 
     Private Async Function UpdateMultipliers() As Task
+        ' The band template the user's dealer has for each group; "-" where it has none.
+        Dim dealer = Session.GetCurrentUser()?.Dealer
+        If dealer Is Nothing Then Return
+        lblComplexData.Text = If(dealer.BandComplexData?.Title, "-")
+        lblMobiles.Text = If(dealer.BandMobility?.Title, "-")
+        lblTBS.Text = If(dealer.BandTBS?.Title, "-")
+        lblFixedNet.Text = If(dealer.BandFixed?.Title, "-")
     End Function
 End Class

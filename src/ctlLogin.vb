@@ -120,7 +120,7 @@ Public Class ctlLogin
   Private Sub RaiseForgotPassword()
     Try
       Cursor.Current = Cursors.AppStarting
-      ' Lets the busy cursor show before the browser starts.
+      ' Lets the busy cursor show before the reset page shows.
       Application.DoEvents()
       RaiseEvent ForgotPassword(txtUsername.EditValue, Program.CurrentServerSetting)
     Catch ex As Exception

@@ -127,12 +127,12 @@ Public Class frmAnnouncementMonitor
                     myRecord.AnnouncementId = AnnouncementId
                     myRecord.UserId = Me.AnnouncementSession.UserId
                     ReadRecords.Add(myRecord)
-                    myRecord.Save()
+                    myRecord.Save(True, False, False)
                     GridView.RefreshData()
                 End If
             Else
                 If Not (myRecord Is Nothing) Then
-                    myRecord.Delete()
+                    myRecord.Delete(True)
                     GridView.RefreshData()
                 End If
             End If

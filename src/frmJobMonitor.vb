@@ -118,6 +118,20 @@ Public Class frmJobMonitor
                                         End Sub
     End Sub
 
+    Protected Overrides Sub OnPopupMenuShowing(Senders As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs)
+        MyBase.OnPopupMenuShowing(Senders, e)
+        If Not e.HitInfo.InDataRow Then Return
+        Dim row = CType(GridView.GetRow(e.HitInfo.RowHandle), DevExpress.Xpo.ViewRecord)
+        Dim id = row(Job.Fields.ID)
+        If row(Job.Fields.Confirmed) Then
+            e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Unconfirm Job", AddressOf Job_Unconfirm) With {.Tag = id})
+        Else
+            e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Confirm Job", AddressOf Job_Confirm) With {.Tag = id})
+        End If
+        e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Create Appointment", AddressOf Job_CreateAppointment) With {.Tag = id})
+        e.Menu.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("View Notes", AddressOf Job_ViewNotes) With {.Tag = id})
+    End Sub
+
     Private Sub Job_Unconfirm(sender As Object, e As EventArgs)
         Dim menu = CType(sender, DevExpress.Utils.Menu.DXMenuItem)
 

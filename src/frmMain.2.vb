@@ -139,7 +139,7 @@ Partial Public Class frmMain
 		DefaultFormHandler.Handler.OpenMonitor(Of Data.Objects.Project)()
 	End Sub
 
-	Private Sub BarButtonItem1_ItemClick_2(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonItem1_ItemClick_2(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem4.ItemClick
 		DefaultFormHandler.Handler.OpenMonitor(Of Data.Objects.PurchaseOrder)()
 	End Sub
 
@@ -163,7 +163,7 @@ Partial Public Class frmMain
 		DefaultFormHandler.Handler.OpenForm(Of frmMaintenance)(True)
 	End Sub
 
-	Private Sub BarButtonItem17_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonItem17_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem17.ItemClick
 		DefaultFormHandler.Handler.OpenDetailForm(Of Data.Objects.Announcement)()
 	End Sub
 
@@ -175,7 +175,7 @@ Partial Public Class frmMain
 		DefaultFormHandler.Handler.OpenForm(Of frmReminderManager)(True)
 	End Sub
 
-	Private Sub BarButtonItem22_ItemClick_1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonItem22_ItemClick_1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem22.ItemClick
 		DefaultFormHandler.Handler.OpenForm(Of frmSaleDynamicReport)(True)
 	End Sub
 
@@ -205,7 +205,7 @@ Partial Public Class frmMain
 		DefaultFormHandler.Handler.OpenDetailForm(Of Data.Objects.User)(Session.UserId, Nothing)
 	End Sub
 
-	Private Sub BarButtonItem34_ItemClick_1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub BarButtonItem34_ItemClick_1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem34.ItemClick
 		DefaultFormHandler.Handler.OpenForm(Of frmMyStatistics)(True)
 	End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class frmMain
 		DefaultFormHandler.Handler.OpenForm(Of frmSaleNew)(True, Nothing, FormHandlerBase.OpenFormType.Normal, New Object() {})
 	End Sub
 
-	Private Sub btnAgreementReconciliation_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub btnAgreementReconciliation_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnAgreementReconciliation.ItemClick
 		DefaultFormHandler.Handler.OpenForm(Of frmAgreementReconciliation)(True)
 	End Sub
 
@@ -308,7 +308,7 @@ Partial Public Class frmMain
 		End If
 	End Sub
 
-	Private Sub btnMobileReconciliation_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+	Private Sub btnMobileReconciliation_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMobileReconciliation.ItemClick
 		DefaultFormHandler.Handler.OpenForm(Of frmMobileReconciliation)(True)
 	End Sub
 

@@ -258,7 +258,7 @@ Partial Class frmMain
         Me.mnuMenu.Id = 35
         Me.mnuMenu.ImageOptions.Image = CType(resources.GetObject("mnuMenu.ImageOptions.Image"), System.Drawing.Image)
         Me.mnuMenu.ImageOptions.LargeImage = CType(resources.GetObject("mnuMenu.ImageOptions.LargeImage"), System.Drawing.Image)
-        Me.mnuMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarSubItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem8), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuReminderManager), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuNoteActivity), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuUserCurrentOpen, True), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuOptions, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuHelp, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCompress, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuLogout, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuExit, True)})
+        Me.mnuMenu.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarSubItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem8), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem34), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuReminderManager), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuNoteActivity), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuUserCurrentOpen, True), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuOptions, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuHelp, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCompress, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuLogout, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuExit, True)})
         Me.mnuMenu.MultiColumn = DevExpress.Utils.DefaultBoolean.[False]
         Me.mnuMenu.Name = "mnuMenu"
         Me.mnuMenu.OptionsMultiColumn.ImageHorizontalAlignment = DevExpress.Utils.Drawing.ItemHorizontalAlignment.Far
@@ -269,7 +269,7 @@ Partial Class frmMain
         '
         Me.BarSubItem2.Caption = "Items"
         Me.BarSubItem2.Id = 159
-        Me.BarSubItem2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAnnouncementMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuDealers), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuClient), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSales), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuJob), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuProject), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuInventory), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSupplier), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAccount), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMap), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuReports)})
+        Me.BarSubItem2.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAnnouncementMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem17), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuDealers), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuClient), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSales), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuJob), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuProject), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuInventory), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSupplier), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuAccount), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMap), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuReports)})
         Me.BarSubItem2.Name = "BarSubItem2"
         '
         'mnuAnnouncementMonitor
@@ -418,7 +418,7 @@ Partial Class frmMain
         Me.mnuSales.CategoryGuid = New System.Guid("d602ec8d-98bb-45f1-8b63-fc894b84c868")
         Me.mnuSales.Id = 3
         Me.mnuSales.ImageOptions.SvgImage = CType(resources.GetObject("mnuSales.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
-        Me.mnuSales.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleNew), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuSaleOpen, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleOrder, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuSaleMonitor, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnVendorServiceQualificationMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnVendorServiceMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuPRITETRO), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem7), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleRecent)})
+        Me.mnuSales.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleNew), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuSaleOpen, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleOrder, True), New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.mnuSaleMonitor, "", True, True, True, 0, Nothing, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnVendorServiceQualificationMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnVendorServiceMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuPRITETRO), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem7), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleRecent), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuSaleMobileMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem6), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem22)})
         Me.mnuSales.Name = "mnuSales"
         '
         'mnuSaleNew
@@ -565,7 +565,7 @@ Partial Class frmMain
         Me.mnuInventory.Id = 86
         Me.mnuInventory.ImageOptions.Image = CType(resources.GetObject("mnuInventory.ImageOptions.Image"), System.Drawing.Image)
         Me.mnuInventory.ImageOptions.LargeImage = CType(resources.GetObject("mnuInventory.ImageOptions.LargeImage"), System.Drawing.Image)
-        Me.mnuInventory.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuInventoryNew), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMobileStock), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuPartsRequested)})
+        Me.mnuInventory.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.mnuInventoryNew), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMobileStock), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuPartsRequested), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem4), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuPurchaseOrderOpen)})
         Me.mnuInventory.Name = "mnuInventory"
         '
         'mnuInventoryNew
@@ -618,7 +618,7 @@ Partial Class frmMain
         Me.mnuAccount.Caption = "Accounts"
         Me.mnuAccount.Id = 121
         Me.mnuAccount.ImageOptions.SvgImage = CType(resources.GetObject("mnuAccount.ImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
-        Me.mnuAccount.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnPaymentPortal), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSaleCommissionMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnVendorServiceCommissionMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem4), New DevExpress.XtraBars.LinkPersistInfo(Me.btnPaymentRunMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnRCTIMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDealerPayment), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem3), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSupplierCommissionInvoiceMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSupplierCommissionPaymentMonitor)})
+        Me.mnuAccount.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.btnPaymentPortal), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem2), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSaleCommissionMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnVendorServiceCommissionMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem4), New DevExpress.XtraBars.LinkPersistInfo(Me.btnPaymentRunMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnRCTIMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnDealerPayment), New DevExpress.XtraBars.LinkPersistInfo(Me.BarHeaderItem3), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSupplierCommissionInvoiceMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSupplierCommissionPaymentMonitor), New DevExpress.XtraBars.LinkPersistInfo(Me.btnAgreementReconciliation), New DevExpress.XtraBars.LinkPersistInfo(Me.btnMobileReconciliation)})
         Me.mnuAccount.Name = "mnuAccount"
         '
         'btnPaymentPortal
@@ -1054,7 +1054,7 @@ Partial Class frmMain
         Me.mnuHelp.Id = 20
         Me.mnuHelp.ImageOptions.Image = CType(resources.GetObject("mnuHelp.ImageOptions.Image"), System.Drawing.Image)
         Me.mnuHelp.ImageOptions.LargeImage = CType(resources.GetObject("mnuHelp.ImageOptions.LargeImage"), System.Drawing.Image)
-        Me.mnuHelp.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem5), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuFeedback, True)})
+        Me.mnuHelp.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItem5), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuRequestSupport), New DevExpress.XtraBars.LinkPersistInfo(Me.mnuFeedback, True)})
         Me.mnuHelp.Name = "mnuHelp"
         '
         'BarButtonItem5

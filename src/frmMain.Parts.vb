@@ -10,6 +10,14 @@ Partial Public Class frmMain
 
 	Private fIsInitializing As Boolean
 
+	' Menu items the handlers of frmMain.2.vb name but the designer never made; linked in their menus there.
+	Friend WithEvents btnAgreementReconciliation As New BarButtonItem With {.Caption = "Agreement Reconciliation"}
+	Friend WithEvents btnMobileReconciliation As New BarButtonItem With {.Caption = "Mobile Reconciliation"}
+	Friend WithEvents BarButtonItem34 As New BarButtonItem With {.Caption = "My Statistics"}
+	Friend WithEvents BarButtonItem22 As New BarButtonItem With {.Caption = "Sale Pivot"}
+	Friend WithEvents BarButtonItem17 As New BarButtonItem With {.Caption = "New Announcement"}
+	Friend WithEvents mnuPurchaseOrderOpen As New BarEditItem With {.Caption = "Open Purchase Order"}
+
 	''' <summary>True while the form loads (its Load handlers restore stored settings into the menus).</summary>
 	Private ReadOnly Property IsInitializing As Boolean
 		Get
@@ -18,6 +26,7 @@ Partial Public Class frmMain
 	End Property
 
 	Protected Overrides Sub OnLoad(e As EventArgs)
+		mnuPurchaseOrderOpen.Edit = rtxtPurchaseOrderOpen
 		fIsInitializing = True
 		Try
 			MyBase.OnLoad(e)

@@ -211,6 +211,8 @@ Public Class frmPartsRequestedMonitor
 
                                            End If
                                        End Sub
+        AddToolbarButton(Of BarButtonItem)(btnNewPO)
+        btnNewPO.Show("Add to New PO")
         AddToolbarButton(Of BarButtonItem)(btnOpenPO)
         btnOpenPO.Show("Add to Existing PO")
 

@@ -80,6 +80,8 @@ Public Class frmPaymentRun
         ' set.
         gvSupplierPayments.OptionsSelection.MultiSelectMode = DevExpress.XtraGrid.Views.Grid.GridMultiSelectMode.RowSelect
         gvSupplierPayments.OptionsSelection.MultiSelect = True
+        gridcustomUnpaidCommission.Attach(GetType(SaleCommission), String.Format("{0}{1}", Name, gvSupplierPayments.Name), gvSupplierPayments, barUnpaidCommission, Nothing, Nothing)
+        AddHandler gridcustomUnpaidCommission.LoadDefaultView, AddressOf gridcustomUnpaidCommission_LoadDefaultView
         gridcustomUnpaidCommission.LoadUserDefaultView()
     End Sub
 

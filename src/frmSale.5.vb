@@ -224,6 +224,7 @@ Partial Public Class frmSale
         btnDeleteSale = AddToolbarButton(Of BarButtonItem)(Nothing, Nothing)
         btnWatchSale = AddToolbarButton(Of BarButtonItem)(Nothing, Nothing)
         btnCreateNewRelatedSale = AddToolbarButton(Of BarButtonItem)(Nothing, Nothing)
+        btnCreateNewRelatedSale.Show("Create New Related Sale")
         AddHandler btnCreateNewRelatedSale.ItemClick, AddressOf btnCreateNewRelatedSale_ItemClick
 
         btnDeleteSale.Hide()
@@ -277,6 +278,7 @@ Partial Public Class frmSale
         If XtraMessageBox.Show("Are you sure you wish to create a related sale?, this will create a new sale with the current client, dealer assignments etc", "Create new related sale?", System.Windows.Forms.MessageBoxButtons.YesNoCancel, System.Windows.Forms.MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
             Using frmNew As New frmSaleNew
                 frmNew.RelatedSaleId = Sale.ID
+                frmNew.ShowDialog(Me)
             End Using
         End If
     End Sub
@@ -328,8 +330,10 @@ Partial Public Class frmSale
     Private Sub gridSupplier_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles gridSupplierPayments.PopupMenuShowing
         If e.HitInfo.InDataRow AndAlso Allowed(Security.SecuritySystem.Structure.SupplierCommissionPayment.Access.Modify, Session.UserId) Then
             e.Menu.Items.Add(New DXMenuItem("Reallocate", Sub(o, a)
+                                                              miReallocateSupplierPayment_Click(e, o, a)
                                                           End Sub))
             e.Menu.Items.Add(New DXMenuItem("Change Status", Sub(o, a)
+                                                                 miSetSupplierPaymentStatus_Click(e, o, a)
                                                              End Sub))
         End If
     End Sub

@@ -398,7 +398,7 @@ Public Class frmSaleMonitor
 
 #End Region
 
-    Private Sub txtClientNameFilter_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtClientNameFilter_KeyDown(sender As Object, e As KeyEventArgs) Handles txtClient.KeyDown
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Return Then
             LoadData()
         End If

@@ -64,7 +64,7 @@ Public Class frmUserHardwareMonitor
                                                                                                           ' AuthorisedBy; IsAuthorised itself is never set
                                                                                                           ' here.
                                                                                                           oHardware.AuthorisedBy = Nothing
-                                                                                                          oHardware.Save()
+                                                                                                          oHardware.Save(True, False, False)
                                                                                                           ' Reloading makes the grid, and the next menu built
                                                                                                           ' from it, show the new state.
                                                                                                           LoadData()
@@ -73,7 +73,7 @@ Public Class frmUserHardwareMonitor
                         e.Menu.Items.Add(New DXMenuItem("Authorise Hardware", New EventHandler(Sub(s, a)
                                                                                                           Dim oHardware = Session.GetObjectByKey(Of UserHardware)(oView.Item(UserHardware.Fields.ID))
                                                                                                           oHardware.AuthorisedBy = Session.GetCurrentUser()
-                                                                                                          oHardware.Save()
+                                                                                                          oHardware.Save(True, False, False)
                                                                                                           LoadData()
                                                                                                       End Sub)))
                     End If
@@ -83,7 +83,7 @@ Public Class frmUserHardwareMonitor
                         e.Menu.Items.Add(New DXMenuItem("Allow Access", New EventHandler(Sub(s, a)
                                                                                                           Dim oHardware = Session.GetObjectByKey(Of UserHardware)(oView.Item(UserHardware.Fields.ID))
                                                                                                           oHardware.IsAccessDenied = False
-                                                                                                          oHardware.Save()
+                                                                                                          oHardware.Save(True, False, False)
                                                                                                           LoadData()
                                                                                                       End Sub)))
 
@@ -91,7 +91,7 @@ Public Class frmUserHardwareMonitor
                         e.Menu.Items.Add(New DXMenuItem("Deny Access", New EventHandler(Sub(s, a)
                                                                                                           Dim oHardware = Session.GetObjectByKey(Of UserHardware)(oView.Item(UserHardware.Fields.ID))
                                                                                                           oHardware.IsAccessDenied = True
-                                                                                                          oHardware.Save()
+                                                                                                          oHardware.Save(True, False, False)
                                                                                                           LoadData()
                                                                                                       End Sub)))
 

@@ -25,6 +25,9 @@ Public Class frmUserPortal
         AddWidgetType(Of UserPortalSaleWidget)()
         AddWidgetType(Of UserPortalUserWidget)()
         AddWidgetType(Of UserPortalDealerRateWidget)()
+        AddWidgetType(Of UserPortalSaleStatsWidget)()
+        AddWidgetType(Of UserPortalTasksAssignedWidget)()
+        AddWidgetType(Of UserPortalPaymentUnallocatedWidget)()
         ' The held payments tile is offered only to users allowed ShowHelds.
         If Security.SecuritySystem.[Structure].DealerPayment.ShowHelds.Allowed(Session.UserId) Then
             AddWidgetType(Of UserPortalPaymentHeldWidget)()
@@ -103,8 +106,23 @@ Public Class frmUserPortal
     End Sub
 
     Private Sub viewUser_QueryMaximizedControl(sender As Object, e As QueryControlEventArgs) Handles viewUser.QueryMaximizedControl
-
+        ' A maximised announcements tile shows the announcement viewer.
+        If fAnnouncementViewer IsNot Nothing AndAlso fAnnouncementViewer.WidgetDocument Is e.Document Then e.Control = fAnnouncementViewer
     End Sub
+
+    ''' <summary>
+    ''' Shows an announcement in the viewer, created once over the announcements tile and maximised there.
+    ''' </summary>
+    Public Function ShowAnnouncement(announcementId As Integer) As Task
+        Dim document = Me.viewUser.Documents.FirstOrDefault(Function(d) TypeOf d.Control Is UserPortalAnnouncementWidget)
+        If document Is Nothing Then Return Task.CompletedTask
+        If fAnnouncementViewer Is Nothing OrElse fAnnouncementViewer.WidgetDocument IsNot document Then
+            fAnnouncementViewer = New UserPortalAnnouncementDetailedWidget()
+            fAnnouncementViewer.RegisterPortal(Me.barMain, document, True)
+        End If
+        Me.viewUser.Controller.Maximize(document)
+        Return fAnnouncementViewer.LoadAnnouncement(announcementId)
+    End Function
 
     Private Sub viewUser_DocumentActivated(sender As Object, e As DocumentEventArgs) Handles viewUser.DocumentActivated
 
@@ -112,6 +130,7 @@ Public Class frmUserPortal
 
 
     Private Sub viewUser_MaximizedControlReleasing(sender As Object, e As ControlReleasingEventArgs) Handles viewUser.MaximizedControlReleasing
+        If fAnnouncementViewer IsNot Nothing AndAlso fAnnouncementViewer.WidgetDocument Is e.Document Then e.KeepControl = True
 
     End Sub
 

@@ -22,6 +22,7 @@ Namespace Communication
 			fListener.Start()
 			IO.File.WriteAllText(PortFile, CStr(CType(fListener.LocalEndpoint, IPEndPoint).Port))
 			Dim listener = fListener
+			Dim context = SynchronizationContext.Current
 			Dim t As New Thread(Sub()
 									Try
 										Do
@@ -30,7 +31,12 @@ Namespace Communication
 												Dim url = reader.ReadLine()
 												Dim writer As New IO.StreamWriter(stream) With {.AutoFlush = True}
 												If url IsNot Nothing AndAlso url.ToLowerInvariant().StartsWith("pririvel://") Then
-													RaiseEvent ProcessUrl(Me, url)
+													Try
+														RaiseEvent ProcessUrl(Me, url)
+													Catch ex As Exception
+														' A link this copy cannot open is reported here, as any unexpected error.
+														If context Is Nothing Then Logging.BmsErrorReport.Report(ex) Else context.Post(Sub() Logging.BmsErrorReport.Report(ex), Nothing)
+													End Try
 													writer.WriteLine("OK")
 												Else
 													writer.WriteLine("NO")

@@ -129,7 +129,7 @@ Public Class AdminUserRole
 
                                                                                End If
                                                                            End Sub))
-
+            lItem.ShowPopup(Me.lstRoles, e.Location)
         End If
     End Sub
 

@@ -49,7 +49,7 @@ Public Class FormHandler
                 Return GetType(frmUser)
             ElseIf OpenType Is GetType(Job) Then
                 Return GetType(frmJob)
-            ElseIf OpenType Is GetType(VendorService) Then
+            ElseIf OpenType Is GetType(CallPlan) Then
                 Return GetType(frmCallplan)
             ElseIf OpenType Is GetType(Part) Then
                 Return GetType(frmPart)

@@ -132,7 +132,7 @@ Public Class frmAdmin
 
         Dim s = Security.SecuritySystem.Structure.Administration.ConfigureAccess.Mobile
         RegisterAdminCustomItem(Of AdminMobilePlan)(s.Plans)
-        RegisterAdminGenericItem(Of Data.Objects.MobileContractCategory)(s.Category)
+        RegisterAdminCustomItem(Of AdminMobileCategory)(s.Category)
         RegisterAdminGenericItem(Of Data.Objects.MobilePlanTerm)(s.Term)
         RegisterAdminGenericItem(Of Data.Objects.StockBuilding)(s.StoreBuildings)
         RegisterAdminGenericItem(Of Data.Objects.StockLocation)(s.StoreLocations)
@@ -154,6 +154,7 @@ Public Class frmAdmin
         RegisterAdminGenericItem(Of Data.Objects.Product)(s1.Products)
         RegisterAdminGenericItem(Of Data.Objects.ProductGroup)(s1.ProductGroups)
         RegisterAdminCustomItem(Of AdminCallplanProduct)(s1.CallplanProducts)
+        RegisterAdminCustomItem(Of AdminVendorServiceProducts)(s1.Products, "Vendor Service Products")
         RegisterAdminGenericItem(Of Data.Objects.SaleFinance)(s1.FinanceTypes)
         RegisterAdminGenericItem(Of Data.Objects.SaleDealSplit)(s1.DealSplits)
         RegisterAdminCustomItem(Of AdminSaleStatusNotification)(s1.SaleStatusNotification)

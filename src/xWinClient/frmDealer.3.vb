@@ -227,6 +227,11 @@ Namespace xWinClient
 
       AddHandler btnShowOnMap.ItemClick, AddressOf btnShowOnMap_ItemClick
 
+      Dim btnDelete = AddMainButton(Of BarButtonItem)()
+      btnDelete.Show("Delete Partner", Images.RemoveSvg)
+      btnDelete.SetSecurity(SecuritySystem.Structure.Dealer.Access.Modify, Session)
+      AddHandler btnDelete.ItemClick, AddressOf btnDelete_Click
+
     End Sub
 
     Private Sub btnShowOnMap_ItemClick(sender As Object, e As ItemClickEventArgs)

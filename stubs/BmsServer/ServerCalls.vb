@@ -142,6 +142,8 @@ Public Class ServerCalls
 		Dim rows = Query("SELECT IsAuthorised, IsAccessDenied FROM tblUserHardware WHERE HardwareKey = @p0", P(If(hardwareKey, ""))).Rows.Cast(Of DataRow)()
 		If rows.Any(Function(r) Truthy(r, "IsAccessDenied")) Then Throw New CallFailure("AuthFailure", "ComputerAccessDenied", "This computer has been denied access to the server")
 		If String.IsNullOrEmpty(hardwareKey) OrElse Not rows.Any(Function(r) Truthy(r, "IsAuthorised")) Then Throw New CallFailure("AuthFailure", "ComputerNotRegistered", "This computer has not been registered with the server")
+		' A login is the user's latest activity (the Partner Hub counts the users active in the last week).
+		NonQuery("UPDATE tblUser SET LastActivityDate = @p0 WHERE ID = @p1", P(Date.Now, u("ID")))
 		Return CInt(u("ID"))
 	End Function
 

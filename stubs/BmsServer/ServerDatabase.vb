@@ -14,7 +14,7 @@ Public Class ServerDatabase
 	' The tables and columns that the server itself writes; the client's XPO adds the rest.
 	Public Shared Sub EnsureSchema()
 		EnsureTable("tblUserRole", "Title TEXT", "BaseRole INTEGER", "IsSuperUser BOOLEAN", "Permissions TEXT")
-		EnsureTable("tblUser", "Username TEXT", "Password TEXT", "Fullname TEXT", "Initials TEXT", "AllowLogin BOOLEAN", "Inactive BOOLEAN", "Role INTEGER", "Dealer INTEGER", "EmailAddress TEXT", "Mobile TEXT")
+		EnsureTable("tblUser", "Username TEXT", "Password TEXT", "Fullname TEXT", "Initials TEXT", "AllowLogin BOOLEAN", "Inactive BOOLEAN", "Role INTEGER", "Dealer INTEGER", "EmailAddress TEXT", "Mobile TEXT", "LastActivityDate DATETIME")
 		EnsureTable("tblUserHardware", "User INTEGER", "HardwareKey TEXT", "WindowsUsername TEXT", "WindowsComputerName TEXT", "IPAddress TEXT", "Fullname TEXT", "Description TEXT", "ConnectedBy INTEGER", "CreatedOn DATETIME", "IsAuthorised BOOLEAN", "AuthorisedBy INTEGER", "AuthorisedOn DATETIME", "IsAccessDenied BOOLEAN")
 	End Sub
 

@@ -32,12 +32,12 @@ Namespace Data.Objects
 				Return GetCollection(Of DealerPayment)(NameOf(Payments))
 			End Get
 		End Property
-		Private fRunCode As Integer
-		Public Property RunCode As Integer
+		Private fRunCode As String
+		Public Property RunCode As String
 			Get
 				Return fRunCode
 			End Get
-			Set(value As Integer)
+			Set(value As String)
 				SetPropertyValue(NameOf(RunCode), fRunCode, value)
 			End Set
 		End Property

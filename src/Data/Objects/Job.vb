@@ -232,7 +232,7 @@ Namespace Data.Objects
 				Return fConfirmedBy
 			End Get
 			Set(value As User)
-				SetPropertyValue(NameOf(ConfirmedBy), fConfirmedBy, value)
+				If SetPropertyValue(NameOf(ConfirmedBy), fConfirmedBy, value) AndAlso Not IsLoading Then Confirmed = value IsNot Nothing
 			End Set
 		End Property
 		<NonPersistent>

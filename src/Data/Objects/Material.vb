@@ -98,7 +98,7 @@ Namespace Data.Objects
 				Return fQuantityArrived
 			End Get
 			Set(value As Integer)
-				SetPropertyValue(NameOf(QuantityArrived), fQuantityArrived, value)
+				If SetPropertyValue(NameOf(QuantityArrived), fQuantityArrived, value) AndAlso Not IsLoading Then QuantityAllocated = QuantityStock + QuantityArrived
 			End Set
 		End Property
 		Private fQuantityBackOrdered As Integer
@@ -125,7 +125,7 @@ Namespace Data.Objects
 				Return fQuantityStock
 			End Get
 			Set(value As Integer)
-				SetPropertyValue(NameOf(QuantityStock), fQuantityStock, value)
+				If SetPropertyValue(NameOf(QuantityStock), fQuantityStock, value) AndAlso Not IsLoading Then QuantityAllocated = QuantityStock + QuantityArrived
 			End Set
 		End Property
 		Private fSale As Sale

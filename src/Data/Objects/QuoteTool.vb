@@ -95,7 +95,8 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(ToolType), fToolType, value)
 			End Set
 		End Property
-		''' <summary>1, 2, 4, 5: a file; 3: an RDP session; 6: an installed program; 7: a URL; the others group the sale's tools.</summary>
+		''' <summary>1, 2, 4, 5: a file; 3: an RDP session; 6: an installed program; 7: a URL. A sale files each tool
+		''' in the Quote Tools submenu of the same value (Direct = 1 ... Links = 7) and runs it by that value.</summary>
 		Public Enum ToolTypeEnum
 			Spreadsheet = 1
 			Word = 2
@@ -105,13 +106,13 @@ Namespace Data.Objects
 			ApplicationLink = 6
 			URL = 7
 			ToolLink = 8
-			Direct = 9
-			PricingTbs = 10
-			PricingVendor = 11
-			InstallVendor = 12
-			Application = 13
-			Links = 14
-			Advertisements = 15
+			Direct = 1
+			PricingTbs = 2
+			PricingVendor = 3
+			InstallVendor = 4
+			Advertisements = 5
+			Application = 6
+			Links = 7
 		End Enum
 
 		Public Function ToQuoteToolInfo() As QuoteToolInfo

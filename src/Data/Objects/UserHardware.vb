@@ -14,7 +14,10 @@ Namespace Data.Objects
 				Return fAuthorisedBy
 			End Get
 			Set(value As User)
-				SetPropertyValue(NameOf(AuthorisedBy), fAuthorisedBy, value)
+				If SetPropertyValue(NameOf(AuthorisedBy), fAuthorisedBy, value) AndAlso Not IsLoading Then
+					IsAuthorised = value IsNot Nothing
+					AuthorisedOn = Date.Now
+				End If
 			End Set
 		End Property
 		Private fAuthorisedOn As DateTime

@@ -212,8 +212,8 @@ Namespace xUi
 				BindControls()
 				fBinder.RefreshAll()
 				UpdateGUI()
+				UpdateTitle()
 			End If
-			UpdateTitle()
 			SetModified(False)
 		End Sub
 

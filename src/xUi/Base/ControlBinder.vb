@@ -173,6 +173,9 @@ Namespace xUi
 			Dim target = If(Nullable.GetUnderlyingType(p.PropertyType), p.PropertyType)
 			If value Is Nothing OrElse TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso target IsNot GetType(String)) Then
 				value = If(p.PropertyType.IsValueType AndAlso Nullable.GetUnderlyingType(p.PropertyType) Is Nothing, Activator.CreateInstance(p.PropertyType), Nothing)
+			ElseIf TypeOf value Is Integer AndAlso UiObjectHelper.IsRecord(target) AndAlso TypeOf obj Is XPBaseObject Then
+				' A picker holding keys (e.g. the status tree) sets the record with that key.
+				value = DirectCast(obj, XPBaseObject).Session.GetObjectByKey(target, value)
 			ElseIf Not target.IsInstanceOfType(value) Then
 				value = If(target.IsEnum, [Enum].ToObject(target, value), Convert.ChangeType(value, target))
 			End If
@@ -192,7 +195,7 @@ Namespace xUi
 			Dim prop = If(String.IsNullOrEmpty(propertyName), ValuePropertyOf(control, bindType, memberType), propertyName)
 			Dim hasRecordProperty = HoldsRecords(control, prop, memberType)
 			Dim asText = (prop = "Text" AndAlso Not TypeOf control Is DevExpress.XtraEditors.BaseEdit) OrElse
-				(bindType = BindType.Lookup AndAlso Not hasRecordProperty AndAlso Not TypeOf control Is DevExpress.XtraEditors.LookUpEditBase)
+				(bindType = BindType.Lookup AndAlso Not hasRecordProperty AndAlso Not TypeOf control Is DevExpress.XtraEditors.LookUpEditBase AndAlso Not TypeOf control Is TreeListPopupEdit)
 			Dim oneWay = readOnlyValue OrElse asText OrElse bindType = BindType.Read OrElse Not String.IsNullOrEmpty(propertyName)
 			Unbind(control, prop)
 			Dim source As New FieldValueSource(root, path, asText)

@@ -136,6 +136,8 @@ Namespace xUi
 			End If
 			Try
 				Dim form = CType(Activator.CreateInstance(GetType(TForm), If(args, {})), TForm)
+				' A form that closed itself while it was built (e.g. a setting it needs is missing) is not shown.
+				If form.IsDisposed Then Return Nothing
 				OpenForm(form, If(openType = OpenFormType.Undefined, OpenFormType.MDIChild, openType))
 				Return form
 			Catch ex As Exception

@@ -340,7 +340,9 @@ Public Class UserPortalAnnouncementWidget
 		list.BringToFront()
 		AddHandler list.DoubleClick, Sub()
 										 Dim item = TryCast(list.SelectedItem, PickerItem)
-										 If item IsNot Nothing Then DefaultFormHandler.Handler.OpenDetailForm(Of Announcement)(item.Id)
+										 Dim portal = TryCast(FindForm(), frmUserPortal)
+										 If item Is Nothing Then Return
+										 If portal IsNot Nothing Then portal.ShowAnnouncement(item.Id) Else DefaultFormHandler.Handler.OpenDetailForm(Of Announcement)(item.Id)
 									 End Sub
 	End Sub
 

@@ -185,8 +185,9 @@ Public Class BelnorexGridCallPlan
 		Return Not TypeOf paid Is Date OrElse CDate(paid) < LastPaymentDate
 	End Function
 
+	''' <summary>A saved call plan opens in its own form (frmCallplan); quick edit is for one not yet saved.</summary>
 	Protected Overrides Sub OpenRecord(record As Object)
-		If Not AllowQuickEdit AndAlso GetId(record) > 0 Then
+		If GetId(record) > 0 Then
 			DefaultFormHandler.Handler.OpenDetailForm(Of Data.Objects.CallPlan)(GetId(record))
 		Else
 			MyBase.OpenRecord(record)

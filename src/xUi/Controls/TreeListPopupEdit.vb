@@ -80,6 +80,11 @@ Namespace xUi
 			Return If(IsRecord(item.GetType), CObj(item), item.TreeID)
 		End Function
 
+		''' <summary>True when value is the item's value, or the bound record whose key the item holds.</summary>
+		Private Shared Function Matches(item As ITreeListItem, value As Object) As Boolean
+			Return Equals(ValueOf(item), value) OrElse (value IsNot Nothing AndAlso IsRecord(value.GetType) AndAlso Not IsRecord(item.GetType) AndAlso GetId(value) = item.TreeID)
+		End Function
+
 		Private Shared Iterator Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
 			For Each n As TreeNode In nodes
 				Yield n
@@ -111,7 +116,7 @@ Namespace xUi
 			For Each n In AllNodes(fTree.Nodes)
 				n.ImageIndex = If(n.Nodes.Count = 0, 0, 1)
 				n.SelectedImageIndex = n.ImageIndex
-				If Equals(ValueOf(DirectCast(n.Tag, ITreeListItem)), EditValue) Then fTree.SelectedNode = n
+				If Matches(DirectCast(n.Tag, ITreeListItem), EditValue) Then fTree.SelectedNode = n
 			Next
 			fTree.ExpandAll()
 			fTree.EndUpdate()
@@ -132,7 +137,7 @@ Namespace xUi
 
 		Private Sub TreeListPopupEdit_CustomDisplayText(sender As Object, e As CustomDisplayTextEventArgs) Handles Me.CustomDisplayText
 			If e.Value Is Nothing Then Return
-			Dim item = Properties.DataSource?.FirstOrDefault(Function(i) Equals(ValueOf(i), e.Value))
+			Dim item = Properties.DataSource?.FirstOrDefault(Function(i) Matches(i, e.Value))
 			If item IsNot Nothing Then e.DisplayText = item.TreeText
 		End Sub
 	End Class

@@ -4,6 +4,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo
 Imports Belnorex.Data.Objects
 Imports Belnorex.Extensions
+Imports Belnorex.Reports
 Imports Belnorex.xUi
 
 Namespace Mapping
@@ -169,18 +170,90 @@ Public Class frmDealerHealth
 End Class
 
 ''' <summary>
-''' Report designer window: lists the stored reports and opens the chosen one (layout editing of
-''' the reporting engine is not available here).
+''' Report designer: lists the stored reports; a report is a list of one kind of record (title, record
+''' type, filter, and one column a line as "Field.Path" or "Field.Path=Caption"), saved as a ReportInfo
+''' row through ReportModule.Storage and previewed as the Reports menu shows it.
 ''' </summary>
 Public Class frmReportDesigner
 	Inherits Form
 
+	Private ReadOnly session As UnitOfWork = Data.DataModule.CreateSession()
+	Private fInfo As ReportInfo
+	Friend ReadOnly lstReports As New ListBox With {.Dock = DockStyle.Left, .Width = 200, .DisplayMember = "Title"}
+	Friend ReadOnly txtTitle As New TextBox With {.Dock = DockStyle.Fill}
+	Friend ReadOnly cboType As New ComboBox With {.Dock = DockStyle.Fill, .DropDownStyle = ComboBoxStyle.DropDownList, .DisplayMember = "Name"}
+	Friend ReadOnly txtFilter As New TextBox With {.Dock = DockStyle.Fill}
+	Friend ReadOnly txtColumns As New TextBox With {.Dock = DockStyle.Fill, .Multiline = True, .ScrollBars = ScrollBars.Vertical}
+	Friend ReadOnly btnNew As New Button With {.Text = "New Report", .AutoSize = True}
+	Friend ReadOnly btnSave As New Button With {.Text = "Save", .AutoSize = True}
+	Friend ReadOnly btnPreview As New Button With {.Text = "Preview", .AutoSize = True}
+
 	Public Sub New()
 		Text = "Report Designer"
-		Size = New Size(600, 400)
-		Dim info As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter,
-			.Text = "Report layouts are edited with the reporting tools; open a report from the Reports menu to run it."}
-		Controls.Add(info)
+		Size = New Size(800, 480)
+		Dim table As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 2, .RowCount = 4}
+		table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
+		table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
+		For Each row In {("Title", CType(txtTitle, Control)), ("Record type", cboType), ("Filter", txtFilter), ("Columns", txtColumns)}
+			table.Controls.Add(New Label With {.Text = row.Item1, .AutoSize = True})
+			table.Controls.Add(row.Item2)
+			table.RowStyles.Add(New RowStyle(If(row.Item2 Is txtColumns, SizeType.Percent, SizeType.AutoSize), 100))
+		Next
+		Dim buttons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True}
+		buttons.Controls.AddRange({btnNew, btnSave, btnPreview})
+		Controls.AddRange({table, buttons, lstReports})
+		cboType.Items.AddRange(GetType(BaseObject).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(BaseObject)) AndAlso Not t.IsAbstract AndAlso
+			Not t.IsDefined(GetType(NonPersistentAttribute), False)).OrderBy(Function(t) t.Name).ToArray())
+		AddHandler lstReports.SelectedIndexChanged, Sub() ShowReport(TryCast(lstReports.SelectedItem, ReportInfo))
+		AddHandler btnNew.Click, Sub() lstReports.ClearSelected()
+		AddHandler btnSave.Click, Sub() SaveReport()
+		AddHandler btnPreview.Click, Sub()
+										 Dim report = BuildReport()
+										 If report IsNot Nothing Then Call New DevExpress.XtraReports.UI.ReportPrintTool(report).ShowPreview()
+									 End Sub
+		AddHandler FormClosed, Sub() session.Dispose()
+		LoadList()
+	End Sub
+
+	Private Sub LoadList()
+		lstReports.DataSource = ReportModule.Storage.GetReports(session).ToList()
+		lstReports.SelectedItem = fInfo
+	End Sub
+
+	Private Sub ShowReport(info As ReportInfo)
+		fInfo = info
+		Dim report = If(info Is Nothing, New BmsReport, ReportModule.Storage.Load(info))
+		txtTitle.Text = report.DisplayName
+		cboType.SelectedItem = report.DataType
+		txtFilter.Text = report.FilterString
+		txtColumns.Lines = report.Columns.Select(Function(c) If(c.Caption = c.Field, c.Field, c.Field & "=" & c.Caption)).ToArray()
+	End Sub
+
+	''' <summary>The report the editors describe; Nothing (after a message) when it is incomplete.</summary>
+	Private Function BuildReport() As BmsReport
+		If txtTitle.Text.Trim() = "" OrElse cboType.SelectedItem Is Nothing Then
+			MessageBox.Show(Me, "A report needs a title and a record type.", Text)
+			Return Nothing
+		End If
+		Try
+			CriteriaOperator.Parse(txtFilter.Text)
+		Catch ex As Exception
+			MessageBox.Show(Me, "The filter is not valid: " & ex.Message, Text)
+			Return Nothing
+		End Try
+		Dim report As New BmsReport With {.DisplayName = txtTitle.Text.Trim(), .DataTypeName = CType(cboType.SelectedItem, Type).FullName, .FilterString = txtFilter.Text.Trim()}
+		For Each line In txtColumns.Lines.Where(Function(l) l.Trim() <> "")
+			Dim parts = line.Split("="c)
+			report.Columns.Add(New BmsReport.ReportColumn With {.Field = parts(0).Trim(), .Caption = parts.Last().Trim()})
+		Next
+		Return report
+	End Function
+
+	Private Sub SaveReport()
+		Dim report = BuildReport()
+		If report Is Nothing Then Return
+		fInfo = ReportModule.Storage.Save(session, fInfo, report)
+		LoadList()
 	End Sub
 End Class
 

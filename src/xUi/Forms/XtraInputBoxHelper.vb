@@ -65,9 +65,10 @@ Public NotInheritable Class XtraInputBoxHelper
 		Return picker.Value.Date
 	End Function
 
-	''' <summary>Picks one record of T (optionally filtered); a new session is used when none is given.</summary>
+	''' <summary>Picks one record of T (optionally filtered); without a session, in the asking form's session (a new one when it has none).</summary>
 	Public Shared Function ShowLookup(Of T As Class)(caption As String, prompt As String, Optional defaultId As Integer? = Nothing, Optional session As Session = Nothing, Optional filter As CriteriaOperator = Nothing) As T
-		If session Is Nothing Then session = Data.DataModule.CreateSession()
+		Dim asking = If(Form.ActiveForm, Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.IsMdiContainer))
+		If session Is Nothing Then session = If(TryCast(If(asking?.ActiveMdiChild, asking), BaseForm)?.Session, Data.DataModule.CreateSession())
 		Dim combo = PickerCombo(PickerItems(GetType(T), session, filter), Function(i) defaultId.HasValue AndAlso i.Id = defaultId.Value)
 		If Not Ask(caption, prompt, combo, Function() combo.SelectedItem IsNot Nothing) Then Return Nothing
 		Return DirectCast(DirectCast(combo.SelectedItem, PickerItem).Value, T)

@@ -58,7 +58,8 @@ Namespace DevExpress.Data.Filtering.Helpers
 					Dim v = Eval(u.Operand, ctx)
 					Select Case u.OperatorType
 						Case UnaryOperatorType.Not : Return Not IsTrue(v)
-						Case UnaryOperatorType.IsNull : Return v Is Nothing
+						' XPO stores an unset date (DateTime.MinValue) as NULL, so it is null here too.
+						Case UnaryOperatorType.IsNull : Return v Is Nothing OrElse (TypeOf v Is DateTime AndAlso CDate(v) = DateTime.MinValue)
 						Case UnaryOperatorType.Minus : Return If(v Is Nothing, Nothing, Negate(v))
 						Case UnaryOperatorType.BitwiseNot : Return If(v Is Nothing, Nothing, CObj(Not Convert.ToInt64(v)))
 						Case Else : Return v

@@ -349,6 +349,9 @@ Namespace DevExpress.XtraBars.Docking
 		Public Sub New(container As IContainer)
 			If container IsNot Nothing Then container.Add(Me)
 		End Sub
+		Public Sub New(form As ContainerControl)
+			fForm = form
+		End Sub
 
 		Public ReadOnly Property DockingOptions As New DockingOptions()
 		Public ReadOnly Property RootPanels As New DockPanelCollection()

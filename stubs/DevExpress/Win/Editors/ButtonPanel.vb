@@ -69,6 +69,7 @@ Namespace DevExpress.XtraEditors
 					c = pb
 				End If
 				c.Text = text
+				c.Tag = b
 				c.Image = img
 				c.Enabled = b.Properties.Enabled
 				c.AutoSize = True
@@ -84,7 +85,7 @@ Namespace DevExpress.XtraEditors
 			If g IsNot Nothing Then
 				g.RaiseHeaderButton(b, kind)
 			Else
-				owner.RaiseHeaderButton(b, kind)
+				DirectCast(owner, XtraLayout.LayoutControlGroup).RaiseHeaderButton(b, kind)
 			End If
 		End Sub
 	End Class

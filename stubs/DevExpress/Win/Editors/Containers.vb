@@ -362,7 +362,12 @@ Namespace DevExpress.XtraEditors
 			MyBase.OnClick(e)
 			If Not fAllowHtml Then Return
 			Dim m = System.Text.RegularExpressions.Regex.Match(fText, "<href\s*=\s*['""]?([^'"">]*)['""]?\s*>(.*?)</href>", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-			If m.Success Then RaiseEvent HyperlinkClick(Me, New HyperlinkClickEventArgs With {.Link = m.Groups(1).Value, .Text = m.Groups(2).Value})
+			If m.Success Then
+				RaiseEvent HyperlinkClick(Me, New HyperlinkClickEventArgs With {.Link = m.Groups(1).Value, .Text = m.Groups(2).Value})
+			ElseIf TypeOf Me Is HyperlinkLabelControl Then
+				' A hyperlink label without <href> tags is one link as a whole.
+				RaiseEvent HyperlinkClick(Me, New HyperlinkClickEventArgs With {.Link = fText, .Text = fText})
+			End If
 		End Sub
 	End Class
 

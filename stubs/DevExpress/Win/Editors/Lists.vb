@@ -232,6 +232,8 @@ Namespace DevExpress.XtraEditors
 				Return fDataSource
 			End Get
 			Set(value As Object)
+				' The same source again keeps the items and their checks, as DevExpress does.
+				If value Is fDataSource Then Return
 				fDataSource = value
 				FillFromSource()
 			End Set

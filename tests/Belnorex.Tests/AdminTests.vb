@@ -1,0 +1,337 @@
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports Belnorex.xWinClient
+Imports DevExpress.Data.Filtering
+Imports DevExpress.XtraEditors
+
+' E: administration, from frmMain's menus against the BMS server stand-in.
+<Collection("server")>
+Public Class AdminTests
+	Private ReadOnly Server As BmsServerFixture
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+	End Sub
+
+	' Logs in and shows frmMain as Program.RunBMS does.
+	Private Function ShowMain() As frmMain
+		Server.Login()
+		Program.OpenArgs = New String() {}
+		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
+		Program.SetCurrentServerSetting(Server.Site())
+		Program.OpenForms.Clear()
+		xUi.DefaultFormHandler.Handler.RecentItemHandlers.Clear()
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Return Program.MainForm
+	End Function
+
+	Private Shared Function Unique(prefix As String) As String
+		Return prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+	End Function
+
+	' Reads a record back through a new session, as the program does after a restart.
+	Private Shared Function Stored(Of T As BaseObject)(criteria As String, ParamArray values() As Object) As T
+		Using s = DataModule.CreateSession()
+			Return s.FindObject(Of T)(CriteriaOperator.Parse(criteria, values))
+		End Using
+	End Function
+
+	' Clicks Options > Configure BMS... and picks the area of that caption in frmAdmin.
+	Private Function OpenArea(Of T As Control)(ui As UiDriver, main As frmMain, caption As String, Optional group As String = Nothing) As T
+		main.mnuConfigureBMS.PerformClick()
+		Dim admin = Program.OpenForms.OfType(Of frmAdmin).Single()
+		Dim item = admin.nbItems.Groups.Cast(Of DevExpress.XtraNavBar.NavBarGroup).Where(Function(g) group Is Nothing OrElse g.Caption = group).
+			SelectMany(Function(g) g.ItemLinks.Cast(Of DevExpress.XtraNavBar.NavBarItemLink)).First(Function(l) l.Item.Caption = caption).Item
+		admin.SetActive(item)
+		Assert.True(ui.WaitFor(Function() admin.ActiveAdminControl IsNot Nothing AndAlso admin.ActiveAdminControl.IsHandleCreated))
+		Return CType(CObj(admin.ActiveAdminControl), T)
+	End Function
+
+	' Add, fill the editors, Save, on an area built on AdminDetailBase.
+	Private Shared Sub AddAndSave(page As AdminDetailBase, fill As System.Action)
+		page.AddButtonControl.PerformClick()
+		fill()
+		CType(page.SaveLayoutItem.Control, SimpleButton).PerformClick()
+	End Sub
+
+	<Fact>
+	Public Sub E1_GenericListRowsAreSavedWhenLeavingTheArea()
+		Dim name = Unique("E1 sector")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminGeneric)(ui, main, "Sector")
+			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
+			page.grdvAdmin.AddNewRow()
+			page.grdvAdmin.SetFocusedRowCellValue("Title", name)
+			page.grdvAdmin.UpdateCurrentRow()
+			OpenArea(Of AdminGeneric)(ui, main, "Industry")
+			Assert.Contains("Changes have been made, do you wish to save first?", ui.Messages)
+		End Using
+		Assert.NotNull(Stored(Of EntitySector)("Title = ?", name))
+	End Sub
+
+	<Fact>
+	Public Sub E2_MobilePlanIsSavedWithItsCategoryAndCancelDropsAnother()
+		Dim category = Unique("E2 category")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Call New MobileContractCategory(s) With {.Title = category}.Save(True, False, False)
+		End Using
+		Dim name = Unique("E2 plan")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminMobilePlan)(ui, main, "Plans")
+			AddAndSave(page, Sub()
+								 page.txtName.EditValue = name
+								 Check(page.lstContractCategory, category)
+							 End Sub)
+			page.btnAdd.PerformClick()
+			page.txtName.EditValue = name & " cancelled"
+			CType(page.CancelLayoutItem.Control, SimpleButton).PerformClick()
+		End Using
+		Assert.Equal(category, Stored(Of MobilePlan)("Title = ?", name).Categories.Single().Title)
+		Assert.Null(Stored(Of MobilePlan)("Title = ?", name & " cancelled"))
+	End Sub
+
+	' Ticks the record of that text in a BelnorexListEdit.
+	Private Shared Sub Check(edit As BelnorexListEdit, text As String)
+		Dim list = CType(edit.Controls(0), CheckedListBox)
+		list.SetItemChecked(list.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString = text), True)
+	End Sub
+
+	<Fact>
+	Public Sub E4_SaleCategoryIsSavedWithItsFlags()
+		Dim name = Unique("E4 category")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminSaleCategory)(ui, main, "Category", "Sale")
+			AddAndSave(page, Sub()
+								 page.txtTitle.EditValue = name
+								 page.chkTBS.Checked = True
+							 End Sub)
+		End Using
+		Assert.True(Stored(Of SaleCategory)("Title = ?", name).IsTBS)
+	End Sub
+
+	<Fact>
+	Public Sub E5_EngagementTypeIsSavedWithItsSaleCategories()
+		Dim category = Unique("E5 category")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Call New SaleCategory(s) With {.Title = category}.Save(True, False, False)
+		End Using
+		Dim name = Unique("E5 type")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminSaleEngagementType)(ui, main, "Engagement Type")
+			AddAndSave(page, Sub()
+								 page.txtTitle.EditValue = name
+								 page.chkP2P.Checked = True
+								 Check(page.lstSaleCategory, category)
+							 End Sub)
+		End Using
+		Dim saved = Stored(Of SaleEngagementType)("Title = ?", name)
+		Assert.True(saved.IsP2P)
+		Assert.Equal(category, saved.SaleCategories.Single().Title)
+	End Sub
+
+	<Fact>
+	Public Sub E6_FeeCategoryIsSavedFromTheNewRow()
+		Dim name = Unique("E6 fee")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminFeeCategory)(ui, main, "Fee Category")
+			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
+			page.BarButtonItem1.PerformClick()
+			page.txtTitle.EditValue = name
+			page.txtPercent.EditValue = 12.5
+			page.btnSave.PerformClick()
+		End Using
+		Assert.Equal(12.5, Stored(Of SaleFeeCategory)("Title = ?", name).DefaultPercent)
+	End Sub
+
+	<Fact>
+	Public Sub E12_P2PTermsVersionIsSaved()
+		Dim version = Unique("E12 v")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminP2P)(ui, main, "P2P Terms")
+			AddAndSave(page, Sub()
+								 page.txtVersion.EditValue = version
+								 page.txtTermsHTML.EditValue = "<p>Terms</p>"
+							 End Sub)
+		End Using
+		Assert.Equal("<p>Terms</p>", Stored(Of DealerP2PTerms)("TermVersion = ?", version).TermsHtml)
+	End Sub
+
+	<Fact>
+	Public Sub E13_SettingsAreSavedAndTheLookupUpdateNeedsAQuoteTool()
+		Dim folder = Unique("E13 import")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminBmsSettings)(ui, main, "Settings")
+			page.txtImport.EditValue = folder
+			page.btnSave.PerformClick()
+			page.btnUpdateTBSLookup.PerformClick()
+			Assert.Contains("Please select a quote tool before continuing", ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal(folder, s.GetSetting().TBSPricingToolImportFolder)
+		End Using
+	End Sub
+	' Clicks the item of that caption in the context menu the program has just shown.
+	Private Shared Sub ClickPopupItem(caption As String)
+		Dim strips = CType(GetType(ToolStripManager).GetField("toolstrips", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), List(Of WeakReference))
+		Dim menu = strips.Select(Function(w) TryCast(w.Target, ContextMenuStrip)).Last(Function(m) m IsNot Nothing AndAlso m.Visible)
+		menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = caption).PerformClick()
+	End Sub
+
+	Private Shared Sub RaiseMouse(control As Control, handler As String, button As MouseButtons)
+		control.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {New MouseEventArgs(button, If(handler = "OnMouseDoubleClick", 2, 1), 5, 5, 0)})
+	End Sub
+
+	<Fact>
+	Public Sub E8_CallplanProductsAreMarkedObsoleteAndSaved()
+		Dim name = Unique("E8 product")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Call New CallPlanProduct(s) With {.Title = name, .PlanName = name}.Save(True, False, False)
+		End Using
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminCallplanProduct)(ui, main, "Callplan Products")
+			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
+			page.grdvAdmin.ActiveFilterString = $"[Title] = '{name}'"
+			page.btnObsoleteVisible.PerformClick()
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("This will mark all currently listed records as obsolete."))
+			page.btnSave.PerformClick()
+		End Using
+		Assert.True(Stored(Of CallPlanProduct)("Title = ?", name).IsObsolete)
+	End Sub
+
+	<Fact>
+	Public Sub E9_SaleStatusNotificationIsSavedWithItsRecipients()
+		Dim name = Unique("E9 notification")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminSaleStatusNotification)(ui, main, "Sale Status Notification")
+			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
+			page.BarButtonItem1.PerformClick()
+			page.txtTitle.EditValue = name
+			page.txtMessage.EditValue = "Sale moved on"
+			page.chkSalesPerson.Checked = True
+			page.btnSave.PerformClick()
+		End Using
+		Dim saved = Stored(Of SaleStatusNotification)("Title = ?", name)
+		Assert.Equal("Sale moved on", saved.Message)
+		Assert.True(saved.ToSalesPerson)
+	End Sub
+
+	<Fact>
+	Public Sub E10_TaskTypeValuesAreCheckedAndSavedWithTheTemplate()
+		Dim name = Unique("E10 type")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminTaskTypes)(ui, main, "Task Types")
+			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
+			page.BarButtonItem1.PerformClick()
+			page.txtTitle.EditValue = name
+			Dim ok = page.WindowsUIButtonPanel2.Controls.OfType(Of Button).First(Function(b) b.Text = "OK")
+			ok.PerformClick()
+			page.txtLinkSale.EditValue = "High"
+			ok.PerformClick()
+			ok.PerformClick()
+			Assert.Equal({"Please enter in a value", "This value is already in the list, please check and try again"}, ui.Messages)
+			page.btnSave.PerformClick()
+			Dim template = OpenArea(Of AdminTaskTemplate)(ui, main, "Task Templates")
+			Assert.True(ui.WaitFor(Function() template.grdAdmin.Visible))
+			template.BarButtonItem1.PerformClick()
+			template.txtTitle.EditValue = name
+			template.btnSave.PerformClick()
+		End Using
+		Assert.Equal({"High"}, Stored(Of ItemField)("Title = ?", name).Values.Cast(Of Object).Select(Function(v) v.ToString))
+		Assert.NotNull(Stored(Of ItemValueTemplate)("Title = ?", name))
+	End Sub
+
+	<Fact>
+	Public Sub E11_RoleIsSavedWithItsBaseRoleAndDeletedFromItsMenu()
+		Dim name = Unique("E11 role")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of xUi.AdminUserRole)(ui, main, "Roles")
+			AddAndSave(page, Sub()
+								 page.txtTitle.EditValue = name
+								 page.luBase.EditValue = Stored(Of UserRole)("IsSuperUser = True").ID
+							 End Sub)
+			Assert.Equal("Admin", Stored(Of UserRole)("Title = ?", name).BaseRole.Title)
+			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			page.lstRoles.SelectedIndex = page.lstRoles.FindStringExact(name)
+			RaiseMouse(page.lstRoles, "OnMouseClick", MouseButtons.Right)
+			ClickPopupItem("Delete")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to delete this role?"))
+		End Using
+		Assert.Null(Stored(Of UserRole)("Title = ?", name))
+	End Sub
+
+	<Fact>
+	Public Sub E14_RawAdminShowsReferencesByTextAndSavesEachRow()
+		Dim parent = Unique("E14 parent")
+		Dim child = Unique("E14 child")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Dim p As New UserRole(s) With {.Title = parent}
+			Call New UserRole(s) With {.Title = child, .BaseRole = p}.Save(True, False, False)
+		End Using
+		Using ui As New UiDriver, main = ShowMain()
+			main.btnSURawAdmin.PerformClick()
+			Dim raw = Program.OpenForms.OfType(Of frmAdministration).Single()
+			raw.liClassNames.SelectedIndex = raw.liClassNames.FindStringExact("UserRole")
+			RaiseMouse(raw.liClassNames, "OnMouseDoubleClick", MouseButtons.Left)
+			Dim view = raw.grdvAdministration
+			Assert.True(ui.WaitFor(Function() view.DataRowCount > 0))
+			view.ActiveFilterString = $"[Title] = '{child}'"
+			Assert.True(ui.WaitFor(Function() view.GetRowCellDisplayText(0, "BaseRole!Key") = parent))
+			view.FocusedRowHandle = 0
+			view.SetFocusedRowCellValue("Title", child & " renamed")
+			view.UpdateCurrentRow()
+		End Using
+		Assert.Equal(parent, Stored(Of UserRole)("Title = ?", child & " renamed").BaseRole.Title)
+	End Sub
+
+	<Fact>
+	Public Sub E15_MaintenanceRepricesDealersAndRefusesPasswordResetOnRealData()
+		Using ui As New UiDriver, main = ShowMain()
+			main.btnSUMaintenance.PerformClick()
+			Dim form = Program.OpenForms.OfType(Of frmMaintenance).Single()
+			form.SimpleButton5.PerformClick()
+			Assert.Contains("Cannot run on non demo data", ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal(BmsServerFixture.Password, s.GetObjectByKey(Of User)(Server.UserId).Password)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub E16_ProductDescriptorIsSavedAndUnsavedChangesKeepTheFormOpen()
+		Dim name = Unique("E16 descriptor")
+		Using ui As New UiDriver, main = ShowMain()
+			main.btnProductEditor.PerformClick()
+			Dim form = Program.OpenForms.OfType(Of xUi.frmSupplierVendorServiceProductEditor).Single()
+			form.luServiceType.EditValue = CInt(VendorServiceTypeEnum.Mobile)
+			form.luServiceType.ClosePopup()
+			form.gvDescriptor.AddNewRow()
+			form.gvDescriptor.SetFocusedRowCellValue("Title", name)
+			form.gvDescriptor.UpdateCurrentRow()
+			form.Close()
+			Assert.Contains("There are currently unsaved changes, please either Cancel or Save changes before closing", ui.Messages)
+			Assert.False(form.IsDisposed)
+			form.btnSave.PerformClick()
+		End Using
+		Assert.Equal(VendorServiceTypeEnum.Mobile, Stored(Of VendorServiceProductDescriptor)("Title = ?", name).ServiceType)
+	End Sub
+
+	<Fact>
+	Public Sub Joined_MobileCategoryAndVendorServiceProductAreasOpenFromConfigure()
+		Dim name = Unique("Mobile category")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminMobileCategory)(ui, main, "Contract Category")
+			AddAndSave(page, Sub()
+								 page.txtTitle.EditValue = name
+								 page.chkSimcard.Checked = True
+							 End Sub)
+			Dim products = OpenArea(Of AdminVendorServiceProducts)(ui, main, "Vendor Service Products")
+			Assert.True(ui.WaitFor(Function() products.gcProduct.Visible))
+		End Using
+		Assert.True(Stored(Of MobileContractCategory)("Title = ?", name).IsSimCardAvailable)
+	End Sub
+End Class

@@ -1,0 +1,455 @@
+Imports Belnorex.Communication
+Imports DevExpress.Xpo
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports Belnorex.xUi
+Imports Belnorex.xWinClient
+
+' D14-D28: clients, partners, service jobs and users, from frmMain's menus.
+<Collection("server")>
+Public Class ClientPartnerJobTests
+	Private ReadOnly Server As BmsServerFixture
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+	End Sub
+
+	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
+	Private Function ShowMain(ui As UiDriver) As frmMain
+		Server.RegisterComputer()
+		CurrentBmsClient = Nothing
+		Program.OpenArgs = New String() {}
+		Program.Startup = New Startup.StartupManager()
+		Using start As New frmStart()
+			start.Show()
+			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
+			Dim page = LoginTests.Find(Of ctlLogin)(start)
+			page.txtServer.EditValue = Server.ServerText
+			page.txtUsername.EditValue = BmsServerFixture.UserName
+			page.txtPassword.EditValue = BmsServerFixture.Password
+			page.btnLogin.PerformClick()
+			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
+		End Using
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	' Waits for an MDI child of type T other than those given.
+	Private Shared Function Child(Of T As Form)(ui As UiDriver, main As frmMain, ParamArray except() As Form) As T
+		Dim found As T = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso Not except.Contains(f))
+								   Return found IsNot Nothing
+							   End Function), String.Join(" | ", ui.Messages))
+		ui.WaitFor(Function() False, 1)
+		Return found
+	End Function
+
+	Private Shared Sub ClickBar(manager As DevExpress.XtraBars.BarManager, caption As String)
+		manager.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = caption).PerformClick()
+	End Sub
+
+	Private Shared Function Unique(text As String) As String
+		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+	End Function
+
+	' Acts once on the next shown window that matches, while the program waits in its modal loop.
+	Private Shared Sub WhenShown(match As Func(Of Form, Boolean), act As Action(Of Form))
+		Dim t As New Timer With {.Interval = 100}
+		AddHandler t.Tick, Sub()
+							   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
+							   If f Is Nothing Then Return
+							   t.Stop()
+							   t.Dispose()
+							   act(f)
+						   End Sub
+		t.Start()
+	End Sub
+
+	' Answers the next record picker by searching for text and choosing the first match.
+	Private Shared Sub PickNext(text As String)
+		WhenShown(Function(f) TypeOf f Is frmSelectRecord, Sub(f)
+															   Dim d = CType(f, frmSelectRecord)
+															   d.SearchText = text
+															   d.RunSearch()
+															   Dim grid = LoginTests.Find(Of DataGridView)(d)
+															   grid.CurrentCell = grid.Rows(0).Cells(0)
+															   CType(ButtonOf(d, "OK"), Button).PerformClick()
+														   End Sub)
+	End Sub
+
+	' The button of that text, or the header button of that tag.
+	Private Shared Function ButtonOf(root As Control, text As String) As ButtonBase
+		For Each c As Control In root.Controls
+			If TypeOf c Is ButtonBase AndAlso (c.Text = text OrElse (TypeOf c.Tag Is DevExpress.XtraEditors.ButtonPanel.IBaseButton AndAlso CStr(CType(c.Tag, DevExpress.XtraEditors.ButtonPanel.IBaseButton).Properties.Tag) = text)) Then Return CType(c, ButtonBase)
+			Dim inner = ButtonOf(c, text)
+			If inner IsNot Nothing Then Return inner
+		Next
+		Return Nothing
+	End Function
+
+	' A client saved through its own session (as another user would have made it).
+	Private Shared Function NewClient(name As String, Optional street As String = Nothing) As Integer
+		Using s = DataModule.CreateSession()
+			Dim c As New Entity(s) With {.TradingName = name, .Contact1FirstName = "Kim", .Contact1LastName = "Lee", .Contact1DisplayName = "Kim Lee",
+				.Contact1Phone = "0299990001", .Contact1Email = "kim@example.com", .Street = street, .Suburb = If(street Is Nothing, Nothing, "Sydney"),
+				.PostCode = If(street Is Nothing, Nothing, "2000"), .State = "NSW"}
+			s.CommitChanges()
+			Return c.ID
+		End Using
+	End Function
+
+	Private Shared Function NewJob(clientId As Integer) As Integer
+		Using s = DataModule.CreateSession()
+			Dim j As New Job(s) With {.Client = s.GetObjectByKey(Of Entity)(clientId), .ClientContact = "Kim Lee"}
+			s.CommitChanges()
+			Return j.ID
+		End Using
+	End Function
+
+	Private Shared Function NewDealer() As Integer
+		Using s = DataModule.CreateSession()
+			Dim d As New Dealer(s) With {.Code = Unique("D").Replace(" ", ""), .TradingName = "Dealer"}
+			s.CommitChanges()
+			Return d.ID
+		End Using
+	End Function
+
+	<Fact>
+	Public Sub D14_NewClientFromTheMenuIsSaved()
+		Dim name = Unique("Acme")
+		Using ui As New UiDriver, main = ShowMain(ui)
+			main.mnuClientNew.PerformClick()
+			Dim form = Child(Of frmClient)(ui, main)
+			form.TradingNameEdit.EditValue = name
+			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
+			form.Contact1FirstNameEdit.EditValue = "Jo"
+			form.MainPhoneEdit.EditValue = "0299990000"
+			ClickBar(form.BarManager, "Save")
+			Assert.False(form.Client.IsNew, String.Join(" | ", ui.Messages))
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim c = s.FindObject(Of Entity)(Entity.Fields.TradingName = name)
+			Assert.Equal("Jo", c.Contact1FirstName)
+			Assert.Equal("0299990000", c.MainPhone)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D15_EditedClientIsKeptAndABadEmailIsRefused()
+		Dim id As Integer
+		Using ui As New UiDriver, main = ShowMain(ui)
+			id = NewClient(Unique("Edit"))
+			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
+			Dim form = Child(Of frmClient)(ui, main)
+			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
+			form.Contact1EmailEdit.EditValue = "not an address"
+			form.Contact1EmailEdit.ShowBrowser()
+			Assert.Contains("The email address seems to be invalid, please check the email address, correct it and try again", ui.Messages)
+			form.Contact1EmailEdit.EditValue = "kim.lee@example.com"
+			form.LegalNameEdit.EditValue = "Edit Pty Ltd"
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim c = s.GetObjectByKey(Of Entity)(id)
+			Assert.Equal("kim.lee@example.com", c.Contact1Email)
+			Assert.Equal("Edit Pty Ltd", c.LegalName)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D16_QuickAddedSiteIsSavedUnderItsParentAndASiteCannotBeAParent()
+		Dim parentName = Unique("Parent")
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim id = NewClient(parentName, "1 George St")
+			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
+			Dim form = Child(Of frmClient)(ui, main)
+			form.tabgroupMain.SelectedTabPage = form.LayoutControlGroup9
+			CType(ButtonOf(form, "quickadd"), Button).PerformClick()
+			Assert.True(ui.WaitFor(Function() form.FlyoutPanel1.Visible), String.Join(" | ", ui.Messages))
+			form.editClient.Client.DisplayName = "Site A"
+			CType(ButtonOf(form.FlyoutPanel1, "Create"), Button).PerformClick()
+			ClickBar(form.BarManager, "Save")
+			Dim siteName = Unique("Other")
+			Dim otherId = NewClient(siteName)
+			Using s = DataModule.CreateSession()
+				s.GetObjectByKey(Of Entity)(otherId).ParentEntity = s.GetObjectByKey(Of Entity)(NewClient(Unique("Head")))
+				s.CommitChanges()
+			End Using
+			PickNext(siteName)
+			CType(ButtonOf(form, "linkparent"), Button).PerformClick()
+			Assert.Contains("This is a site and cannot be a parent", ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = parentName And Entity.Fields.ParentEntity.IsNotNull())
+			Assert.Equal(parentName, site.ParentEntity.TradingName)
+			Assert.Equal("1 George St", site.Street)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D17_CreateContactWritesTheClientsVCard()
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(NewClient("Card Co", "5 Pitt St"))
+			Dim form = Child(Of frmClient)(ui, main)
+			ClickBar(form.BarManager, "Create Contact")
+			Dim card = IO.File.ReadAllText(IO.Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "vcard", "tempvcard.vcf"))
+			Assert.Contains("BEGIN:VCARD", card)
+			Assert.Contains("N:Lee;Kim", card)
+			Assert.Contains("ORG:Card Co", card)
+			Assert.Contains("5 Pitt St", card)
+			Assert.Contains("kim@example.com", card)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D18_NewSaleNeedsTheSitesAddressThenOpensForTheClient()
+		Dim id As Integer
+		Using ui As New UiDriver, main = ShowMain(ui)
+			id = NewClient(Unique("Buyer"))
+			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
+			Dim form = Child(Of frmClient)(ui, main)
+			ClickBar(form.BarManager, "New")
+			Assert.Contains("Selected Site does not have an address (in Contact Details), please enter an address before proceeding", ui.Messages)
+			form.Client.Street = "9 King St"
+			form.Client.Suburb = "Sydney"
+			form.Client.PostCode = "2000"
+			ClickBar(form.BarManager, "New")
+			Dim sale = Child(Of frmSaleNew)(ui, main)
+			Assert.Equal(id, GetType(frmSaleNew).GetField("ClientForNewSale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sale))
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal("9 King St", s.GetObjectByKey(Of Entity)(id).Street)
+		End Using
+	End Sub
+
+
+	<Fact>
+	Public Sub D19_MergeMovesTheJobsAndDeletesTheClient()
+		Dim sourceId, targetId, jobId As Integer
+		Dim targetName = Unique("Target")
+		Using ui As New UiDriver, main = ShowMain(ui)
+			main.mnuClientNew.PerformClick()
+			Dim blank = Child(Of frmClient)(ui, main)
+			ClickBar(blank.BarManager, "Merge/Delete Client")
+			Assert.Contains("You cannot delete a new client, please save first", ui.Messages)
+			sourceId = NewClient(Unique("Source"))
+			targetId = NewClient(targetName)
+			jobId = NewJob(sourceId)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(sourceId)
+			Dim form = Child(Of frmClient)(ui, main, blank)
+			PickNext(targetName)
+			ClickBar(form.BarManager, "Merge/Delete Client")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to transfer all related items from"))
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Null(s.GetObjectByKey(Of Entity)(sourceId))
+			Assert.Equal(targetId, s.GetObjectByKey(Of Job)(jobId).Client.ID)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D20_NewPartnerIsSavedInThePartnerGroup()
+		Dim code = Unique("P").Replace(" ", "")
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)()
+			Dim form = Child(Of frmDealer)(ui, main)
+			form.CodeEdit.EditValue = code
+			form.TradingNameEdit.EditValue = "Partner " & code
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim d = s.FindObject(Of Dealer)(Dealer.Fields.Code = code)
+			Assert.Equal("Partner " & code, d.TradingName)
+			Assert.Equal(1, d.DealerGroups.Count)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D21_AddUserFromAPartnerSavesTheUserWithThatPartner()
+		Dim dealerId = NewDealer()
+		Dim login = Unique("u").Replace(" ", "")
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
+			Dim partner = Child(Of frmDealer)(ui, main)
+			partner.btnAddUser.PerformClick()
+			Dim form = Child(Of frmUser)(ui, main)
+			form.txtRepName.EditValue = "Sam Field"
+			form.txtuserName.EditValue = login
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim u = s.FindObject(Of User)(User.Fields.Username = login)
+			Assert.Equal("Sam Field", u.Fullname)
+			Assert.Equal(dealerId, u.Dealer.ID)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D22_PartnersVendorsAreSentToTheirPricingTool()
+		Dim folder = Unique("Tool").Replace(" ", "")
+		Dim dealerId = NewDealer()
+		Using s = DataModule.CreateSession()
+			Dim m As New DealerManufacturer(s) With {.Title = "Vendor " & folder, .TBSVendorID = 4711}
+			m.QuoteTools.Add(New QuoteTool(s) With {.Title = folder, .FolderLocation = folder})
+			s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Add(New DealerVendor(s) With {.Manufacturer = m})
+			s.CommitChanges()
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
+			Dim form = Child(Of frmDealer)(ui, main)
+			form.btnPRITETROUpdate.PerformClick()
+			Assert.Contains("Vendors has been set", ui.Messages)
+		End Using
+		Dim tool = XElement.Load(IO.Path.Combine(Server.Folder, "data", "pritetro.xml")).Elements("Tool").Single(Function(t) CStr(t.Attribute("Key")) = folder)
+		Assert.Equal({"4711"}, tool.Element("Vendors").Elements("Vendor").Select(Function(v) v.Value))
+	End Sub
+
+	<Fact>
+	Public Sub D23_PartnerWithClientsIsNotDeletedAndOneWithoutIs()
+		Dim usedId = NewDealer()
+		Dim freeId = NewDealer()
+		Using s = DataModule.CreateSession()
+			Dim c = s.GetObjectByKey(Of Entity)(NewClient(Unique("Served")))
+			c.Dealer = s.GetObjectByKey(Of Dealer)(usedId)
+			s.CommitChanges()
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(usedId)
+			Dim used = Child(Of frmDealer)(ui, main)
+			ClickBar(used.BarManager, "Delete Partner")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("You cannot delete this partner as there are records associated with it") AndAlso m.Contains("1 Clients are allocated to this partner"))
+			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(freeId)
+			Dim free = Child(Of frmDealer)(ui, main, used)
+			ClickBar(free.BarManager, "Delete Partner")
+			Assert.Contains("Are you sure you wish to delete this partner?", ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.NotNull(s.GetObjectByKey(Of Dealer)(usedId))
+			Assert.Null(s.GetObjectByKey(Of Dealer)(freeId))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D24_NewJobFromTheMenuIsSavedForTheChosenClient()
+		Dim name = Unique("JobClient")
+		Dim clientId As Integer
+		Dim jobId As Integer
+		Using ui As New UiDriver, main = ShowMain(ui)
+			clientId = NewClient(name)
+			PickNext(name)
+			main.mnuJobNew.PerformClick()
+			Dim form = Child(Of frmJob)(ui, main)
+			Assert.Equal("Kim Lee", form.Job.ClientContact)
+			form.txtClientRef.EditValue = "PO-1"
+			ClickBar(form.BarManager, "Save")
+			jobId = form.Job.ID
+			WhenShown(Function(f) TypeOf f Is frmSelectRecord, Sub(f) f.Close())
+			DefaultFormHandler.Handler.OpenDetailForm(Of Job)()
+			Assert.True(ui.WaitFor(Function() ui.Messages.Contains("Error: No client assigned to job, please contact your system administrator")))
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim j = s.GetObjectByKey(Of Job)(jobId)
+			Assert.Equal(clientId, j.Client.ID)
+			Assert.Equal("PO-1", j.ClientReference)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D25_EditedJobIsKept()
+		Dim jobId As Integer
+		Using ui As New UiDriver, main = ShowMain(ui)
+			jobId = NewJob(NewClient(Unique("Edited")))
+			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
+			Dim form = Child(Of frmJob)(ui, main)
+			form.txtClientRef.EditValue = "REF-25"
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal("REF-25", s.GetObjectByKey(Of Job)(jobId).ClientReference)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D26_ConfirmNeedsHowThenUnconfirmClears()
+		Dim jobId As Integer
+		Using ui As New UiDriver, main = ShowMain(ui)
+			jobId = NewJob(NewClient(Unique("Confirm")))
+			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
+			Dim form = Child(Of frmJob)(ui, main)
+			WhenShown(Function(f) f.Text = "Confirm Job", Sub(f) CType(ButtonOf(f, "OK"), Button).PerformClick())
+			ClickBar(form.BarManager, "Confirm Job")
+			Assert.Null(form.Job.ConfirmedBy)
+			WhenShown(Function(f) f.Text = "Confirm Job", Sub(f)
+															  LoginTests.Find(Of TextBox)(f).Text = "phone"
+															  CType(ButtonOf(f, "OK"), Button).PerformClick()
+														  End Sub)
+			ClickBar(form.BarManager, "Confirm Job")
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim j = s.GetObjectByKey(Of Job)(jobId)
+			Assert.Equal("phone", j.ConfirmedWith)
+			Assert.Equal(Server.UserId, j.ConfirmedBy.ID)
+			Assert.True(j.Confirmed)
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
+			Dim form = Child(Of frmJob)(ui, main)
+			form.btnUnconfirm.PerformClick()
+			ClickBar(form.BarManager, "Save")
+			Assert.Contains("Are you sure you wish to unconfirm this job?", ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Null(s.GetObjectByKey(Of Job)(jobId).ConfirmedBy)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D27_AppointmentIsWrittenForAJobWithAnETA()
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim jobId = NewJob(NewClient("Appointment Co", "3 Bay Rd"))
+			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
+			Dim form = Child(Of frmJob)(ui, main)
+			ClickBar(form.BarManager, "Create Outlook Appointment")
+			Assert.Contains($"Cannot create an appointment as Job {jobId} does not have a current eta", ui.Messages)
+			form.Job.CurrentETA = New Date(2031, 3, 4, 9, 30, 0)
+			ui.Answer = Function(text) DialogResult.No
+			ClickBar(form.BarManager, "Create Outlook Appointment")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Appointment Created"))
+			Dim folder = IO.Path.Combine(Environment.GetEnvironmentVariable("BELNOREX_DATA"), "Outlook", "Calendar")
+			Dim ics = IO.Directory.GetFiles(folder, "*.ics").Select(Function(f) IO.File.ReadAllText(f)).Single(Function(t) t.Contains($"SUMMARY:({jobId})-Appointment Co"))
+			Assert.Contains("DTSTART:20310304T093000", ics)
+			Assert.Contains("DTEND:20310304T103000", ics)
+			Assert.Contains("LOCATION:Sydney", ics)
+			Assert.Contains($"DESCRIPTION:Job #{jobId}", ics)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D28_UserEditsAndAGeneratedPasswordAreSaved()
+		Dim userId As Integer
+		Using s = DataModule.CreateSession()
+			Dim u As New User(s) With {.Username = Unique("edit").Replace(" ", ""), .Fullname = "Old Name", .Password = "old"}
+			s.CommitChanges()
+			userId = u.ID
+		End Using
+		Dim shown As String
+		Using ui As New UiDriver, main = ShowMain(ui)
+			DefaultFormHandler.Handler.OpenDetailForm(Of User)(userId)
+			Dim form = Child(Of frmUser)(ui, main)
+			form.txtRepName.EditValue = "New Name"
+			form.txtPassword.PerformClick(form.txtPassword.Properties.Buttons(0))
+			shown = CStr(form.txtPassword.EditValue)
+			Assert.False(String.IsNullOrEmpty(shown))
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim u = s.GetObjectByKey(Of User)(userId)
+			Assert.Equal("New Name", u.Fullname)
+			Assert.Equal(shown, u.Password)
+		End Using
+	End Sub
+End Class

@@ -1,0 +1,315 @@
+Imports System.IO
+Imports DevExpress.Xpo
+Imports Belnorex.Communication
+Imports Belnorex.Core.Licensing
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports Belnorex.Reports
+Imports Belnorex.xUi
+Imports Belnorex.xWinClient
+
+' F1-F4 importers and G1-G3 reports, from frmMain's menus.
+<Collection("server")>
+Public Class ImportReportTests
+	Private ReadOnly Server As BmsServerFixture
+	Private ReadOnly Folder As String
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+		Folder = Path.Combine(server.Folder, "import-" & Guid.NewGuid().ToString("N"))
+		Directory.CreateDirectory(Folder)
+		ReportModule.InitialiseReportExtensions() ' as the program's startup does after the login
+	End Sub
+
+	' Shows the main window as Program.RunBMS does, for the user logged in (the super user by default).
+	Private Function ShowMain(ui As UiDriver, Optional login As Boolean = True) As frmMain
+		If login Then Server.Login()
+		Program.OpenArgs = New String() {}
+		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
+		Program.SetCurrentServerSetting(Server.Site())
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	Private Shared Function Shown(Of T As Form)(ui As UiDriver) As T
+		Dim found As T = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
+								   Return found IsNot Nothing
+							   End Function), String.Join(" | ", ui.Messages))
+		Return found
+	End Function
+
+	Private Shared Function Unique(text As String) As String
+		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+	End Function
+
+	' Zips the sheets' CSV files (ZipFile is reached late-bound: the test project references no compression assembly).
+	Private Sub WriteZip(file As String, ParamArray sheets() As (Name As String, Csv As String))
+		Dim dir = Path.Combine(Folder, Path.GetFileNameWithoutExtension(file))
+		Directory.CreateDirectory(dir)
+		For Each sheet In sheets
+			IO.File.WriteAllText(Path.Combine(dir, sheet.Name), sheet.Csv)
+		Next
+		Dim zipFile = Reflection.Assembly.Load("System.IO.Compression.FileSystem, Version=4.0.0.0, Culture=neutral, PublicKeyToken=b77a5c561934e089").GetType("System.IO.Compression.ZipFile")
+		zipFile.GetMethod("CreateFromDirectory", {GetType(String), GetType(String)}).Invoke(Nothing, {dir, file})
+	End Sub
+
+	Private Shared Sub WriteSheet(sheet As DevExpress.Spreadsheet.Worksheet, rows As Object()())
+		For r = 0 To rows.Length - 1
+			For c = 0 To rows(r).Length - 1
+				sheet(r, c).Value = New DevExpress.Spreadsheet.CellValue(rows(r)(c))
+			Next
+		Next
+	End Sub
+
+	<Fact>
+	Public Sub F1_ClientsOfTheSheetAreSavedWithOneImportId()
+		Dim name = Unique("Imported")
+		Dim file = Path.Combine(Folder, "clients.xlsx")
+		Dim book As New DevExpress.Spreadsheet.Workbook()
+		book.Worksheets(0).Name = "Wrong"
+		WriteSheet(book.Worksheets(0), {New Object() {"Business", "Main Phone"}, New Object() {"Somebody", "0299990000"}})
+		WriteSheet(book.Worksheets.Add("Clients"), {New Object() {"Trading Name", "Main Phone", "Employees"}, New Object() {name & " A", "0299990001", 5.0},
+			New Object() {name & " B", "0299990002", 12.0}, New Object() {Nothing, "0299990003", 1.0}})
+		book.SaveDocument(file)
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			main.mnuImportClient.PerformClick()
+			Dim form = Shown(Of frmClientImport)(ui)
+			Using New FileChooser(file)
+				form.ButtonEdit1.PerformClick(form.ButtonEdit1.Properties.Buttons(0))
+			End Using
+			Dim wizard = form.WizardControl1
+			wizard.SetNextPage()
+			form.luSheets.EditValue = "Wrong"
+			wizard.SetNextPage()
+			wizard.SetNextPage()
+			Assert.StartsWith("There are still Required Fields remaining", String.Join(" | ", ui.Messages))
+			Assert.Same(form.pgeMapping, wizard.SelectedPage)
+			wizard.SetPreviousPage()
+			form.luSheets.EditValue = "Clients"
+			wizard.SetNextPage()
+			wizard.SetNextPage()
+			Assert.Equal("Are you sure you wish to start the import?", ui.Messages.Last())
+			Assert.True(ui.WaitFor(Function() wizard.SelectedPage Is form.pgeResult), String.Join(" | ", ui.Messages))
+			Assert.Equal({"3", "2", "1"}, {form.lblResultTotal.Text, form.lblResultSuccess.Text, form.lblResultFailed.Text})
+			form.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = New XPCollection(Of Entity)(s).Where(Function(x) If(x.TradingName, "").StartsWith(name)).OrderBy(Function(x) x.TradingName).ToList()
+			Assert.Equal({"0299990001", "0299990002"}, saved.Select(Function(x) x.MainPhone))
+			Assert.Equal({5, 12}, saved.Select(Function(x) x.Employees))
+			Assert.NotEqual(0L, saved(0).ImportId)
+			Assert.Equal(saved(0).ImportId, saved(1).ImportId)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub F2_CommissionPackageUpdatesTheSuppliersProducts()
+		Dim supplierId As Integer
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			Using s = DataModule.CreateSession()
+				Dim supplier As New Supplier(s) With {.Company = Unique("Carrier")}
+				Dim old As New VendorServiceProduct(s) With {.Supplier = supplier, .ProductCode = "OLD1", .ProductType = "BASE_REM", .Title = "Old plan"}
+				Dim kept As New VendorServiceProduct(s) With {.Supplier = supplier, .ProductCode = "P1", .ProductType = "BASE_REM", .Title = "Plan one (old)"}
+				s.CommitChanges()
+				supplierId = supplier.ID
+			End Using
+			Dim zip = Path.Combine(Folder, "Carrier_OIC_2024.zip")
+			WriteZip(zip, ("BASE_REM.csv", "Product Code,Description,Commission Code,Term,Base Commission,Sale Commission,Obsolete" & vbLf &
+						   "P1,Plan one,C1,24,""$1,200.50"",900,N" & vbLf & "P2,Plan two,C2,36,300,,N" & vbLf & ",No code,C3,12,10,10,N" & vbLf),
+						  ("REBATES.csv", "Product Code,Description,Base Commission" & vbLf & "R1,Volume rebate,50" & vbLf))
+			Dim form = CType(DefaultFormHandler.Handler.OpenDetailForm(Of Supplier)(supplierId), frmSupplier)
+			Assert.True(ui.WaitFor(Function() form.Visible))
+			form.tgMain.SelectedTabPage = form.tabVendorService
+			Dim log As IList = Nothing
+			Using importer As New WhenShown(Of frmCommissionImporter)(
+				Sub(f)
+					Assert.False(f.btnStart.Enabled)
+					Using New FileChooser(zip)
+						f.ButtonEdit1.PerformClick(f.ButtonEdit1.Properties.Buttons(0))
+					End Using
+					Assert.True(f.btnStart.Enabled)
+					f.btnStart.PerformClick()
+					Assert.True(ui.WaitFor(Function() f.btnStart.Enabled AndAlso f.lblLastProgress.Text = "Import finished"), f.lblLastProgress.Text)
+					log = CType(f.gcLog.DataSource, IList)
+					f.Close()
+				End Sub)
+				FileChooser.Descendants(form).OfType(Of Button).First(Function(b) b.Text = "Import Telstra Commission Data").PerformClick()
+				importer.Check()
+			End Using
+			Assert.Equal("The line has no product code.", log.Cast(Of Data.Importer.CommissionImportLog).Single(Function(l) l.ErrorDescription IsNot Nothing).ErrorDescription)
+			form.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim products = s.GetObjectByKey(Of Supplier)(supplierId).Products.ToDictionary(Function(p) p.ProductCode)
+			Assert.Equal({"OLD1", "P1", "P2", "R1"}, products.Keys.OrderBy(Function(k) k))
+			Assert.True(products("OLD1").IsObsolete)
+			Assert.Equal("Plan one", products("P1").Title)
+			Assert.Equal(1200.5D, products("P1").Commissions.Single().BaseVendorCommission)
+			Assert.Equal(900D, products("P1").Commissions.Single().BaseSaleCommission)
+			Assert.Equal(300D, products("P2").Commissions.Single().BaseSaleCommission)
+			Assert.Equal(PaymentTypeEnum.Rebate, products("R1").Commissions.Single().CommissionType)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub F3_InvoiceImportSavesItsPaymentsAndFile()
+		Dim number = Unique("INV").Replace(" ", "-")
+		Dim service = Unique("0400").Replace(" ", "")
+		Dim csv = Path.Combine(Folder, "CCB-COMM-" & number & ".csv")
+		File.WriteAllText(csv, "Invoice Number,Service Identifier,Order Number,Order Line Number,Part Number,Customer Name,Product Description,Quantity,Base Amount,Commission Amount,Provision Date" & vbLf &
+			$"{number},{service},ORD1,1,PN1,Acme,Mobile plan,1,100,40.25,03/02/2024" & vbLf & $"{number},,ORD2,1,PN2,Bolt,Fixed line,2,80,19.75,04/02/2024" & vbLf)
+		Dim saleId As Integer
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			Using s = DataModule.CreateSession()
+				Dim sale As New Sale(s)
+				Dim vs As New VendorService(s) With {.Sale = sale, .ServiceNumber = service}
+				s.CommitChanges()
+				saleId = sale.ID
+			End Using
+			main.btnSupplierCommissionInvoiceMonitor.PerformClick()
+			Dim monitor = Shown(Of frmSupplierCommissionInvoiceMonitor)(ui)
+			monitor.BarManagerBase.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = "Import Invoice").PerformClick()
+			Dim form = Shown(Of frmInvoiceImporter)(ui)
+			Assert.False(form.btnStart.Enabled)
+			Using New FileChooser(csv)
+				form.ButtonEdit1.PerformClick(form.ButtonEdit1.Properties.Buttons(0))
+			End Using
+			form.btnStart.PerformClick()
+			Assert.True(ui.WaitFor(Function() form.btnStart.Enabled AndAlso CType(form.lstMessages.DataSource, IList).Count > 2), form.lblLastProgress.Text)
+			Assert.Contains($"Invoice {number} imported", CType(form.lstMessages.DataSource, IList).Cast(Of String))
+			form.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim invoice = New XPCollection(Of SupplierCommissionInvoice)(s).Single(Function(i) i.ReferenceNumber = number)
+			Assert.True(invoice.ImportSucceeded)
+			Assert.False(invoice.ImportInProgress)
+			Assert.Equal(60D, invoice.TotalAmountExGST)
+			Assert.Equal("Invoice", invoice.InvoiceAttachment.Category.Title)
+			Assert.True(Program.FileServer.FileExists(New AttachmentFileInfo(invoice.InvoiceAttachment)))
+			Dim payments = invoice.Payments.OrderBy(Function(p) p.OrderNumber).ToList()
+			Assert.Equal({"Acme", "Bolt"}, payments.Select(Function(p) p.CustomerName))
+			Assert.Equal(saleId, payments(0).Sale.ID)
+			Assert.Null(payments(1).Sale)
+			Assert.Equal(2, payments(1).Quantity)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub F4_AMissingKiaImporterIsReported()
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			main.btnKiaImporter.PerformClick()
+			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+			Assert.StartsWith("KiaImporter isn't available", String.Join(" | ", ui.Messages))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub G3_TheDesignedReportIsSaved()
+		Dim title = Unique("Suppliers")
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			main.mnuEditReport.PerformClick()
+			Using designer = Shown(Of frmReportDesigner)(ui)
+				designer.txtTitle.Text = title
+				designer.cboType.SelectedItem = GetType(Supplier)
+				designer.txtFilter.Text = "Company = "
+				designer.txtColumns.Text = "Company" & vbCrLf & "Suburb=Town"
+				designer.btnSave.PerformClick()
+				Assert.StartsWith("The filter is not valid", ui.Messages.Single())
+				designer.txtFilter.Text = "Company = 'Acme'"
+				designer.btnSave.PerformClick()
+				Assert.Single(ui.Messages)
+			End Using
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim info = New XPCollection(Of ReportInfo)(s).Single(Function(r) r.Title = title)
+			Dim report = ReportModule.Storage.Load(info)
+			Assert.Equal(GetType(Supplier), report.DataType)
+			Assert.Equal("Company = 'Acme'", report.FilterString)
+			Assert.Equal({"Company", "Town"}, report.Columns.Select(Function(c) c.Caption))
+		End Using
+	End Sub
+
+	' Stores a report of the suppliers named company (a second user's work, as G3 saves it).
+	Private Shared Function SaveReport(title As String, company As String) As ReportInfo
+		Using s = DataModule.CreateSession()
+			Dim report As New BmsReport With {.DisplayName = title, .DataTypeName = GetType(Supplier).FullName, .FilterString = $"Company = '{company}'"}
+			report.Columns.Add(New BmsReport.ReportColumn With {.Field = "Company", .Caption = "Company"})
+			report.Columns.Add(New BmsReport.ReportColumn With {.Field = "Suburb", .Caption = "Town"})
+			Return ReportModule.Storage.Save(s, Nothing, report)
+		End Using
+	End Function
+
+	Private Shared Function ReportItem(main As frmMain, caption As String) As DevExpress.XtraBars.BarItem
+		Return main.mnuReports.ItemLinks.Select(Function(l) l.Item).FirstOrDefault(Function(i) i.Caption = caption)
+	End Function
+
+	<Fact>
+	Public Sub G2_RefreshListsAReportSavedMeanwhile()
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			Assert.True(ui.WaitFor(Function() ReportItem(main, "Refresh Report Listing") IsNot Nothing))
+			Dim title = Unique("Later report")
+			SaveReport(title, "Nobody")
+			Assert.Null(ReportItem(main, title))
+			ReportItem(main, "Refresh Report Listing").PerformClick()
+			Assert.True(ui.WaitFor(Function() ReportItem(main, title) IsNot Nothing))
+			Assert.Equal("Refresh Report Listing", main.mnuReports.ItemLinks.Last().Item.Caption)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub G1_AReportOfTheMenuShowsItsRows()
+		Dim company = Unique("Acme")
+		Dim title = Unique("Acme suppliers")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Dim found As New Supplier(s) With {.Company = company, .Suburb = "Carlton"}
+			Dim other As New Supplier(s) With {.Company = Unique("Other"), .Suburb = "Kew"}
+			s.CommitChanges()
+		End Using
+		SaveReport(title, company)
+		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+			Assert.True(ui.WaitFor(Function() ReportItem(main, title) IsNot Nothing))
+			ReportItem(main, title).PerformClick()
+			Dim preview = main.MdiChildren.Single(Function(f) f.Text = title)
+			Dim grid = FileChooser.Descendants(preview).OfType(Of DataGridView).Single()
+			Assert.Equal({"Company", "Town"}, grid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
+			Assert.Equal({company, "Carlton"}, grid.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
+			Assert.Equal(1, grid.Rows.Count)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub G3_F4_WithoutTheirRightsTheItemsRefuse()
+		Dim username = Unique("clerk").Replace(" ", "")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Dim role As New UserRole(s) With {.Title = Unique("Clerks"), .Permissions = "Sale.Access.View=1"}
+			Dim user As New User(s) With {.Username = username, .Password = "Pw-12345", .Fullname = "A Clerk", .Role = role, .AllowLogin = True}
+			s.CommitChanges()
+		End Using
+		Call New BmsClient(Server.Site()).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", username, "Pw-12345", 0)
+		CurrentBmsClient = New BmsClient(Server.Site(), username, "Pw-12345", Nothing)
+		Using ui As New UiDriver, main = ShowMain(ui, False), dbg As New Dbg(ui)
+			main.mnuEditReport.PerformClick()
+			main.btnKiaImporter.PerformClick()
+			Assert.True(ui.WaitFor(Function() ui.Messages.Count = 2))
+			Assert.Equal({"You do not have permission to view this feature", "No access to this"}, ui.Messages)
+			Assert.Empty(Application.OpenForms.OfType(Of frmReportDesigner))
+		End Using
+	End Sub
+End Class
+
+Public Class Dbg
+	Implements IDisposable
+	Private ui As UiDriver
+	Public Sub New(u As UiDriver)
+		ui = u
+	End Sub
+	Public Sub Dispose() Implements IDisposable.Dispose
+		Console.WriteLine("MESSAGES: " & String.Join(vbLf & " ||| ", ui.Messages))
+	End Sub
+End Class

@@ -1,0 +1,384 @@
+Imports System.IO
+Imports Belnorex.Communication
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports DevExpress.XtraBars
+
+' A1, A3, A5-A7: the start form's other ways; B1-B20: frmMain's own jobs and the menu items it joins.
+<Collection("server")>
+Public Class MainWindowTests
+	Private ReadOnly Server As BmsServerFixture
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+	End Sub
+
+	' Shows frmStart as Program.RunBMS does and waits for its login page.
+	Private Shared Function StartForm(ui As UiDriver) As frmStart
+		CurrentBmsClient = Nothing
+		Program.OpenArgs = New String() {}
+		Program.Startup = New Startup.StartupManager()
+		Dim form As New frmStart()
+		form.Show()
+		Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(form) IsNot Nothing))
+		Return form
+	End Function
+
+	Private Sub TypeLogin(page As ctlLogin, username As String, password As String, Optional serverText As String = Nothing)
+		page.txtServer.EditValue = If(serverText, Server.ServerText)
+		page.txtUsername.EditValue = username
+		page.txtPassword.EditValue = password
+		page.btnLogin.PerformClick()
+	End Sub
+
+	' Logs in and shows frmMain as Program.RunBMS does.
+	Private Function ShowMain(ui As UiDriver) As frmMain
+		Server.Login()
+		Program.OpenArgs = New String() {}
+		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
+		Program.SetCurrentServerSetting(Server.Site())
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	' Closes frmMain, answering Yes to its question.
+	Private Shared Sub CloseMain(ui As UiDriver, main As frmMain)
+		ui.Answer = Function(text) DialogResult.Yes
+		main.Close()
+		ui.WaitFor(Function() main.IsDisposed OrElse Not main.Visible, 5)
+		CurrentBmsClient?.Dispose()
+	End Sub
+
+	Private Shared Function Opened(Of T As Form)(ui As UiDriver) As T
+		Dim found As T = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   found = Application.OpenForms.OfType(Of T)().LastOrDefault()
+								   Return found IsNot Nothing
+							   End Function), String.Join(" | ", ui.Messages))
+		Return found
+	End Function
+
+	' Clicks an item through its link in a menu of frmMain.
+	Private Shared Sub ClickIn(menu As BarSubItem, item As BarItem)
+		Assert.Contains(menu.ItemLinks.Cast(Of BarItemLink)(), Function(l) l.Item Is item)
+		item.PerformClick()
+	End Sub
+
+	' A mouse click on a control (also in the auto-hidden tools panel, where PerformClick does nothing).
+	Private Shared Sub ClickOn(c As Control)
+		GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+	End Sub
+
+	' Types text into a menu box's editor and presses Enter, as in the menu.
+	Private Shared Sub EnterIn(item As BarEditItem, text As String)
+		Dim editor = item.Edit.CreateEditor()
+		editor.EditValue = text
+		GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(editor, {New KeyEventArgs(Keys.Enter)})
+	End Sub
+
+	<Fact>
+	Public Sub A1_ALaunchLinkWithNoOtherCopyIsKeptAndDebugIsRead()
+		Program.OpenArgs = {"pririvel://sale/7", "/debug"}
+		Program.UrlToProcess = String.Empty
+		Try
+			Program.Startup = New Startup.StartupManager()
+			Assert.Equal("pririvel://sale/7", Program.UrlToProcess)
+			Assert.True(Program.IsDebugging)
+		Finally
+			Program.IsDebugging = False
+			Program.UrlToProcess = String.Empty
+			Program.OpenArgs = New String() {}
+		End Try
+	End Sub
+
+	<Fact>
+	Public Sub A5_ATokenFromTheServerResetsThePassword()
+		Server.Login()
+		Dim name = "reset" & Guid.NewGuid().ToString("N").Substring(0, 6)
+		CurrentBmsClient.DataStore.ExecuteNonQuery("INSERT INTO tblUser (Username, Password, Fullname, AllowLogin, Inactive, EmailAddress) VALUES (@p0, 'Old-pass-77', 'Reset Test', 1, 0, 'reset@example.test')",
+			New Dictionary(Of String, Object) From {{"@p0", name}})
+		Using ui As New UiDriver, form = StartForm(ui)
+			Dim login = LoginTests.Find(Of ctlLogin)(form)
+			TypeLogin(login, name, "forgotten")
+			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
+			Assert.EndsWith("please check your credentials and try again", ui.Messages(0))
+			ClickOn(login.HyperlinkLabelControl1)
+			Dim page = LoginTests.Find(Of ctlForgotPassword)(form)
+			Assert.NotNull(page)
+			Assert.Equal(name, page.txtUsername.EditValue)
+			page.btnSendToken.PerformClick()
+			Assert.True(ui.WaitFor(Function() ui.Messages.Any(Function(m) m.StartsWith("Auth token succesfully sent via Email"))), String.Join(" | ", ui.Messages))
+			Dim token = Text.RegularExpressions.Regex.Match(File.ReadAllText(Path.Combine(Server.Folder, "data", "server.log")), "token for '" & name & "': (\d+)").Groups(1).Value
+			page.txtToken.EditValue = token
+			page.txtPassword.EditValue = "New-pass-88"
+			page.txtConfirmPassword.EditValue = "New-pass-89"
+			page.btnResetPassword.PerformClick()
+			Assert.Contains("The passwords you entered do not match", ui.Messages)
+			page.txtConfirmPassword.EditValue = "New-pass-88"
+			page.btnResetPassword.PerformClick()
+			Assert.True(ui.WaitFor(Function() ui.Messages.Contains("Password changed successfully")), String.Join(" | ", ui.Messages))
+			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(form) IsNot Nothing))
+			TypeLogin(LoginTests.Find(Of ctlLogin)(form), name, "New-pass-88")
+			Assert.True(ui.WaitFor(Function() form.IsConnected), String.Join(" | ", ui.Messages))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub A7_CancelOnTheLoginPageEndsTheStart()
+		Using ui As New UiDriver, form = StartForm(ui)
+			LoginTests.Find(Of ctlLogin)(form).btnCancel.PerformClick()
+			Assert.True(ui.WaitFor(Function() form.IsCancelled))
+			Assert.False(form.IsConnected)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B1_LogoutAsksThenClosesForANewLogin()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Program.ReRun = False
+			ui.Answer = Function(text) DialogResult.No
+			main.mnuExit.PerformClick()
+			Assert.Contains("Are you sure you wish to close BMS?", ui.Messages)
+			Assert.True(main.Visible)
+			ui.Answer = Function(text) DialogResult.Yes
+			ClickIn(main.mnuMenu, main.mnuLogout)
+			Assert.True(ui.WaitFor(Function() main.IsDisposed OrElse Not main.Visible))
+			Assert.True(Program.ReRun)
+			Program.ReRun = False
+			CurrentBmsClient.Dispose()
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B2_ClearCacheAsksThenRebuildsTheMenus()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			ui.Answer = Function(text) DialogResult.Yes
+			ClickIn(main.mnuOptions, main.mnuClearCache)
+			Assert.Contains(ui.Messages, Function(m) m.EndsWith("Are you sure you wish to clear the cache?"))
+			Assert.EndsWith("(SU)", main.CurrentUserLabel.Caption)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B8_MyDetailsOpenOnTheCurrentUser()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			ClickIn(main.mnuMenu, main.mnuUserCurrentOpen)
+			Dim form = Opened(Of frmUser)(ui)
+			Assert.Equal(Server.UserId, form.User.ID)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B13_ReminderManagerOpens()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			ClickIn(main.mnuMenu, main.mnuReminderManager)
+			Opened(Of frmReminderManager)(ui)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B16_RemoteSupportFallsBackToItsMessage()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			ClickIn(main.mnuHelp, main.BarButtonItem5)
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Unable to start default web client to run: https://get.teamviewer.com/examplesupport"))
+			' No mail program here: the item's mailto start is what fails.
+			Assert.Throws(Of ComponentModel.Win32Exception)(Sub() ClickIn(main.mnuHelp, main.mnuRequestSupport))
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B19_MyDealerHealthOpens()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			ClickIn(main.mnuMenu, main.BarButtonItem8)
+			Opened(Of frmDealerHealth)(ui)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B20_PartnerHubOpens()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.btnPartnerHub.PerformClick()
+			Opened(Of frmUserPortal)(ui)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B3_SaleNumberOpensTheSale()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim id As Integer
+			Using s = DataModule.CreateSession()
+				Dim sale As New Sale(s) With {.Client = New Entity(s) With {.TradingName = "B3 " & Guid.NewGuid().ToString("N")}}
+				sale.Save()
+				s.CommitChanges()
+				id = sale.ID
+			End Using
+			Assert.Contains(main.mnuSales.ItemLinks.Cast(Of BarItemLink)(), Function(l) l.Item Is main.mnuSaleOpen)
+			EnterIn(main.mnuSaleOpen, "S1")
+			Assert.Contains("Invalid Sale File number, please re-enter", ui.Messages)
+			EnterIn(main.mnuSaleOpen, "999999")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Sale 999999 does not seem to exist"))
+			EnterIn(main.mnuSaleOpen, CStr(id))
+			Dim form = Opened(Of frmSale)(ui)
+			Assert.True(ui.WaitFor(Function() form.Sale IsNot Nothing))
+			Assert.Equal(id, form.Sale.ID)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B4_JobNumberOpensTheJob()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim id As Integer
+			Using s = DataModule.CreateSession()
+				Dim job As New Job(s) With {.Client = New Entity(s) With {.TradingName = "B4 " & Guid.NewGuid().ToString("N")}, .ClientContact = "Kim"}
+				job.Save()
+				s.CommitChanges()
+				id = job.ID
+			End Using
+			EnterIn(main.mnuJobOpen, "J1")
+			Assert.Contains("Invalid Job number, please re-enter", ui.Messages)
+			EnterIn(main.mnuJobOpen, CStr(id))
+			Dim form = Opened(Of frmJob)(ui)
+			Assert.True(ui.WaitFor(Function() form.Job IsNot Nothing))
+			Assert.Equal(id, form.Job.ID)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B9_MapShows()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.btnMap.PerformClick()
+			Assert.True(ui.WaitFor(Function() main.MapForm.Visible))
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B10_B11_ToolsPanelListsLinksAndOpensItsSettings()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim title = "B10 " & Guid.NewGuid().ToString("N")
+			Using s = DataModule.CreateSession()
+				Call New QuoteTool(s) With {.Title = title, .FileName = "https://tools.example/", .ToolType = QuoteTool.ToolTypeEnum.ToolLink}.Save()
+				s.CommitChanges()
+			End Using
+			Dim header = Function(caption As String) Descendants(main.pnlTools).OfType(Of Button)().First(Function(b) b.Text = caption)
+			ClickOn(header("Refresh"))
+			Assert.Contains(CType(main.gcTools.DataSource, IEnumerable).Cast(Of QuoteTool)(), Function(t) t.Title = title)
+			ClickOn(header("Settings"))
+			Opened(Of frmAdminTools)(ui)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B12_MyRemindersCountShowsInThePanel()
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Call New Note(s) With {.Notes = "B12", .ReminderDue = Date.Now, .ReminderFor = s.GetObjectByKey(Of User)(Server.UserId)}.Save()
+			s.CommitChanges()
+		End Using
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Assert.True(ui.WaitFor(Function() main.ReminderPanel.Text.StartsWith("My Reminders (") AndAlso Char.IsDigit(main.ReminderPanel.Text(14))), main.ReminderPanel.Text)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B14_FontSizeIsOneChoiceAndIsSaved()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.btnFontLarge.Down = True
+			Assert.False(main.btnFontNormal.Down)
+			Assert.Equal(1, Core.Setting.XmlClientSettingStore.Load(Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "pririVel.settingdata")).Client.FontSize)
+			main.btnFontLarge.Down = False
+			Assert.True(main.btnFontLarge.Down)
+			main.btnFontNormal.Down = True
+			Assert.False(main.btnFontLarge.Down)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B18_ProductCatalogShows()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			ClickIn(main.mnuSales, main.BarButtonItem7)
+			Assert.True(ui.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Vendor Service Product Catalogue")))
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	Private Shared Iterator Function Descendants(root As Control) As IEnumerable(Of Control)
+		For Each c As Control In root.Controls
+			Yield c
+			For Each d In Descendants(c)
+				Yield d
+			Next
+		Next
+	End Function
+
+	' Issue 11: frmMain's items that had no menu or no handler, each clicked in its menu.
+	<Theory>
+	<InlineData("mnuSales", "mnuSaleMobileMonitor", GetType(frmSaleMobileMonitor))>
+	<InlineData("mnuSales", "BarButtonItem6", GetType(frmCallPlanMonitor))>
+	<InlineData("mnuSales", "BarButtonItem22", GetType(frmSaleDynamicReport))>
+	<InlineData("mnuAccount", "btnAgreementReconciliation", GetType(frmAgreementReconciliation))>
+	<InlineData("mnuAccount", "btnMobileReconciliation", GetType(frmMobileReconciliation))>
+	<InlineData("mnuMenu", "BarButtonItem34", GetType(frmMyStatistics))>
+	<InlineData("BarSubItem2", "BarButtonItem17", GetType(xWinClient.frmAnnouncement))>
+	<InlineData("mnuInventory", "BarButtonItem4", GetType(frmPurchaseMonitor))>
+	Public Sub Joined_MenuItemOpensItsForm(menu As String, item As String, form As Type)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim member = Function(name As String) GetType(frmMain).GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main)
+			ClickIn(CType(member(menu), BarSubItem), CType(member(item), BarItem))
+			Assert.True(ui.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType() Is form)), String.Join(" | ", ui.Messages))
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub Joined_PurchaseOrderNumberOpensTheOrder()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim id As Integer
+			Using s = DataModule.CreateSession()
+				Dim po As New PurchaseOrder(s)
+				po.Save()
+				s.CommitChanges()
+				id = po.ID
+			End Using
+			Assert.Contains(main.mnuInventory.ItemLinks.Cast(Of BarItemLink)(), Function(l) l.Item Is main.mnuPurchaseOrderOpen)
+			EnterIn(main.mnuPurchaseOrderOpen, "P1")
+			Assert.Contains("Invalid Purchase Order number, please re-enter", ui.Messages)
+			EnterIn(main.mnuPurchaseOrderOpen, "999999")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Purchase Order 999999 does not seem to exist"))
+			EnterIn(main.mnuPurchaseOrderOpen, CStr(id))
+			Dim form = Opened(Of xWinClient.frmPurchase)(ui)
+			Assert.True(ui.WaitFor(Function() form.Purchase IsNot Nothing))
+			Assert.Equal(id, form.Purchase.ID)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+End Class

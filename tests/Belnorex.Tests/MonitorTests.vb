@@ -1,0 +1,319 @@
+Imports Belnorex.Communication
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports Belnorex.xUi
+Imports DevExpress.Xpo
+Imports DevExpress.XtraBars
+
+' C1-C20: the monitors, opened from frmMain's menus against the BMS server stand-in.
+<Collection("server")>
+Public Class MonitorTests
+	Private ReadOnly Server As BmsServerFixture
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+		server.Login()
+	End Sub
+
+	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
+	Private Function ShowMain(ui As UiDriver) As frmMain
+		Server.RegisterComputer()
+		CurrentBmsClient = Nothing
+		Program.OpenArgs = New String() {}
+		Program.Startup = New Startup.StartupManager()
+		Using start As New frmStart()
+			start.Show()
+			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
+			Dim page = LoginTests.Find(Of ctlLogin)(start)
+			page.txtServer.EditValue = Server.ServerText
+			page.txtUsername.EditValue = BmsServerFixture.UserName
+			page.txtPassword.EditValue = BmsServerFixture.Password
+			page.btnLogin.PerformClick()
+			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
+		End Using
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	' Clicks a menu item of frmMain and waits for the window of type T it opens.
+	Private Shared Function Open(Of T As Form)(ui As UiDriver, item As BarItem) As T
+		item.PerformClick()
+		Dim found As T = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   found = Application.OpenForms.OfType(Of T)().LastOrDefault()
+								   Return found IsNot Nothing AndAlso found.IsHandleCreated
+							   End Function), String.Join(" | ", ui.Messages))
+		ui.WaitFor(Function() False, 1)
+		Return found
+	End Function
+
+	Private Shared Function Unique(text As String) As String
+		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+	End Function
+
+	' Makes a record in its own session and returns its ID.
+	Private Shared Function Make(Of T As BaseObject)(setup As Action(Of T)) As Integer
+		Using s = DataModule.CreateSession()
+			Dim record = CType(Activator.CreateInstance(GetType(T), s), T)
+			setup(record)
+			s.CommitChanges()
+			Return record.ID
+		End Using
+	End Function
+
+	Private Shared Function Load(Of T As BaseObject)(id As Integer) As T
+		Return DataModule.CreateSession().GetObjectByKey(Of T)(id)
+	End Function
+
+	Private Shared Function NewSale(clientName As String, Optional saleDate As Date? = Nothing) As Integer
+		Dim client = Make(Of Entity)(Sub(c) c.TradingName = clientName)
+		Return Make(Of Sale)(Sub(x)
+								 x.Client = x.Session.GetObjectByKey(Of Entity)(client)
+								 x.SaleDate = If(saleDate, Date.Today)
+							 End Sub)
+	End Function
+
+	' The IDs of the rows the monitor shows.
+	Private Shared Function Ids(form As BaseMonitor) As List(Of Integer)
+		Return form.GetFilteredRecords().Select(Function(r) CInt(r("ID"))).ToList()
+	End Function
+
+	' Runs act on the next dialog with that title the program shows (the dialog's own loop runs the timer).
+	Private Shared Sub OnDialog(title As String, act As Action(Of Form))
+		Dim timer As New Timer With {.Interval = 100}
+		AddHandler timer.Tick, Sub()
+								   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso x.Text.StartsWith(title))
+								   If f Is Nothing Then Return
+								   timer.Dispose()
+								   act(f)
+							   End Sub
+		timer.Start()
+	End Sub
+
+	Private Shared Sub ClickOK(f As Form)
+		GridDriver.AllControls(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+	End Sub
+
+	Private Shared Sub PressEnter(c As Control)
+		GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New KeyEventArgs(Keys.Enter)})
+	End Sub
+
+	<Fact>
+	Public Sub C1_ClientNameFilterShowsThatClientsSales()
+		Dim name = Unique("Zebra Pty")
+		Dim mine = NewSale(name), other = NewSale(Unique("Yak Pty"))
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmSaleMonitor)(ui, main.mnuSaleMonitor)
+			Assert.Contains(mine, Ids(form))
+			Assert.Contains(other, Ids(form))
+			form.txtClient.EditValue = name
+			PressEnter(form.txtClient)
+			Assert.Equal({mine}, Ids(form))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub C2_AssigningABandTemplateEndsTheOverlappingOne()
+		Dim code = Unique("P")
+		Dim oldTemplate = Make(Of DealerBandTemplate)(Sub(t) t.Title = Unique("Old")) ' Group Fixed
+		Dim newTitle = Unique("New")
+		Dim newTemplate = Make(Of DealerBandTemplate)(Sub(t) t.Title = newTitle)
+		Dim dealer = Make(Of Dealer)(Sub(d)
+										 d.Code = code
+										 d.TradingName = code
+										 d.BandAssignments.Add(New DealerBandTemplateAssignment(d.Session) With {.Template = d.Session.GetObjectByKey(Of DealerBandTemplate)(oldTemplate), .EffectiveFrom = #2020-01-01#})
+									 End Sub)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmDealerMonitor)(ui, main.mnuDealerMonitor)
+			OnDialog("Effective From", AddressOf ClickOK)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", dealer)), $"Assign Band Template > Fixed > Fixed {newTitle}")
+		End Using
+		Dim bands = Load(Of Dealer)(dealer).BandAssignments.OrderBy(Function(b) b.EffectiveFrom).ToList()
+		Assert.Equal(2, bands.Count)
+		Assert.Equal(Date.Today, bands(0).EffectiveTill.Value)
+		Assert.Equal(newTemplate, bands(1).Template.ID)
+		Assert.Equal(Date.Today, bands(1).EffectiveFrom)
+		Assert.Null(bands(1).EffectiveTill)
+	End Sub
+
+	<Fact>
+	Public Sub C3_MergeMovesTheSalesAndDeletesTheClient()
+		Dim name = Unique("Merge From")
+		Dim sale = NewSale(name)
+		Dim source = Load(Of Sale)(sale).Client.ID
+		Dim target = Make(Of Entity)(Sub(c) c.TradingName = Unique("Merge To"))
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmClientMonitor)(ui, main.mnuClientMonitor)
+			OnDialog("Select", Sub(f)
+								   CType(f, frmSelectRecord).SearchText = CStr(target)
+								   CType(f, frmSelectRecord).RunSearch()
+								   ClickOK(f)
+							   End Sub)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", source)), "Merge client to another client...")
+			Assert.Contains(ui.Messages, Function(m) m.Contains("(this cannot be undone)"))
+		End Using
+		Assert.Null(Load(Of Entity)(source))
+		Assert.Equal(target, Load(Of Sale)(sale).Client.ID)
+	End Sub
+
+	<Fact>
+	Public Sub C4_RowMenuConfirmsAndUnconfirmsTheJob()
+		Dim client = Make(Of Entity)(Sub(c) c.TradingName = Unique("Job Client"))
+		Dim job = Make(Of Job)(Sub(j)
+								   j.Client = j.Session.GetObjectByKey(Of Entity)(client)
+								   j.CallDate = Date.Today
+							   End Sub)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmJobMonitor)(ui, main.mnuJobMonitor)
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("You are about to load all records without any pre-filter"))
+			Dim row = GridDriver.RowOf(form.GridView, "ID", job)
+			OnDialog("Confirm Job", Sub(f)
+										GridDriver.AllControls(f).OfType(Of TextBox).First().Text = "Phoned the client"
+										ClickOK(f)
+									End Sub)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, row), "Confirm Job")
+			Dim saved = Load(Of Job)(job)
+			Assert.True(saved.Confirmed)
+			Assert.Equal("Phoned the client", saved.ConfirmedWith)
+			Assert.Equal(Server.UserId, saved.ConfirmedBy.ID)
+			row = GridDriver.RowOf(form.GridView, "ID", job)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, row), "View Notes")
+			Assert.Contains(form.BarManagerBase.DockManager.Panels.Cast(Of DevExpress.XtraBars.Docking.DockPanel), Function(p) CStr(p.Tag) = "Job|" & job)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, row), "Unconfirm Job")
+			Assert.False(Load(Of Job)(job).Confirmed)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub C5_ProjectMonitorListsAndOpensTheProject()
+		Dim project = Make(Of Project)(Sub(p) p.Title = Unique("Fit-out"))
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmProjectMonitor)(ui, main.BarButtonItem1)
+			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", project))
+			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmProject).Any(Function(f) f.Project.ID = project)), String.Join(" | ", ui.Messages))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub C6_RowMenuDeniesLoginAndMakesASalePerson()
+		Dim user = Make(Of User)(Sub(u)
+									 u.Username = Unique("u").Replace(" ", "")
+									 u.Fullname = Unique("Sam Seller")
+									 u.AllowLogin = True
+								 End Sub)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmUserMonitor)(ui, main.mnuUserMonitor)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", user)), "Deny Login")
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", user)), "Add Sale Person Assignment")
+		End Using
+		Dim saved = Load(Of User)(user)
+		Assert.False(saved.AllowLogin)
+		Assert.True(saved.IsSalesPerson)
+	End Sub
+
+	<Fact>
+	Public Sub C7_RowMenuAuthorisesAndDeniesAComputer()
+		Dim hardware = Make(Of UserHardware)(Sub(h)
+												 h.Fullname = Unique("Laptop")
+												 h.WindowsComputerName = "LAPTOP-7"
+											 End Sub)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmUserHardwareMonitor)(ui, main.mnuUserHardware)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", hardware)), "Authorise Hardware")
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", hardware)), "Deny Access")
+		End Using
+		Dim saved = Load(Of UserHardware)(hardware)
+		Assert.True(saved.IsAuthorised)
+		Assert.Equal(Server.UserId, saved.AuthorisedBy.ID)
+		Assert.True(saved.IsAccessDenied)
+	End Sub
+
+	<Fact>
+	Public Sub C8_MarkAsReadIsKeptForTheUser()
+		Dim announcement = Make(Of Announcement)(Sub(a)
+													 a.Title = Unique("Office closed")
+													 a.Content = "Closed on Friday"
+													 a.AnnouncedOn = Date.Now
+												 End Sub)
+		Dim readCount = Function() DataModule.CreateSession().GetCollection(Of AnnouncementRead)(New DevExpress.Data.Filtering.BinaryOperator("AnnouncementId", announcement)).Count
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmAnnouncementMonitor)(ui, main.mnuAnnouncementMonitor)
+			ui.WaitFor(Function() False, 2)
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", announcement)), "Mark as Read")
+			Assert.Equal(1, readCount())
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", announcement)), "Mark as Unread")
+			Assert.Equal(0, readCount())
+		End Using
+	End Sub
+
+'C9
+
+	<Fact>
+	Public Sub C10_AllocateFromStockAndAddToANewPurchaseOrder()
+		Dim client = Make(Of Entity)(Sub(c) c.TradingName = Unique("Parts Client"))
+		Dim job = Make(Of Job)(Sub(j) j.Client = j.Session.GetObjectByKey(Of Entity)(client))
+		Dim material = Function(text As String) Make(Of Material)(Sub(m)
+																	   m.Job = m.Session.GetObjectByKey(Of Job)(job)
+																	   m.Description = text
+																	   m.Quantity = 2
+																   End Sub)
+		Dim fromStock = material(Unique("Cable")), toOrder = material(Unique("Router"))
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = Open(Of frmPartsRequestedMonitor)(ui, main.mnuPartsRequested)
+			Dim bar = Function(caption As String) form.BarManagerBase.Items.Cast(Of BarItem).First(Function(i) i.Caption = caption)
+			bar("Allocate from stock").PerformClick()
+			Assert.Contains("There are no items selected, please select items before continuing", ui.Messages)
+			form.grdvPart.SetRowCellValue(GridDriver.RowOf(form.GridView, "ID", fromStock), form.colSelect, True)
+			bar("Allocate from stock").PerformClick()
+			Assert.DoesNotContain(fromStock, Ids(form))
+			form.grdvPart.SetRowCellValue(GridDriver.RowOf(form.GridView, "ID", toOrder), form.colSelect, True)
+			ui.Answer = Function(text) DialogResult.No
+			bar("Add to New PO").PerformClick()
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Transactions added to new Purchase Order"))
+		End Using
+		Assert.Equal(2, Load(Of Material)(fromStock).QuantityStock)
+		Assert.NotNull(Load(Of Material)(toOrder).PurchaseOrder)
+	End Sub
+
+'C11-
+	<Fact>
+	Public Sub Smoke()
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim items As New List(Of Tuple(Of BarItem, Type)) From {
+				Tuple.Create(CType(main.mnuSaleMonitor, BarItem), GetType(frmSaleMonitor)),
+				Tuple.Create(CType(main.mnuDealerMonitor, BarItem), GetType(frmDealerMonitor)),
+				Tuple.Create(CType(main.mnuClientMonitor, BarItem), GetType(frmClientMonitor)),
+				Tuple.Create(CType(main.mnuJobMonitor, BarItem), GetType(frmJobMonitor)),
+				Tuple.Create(CType(main.BarButtonItem1, BarItem), GetType(frmProjectMonitor)),
+				Tuple.Create(CType(main.mnuUserMonitor, BarItem), GetType(frmUserMonitor)),
+				Tuple.Create(CType(main.mnuUserHardware, BarItem), GetType(frmUserHardwareMonitor)),
+				Tuple.Create(CType(main.mnuAnnouncementMonitor, BarItem), GetType(frmAnnouncementMonitor)),
+				Tuple.Create(CType(main.btnMobileStock, BarItem), GetType(frmMobileStock)),
+				Tuple.Create(CType(main.mnuPartsRequested, BarItem), GetType(frmPartsRequestedMonitor)),
+				Tuple.Create(CType(main.btnVendorServiceMonitor, BarItem), GetType(frmVendorServiceMonitor)),
+				Tuple.Create(CType(main.btnVendorServiceQualificationMonitor, BarItem), GetType(frmVendorServiceQualificationMonitor)),
+				Tuple.Create(CType(main.btnSaleCommissionMonitor, BarItem), GetType(frmSaleCommissionMonitor)),
+				Tuple.Create(CType(main.btnVendorServiceCommissionMonitor, BarItem), GetType(frmVSCMonitor)),
+				Tuple.Create(CType(main.btnRCTIMonitor, BarItem), GetType(frmDealerRCTIMonitor)),
+				Tuple.Create(CType(main.btnDealerPayment, BarItem), GetType(frmDealerPaymentMonitor)),
+				Tuple.Create(CType(main.btnSupplierCommissionPaymentMonitor, BarItem), GetType(frmVSCInvoiceItemMonitor)),
+				Tuple.Create(CType(main.btnPaymentPortal, BarItem), GetType(frmPaymentPortal)),
+				Tuple.Create(CType(main.mnuNoteActivity, BarItem), GetType(frmNoteActivity))}
+			Dim report As New List(Of String)
+			For Each t In items
+				Try
+					t.Item1.PerformClick()
+					Dim ok = ui.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType() Is t.Item2 AndAlso f.IsHandleCreated), 20)
+					ui.WaitFor(Function() False, 1)
+					report.Add($"{t.Item2.Name}: {ok} {String.Join(" | ", ui.Messages)}")
+				Catch ex As Exception
+					report.Add($"{t.Item2.Name}: EX {ex}")
+				End Try
+				ui.Messages.Clear()
+			Next
+			IO.File.WriteAllLines("/tmp/JB/smoke.txt", report)
+		End Using
+	End Sub
+End Class

@@ -1,0 +1,432 @@
+Imports Belnorex.Communication
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports DevExpress.Xpo
+
+' D29-D39: projects, announcements, partner groups and bands, parts, suppliers, purchase orders,
+' payment runs and supplier commission invoices, from frmMain's menus.
+<Collection("server")>
+Public Class RecordsTests
+	Private ReadOnly Server As BmsServerFixture
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+	End Sub
+
+	' Logs in and shows frmMain as Program.RunBMS does.
+	Private Function ShowMain(ui As UiDriver) As frmMain
+		Program.OpenArgs = New String() {}
+		Program.Startup = New Startup.StartupManager()
+		Server.Login()
+		Program.SetCurrentServerSetting(Server.Site())
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	Private Shared Function OpenedForm(Of T As Form)(ui As UiDriver) As T
+		Dim found As T = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   found = Application.OpenForms.OfType(Of T)().LastOrDefault()
+								   Return found IsNot Nothing
+							   End Function), Shown(ui))
+		Return found
+	End Function
+
+	' The message boxes shown, with the error reports they name.
+	Private Shared Function Shown(ui As UiDriver) As String
+		Return String.Join(" | ", ui.Messages.Select(Function(m)
+			Dim report = Text.RegularExpressions.Regex.Match(m, "saved to (.+)$")
+			Return If(report.Success, IO.File.ReadAllText(report.Groups(1).Value.Trim()), m)
+		End Function))
+	End Function
+
+	' Clicks the toolbar or menu item with this caption on a form (any of its bar managers).
+	Private Shared Sub ClickItem(form As Control, caption As String)
+		Dim managers = Descendants(form).OfType(Of DevExpress.XtraBars.BarDockControl)().Select(Function(d) d.Manager).Where(Function(m) m IsNot Nothing).Distinct()
+		Dim item = managers.SelectMany(Function(m) m.Items.Cast(Of DevExpress.XtraBars.BarItem)()).First(Function(i) i.Caption = caption)
+		Assert.NotEqual(DevExpress.XtraBars.BarItemVisibility.Never, item.Visibility)
+		item.PerformClick()
+	End Sub
+
+	Private Shared Function Descendants(root As Control) As IEnumerable(Of Control)
+		Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
+	End Function
+
+	' Double-clicks the grid row that holds the record with this ID, as a user does.
+	Private Shared Sub DoubleClickRow(view As DevExpress.XtraGrid.Views.Grid.GridView, id As Integer)
+		view.FocusedRowHandle = view.LocateByValue("ID", id)
+		Assert.True(view.FocusedRowHandle >= 0, "row " & id)
+		view.GetType().GetMethod("RaiseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(view, {EventArgs.Empty})
+	End Sub
+
+	' Answers the program's small input dialogs (XtraInputBoxHelper) in order: the text to type or
+	' the list entry to pick; Nothing cancels.
+	Private Class InputAnswers
+		Implements IDisposable
+		Private ReadOnly Answers As Queue(Of String)
+		Private WithEvents Watcher As New Timer With {.Interval = 50, .Enabled = True}
+		Public Sub New(ParamArray answers As String())
+			Me.Answers = New Queue(Of String)(answers)
+		End Sub
+		Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
+			Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing AndAlso f.Visible)
+			If dlg Is Nothing OrElse Answers.Count = 0 Then Return
+			Dim value = Answers.Dequeue()
+			Dim editor = dlg.Controls(1)
+			If value Is Nothing Then
+				dlg.DialogResult = DialogResult.Cancel
+				Return
+			ElseIf TypeOf editor Is ComboBox Then
+				Dim combo = DirectCast(editor, ComboBox)
+				combo.SelectedItem = combo.Items.Cast(Of Object)().First(Function(i) i.ToString().Contains(value))
+			ElseIf TypeOf editor Is DateTimePicker Then
+				DirectCast(editor, DateTimePicker).Value = Date.Parse(value)
+			Else
+				editor.Text = value
+			End If
+			DirectCast(dlg.AcceptButton, Button).PerformClick()
+		End Sub
+		Public Sub Dispose() Implements IDisposable.Dispose
+			Watcher.Dispose()
+		End Sub
+	End Class
+
+	' Picks, in a lookup editor, the record its list shows with this ID (waiting for the list to load).
+	Private Shared Sub PickLookup(ui As UiDriver, edit As DevExpress.XtraEditors.LookUpEdit, id As Integer)
+		Dim found As Object = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   Dim list = TryCast(edit.Properties.DataSource, IEnumerable)
+								   found = list?.Cast(Of BaseObject)().FirstOrDefault(Function(o) o.ID = id)
+								   Return found IsNot Nothing
+							   End Function))
+		edit.EditValue = found
+	End Sub
+
+	Private Shared Function NewDealers(ParamArray names As String()) As Integer()
+		Using s = DataModule.CreateSession()
+			Dim dealers = names.Select(Function(n) New Dealer(s) With {.TradingName = n, .Code = n}).ToList()
+			s.CommitChanges()
+			Return dealers.Select(Function(x) x.ID).ToArray()
+		End Using
+	End Function
+
+	' Clicks the button of a WindowsUIButtonPanel with this caption.
+	Private Shared Sub ClickPanelButton(panel As DevExpress.XtraBars.Docking2010.WindowsUIButtonPanel, caption As String)
+		Dim button = CType(panel.Controls(panel.Buttons.IndexOf(panel.Buttons(caption))), Button)
+		Assert.True(button.Visible And button.Enabled, caption)
+		button.PerformClick()
+	End Sub
+
+	Private Shared Function NewSales(count As Integer) As Integer()
+		Using s = DataModule.CreateSession()
+			Dim sales = Enumerable.Range(0, count).Select(Function(i) New Sale(s)).ToList()
+			s.CommitChanges()
+			Return sales.Select(Function(x) x.ID).ToArray()
+		End Using
+	End Function
+
+	Private Shared Function Unique(prefix As String) As String
+		Return prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+	End Function
+
+	<Fact>
+	Public Sub D29_LinkedSalesAreSavedWithTheProject()
+		Dim title = Unique("Project"), sales As Integer()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			sales = NewSales(2)
+			main.mnuProjectNew.PerformClick()
+			Dim form = OpenedForm(Of frmProject)(ui)
+			form.txtTitle.EditValue = title
+			form.TabbedControlGroup1.SelectedTabPage = form.LayoutControlGroup4
+			For Each id In {sales(0), sales(1), sales(0), 999999}
+				ClickPanelButton(form.btnsSaleLink, "Link Sale")
+				form.txtLinkSale.EditValue = id.ToString()
+				ClickPanelButton(form.btnsLinkAccept, "OK")
+			Next
+			Assert.True(ui.Messages.SequenceEqual({"Sale already added"}), Shown(ui))
+			Assert.True(form.Save())
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of Project)(Project.Fields.Title = title)
+			Assert.Equal(sales, saved.Sales.Select(Function(x) x.ID).OrderBy(Function(x) x).ToArray())
+			Assert.Equal(sales(0), saved.PrimarySale.ID)
+		End Using
+	End Sub
+	<Fact>
+	Public Sub D30_AnnouncementIsSavedWithItsAudience()
+		Dim title = Unique("Notice"), dealer = Unique("Dealer")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			NewDealers(dealer)
+			main.mnuAnnouncementMonitor.PerformClick()
+			ClickItem(OpenedForm(Of frmAnnouncementMonitor)(ui), "New Announcement")
+			Dim form = OpenedForm(Of xWinClient.frmAnnouncement)(ui)
+			form.txtTitle.EditValue = title
+			Using New InputAnswers("Admin", dealer, Nothing)
+				form.btnAddUser.PerformClick()
+				form.btnAddDealer.PerformClick()
+				form.btnAddDealerGroup.PerformClick()
+			End Using
+			Assert.Equal(2, form.Announcement.Filter.Count)
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of Announcement)(Announcement.Fields.Title = title)
+			Assert.Equal({"Dealer: " & dealer, "User: Admin"}, saved.Filter.Select(Function(f) f.Title).OrderBy(Function(t) t).ToArray())
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D31_BroadcastSetsTheDateOnceAndThePdfPreviewOpens()
+		Dim title = Unique("Broadcast")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.BarButtonItem17.PerformClick()
+			Dim form = OpenedForm(Of xWinClient.frmAnnouncement)(ui)
+			form.txtTitle.EditValue = title
+			form.SimpleButton1.PerformClick()
+			Assert.True(ui.WaitFor(Function() form.Announcement.LastBroadcastedOn.HasValue), Shown(ui))
+			form.SimpleButton1.PerformClick()
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("This announcement has already been broadcasted"))
+			form.btnPreviewPDF.PerformClick()
+			OpenedForm(Of frmPdfViewer)(ui)
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.True(s.FindObject(Of Announcement)(Announcement.Fields.Title = title).LastBroadcastedOn.HasValue)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D32_PartnerGroupKeepsTheDealersAdded()
+		Dim name = Unique("Group"), dealers = {Unique("Member"), Unique("Member")}
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			NewDealers(dealers)
+			main.mnuDealerGroupMonitor.PerformClick()
+			ClickItem(OpenedForm(Of frmDealerGroupMonitor)(ui), "Add Dealer Group")
+			Dim form = OpenedForm(Of xWinClient.frmDealerGroup)(ui)
+			form.txtTitle.EditValue = name
+			Using New InputAnswers(dealers(0), dealers(1))
+				form.SimpleButton1.PerformClick()
+				form.SimpleButton1.PerformClick()
+			End Using
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of DealerGroup)(DealerGroup.Fields.Name = name)
+			Assert.Equal(dealers.OrderBy(Function(d) d), saved.DealerLinks.Select(Function(l) l.Dealer.TradingName).OrderBy(Function(d) d))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D33_BandKeepsItsMultipliersToTwoPlaces()
+		Dim code = Unique("B")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.btnDealerBand.PerformClick()
+			ClickItem(OpenedForm(Of xWinClient.frmDealerBandMonitor)(ui), "New Band")
+			Dim form = OpenedForm(Of xWinClient.frmDealerBand)(ui)
+			form.txtCode.EditValue = code
+			form.txtTitle.EditValue = code & " title"
+			For Each typed In {"1.5", "abc", "0.9", "1.50"}
+				form.txtMultiplier.EditValue = typed
+				form.txtMultiplier.PerformClick(form.txtMultiplier.Properties.Buttons(0))
+				Assert.Equal(If(typed = "abc", typed, ""), form.txtMultiplier.EditValue)
+			Next
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal({"0.90", "1.50"}, s.FindObject(Of DealerBand)(DealerBand.Fields.Code = code).MultipliersAllowable.ToArray())
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D34_TemplateAssignmentsAreSupercededAndItsDealersOpen()
+		Dim title = Unique("Template"), dealer = Unique("Banded"), dealerId As Integer
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.btnDealerBandAssignmentMonitor.PerformClick()
+			ClickItem(OpenedForm(Of xWinClient.frmDealerBandTemplateMonitor)(ui), "New Template")
+			Dim form = OpenedForm(Of xWinClient.frmDealerBandTemplate)(ui)
+			form.txtTitle.EditValue = title
+			Dim view = form.gridBand.GridView
+			For Each multiplier In {1.1D, 1.2D}
+				view.AddNewRow()
+				view.SetFocusedRowCellValue("Multiplier", multiplier)
+			Next
+			ClickItem(form, "Supercede selected")
+			Assert.Equal({"Nothing selected"}, ui.Messages)
+			Assert.True(form.Save(), Shown(ui))
+			Using s = DataModule.CreateSession()
+				Dim d = New Dealer(s) With {.TradingName = dealer, .Code = dealer, .BandComplexData = s.GetObjectByKey(Of DealerBandTemplate)(form.Template.ID)}
+				s.CommitChanges()
+				dealerId = d.ID
+			End Using
+			For h = 0 To 1
+				form.gridBand.Info.Selection.SelectRow(h, True)
+			Next
+			Using New InputAnswers(Date.Today.ToString("d"), "For dealers", "Internal", "1.35", Nothing)
+				ClickItem(form, "Supercede selected")
+			End Using
+			Assert.True(form.Save(), Shown(ui))
+			ClickItem(form.gridDealers, "Refresh")
+			Assert.True(ui.WaitFor(Function() form.gridDealers.GridView.DataRowCount = 1))
+			DoubleClickRow(form.gridDealers.GridView, dealerId)
+			Assert.Equal(dealerId, OpenedForm(Of xWinClient.frmDealer)(ui).ID)
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of DealerBandTemplate)(DealerBandTemplate.Fields.Title = title)
+			Assert.Equal({1.1D, 1.2D, 1.2D, 1.35D}, saved.Assignments.Select(Function(a) a.Multiplier).OrderBy(Function(m) m).ToArray())
+			Assert.Equal(2, saved.Assignments.Where(Function(a) a.Comment = "For dealers").Count())
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D35_PartIsSavedWithItsBarcodes()
+		Dim code = Unique("P")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.mnuInventoryNew.PerformClick()
+			ClickItem(OpenedForm(Of frmInventoryMonitor)(ui), "New Part")
+			Dim form = OpenedForm(Of frmPart)(ui)
+			form.txtCode.EditValue = code
+			form.txtDescription.EditValue = "Handset"
+			form.txtUnitCost.EditValue = 12.5D
+			form.txtUnitSell.EditValue = 20D
+			For Each barcode In {"111", "222"}
+				form.txtBarcode.PerformClick(form.txtBarcode.Properties.Buttons(0))
+				form.txtBarcode.EditValue = barcode
+				form.txtBarcode.PerformClick(form.txtBarcode.Properties.Buttons(0))
+			Next
+			Assert.True(form.Save(), Shown(ui))
+			Assert.True(form.txtCode.Properties.ReadOnly)
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of Part)(Part.Fields.Code = code)
+			Assert.Equal(20D, saved.UnitSellPrice)
+			Assert.Equal({"111", "222"}, saved.Barcodes.Select(Function(b) b.Barcode).OrderBy(Function(b) b).ToArray())
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D36_SupplierIsSavedFromTheMonitor()
+		Dim company = Unique("Supplier")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			main.mnuSupplierMonitor.PerformClick()
+			ClickItem(OpenedForm(Of frmSupplierMonitor)(ui), "New Supplier")
+			Dim form = OpenedForm(Of xWinClient.frmSupplier)(ui)
+			form.txtTradingName.EditValue = company
+			form.tgMain.SelectedTabPage = form.tabBands
+			form.txtDefaultMultiplier.EditValue = 1.15D
+			form.txtWebsiteUsername.EditValue = "portal-user"
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of Supplier)(Supplier.Fields.Company = company)
+			Assert.Equal(1.15D, saved.DefaultVendorCommissionMultiplier)
+			Assert.Equal("portal-user", saved.WebsiteUsername)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D37_PurchaseOrderKeepsItsSupplierAndShipping()
+		Dim company = Unique("PO Supplier"), supplierId As Integer, eta = Unique("ETA")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Using s = DataModule.CreateSession()
+				Dim supplier = New Supplier(s) With {.Company = company}
+				s.CommitChanges()
+				supplierId = supplier.ID
+			End Using
+			main.BarButtonItem4.PerformClick()
+			ClickItem(OpenedForm(Of frmPurchaseMonitor)(ui), "Create New Purchase Order")
+			Dim form = OpenedForm(Of xWinClient.frmPurchase)(ui)
+			PickLookup(ui, form.luSupplier, supplierId)
+			form.txtEtaComment.EditValue = eta
+			form.LayoutControlGroup8.Expanded = True
+			form.txtShipToCompany.EditValue = "Warehouse"
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of PurchaseOrder)(PurchaseOrder.Fields.EtaComment = eta)
+			Assert.Equal(company, saved.Supplier.Company)
+			Assert.Equal("Warehouse", saved.ShipToCompany)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D38_PaymentRunTicksOutstandingCommissionsAndSaves()
+		Dim dealer = Unique("Paid"), processed = Date.Today.AddDays(-3)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Using s = DataModule.CreateSession()
+				Dim d = New Dealer(s) With {.TradingName = dealer, .Code = dealer}
+				For Each amount In {100D, 50D}
+					Dim commission = New SaleCommission(s) With {.Dealer = d, .AmountSubmitted = amount, .Description = dealer}
+				Next
+				s.CommitChanges()
+			End Using
+			main.btnPaymentRunMonitor.PerformClick()
+			ClickItem(OpenedForm(Of frmDealerPaymentRunMonitor)(ui), "New Payment Run")
+			Dim form = OpenedForm(Of frmPaymentRun)(ui)
+			ClickItem(form, "Reload Outstanding Commissions")
+			Dim view = form.gvSupplierPayments
+			Assert.True(ui.WaitFor(Function() view.DataRowCount >= 2), Shown(ui))
+			Assert.Contains(view.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)(), Function(c) c.Visible AndAlso c.FieldName = "AmountSubmitted")
+			Dim check = view.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().First(Function(c) c.Caption = "Select")
+			For h = 0 To view.DataRowCount - 1
+				If CStr(view.GetRowCellValue(h, "Description")) = dealer Then view.SetRowCellValue(h, check, True)
+			Next
+			Assert.Equal(2, form.SelectedSaleCommissionForPaymentRun.Count)
+			form.dteProcessedDate.EditValue = processed
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Contains(New XPCollection(Of DealerPaymentRun)(s), Function(r) r.DateProcessed = processed)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D39_InvoiceOpensFromTheMonitorWithItsTotalsAndSaves()
+		Dim reference = Unique("INV"), id As Integer
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Using s = DataModule.CreateSession()
+				Dim invoice = New SupplierCommissionInvoice(s) With {.ReferenceNumber = reference, .TotalAmountExGST = 100D, .ReceivedDate = Date.Today}
+				For Each amount In {30D, 45D}
+					invoice.Payments.Add(New SupplierCommissionPayment(s) With {.CommissionPayable = amount})
+				Next
+				s.CommitChanges()
+				id = invoice.ID
+			End Using
+			main.btnSupplierCommissionInvoiceMonitor.PerformClick()
+			Dim monitor = OpenedForm(Of frmSupplierCommissionInvoiceMonitor)(ui)
+			ClickItem(monitor, "Refresh")
+			Assert.True(ui.WaitFor(Function() monitor.GridView.LocateByValue("ID", id) >= 0))
+			DoubleClickRow(monitor.GridView, id)
+			Dim form = OpenedForm(Of frmSupplierCommissionInvoice)(ui)
+			Assert.Equal(75D, CDec(form.txtTotalItemEx.EditValue))
+			Assert.Equal(25D, CDec(form.txtBalance.EditValue))
+			form.txtInvoiceNumber.EditValue = reference & "-R"
+			Assert.True(form.Save(), Shown(ui))
+			main.Close()
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal(reference & "-R", s.GetObjectByKey(Of SupplierCommissionInvoice)(id).ReferenceNumber)
+		End Using
+	End Sub
+End Class

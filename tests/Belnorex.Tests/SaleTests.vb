@@ -1,0 +1,448 @@
+Imports DevExpress.Xpo
+Imports Belnorex.Communication
+Imports Belnorex.Data
+Imports Belnorex.Data.Objects
+Imports Belnorex.xUi
+
+' D1-D13, D40, D41: sales and their contracts, from frmMain and the sale form.
+<Collection("server")>
+Public Class SaleTests
+	Private ReadOnly Server As BmsServerFixture
+
+	Public Sub New(server As BmsServerFixture)
+		Me.Server = server
+	End Sub
+
+	' Records a sale needs, each named uniquely: an engagement type with two categories, a dealer
+	' with two sales people, one of its clients and two statuses.
+	Private Class Seed
+		Public Name As String
+		Public TypeId, CategoryId, Category2Id, DealerId, PersonId, Person2Id, ClientId, StatusId, Status2Id As Integer
+	End Class
+
+	Private Function MakeSeed() As Seed
+		If CurrentBmsClient Is Nothing Then Server.Login()
+		Dim s As New Seed With {.Name = Guid.NewGuid().ToString("N").Substring(0, 8)}
+		Using uow = DataModule.CreateSession()
+			Dim type As New SaleEngagementType(uow) With {.Title = "Type " & s.Name}
+			Dim cat As New SaleCategory(uow) With {.Title = "Cat " & s.Name}
+			Dim cat2 As New SaleCategory(uow) With {.Title = "Cat2 " & s.Name}
+			type.SaleCategories.Add(cat)
+			type.SaleCategories.Add(cat2)
+			Dim dealer As New Dealer(uow) With {.TradingName = "Dealer " & s.Name}
+			Dim person As New User(uow) With {.Username = "p" & s.Name, .Fullname = "Person " & s.Name, .Dealer = dealer}
+			Dim person2 As New User(uow) With {.Username = "q" & s.Name, .Fullname = "Person2 " & s.Name, .Dealer = dealer}
+			Dim client As New Entity(uow) With {.TradingName = "Client " & s.Name, .Dealer = dealer}
+			Dim status As New SaleStatus(uow) With {.Title = "Open " & s.Name, .Order = -2}
+			Dim status2 As New SaleStatus(uow) With {.Title = "Sold " & s.Name, .Order = 100, .IsSold = True}
+			uow.CommitChanges()
+			s.TypeId = type.ID : s.CategoryId = cat.ID : s.Category2Id = cat2.ID : s.DealerId = dealer.ID : s.PersonId = person.ID
+			s.Person2Id = person2.ID : s.ClientId = client.ID : s.StatusId = status.ID : s.Status2Id = status2.ID
+		End Using
+		Return s
+	End Function
+
+	' A sale of the seed's client, category and dealer, saved.
+	Private Shared Function MakeSale(s As Seed) As Integer
+		Using uow = DataModule.CreateSession()
+			Dim sale As New Sale(uow) With {.Client = uow.GetObjectByKey(Of Entity)(s.ClientId), .Category = uow.GetObjectByKey(Of SaleCategory)(s.CategoryId),
+				.Status = uow.GetObjectByKey(Of SaleStatus)(s.StatusId)}
+			sale.AssignDealer(uow.GetObjectByKey(Of Dealer)(s.DealerId), uow.GetObjectByKey(Of User)(s.PersonId))
+			uow.CommitChanges()
+			Return sale.ID
+		End Using
+	End Function
+
+	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
+	Private Function ShowMain(ui As UiDriver) As frmMain
+		Server.RegisterComputer()
+		CurrentBmsClient = Nothing
+		Program.OpenArgs = New String() {}
+		Program.Startup = New Startup.StartupManager()
+		Using start As New frmStart()
+			start.Show()
+			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
+			Dim page = LoginTests.Find(Of ctlLogin)(start)
+			page.txtServer.EditValue = Server.ServerText
+			page.txtUsername.EditValue = BmsServerFixture.UserName
+			page.txtPassword.EditValue = BmsServerFixture.Password
+			page.btnLogin.PerformClick()
+			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
+		End Using
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	' Waits for an open form of type T other than those given.
+	Private Shared Function Opened(Of T As Form)(ui As UiDriver, ParamArray except() As Form) As T
+		Dim found As T = Nothing
+		Assert.True(ui.WaitFor(Function()
+								   found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) Not except.Contains(f))
+								   Return found IsNot Nothing
+							   End Function), String.Join(" | ", ui.Messages))
+		ui.WaitFor(Function() False, 1)
+		Return found
+	End Function
+
+	' Opens the sale as the Sale Monitor's rows do.
+	Private Shared Function OpenSale(ui As UiDriver, id As Integer) As frmSale
+		DefaultFormHandler.Handler.OpenDetailForm(Of Sale)(id, Nothing)
+		Dim form = Opened(Of frmSale)(ui)
+		Assert.True(ui.WaitFor(Function() form.Sale IsNot Nothing AndAlso form.Sale.ID = id))
+		Return form
+	End Function
+
+	Private Shared Sub ClickBar(manager As DevExpress.XtraBars.BarManager, caption As String)
+		manager.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = caption).PerformClick()
+	End Sub
+
+	' Answers the next input box (XtraInputBoxHelper) whose caption is given: types the text into
+	' its box or picks the first list entry containing it, then presses OK.
+	Private Shared Sub AnswerInput(ui As UiDriver, caption As String, value As String)
+		Dim timer As New Timer With {.Interval = 50}
+		AddHandler timer.Tick, Sub()
+								   Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = caption AndAlso f.Visible)
+								   If dlg Is Nothing Then Return
+								   timer.Dispose()
+								   For Each c As Control In dlg.Controls
+									   If TypeOf c Is ComboBox Then
+										   Dim combo = DirectCast(c, ComboBox)
+										   combo.SelectedIndex = combo.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString.Contains(value))
+									   ElseIf TypeOf c Is TextBox Then
+										   c.Text = value
+									   End If
+								   Next
+								   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+							   End Sub
+		timer.Start()
+	End Sub
+
+	' Runs the action once the condition holds, while a modal dialog may be running.
+	Private Shared Sub WhenReady(condition As Func(Of Boolean), action As System.Action)
+		Dim timer As New Timer With {.Interval = 50}
+		AddHandler timer.Tick, Sub()
+								   If Not condition() Then Return
+								   timer.Dispose()
+								   action()
+							   End Sub
+		timer.Start()
+	End Sub
+
+	' Right-clicks the view's row as a user does and clicks the menu item with the caption.
+	Private Shared Sub RowMenu(view As DevExpress.XtraGrid.Views.Grid.GridView, row As Integer, caption As String)
+		Dim menu As DevExpress.Utils.Menu.DXPopupMenu = Nothing
+		Dim grab As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventHandler = Sub(o, e)
+																					  menu = e.Menu
+																					  e.Allow = False
+																				  End Sub
+		AddHandler view.PopupMenuShowing, grab
+		Dim table = view.GridControl.Controls.OfType(Of DataGridView).First(Function(t) t.Visible)
+		Dim r = table.GetRowDisplayRectangle(row, False)
+		table.GetType.GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(table, {New MouseEventArgs(MouseButtons.Right, 1, r.X + 5, r.Y + r.Height \ 2, 0)})
+		RemoveHandler view.PopupMenuShowing, grab
+		menu.Items.Cast(Of DevExpress.Utils.Menu.DXMenuItem).First(Function(i) i.Caption = caption).PerformClick()
+	End Sub
+
+	' Double-clicks the first row of a record grid (notes, contracts ... of a detail form).
+	Private Shared Sub OpenFirstRow(grid As Control)
+		Dim table = grid.Controls.OfType(Of DataGridView).First
+		table.CurrentCell = table.Rows(0).Cells(0)
+		table.GetType.GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(table, {New DataGridViewCellEventArgs(0, 0)})
+	End Sub
+
+	' The toolbar or menu entry of the form with the caption, as the bars show it.
+	Private Shared Function ToolItem(root As Control, caption As String) As ToolStripItem
+		Dim all = Function(items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+					  Return items.Cast(Of ToolStripItem)
+				  End Function
+		For Each strip In Descendants(root).OfType(Of ToolStrip)
+			Dim queue As New Queue(Of ToolStripItem)(all(strip.Items))
+			Do While queue.Count > 0
+				Dim item = queue.Dequeue()
+				If item.Text = caption Then Return item
+				If TypeOf item Is ToolStripDropDownItem Then
+					For Each child In all(DirectCast(item, ToolStripDropDownItem).DropDownItems)
+						queue.Enqueue(child)
+					Next
+				End If
+			Loop
+		Next
+		Return Nothing
+	End Function
+
+	Private Shared Function Descendants(root As Control) As IEnumerable(Of Control)
+		Return root.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
+	End Function
+
+	<Fact>
+	Public Sub D1_WizardCreatesTheSaleAndOpensIt()
+		Dim s As Seed, id As Integer
+		Using ui As New UiDriver, main = ShowMain(ui)
+			s = MakeSeed()
+			main.mnuSaleNew.PerformClick()
+			Dim wizard = Opened(Of frmSaleNew)(ui)
+			Dim tile = wizard.tcEngagement.Controls.Cast(Of Control).SelectMany(Function(r) r.Controls.Cast(Of Control)).
+				First(Function(b) CType(b.Tag, DevExpress.XtraEditors.TileItem).Id = s.TypeId)
+			DirectCast(tile, Button).PerformClick()
+			Assert.Same(wizard.pageSaleCategory, wizard.wizMain.SelectedPage)
+			' Only one category stays checked.
+			wizard.lstCategory.SetItemChecked(0, True)
+			wizard.lstCategory.SetItemChecked(1, True)
+			Assert.Equal(1, wizard.lstCategory.CheckedItems.Count)
+			Assert.Equal(s.Category2Id, CType(wizard.lstCategory.CheckedItems(0), SaleCategory).ID)
+			wizard.wizMain.SetNextPage()
+			' The dealer page is skipped when there is one dealer only.
+			If wizard.wizMain.SelectedPage Is wizard.pageDealer Then
+				Dim dealers = DirectCast(wizard.lstDealer.DataSource, XPView).Cast(Of ViewRecord).ToList
+				wizard.lstDealer.SetItemChecked(dealers.FindIndex(Function(r) CInt(r(Dealer.Fields.ID)) = s.DealerId), True)
+				wizard.wizMain.SetNextPage()
+			End If
+			Assert.True(ui.WaitFor(Function() wizard.lstSalePerson.DataSource IsNot Nothing AndAlso wizard.lstSalePerson.ItemCount = 2))
+			' No sales person yet: neither Next nor Finish.
+			Assert.False(wizard.pageSalePerson.AllowNext)
+			Dim people = DirectCast(wizard.lstSalePerson.DataSource, XPView).Cast(Of ViewRecord).ToList
+			wizard.lstSalePerson.SetItemChecked(people.FindIndex(Function(r) CInt(r(User.Fields.ID)) = s.Person2Id), True)
+			Assert.True(wizard.pageSalePerson.AllowNext)
+			wizard.wizMain.SetNextPage()
+			Dim search = wizard.BelnorexClientSelect1
+			Assert.Same(wizard.pageClient, wizard.wizMain.SelectedPage)
+			search.Controls.OfType(Of TextBox).First.Text = s.Name
+			search.RunSearch()
+			search.Controls.OfType(Of ListBox).First.SelectedIndex = 0
+			Assert.Equal(s.ClientId, search.SelectedClientID)
+			Dim form = Opened(Of frmSale)(ui)
+			Assert.False(wizard.Visible)
+			id = wizard.NewSaleId
+			Assert.Equal(id, form.Sale.ID)
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.Equal(s.ClientId, sale.Client.ID)
+			Assert.Equal(s.Category2Id, sale.Category.ID)
+			Assert.Equal(s.TypeId, sale.EngagementType.ID)
+			Assert.Equal(s.DealerId, sale.Dealer.ID)
+			Assert.Equal(s.Person2Id, sale.PrimaryDealerAssignment.SalePerson.ID)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D2_EditedSaleIsSavedWithItsNewStatus()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			form.txtPONReference.EditValue = "PON-" & s.Name
+			form.txtSaleComments.EditValue = "Two handsets and a line"
+			form.tluStatus.EditValue = s.Status2Id
+			ClickBar(form.BarManager, "Save")
+			Assert.False(form.Sale.IsModified, String.Join(" | ", ui.Messages))
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.Equal("PON-" & s.Name, sale.PONReference)
+			Assert.Equal("Two handsets and a line", sale.Comments)
+			Assert.Equal(s.Status2Id, sale.Status.ID)
+		End Using
+		Assert.Contains($"Sale {id}: status changed from {s.StatusId} to {s.Status2Id}", String.Join("|", IO.File.ReadAllLines(IO.Path.Combine(Server.Folder, "data", "server.log")).Where(Function(l) l.Contains("Sale "))))
+	End Sub
+
+	<Fact>
+	Public Sub D3_CategoryPrimaryDealerAndAssignmentsChange()
+		Dim s = MakeSeed(), other = MakeSeed(), id = MakeSale(s)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			AnswerInput(ui, "Select New Category", "Cat2 " & s.Name)
+			form.txtCategory.PerformClick(form.txtCategory.Properties.Buttons(0))
+			Assert.Equal(s.Category2Id, form.Sale.Category.ID)
+			AnswerInput(ui, "New Primary dealer", "Dealer " & other.Name)
+			AnswerInput(ui, "Sales Person", "Person " & other.Name)
+			form.txtDealer.PerformClick(form.txtDealer.Properties.Buttons.Cast(Of DevExpress.XtraEditors.Controls.EditorButton).First(Function(b) CStr(b.Tag) = "change"))
+			Assert.Contains($"Do you wish to remove the Dealer {s.Name} from the sale?", ui.Messages)
+			' The assignment flyout checks its dealer and sales person.
+			form.tgTop.SelectedTabPage = form.lcgSaleDealerAssignment
+			ui.WaitFor(Function() form.gcDealerAssignment.Visible)
+			RowMenu(form.gvDealerAssignment, 0, "New Assignment")
+			Dim ok = form.pnlAssignment.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Button)).First(Function(b) b.Text = "Save")
+			ok.PerformClick()
+			Assert.Contains("Please select a dealer", ui.Messages)
+			form.luDealer.EditValue = s.DealerId
+			ok.PerformClick()
+			Assert.Contains("Please select a sales person", ui.Messages)
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.Equal(s.Category2Id, sale.Category.ID)
+			Assert.Equal(other.DealerId, sale.PrimaryDealerAssignment.Dealer.ID)
+			Assert.Equal(other.PersonId, sale.PrimaryDealerAssignment.SalePerson.ID)
+			Assert.Equal(1, sale.DealerAssignments.Count)
+			Assert.Equal(other.DealerId, sale.Dealer.ID)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D4_MultiplierOverrideIsSetWithAReasonNote()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			ui.Answer = Function(text) If(text = "Do you wish to save and send an ENS?", DialogResult.No, DialogResult.Yes)
+			AnswerInput(ui, "Set Multiplier Override", "1.5")
+			AnswerInput(ui, "Reason for override", "price match")
+			form.txtMultiplierOverride.PerformClick(form.txtMultiplierOverride.Properties.Buttons(1))
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.Equal(1.5D, CDec(sale.MultiplierOverride))
+			Assert.Contains(sale.Notes.Cast(Of Note), Function(n) n.InternalOnly AndAlso n.Notes = "Sale Multiplier Override has been set to 1.50, the reason is price match")
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D7_RemovedSaleIsArchivedAfterConfirmation()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			ui.Answer = Function(text) DialogResult.No
+			ClickBar(form.BarManager, "Remove Sale")
+			Assert.Contains("Are you sure you wish to remove this sale?", ui.Messages)
+			Assert.True(form.Visible)
+			ui.Answer = Function(text) DialogResult.Yes
+			ClickBar(form.BarManager, "Remove Sale")
+			Assert.True(ui.WaitFor(Function() form.IsDisposed))
+		End Using
+		Using uow = DataModule.CreateSession()
+			Assert.True(uow.GetObjectByKey(Of Sale)(id).IsRecordArchived)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D9_NewProjectTakesTheSaleAsPrimary()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			Dim menu = DirectCast(ToolItem(form, "Add to Project"), ToolStripDropDownItem)
+			menu.ShowDropDown()
+			ToolItem(form, "New Project").PerformClick()
+			Assert.Contains("New project has been created, this will not appear until the sale has been saved", ui.Messages)
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim project = uow.GetObjectByKey(Of Sale)(id).Project
+			Assert.Equal("Client " & s.Name, project.Title)
+			Assert.Equal(id, project.PrimarySale.ID)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D12_WatchAndUnwatchASale()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			Assert.True(ui.WaitFor(Function() ToolItem(form, "Watch Sale") IsNot Nothing))
+			ToolItem(form, "Watch Sale").PerformClick()
+			Assert.True(ui.WaitFor(Function() ToolItem(form, "Watching") IsNot Nothing))
+			Using uow = DataModule.CreateSession()
+				Assert.True(uow.GetObjectByKey(Of Sale)(id).IsUserWatching(Server.UserId).Result)
+			End Using
+			ToolItem(form, "Watching").PerformClick()
+			Assert.True(ui.WaitFor(Function() ToolItem(form, "Watch Sale") IsNot Nothing))
+		End Using
+		Using uow = DataModule.CreateSession()
+			Assert.False(uow.GetObjectByKey(Of Sale)(id).IsUserWatching(Server.UserId).Result)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D13_RelatedSaleWizardAndSupplierPaymentMenu()
+		Dim s = MakeSeed(), id = MakeSale(s), other = MakeSale(s)
+		Using uow = DataModule.CreateSession()
+			uow.GetObjectByKey(Of Sale)(id).SupplierCommissionPayments.Add(New SupplierCommissionPayment(uow) With {.ProductDescription = "Moved " & s.Name})
+			uow.GetObjectByKey(Of Sale)(id).SupplierCommissionPayments.Add(New SupplierCommissionPayment(uow) With {.ProductDescription = "Kept " & s.Name})
+			uow.CommitChanges()
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			Dim related = 0
+			WhenReady(Function() Application.OpenForms.OfType(Of frmSaleNew).Any(Function(f) f.Visible),
+					  Sub()
+						  Dim wizard = Application.OpenForms.OfType(Of frmSaleNew).First
+						  related = wizard.RelatedSaleId
+						  wizard.Close()
+					  End Sub)
+			ToolItem(form, "Create New Related Sale").PerformClick()
+			Assert.Equal(id, related)
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to create a related sale?"))
+			form.tabgroupMain.SelectedTabPage = form.tabSaleCommission
+			form.TabbedControlGroup2.SelectedTabPage = form.lgSupplierCommissionPayments
+			ui.WaitFor(Function() form.gridSupplierPayments.Visible)
+			Dim rows = form.gridSupplierPayments.GridView
+			Dim moved = rows.GetRow(0)
+			AnswerInput(ui, "Reallocate", CStr(other))
+			RowMenu(rows, 0, "Reallocate")
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Do you wish to allocate to"))
+			AnswerInput(ui, "Change Payment Status", "Held")
+			RowMenu(rows, 0, "Change Status")
+			ClickBar(form.BarManager, "Save")
+			Assert.Equal(1, form.Sale.SupplierCommissionPayments.Count)
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim payments = New XPCollection(Of SupplierCommissionPayment)(uow).Where(Function(p) p.ProductDescription.EndsWith(s.Name)).ToList
+			Assert.Equal(1, payments.Where(Function(p) p.Sale.ID = other).Count)
+			Assert.Equal(SupplierCommissionPayment.PaymentStatusEnum.Held, payments.Single(Function(p) p.Sale.ID = id).Status)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D40_MobileContractOpensFromTheSaleAndIsSaved()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using uow = DataModule.CreateSession()
+			uow.GetObjectByKey(Of Sale)(id).MobileContracts.Add(New MobileContract(uow) With {.MobileNumber = "0400000001", .Phone = New Part(uow) With {.Description = "Phone " & s.Name}})
+			uow.CommitChanges()
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim sale = OpenSale(ui, id)
+			OpenFirstRow(sale.gridMobile)
+			Dim form = Opened(Of frmSaleMobileContract)(ui)
+			form.txtMobileNumber.EditValue = "0400000002"
+			form.txtComment.EditValue = "New handset"
+			ui.Answer = Function(text) DialogResult.No
+			form.txtPhone.PerformClick(form.txtPhone.Properties.Buttons(0))
+			Assert.Contains("Are you sure you wish to remove this phone from the Mobile Contract?", ui.Messages)
+			Assert.NotNull(form.MobileContract.Phone)
+			ui.Answer = Function(text) DialogResult.Yes
+			form.txtPhone.PerformClick(form.txtPhone.Properties.Buttons(0))
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim contract = uow.GetObjectByKey(Of Sale)(id).MobileContracts.Single
+			Assert.Equal("0400000002", contract.MobileNumber)
+			Assert.Equal("New handset", contract.Comments)
+			Assert.Null(contract.Phone)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D41_CallPlanOpensFromTheSaleAndIsSaved()
+		Dim s = MakeSeed(), id = MakeSale(s), planId As Integer
+		Using uow = DataModule.CreateSession()
+			Dim plan As New CallPlan(uow) With {.Sale = uow.GetObjectByKey(Of Sale)(id), .Client = uow.GetObjectByKey(Of Entity)(s.ClientId), .OrderNumber = "ORD-" & s.Name}
+			uow.CommitChanges()
+			planId = plan.ID
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim sale = OpenSale(ui, id)
+			OpenFirstRow(sale.gridCallplan)
+			Dim form = Opened(Of xWinClient.frmCallplan)(ui)
+			Assert.Equal(planId, form.Callplan.ID)
+			form.txtNotes.EditValue = "Renewed for 24 months"
+			ClickBar(form.BarManager, "Save")
+			form.txtClient.PerformClick(form.txtClient.Properties.Buttons(0))
+			Assert.Equal(s.ClientId, Opened(Of xWinClient.frmClient)(ui).Client.ID)
+		End Using
+		Using uow = DataModule.CreateSession()
+			Assert.Equal("Renewed for 24 months", uow.GetObjectByKey(Of CallPlan)(planId).Notes)
+		End Using
+	End Sub
+End Class

@@ -1,0 +1,71 @@
+Imports System.Reflection
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraGrid.Views.Grid
+
+' Drives a grid as a user does with the mouse: right-clicks a row and picks from the menu it shows.
+Public Module GridDriver
+	' Right-clicks the row of rowHandle (focusing it first) and returns the menu the program built.
+	Public Function RowMenu(view As GridView, rowHandle As Integer) As DXPopupMenu
+		view.FocusedRowHandle = rowHandle
+		Application.DoEvents()
+		Dim presenter = AllControls(view.GridControl).OfType(Of DataGridView).First()
+		Dim cell = presenter.CurrentCell
+		Dim rect = presenter.GetCellDisplayRectangle(cell.ColumnIndex, cell.RowIndex, False)
+		Dim menu As DXPopupMenu = Nothing
+		Dim grab As PopupMenuShowingEventHandler = Sub(s, e)
+													   menu = e.Menu
+													   e.Allow = False
+												   End Sub
+		AddHandler view.PopupMenuShowing, grab
+		Try
+			GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter,
+				{New MouseEventArgs(MouseButtons.Right, 1, rect.X + 2, rect.Y + 2, 0)})
+		Finally
+			RemoveHandler view.PopupMenuShowing, grab
+		End Try
+		Return menu
+	End Function
+
+	' Double-clicks the row of rowHandle.
+	Public Sub DoubleClickRow(view As GridView, rowHandle As Integer)
+		view.FocusedRowHandle = rowHandle
+		Application.DoEvents()
+		Dim presenter = AllControls(view.GridControl).OfType(Of DataGridView).First()
+		Dim rect = presenter.GetCellDisplayRectangle(presenter.CurrentCell.ColumnIndex, presenter.CurrentCell.RowIndex, False)
+		GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter,
+			{New MouseEventArgs(MouseButtons.Left, 2, rect.X + 2, rect.Y + 2, 0)})
+	End Sub
+
+	' Clicks the item of that caption (a path "Sub > Item" opens the submenus on the way).
+	Public Sub ClickItem(menu As DXPopupMenu, path As String)
+		Dim items As IEnumerable(Of DXMenuItem) = menu.Items.Cast(Of DXMenuItem)
+		Dim item As DXMenuItem = Nothing
+		For Each caption In path.Split(">"c).Select(Function(p) p.Trim())
+			item = items.FirstOrDefault(Function(i) i.Caption = caption)
+			If item Is Nothing Then Throw New InvalidOperationException($"No menu item '{caption}' in: {String.Join(", ", items.Select(Function(i) i.Caption))}")
+			Dim sub1 = TryCast(item, DXSubMenuItem)
+			If sub1 IsNot Nothing Then
+				GetType(DXSubMenuItem).GetMethod("OnBeforePopup", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(sub1, Nothing)
+				items = sub1.Items.Cast(Of DXMenuItem)
+			End If
+		Next
+		item.PerformClick()
+	End Sub
+
+	' The row handle of the loaded row whose field has that value (-1 when none).
+	Public Function RowOf(view As GridView, field As String, value As Object) As Integer
+		For h = 0 To view.DataRowCount - 1
+			If Equals(CStr(view.GetRowCellValue(h, field)), CStr(value)) Then Return h
+		Next
+		Return -1
+	End Function
+
+	Public Iterator Function AllControls(root As Control) As IEnumerable(Of Control)
+		For Each c As Control In root.Controls
+			Yield c
+			For Each inner In AllControls(c)
+				Yield inner
+			Next
+		Next
+	End Function
+End Module
