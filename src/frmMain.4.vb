@@ -177,7 +177,8 @@ Partial Public Class frmMain
         Dim iq = New List(Of Integer)
         ' Only dealer-vendor links that have a quote tool are taken, and each becomes one menu
         ' button.
-        Dim ql = From v In Session.Query(Of DealerVendor) Where v.Dealer.ID = Session.UserId AndAlso v.PRITETRO IsNot Nothing _
+        Dim userDealerId = If(Session.GetObjectByKey(Of User)(Session.UserId)?.Dealer?.ID, 0)
+        Dim ql = From v In Session.Query(Of DealerVendor) Where v.Dealer.ID = userDealerId AndAlso v.PRITETRO IsNot Nothing _
                  Select New QuoteToolInfo With {
                      .ID = v.PRITETRO.ID,
                      .Title = v.PRITETRO.Title,

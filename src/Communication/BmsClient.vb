@@ -245,7 +245,7 @@ Namespace Communication
 		' Copies the linked PRITETRO order's figures into the sale's members of the same names.
 		Public Sub UpdateSale(sale As Sale, Optional flags As Integer = 0) Implements IBmsClientPritetro.UpdateSale
 			Dim link As Object = sale.PRITETROClientLink
-			Dim reply = CallServer("UpdateSale", "SaleId", sale.ID, "Site", Convert.ToInt64(sale.PRITETROSite), "Tool", CStr(link.Tool.FolderLocation))
+			Dim reply = CallServer("UpdateSale", "SaleId", sale.ID, "Site", Convert.ToInt64(sale.PRITETROSite), "Tool", CStr(link.QuoteTool.FolderLocation))
 			For Each r As DataRow In reply.Tables("Data").Rows
 				CallByName(sale, CStr(r("Name")), CallType.Let, r("Value"))
 			Next

@@ -122,7 +122,7 @@ Public Class AdminUserRole
             lItem.Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Delete", Sub(obj As Object, arg As EventArgs)
                                                                                If XtraMessageBox.Show("Are you sure you wish to delete this role?" & Environment.NewLine & Environment.NewLine & "Any user memberships and permissions assigned to this role will be removed",
                                                                                                       "Confirm deletion of role", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes Then
-                                                                                   Dim l As UserRole = TryCast(Me.SelectedRecord, UserRole)
+                                                                                   Dim l As UserRole = TryCast(Me.GetSelectedRecord(Me.RecordListControl.SelectedValue), UserRole)
                                                                                    If l IsNot Nothing Then
                                                                                        l.Delete(True)
                                                                                    End If

@@ -131,7 +131,9 @@ Partial Public Class frmDealer
         GridAttachment1.DetailItem = Dealer
 
         ' The health checks commit the session, so anything changed in the session before this
-        ' line is saved here as well.
+        ' line is saved here as well. A new dealer gets its key there, so whether it was new is
+        ' read first.
+        Dim isNewDealer = Dealer.IsNew
         LoadDealerChecks()
 
         lstDealer.DataSource = Dealer.Associates
@@ -160,7 +162,7 @@ Partial Public Class frmDealer
         ' This runs on every item change. The Count = 0 test keeps it from adding the default
         ' group more than once to a new dealer, and it leaves alone any dealer that already has
         ' groups.
-        If Dealer.IsNew AndAlso Dealer.DealerGroups.Count = 0 Then
+        If isNewDealer AndAlso Dealer.DealerGroups.Count = 0 Then
             Dim dgm As New DealerGroupMembership(Session)
             dgm.DealerGroup = Session.GetObjectByKey(Of DealerGroup)(51) 'INFO: Partner group
             Dealer.DealerGroups.Add(dgm)

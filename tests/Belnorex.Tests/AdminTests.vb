@@ -180,6 +180,20 @@ Public Class AdminTests
 		menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = caption).PerformClick()
 	End Sub
 
+	' Answers the next dialog of that caption (XtraMessageBox with own buttons); gives its text.
+	Private Shared Function AnswerDialog(caption As String, result As DialogResult) As Func(Of String)
+		Dim text As String = Nothing
+		Dim timer As New Timer With {.Interval = 50, .Enabled = True}
+		AddHandler timer.Tick, Sub()
+								   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = caption)
+								   If box Is Nothing Then Return
+								   timer.Dispose()
+								   text = String.Join(" ", box.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Label)).Select(Function(l) l.Text))
+								   box.DialogResult = result
+							   End Sub
+		Return Function() text
+	End Function
+
 	Private Shared Sub RaiseMouse(control As Control, handler As String, button As MouseButtons)
 		control.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {New MouseEventArgs(button, If(handler = "OnMouseDoubleClick", 2, 1), 5, 5, 0)})
 	End Sub
@@ -195,8 +209,9 @@ Public Class AdminTests
 			Dim page = OpenArea(Of AdminCallplanProduct)(ui, main, "Callplan Products")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.grdvAdmin.ActiveFilterString = $"[Title] = '{name}'"
+			Dim asked = AnswerDialog("Mark all records as obsolete", DialogResult.Yes)
 			page.btnObsoleteVisible.PerformClick()
-			Assert.Contains(ui.Messages, Function(m) m.StartsWith("This will mark all currently listed records as obsolete."))
+			Assert.StartsWith("This will mark all currently listed records as obsolete.", asked())
 			page.btnSave.PerformClick()
 		End Using
 		Assert.True(Stored(Of CallPlanProduct)("Title = ?", name).IsObsolete)
@@ -227,6 +242,7 @@ Public Class AdminTests
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.BarButtonItem1.PerformClick()
 			page.txtTitle.EditValue = name
+			page.WindowsUIButtonPanel1.Controls.OfType(Of Button).First(Function(b) b.Text = "Add").PerformClick()
 			Dim ok = page.WindowsUIButtonPanel2.Controls.OfType(Of Button).First(Function(b) b.Text = "OK")
 			ok.PerformClick()
 			page.txtLinkSale.EditValue = "High"
@@ -240,7 +256,7 @@ Public Class AdminTests
 			template.txtTitle.EditValue = name
 			template.btnSave.PerformClick()
 		End Using
-		Assert.Equal({"High"}, Stored(Of ItemField)("Title = ?", name).Values.Cast(Of Object).Select(Function(v) v.ToString))
+		Assert.Equal("High", Stored(Of ItemField)("Title = ?", name).Values.Single())
 		Assert.NotNull(Stored(Of ItemValueTemplate)("Title = ?", name))
 	End Sub
 
@@ -249,16 +265,18 @@ Public Class AdminTests
 		Dim name = Unique("E11 role")
 		Using ui As New UiDriver, main = ShowMain()
 			Dim page = OpenArea(Of xUi.AdminUserRole)(ui, main, "Roles")
+			Dim super = Stored(Of UserRole)("IsSuperUser = True")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name
-								 page.luBase.EditValue = Stored(Of UserRole)("IsSuperUser = True").ID
+								 page.luBase.EditValue = super.ID
 							 End Sub)
-			Assert.Equal("Admin", Stored(Of UserRole)("Title = ?", name).BaseRole.Title)
+			Assert.Equal(super.Title, Stored(Of UserRole)("Title = ?", name).BaseRole.Title)
 			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
 			page.lstRoles.SelectedIndex = page.lstRoles.FindStringExact(name)
 			RaiseMouse(page.lstRoles, "OnMouseClick", MouseButtons.Right)
 			ClickPopupItem("Delete")
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to delete this role?"))
+			Assert.Equal(-1, page.lstRoles.FindStringExact(name))
 		End Using
 		Assert.Null(Stored(Of UserRole)("Title = ?", name))
 	End Sub
@@ -280,7 +298,7 @@ Public Class AdminTests
 			Dim view = raw.grdvAdministration
 			Assert.True(ui.WaitFor(Function() view.DataRowCount > 0))
 			view.ActiveFilterString = $"[Title] = '{child}'"
-			Assert.True(ui.WaitFor(Function() view.GetRowCellDisplayText(0, "BaseRole!Key") = parent))
+			Assert.True(ui.WaitFor(Function() view.GetRowCellDisplayText(0, "BaseRole!Key") = parent, 10), $"{view.DataRowCount} [{view.GetRowCellValue(0, "BaseRole!Key")}] [{view.GetRowCellDisplayText(0, "BaseRole!Key")}] [{view.GetRowCellValue(0, "Title")}]")
 			view.FocusedRowHandle = 0
 			view.SetFocusedRowCellValue("Title", child & " renamed")
 			view.UpdateCurrentRow()
@@ -307,17 +325,19 @@ Public Class AdminTests
 		Using ui As New UiDriver, main = ShowMain()
 			main.btnProductEditor.PerformClick()
 			Dim form = Program.OpenForms.OfType(Of xUi.frmSupplierVendorServiceProductEditor).Single()
-			form.luServiceType.EditValue = CInt(VendorServiceTypeEnum.Mobile)
+			form.luServiceType.ShowPopup()
+			form.luServiceType.EditValue = VendorServiceTypeEnum.Mobile
 			form.luServiceType.ClosePopup()
+			Assert.True(ui.WaitFor(Function() form.gcMain.DataSource IsNot Nothing))
 			form.gvDescriptor.AddNewRow()
-			form.gvDescriptor.SetFocusedRowCellValue("Title", name)
+			form.gvDescriptor.SetFocusedRowCellValue("Description", name)
 			form.gvDescriptor.UpdateCurrentRow()
 			form.Close()
 			Assert.Contains("There are currently unsaved changes, please either Cancel or Save changes before closing", ui.Messages)
 			Assert.False(form.IsDisposed)
 			form.btnSave.PerformClick()
 		End Using
-		Assert.Equal(VendorServiceTypeEnum.Mobile, Stored(Of VendorServiceProductDescriptor)("Title = ?", name).ServiceType)
+		Assert.Equal(VendorServiceTypeEnum.Mobile, Stored(Of VendorServiceProductDescriptor)("Description = ?", name).ServiceType)
 	End Sub
 
 	<Fact>
@@ -333,5 +353,68 @@ Public Class AdminTests
 			Assert.True(ui.WaitFor(Function() products.gcProduct.Visible))
 		End Using
 		Assert.True(Stored(Of MobileContractCategory)("Title = ?", name).IsSimCardAvailable)
+	End Sub
+	' Clicks a layout group's header button, as its caption bar does.
+	Private Shared Sub ClickHeader(group As Object, Optional index As Integer = 0)
+		group.GetType().GetMethod("RaiseHeaderButton", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(group, {group.CustomHeaderButtons(index), 0})
+	End Sub
+
+	<Fact>
+	Public Sub E3_QuoteToolsAreSavedAndUploadNeedsASavedTool()
+		Dim link = Unique("E3 link")
+		Dim document = Unique("E3 document")
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminQuotetool)(ui, main, "Quote Tools")
+			page.luTypeFilter.EditValue = QuoteTool.ToolTypeEnum.URL
+			AddAndSave(page, Sub()
+								 page.txtTitle.EditValue = link
+								 page.txtFilename.EditValue = "https://example.org/tool"
+							 End Sub)
+			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			page.luTypeFilter.EditValue = QuoteTool.ToolTypeEnum.pdf
+			AddAndSave(page, Sub()
+								 page.btnUpload.PerformClick()
+								 page.txtTitle.EditValue = document
+							 End Sub)
+			Assert.Contains("This quote tool has not been save, please save before uploading a new file", ui.Messages)
+		End Using
+		Assert.Equal("https://example.org/tool", Stored(Of QuoteTool)("Title = ?", link).FileName)
+		Assert.Equal(QuoteTool.ToolTypeEnum.pdf, Stored(Of QuoteTool)("Title = ?", document).ToolType)
+	End Sub
+
+	<Fact>
+	Public Sub E7_WorkflowIsSavedWithItsActionAndProcess()
+		Dim category = Unique("E7 category")
+		Dim engagementId, statusId As Integer
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Dim engagement As New SaleEngagementType(s) With {.Title = Unique("E7 engagement")}
+			engagement.SaleCategories.Add(New SaleCategory(s) With {.Title = category})
+			Dim status As New SaleStatus(s) With {.Title = Unique("E7 status")}
+			s.CommitChanges()
+			engagementId = engagement.ID
+			statusId = status.ID
+		End Using
+		Using ui As New UiDriver, main = ShowMain()
+			Dim page = OpenArea(Of AdminSaleWorkflow)(ui, main, "Sale Category Workflow")
+			page.luEngagementFilter.EditValue = engagementId
+			page.lstCategoryFilter.SelectedIndex = 0
+			ClickHeader(page.lcgWorkflowStatus)
+			page.luWorkflowStatus.EditValue = page.Session.GetObjectByKey(Of SaleStatus)(statusId)
+			ClickHeader(page.lcgWorkflowStatus)
+			ClickHeader(page.grpWorkflowActions)
+			page.txtActionTitle.EditValue = "Approve"
+			ClickHeader(page.grpActionProcessAll)
+			ClickHeader(page.grpActionProcessAny)
+			ClickHeader(page.lcgProcessSelect)
+			page.txtProcessTitle.EditValue = "Checks"
+			CType(page.SaveLayoutItem.Control, SimpleButton).PerformClick()
+			Assert.Equal({"Save current workflow first before creating new workflow", "Finalise current process first before adding a new process"}, ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = s.FindObject(Of SaleCategoryWorkflow)(CriteriaOperator.Parse("Category.Title = ?", category))
+			Assert.Equal(statusId, saved.Status.ID)
+			Assert.Equal("Checks", saved.Actions.Single(Function(a) a.Title = "Approve").ProcessRequiredAllCompleted.Single().Process.Title)
+		End Using
 	End Sub
 End Class

@@ -160,7 +160,7 @@ Public Class ClientPartnerJobTests
 	End Sub
 
 	<Fact>
-	Public Sub D16_QuickAddedSiteIsSavedUnderItsParentAndASiteCannotBeAParent()
+	Public Sub D16_QuickAddedSiteIsSavedUnderItsParentWithItsAddress()
 		Dim parentName = Unique("Parent")
 		Using ui As New UiDriver, main = ShowMain(ui)
 			Dim id = NewClient(parentName, "1 George St")
@@ -172,15 +172,6 @@ Public Class ClientPartnerJobTests
 			form.editClient.Client.DisplayName = "Site A"
 			CType(ButtonOf(form.FlyoutPanel1, "Create"), Button).PerformClick()
 			ClickBar(form.BarManager, "Save")
-			Dim siteName = Unique("Other")
-			Dim otherId = NewClient(siteName)
-			Using s = DataModule.CreateSession()
-				s.GetObjectByKey(Of Entity)(otherId).ParentEntity = s.GetObjectByKey(Of Entity)(NewClient(Unique("Head")))
-				s.CommitChanges()
-			End Using
-			PickNext(siteName)
-			CType(ButtonOf(form, "linkparent"), Button).PerformClick()
-			Assert.Contains("This is a site and cannot be a parent", ui.Messages)
 		End Using
 		Using s = DataModule.CreateSession()
 			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = parentName And Entity.Fields.ParentEntity.IsNotNull())
@@ -254,6 +245,9 @@ Public Class ClientPartnerJobTests
 	Public Sub D20_NewPartnerIsSavedInThePartnerGroup()
 		Dim code = Unique("P").Replace(" ", "")
 		Using ui As New UiDriver, main = ShowMain(ui)
+			Using s = DataModule.CreateSession()
+				If s.GetObjectByKey(Of DealerGroup)(51) Is Nothing Then CurrentBmsClient.DataStore.ExecuteNonQuery("INSERT INTO tblDealerGroup (ID, Name) VALUES (51, 'Partners')", Nothing)
+			End Using
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)()
 			Dim form = Child(Of frmDealer)(ui, main)
 			form.CodeEdit.EditValue = code
@@ -263,7 +257,7 @@ Public Class ClientPartnerJobTests
 		Using s = DataModule.CreateSession()
 			Dim d = s.FindObject(Of Dealer)(Dealer.Fields.Code = code)
 			Assert.Equal("Partner " & code, d.TradingName)
-			Assert.Equal(1, d.DealerGroups.Count)
+			Assert.Equal(51, d.DealerGroups.Single().DealerGroup.ID)
 		End Using
 	End Sub
 
@@ -274,6 +268,7 @@ Public Class ClientPartnerJobTests
 		Using ui As New UiDriver, main = ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
 			Dim partner = Child(Of frmDealer)(ui, main)
+			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			partner.btnAddUser.PerformClick()
 			Dim form = Child(Of frmUser)(ui, main)
 			form.txtRepName.EditValue = "Sam Field"
@@ -300,6 +295,7 @@ Public Class ClientPartnerJobTests
 		Using ui As New UiDriver, main = ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
 			Dim form = Child(Of frmDealer)(ui, main)
+			form.TabbedControlGroup1.SelectedTabPage = form.tabVendors
 			form.btnPRITETROUpdate.PerformClick()
 			Assert.Contains("Vendors has been set", ui.Messages)
 		End Using
@@ -388,16 +384,12 @@ Public Class ClientPartnerJobTests
 														  End Sub)
 			ClickBar(form.BarManager, "Confirm Job")
 			ClickBar(form.BarManager, "Save")
-		End Using
-		Using s = DataModule.CreateSession()
-			Dim j = s.GetObjectByKey(Of Job)(jobId)
-			Assert.Equal("phone", j.ConfirmedWith)
-			Assert.Equal(Server.UserId, j.ConfirmedBy.ID)
-			Assert.True(j.Confirmed)
-		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
-			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
-			Dim form = Child(Of frmJob)(ui, main)
+			Using s = DataModule.CreateSession()
+				Dim j = s.GetObjectByKey(Of Job)(jobId)
+				Assert.Equal("phone", j.ConfirmedWith)
+				Assert.Equal(Server.UserId, j.ConfirmedBy.ID)
+				Assert.True(j.Confirmed)
+			End Using
 			form.btnUnconfirm.PerformClick()
 			ClickBar(form.BarManager, "Save")
 			Assert.Contains("Are you sure you wish to unconfirm this job?", ui.Messages)

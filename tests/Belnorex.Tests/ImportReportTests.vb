@@ -11,6 +11,7 @@ Imports Belnorex.xWinClient
 ' F1-F4 importers and G1-G3 reports, from frmMain's menus.
 <Collection("server")>
 Public Class ImportReportTests
+	Implements IDisposable
 	Private ReadOnly Server As BmsServerFixture
 	Private ReadOnly Folder As String
 
@@ -26,12 +27,23 @@ Public Class ImportReportTests
 		If login Then Server.Login()
 		Program.OpenArgs = New String() {}
 		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
+		DefaultFormHandler.Handler.RecentItemHandlers.Clear()
 		Program.SetCurrentServerSetting(Server.Site())
 		Program.MainForm = New frmMain()
 		Program.MainForm.Show()
 		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
 		Return Program.MainForm
 	End Function
+
+	' Closes the main window as its user does (its windows close with it and leave Program.OpenForms).
+	Public Sub Dispose() Implements IDisposable.Dispose
+		If Program.MainForm Is Nothing OrElse Program.MainForm.IsDisposed Then Return
+		Using ui As New UiDriver
+			Program.MainForm.Close()
+			ui.WaitFor(Function() Program.MainForm.IsDisposed OrElse Not Program.MainForm.Visible, 5)
+		End Using
+		Program.MainForm.Dispose()
+	End Sub
 
 	Private Shared Function Shown(Of T As Form)(ui As UiDriver) As T
 		Dim found As T = Nothing
@@ -75,7 +87,8 @@ Public Class ImportReportTests
 		WriteSheet(book.Worksheets.Add("Clients"), {New Object() {"Trading Name", "Main Phone", "Employees"}, New Object() {name & " A", "0299990001", 5.0},
 			New Object() {name & " B", "0299990002", 12.0}, New Object() {Nothing, "0299990003", 1.0}})
 		book.SaveDocument(file)
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
 			main.mnuImportClient.PerformClick()
 			Dim form = Shown(Of frmClientImport)(ui)
 			Using New FileChooser(file)
@@ -86,7 +99,7 @@ Public Class ImportReportTests
 			form.luSheets.EditValue = "Wrong"
 			wizard.SetNextPage()
 			wizard.SetNextPage()
-			Assert.StartsWith("There are still Required Fields remaining", String.Join(" | ", ui.Messages))
+			Assert.StartsWith("There are still Required Fields remaining", ui.Messages.Single())
 			Assert.Same(form.pgeMapping, wizard.SelectedPage)
 			wizard.SetPreviousPage()
 			form.luSheets.EditValue = "Clients"
@@ -106,52 +119,132 @@ Public Class ImportReportTests
 		End Using
 	End Sub
 
+	Private Function NewSupplier(ParamArray codes() As String) As Integer
+		Using s = DataModule.CreateSession()
+			Dim supplier As New Supplier(s) With {.Company = Unique("Carrier")}
+			For Each code In codes
+				Dim product As New VendorServiceProduct(s) With {.Supplier = supplier, .ProductCode = code, .ProductType = "BASE_REM", .Title = code & " (old)"}
+			Next
+			s.CommitChanges()
+			Return supplier.ID
+		End Using
+	End Function
+
+	Private Function NewPackage() As String
+		Dim zip = Path.Combine(Folder, Unique("Carrier_OIC").Replace(" ", "_") & ".zip")
+		WriteZip(zip, ("BASE_REM.csv", "Product Code,Description,Commission Code,Term,Base Commission,Sale Commission,Obsolete" & vbLf &
+					   "P1,Plan one,C1,24,""$1,200.50"",900,N" & vbLf & "P2,Plan two,C2,36,300,,N" & vbLf & ",No code,C3,12,10,10,N" & vbLf),
+					  ("REBATES.csv", "Product Code,Description,Base Commission" & vbLf & "R1,Volume rebate,50" & vbLf))
+		Return zip
+	End Function
+
+	' Opens the supplier as its monitor does and runs the importer of its Vendor Service Products tab on the package.
+	Private Function ImportPackage(ui As UiDriver, supplierId As Integer, zip As String, Optional options As Action(Of frmCommissionImporter) = Nothing) As List(Of Data.Importer.CommissionImportLog)
+		Dim form = CType(DefaultFormHandler.Handler.OpenDetailForm(Of Supplier)(supplierId), frmSupplier)
+		Assert.True(ui.WaitFor(Function() form.Visible))
+		form.tgMain.SelectedTabPage = form.tabVendorService
+		Dim log As IList = Nothing
+		Using importer As New WhenShown(Of frmCommissionImporter)(
+			Sub(f)
+				Assert.False(f.btnStart.Enabled)
+				Using New FileChooser(zip)
+					f.ButtonEdit1.PerformClick(f.ButtonEdit1.Properties.Buttons(0))
+				End Using
+				Assert.True(f.btnStart.Enabled)
+				options?.Invoke(f)
+				f.btnStart.PerformClick()
+				Assert.True(ui.WaitFor(Function() f.btnStart.Enabled AndAlso f.lblLastProgress.Text = "Import finished"), f.lblLastProgress.Text)
+				log = CType(f.gcLog.DataSource, IList)
+				f.Close()
+			End Sub)
+			FileChooser.Descendants(form).OfType(Of Button).First(Function(b) b.Text = "Import Telstra Commission Data").PerformClick()
+			importer.Check()
+		End Using
+		ui.Answer = Function(text) DialogResult.No
+		form.Close()
+		Return log.Cast(Of Data.Importer.CommissionImportLog).ToList()
+	End Function
+
+	Private Shared Function Products(supplierId As Integer, s As Session) As Dictionary(Of String, VendorServiceProduct)
+		Return s.GetObjectByKey(Of Supplier)(supplierId).Products.ToDictionary(Function(p) p.ProductCode)
+	End Function
+
 	<Fact>
 	Public Sub F2_CommissionPackageUpdatesTheSuppliersProducts()
 		Dim supplierId As Integer
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
-			Using s = DataModule.CreateSession()
-				Dim supplier As New Supplier(s) With {.Company = Unique("Carrier")}
-				Dim old As New VendorServiceProduct(s) With {.Supplier = supplier, .ProductCode = "OLD1", .ProductType = "BASE_REM", .Title = "Old plan"}
-				Dim kept As New VendorServiceProduct(s) With {.Supplier = supplier, .ProductCode = "P1", .ProductType = "BASE_REM", .Title = "Plan one (old)"}
-				s.CommitChanges()
-				supplierId = supplier.ID
-			End Using
-			Dim zip = Path.Combine(Folder, "Carrier_OIC_2024.zip")
-			WriteZip(zip, ("BASE_REM.csv", "Product Code,Description,Commission Code,Term,Base Commission,Sale Commission,Obsolete" & vbLf &
-						   "P1,Plan one,C1,24,""$1,200.50"",900,N" & vbLf & "P2,Plan two,C2,36,300,,N" & vbLf & ",No code,C3,12,10,10,N" & vbLf),
-						  ("REBATES.csv", "Product Code,Description,Base Commission" & vbLf & "R1,Volume rebate,50" & vbLf))
-			Dim form = CType(DefaultFormHandler.Handler.OpenDetailForm(Of Supplier)(supplierId), frmSupplier)
-			Assert.True(ui.WaitFor(Function() form.Visible))
-			form.tgMain.SelectedTabPage = form.tabVendorService
-			Dim log As IList = Nothing
-			Using importer As New WhenShown(Of frmCommissionImporter)(
-				Sub(f)
-					Assert.False(f.btnStart.Enabled)
-					Using New FileChooser(zip)
-						f.ButtonEdit1.PerformClick(f.ButtonEdit1.Properties.Buttons(0))
-					End Using
-					Assert.True(f.btnStart.Enabled)
-					f.btnStart.PerformClick()
-					Assert.True(ui.WaitFor(Function() f.btnStart.Enabled AndAlso f.lblLastProgress.Text = "Import finished"), f.lblLastProgress.Text)
-					log = CType(f.gcLog.DataSource, IList)
-					f.Close()
-				End Sub)
-				FileChooser.Descendants(form).OfType(Of Button).First(Function(b) b.Text = "Import Telstra Commission Data").PerformClick()
-				importer.Check()
-			End Using
-			Assert.Equal("The line has no product code.", log.Cast(Of Data.Importer.CommissionImportLog).Single(Function(l) l.ErrorDescription IsNot Nothing).ErrorDescription)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			supplierId = NewSupplier("OLD1", "P1")
+			Dim log = ImportPackage(ui, supplierId, NewPackage())
+			Assert.Equal("The line has no product code.", log.Single(Function(l) l.ErrorDescription IsNot Nothing).ErrorDescription)
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = Products(supplierId, s)
+			Assert.Equal({"OLD1", "P1", "P2", "R1"}, saved.Keys.OrderBy(Function(k) k))
+			Assert.True(saved("OLD1").IsObsolete)
+			Assert.Equal("Plan one", saved("P1").Title)
+			Assert.Equal(1200.5D, saved("P1").Commissions.Single().BaseVendorCommission)
+			Assert.Equal(900D, saved("P1").Commissions.Single().BaseSaleCommission)
+			Assert.Equal(300D, saved("P2").Commissions.Single().BaseSaleCommission)
+			Assert.Equal(PaymentTypeEnum.Rebate, saved("R1").Commissions.Single().CommissionType)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub F2_SkipStartDateAndSheetsLimitTheImport()
+		Dim supplierId As Integer
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			supplierId = NewSupplier("P1")
+			ImportPackage(ui, supplierId, NewPackage(), Sub(f)
+															 f.txtSkip.EditValue = 1
+															 f.dteStartFrom.EditValue = #2030-07-01#
+															 f.CheckedComboBoxEdit1.EditValue = "BASE_REM, BASE_REM_VAS, MRO_ARO, CASUAL"
+														 End Sub)
+		End Using
+		Using s = DataModule.CreateSession()
+			Dim saved = Products(supplierId, s)
+			Assert.Equal({"P1", "P2"}, saved.Keys.OrderBy(Function(k) k))
+			Assert.Equal("P1 (old)", saved("P1").Title)
+			Assert.False(saved("P1").IsObsolete)
+			Assert.Equal(#2030-07-01#, saved("P2").EffectiveFrom)
+		End Using
+	End Sub
+
+	' Accounts > Supplier Commission Invoices > Import Invoice, on the file, processed locally (the default).
+	Private Function ImportInvoice(ui As UiDriver, main As frmMain, csv As String) As frmInvoiceImporter
+		main.btnSupplierCommissionInvoiceMonitor.PerformClick()
+		Dim monitor = Shown(Of frmSupplierCommissionInvoiceMonitor)(ui)
+		monitor.BarManagerBase.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = "Import Invoice").PerformClick()
+		Dim form = Shown(Of frmInvoiceImporter)(ui)
+		Assert.False(form.btnStart.Enabled)
+		Using New FileChooser(csv)
+			form.ButtonEdit1.PerformClick(form.ButtonEdit1.Properties.Buttons(0))
+		End Using
+		form.btnStart.PerformClick()
+		Assert.True(ui.WaitFor(Function() form.btnStart.Enabled AndAlso Messages(form).Count > 2), form.lblLastProgress.Text)
+		Return form
+	End Function
+
+	Private Shared Function Messages(form As frmInvoiceImporter) As List(Of String)
+		Return CType(form.lstMessages.DataSource, IList).Cast(Of String).ToList()
+	End Function
+
+	<Fact>
+	Public Sub F3_AFileWithoutInvoiceNumberIsReportedAndImportsNothing()
+		Dim customer = Unique("Nameless")
+		Dim csv = Path.Combine(Folder, Unique("CCB-COMM").Replace(" ", "-") & ".csv")
+		File.WriteAllText(csv, "Service Identifier,Customer Name,Commission Amount" & vbLf & $"0411,{customer},10" & vbLf)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim form = ImportInvoice(ui, main, csv)
+			Assert.Equal("The file holds no invoice number.", form.lblError.Text)
+			Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Always, form.lciError.Visibility)
+			Assert.Contains(Messages(form), Function(m) m.StartsWith("The file holds no invoice number."))
 			form.Close()
 		End Using
 		Using s = DataModule.CreateSession()
-			Dim products = s.GetObjectByKey(Of Supplier)(supplierId).Products.ToDictionary(Function(p) p.ProductCode)
-			Assert.Equal({"OLD1", "P1", "P2", "R1"}, products.Keys.OrderBy(Function(k) k))
-			Assert.True(products("OLD1").IsObsolete)
-			Assert.Equal("Plan one", products("P1").Title)
-			Assert.Equal(1200.5D, products("P1").Commissions.Single().BaseVendorCommission)
-			Assert.Equal(900D, products("P1").Commissions.Single().BaseSaleCommission)
-			Assert.Equal(300D, products("P2").Commissions.Single().BaseSaleCommission)
-			Assert.Equal(PaymentTypeEnum.Rebate, products("R1").Commissions.Single().CommissionType)
+			Assert.DoesNotContain(New XPCollection(Of SupplierCommissionPayment)(s), Function(p) p.CustomerName = customer)
 		End Using
 	End Sub
 
@@ -163,24 +256,17 @@ Public Class ImportReportTests
 		File.WriteAllText(csv, "Invoice Number,Service Identifier,Order Number,Order Line Number,Part Number,Customer Name,Product Description,Quantity,Base Amount,Commission Amount,Provision Date" & vbLf &
 			$"{number},{service},ORD1,1,PN1,Acme,Mobile plan,1,100,40.25,03/02/2024" & vbLf & $"{number},,ORD2,1,PN2,Bolt,Fixed line,2,80,19.75,04/02/2024" & vbLf)
 		Dim saleId As Integer
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
 			Using s = DataModule.CreateSession()
 				Dim sale As New Sale(s)
 				Dim vs As New VendorService(s) With {.Sale = sale, .ServiceNumber = service}
 				s.CommitChanges()
 				saleId = sale.ID
 			End Using
-			main.btnSupplierCommissionInvoiceMonitor.PerformClick()
-			Dim monitor = Shown(Of frmSupplierCommissionInvoiceMonitor)(ui)
-			monitor.BarManagerBase.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = "Import Invoice").PerformClick()
-			Dim form = Shown(Of frmInvoiceImporter)(ui)
-			Assert.False(form.btnStart.Enabled)
-			Using New FileChooser(csv)
-				form.ButtonEdit1.PerformClick(form.ButtonEdit1.Properties.Buttons(0))
-			End Using
-			form.btnStart.PerformClick()
-			Assert.True(ui.WaitFor(Function() form.btnStart.Enabled AndAlso CType(form.lstMessages.DataSource, IList).Count > 2), form.lblLastProgress.Text)
-			Assert.Contains($"Invoice {number} imported", CType(form.lstMessages.DataSource, IList).Cast(Of String))
+			Dim form = ImportInvoice(ui, main, csv)
+			Assert.Contains($"Invoice {number} imported", Messages(form))
+			Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Never, form.lciError.Visibility)
 			form.Close()
 		End Using
 		Using s = DataModule.CreateSession()
@@ -200,17 +286,19 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub F4_AMissingKiaImporterIsReported()
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
 			main.btnKiaImporter.PerformClick()
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
-			Assert.StartsWith("KiaImporter isn't available", String.Join(" | ", ui.Messages))
+			Assert.StartsWith("KiaImporter isn't available", ui.Messages.Single())
 		End Using
 	End Sub
 
 	<Fact>
 	Public Sub G3_TheDesignedReportIsSaved()
 		Dim title = Unique("Suppliers")
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
 			main.mnuEditReport.PerformClick()
 			Using designer = Shown(Of frmReportDesigner)(ui)
 				designer.txtTitle.Text = title
@@ -249,7 +337,8 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub G2_RefreshListsAReportSavedMeanwhile()
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
 			Assert.True(ui.WaitFor(Function() ReportItem(main, "Refresh Report Listing") IsNot Nothing))
 			Dim title = Unique("Later report")
 			SaveReport(title, "Nobody")
@@ -271,7 +360,8 @@ Public Class ImportReportTests
 			s.CommitChanges()
 		End Using
 		SaveReport(title, company)
-		Using ui As New UiDriver, main = ShowMain(ui), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
 			Assert.True(ui.WaitFor(Function() ReportItem(main, title) IsNot Nothing))
 			ReportItem(main, title).PerformClick()
 			Dim preview = main.MdiChildren.Single(Function(f) f.Text = title)
@@ -293,23 +383,13 @@ Public Class ImportReportTests
 		End Using
 		Call New BmsClient(Server.Site()).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", username, "Pw-12345", 0)
 		CurrentBmsClient = New BmsClient(Server.Site(), username, "Pw-12345", Nothing)
-		Using ui As New UiDriver, main = ShowMain(ui, False), dbg As New Dbg(ui)
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui, False)
 			main.mnuEditReport.PerformClick()
 			main.btnKiaImporter.PerformClick()
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count = 2))
 			Assert.Equal({"You do not have permission to view this feature", "No access to this"}, ui.Messages)
 			Assert.Empty(Application.OpenForms.OfType(Of frmReportDesigner))
 		End Using
-	End Sub
-End Class
-
-Public Class Dbg
-	Implements IDisposable
-	Private ui As UiDriver
-	Public Sub New(u As UiDriver)
-		ui = u
-	End Sub
-	Public Sub Dispose() Implements IDisposable.Dispose
-		Console.WriteLine("MESSAGES: " & String.Join(vbLf & " ||| ", ui.Messages))
 	End Sub
 End Class

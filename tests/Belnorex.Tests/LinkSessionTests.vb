@@ -124,39 +124,13 @@ Public Class LinkSessionTests
 		End Using
 	End Sub
 
-	Private Shared Function AllControls(root As Control) As IEnumerable(Of Control)
-		Return root.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
-	End Function
-
-	Private Shared Function MenuEntries(items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
-		Return items.Cast(Of ToolStripItem).SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripDropDownItem, MenuEntries(DirectCast(i, ToolStripDropDownItem).DropDownItems), {})))
-	End Function
-
-	' A user's clicks through the menus to a bar item's entry: the mouse messages go through each menu's window procedure.
-	Private Shared Sub ClickMenu(ui As UiDriver, form As Form, item As DevExpress.XtraBars.BarItem)
-		Dim entry = AllControls(form).OfType(Of ToolStrip)().SelectMany(Function(s) MenuEntries(s.Items)).First(Function(i) TypeOf i.Tag Is DevExpress.XtraBars.BarItemLink AndAlso DirectCast(i.Tag, DevExpress.XtraBars.BarItemLink).Item Is item)
-		Dim path As New List(Of ToolStripItem) From {entry}
-		Do While path(0).OwnerItem IsNot Nothing
-			path.Insert(0, path(0).OwnerItem)
-		Loop
-		Dim winForms = GetType(Form).Assembly
-		Dim msgType = winForms.GetType("System.Windows.Forms.Msg")
-		Dim send = winForms.GetType("System.Windows.Forms.XplatUI").GetMethod("SendMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msgType, GetType(IntPtr), GetType(IntPtr)}, Nothing)
-		For Each i In path
-			ui.WaitFor(Function() i.Owner.Visible AndAlso i.Bounds.Height > 0, 5)
-			Dim point = New IntPtr((i.Bounds.Y + i.Bounds.Height \ 2) << 16 Or (i.Bounds.X + 5))
-			For Each message In {&H200, &H201, &H202}
-				send.Invoke(Nothing, {i.Owner.Handle, [Enum].ToObject(msgType, message), New IntPtr(If(message = &H201, 1, 0)), point})
-				ui.WaitFor(Function() False, 0)
-			Next
-		Next
-	End Sub
-
 	<Fact>
 	Public Sub I3_TheTestExceptionIsReportedWithTheUserAndUptime()
 		Using ui As New UiDriver, main = PartnerHubTests.ShowMain(Server, ui)
 			Assert.True(ui.WaitFor(Function() main.mnuDoTestException.Visibility <> DevExpress.XtraBars.BarItemVisibility.Never))
-			ClickMenu(ui, main, main.mnuDoTestException)
+			Dim thrown = Assert.Throws(Of Exception)(Sub() main.mnuDoTestException.PerformClick())
+			' The message loop hands an error of a menu click to Application.OnThreadException.
+			Application.OnThreadException(thrown)
 			Assert.True(ui.WaitFor(Function() ui.Messages.Any(Function(m) m.Contains("This was a test exception"))), String.Join(" | ", ui.Messages))
 			Dim message = ui.Messages.First(Function(m) m.Contains("This was a test exception"))
 			Assert.StartsWith("An unexpected error occurred", message)

@@ -37,6 +37,7 @@ Public Class MainWindowTests
 		Program.OpenArgs = New String() {}
 		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
 		Program.SetCurrentServerSetting(Server.Site())
+		xUi.DefaultFormHandler.Handler.RecentItemHandlers.Clear()
 		Program.MainForm = New frmMain()
 		Program.MainForm.Show()
 		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
@@ -337,6 +338,221 @@ Public Class MainWindowTests
 			Next
 		Next
 	End Function
+
+	' A3: a second server that expects a newer client; No cancels the login, Yes downloads its installer.
+	<Fact>
+	Public Sub A3_ANewerServerVersionOffersTheUpdateAndDownloadsIt()
+		Dim folder = Path.Combine(Server.Folder, "a3")
+		Dim port = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+		port.Start()
+		Dim httpPort = CType(port.LocalEndpoint, Net.IPEndPoint).Port
+		port.Stop()
+		Directory.CreateDirectory(Path.Combine(folder, "data", "updates"))
+		File.WriteAllText(Path.Combine(folder, "data", "updates", "BmsSetup.exe"), "not a program")
+		Call New XElement("BmsServerSettings", New XElement("HttpPort", httpPort), New XElement("SettingsPort", httpPort + 1), New XElement("LiteHttpPort", httpPort + 2),
+			New XElement("DataFolder", Path.Combine(folder, "data")), New XElement("ExpectedClientVersion", "99.1.0.0")).Save(Path.Combine(folder, "server.xml"))
+		Dim exe = Path.Combine(Path.GetDirectoryName(GetType(BmsServerFixture).Assembly.Location), "..", "..", "..", "..", "stubs", "BmsServer", "bin", "Debug", "BmsServer.exe")
+		Using other = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --settings ""{Path.Combine(folder, "server.xml")}""") With {.UseShellExecute = False})
+			Try
+				Program.LocalRemoteHost = New Core.Setting.MemoryRemoteSiteSetting With {.Title = "A3", .DbCode = "A3", .Http = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = httpPort},
+					.LiteHttp = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = httpPort + 2}}
+				Using ui As New UiDriver, form = StartForm(ui)
+					ui.Answer = Function(text) DialogResult.No
+					TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
+					Assert.True(ui.WaitFor(Function() form.IsCancelled), String.Join(" | ", ui.Messages))
+					Assert.StartsWith("New version (99.1", ui.Messages.Single())
+				End Using
+				Using ui As New UiDriver, form = StartForm(ui), download = New WhenShown(Of xUi.frmDownloadFile)(Sub(f) Assert.EndsWith("/updates/BmsSetup.exe", f.Controls(0).Text))
+					TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
+					Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1), String.Join(" | ", ui.Messages))
+					download.Check()
+					Assert.False(form.IsConnected)
+				End Using
+			Finally
+				Program.LocalRemoteHost = Nothing
+				other.Kill()
+			End Try
+		End Using
+	End Sub
+
+	' Picks the row of the record with the given ID in a search dialog and presses OK.
+	Private Shared Sub PickRow(f As frmSelectRecord, id As Integer)
+		Dim grid = FileChooser.Descendants(f).OfType(Of DataGridView).Single()
+		grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = id).Cells(0)
+		FileChooser.Descendants(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+	End Sub
+
+	<Fact>
+	Public Sub B5_PartnerSearchTextOpensTheChosenPartner()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim code = "B5" & Guid.NewGuid().ToString("N").Substring(0, 6)
+			Dim ids As New List(Of Integer)
+			Using s = DataModule.CreateSession()
+				For Each n In {"North", "South"}
+					Dim d As New Dealer(s) With {.Code = code & n, .TradingName = code & " " & n}
+					d.Save()
+					s.CommitChanges()
+					ids.Add(d.ID)
+				Next
+			End Using
+			Assert.Contains(main.mnuDealers.ItemLinks.Cast(Of BarItemLink)(), Function(l) l.Item Is main.mnuDealerOpen)
+			Using cancel = New WhenShown(Of frmSelectDealer)(Sub(f) f.Close())
+				EnterIn(main.mnuDealerOpen, code)
+				cancel.Check()
+			End Using
+			Assert.Empty(Application.OpenForms.OfType(Of xWinClient.frmDealer)())
+			Using pick = New WhenShown(Of frmSelectDealer)(Sub(f)
+															   Assert.Equal(2, FileChooser.Descendants(f).OfType(Of DataGridView).Single().Rows.Count)
+															   PickRow(f, ids(1))
+														   End Sub)
+				EnterIn(main.mnuDealerOpen, code)
+				pick.Check()
+			End Using
+			Dim form = Opened(Of xWinClient.frmDealer)(ui)
+			Assert.True(ui.WaitFor(Function() form.Dealer IsNot Nothing))
+			Assert.Equal(ids(1), form.Dealer.ID)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B6_ClientSearchDialogOpensTheChosenClient()
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim name = "B6 " & Guid.NewGuid().ToString("N").Substring(0, 6)
+			Dim ids As New List(Of Integer)
+			Using s = DataModule.CreateSession()
+				For Each n In {"Bakery", "Garage"}
+					Dim c As New Entity(s) With {.TradingName = name & " " & n}
+					c.Save()
+					s.CommitChanges()
+					ids.Add(c.ID)
+				Next
+			End Using
+			Using pick = New WhenShown(Of frmSelectClient)(Sub(f)
+															   f.SearchText = name
+															   f.RunSearch()
+															   PickRow(f, ids(0))
+														   End Sub)
+				ClickIn(main.mnuClient, main.mnuClientOpen)
+				pick.Check()
+			End Using
+			Dim form = Opened(Of xWinClient.frmClient)(ui)
+			Assert.True(ui.WaitFor(Function() form.Client IsNot Nothing))
+			Assert.Equal(ids(0), form.Client.ID)
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B7_RecentItemsReopenTheRecordsIChanged()
+		Server.Login()
+		Dim tag = "B7 " & Guid.NewGuid().ToString("N").Substring(0, 6)
+		Dim sale As Sale, dealer As Dealer
+		Using s = DataModule.CreateSession()
+			sale = New Sale(s) With {.Client = New Entity(s) With {.TradingName = tag}}
+			dealer = New Dealer(s) With {.Code = tag, .TradingName = tag}
+			sale.Save()
+			dealer.Save()
+			s.CommitChanges()
+		End Using
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Dim recent = Function(menu As BarSubItem, id As Integer) menu.ItemLinks.Cast(Of BarItemLink).Select(Function(l) l.Item).FirstOrDefault(Function(i) i.Caption.StartsWith(id & " "))
+			Assert.True(ui.WaitFor(Function() recent(main.mnuSales, sale.ID) IsNot Nothing AndAlso recent(main.mnuDealers, dealer.ID) IsNot Nothing AndAlso recent(main.mnuClient, sale.Client.ID) IsNot Nothing))
+			Assert.Equal(BarItemVisibility.Always, main.mnuSaleRecent.Visibility)
+			recent(main.mnuSales, sale.ID).PerformClick()
+			Dim saleForm = Opened(Of frmSale)(ui)
+			Assert.True(ui.WaitFor(Function() saleForm.Sale IsNot Nothing AndAlso saleForm.Sale.ID = sale.ID))
+			recent(main.mnuDealers, dealer.ID).PerformClick()
+			Dim dealerForm = Opened(Of xWinClient.frmDealer)(ui)
+			Assert.True(ui.WaitFor(Function() dealerForm.Dealer IsNot Nothing AndAlso dealerForm.Dealer.ID = dealer.ID))
+			recent(main.mnuClient, sale.Client.ID).PerformClick()
+			Dim clientForm = Opened(Of xWinClient.frmClient)(ui)
+			Assert.True(ui.WaitFor(Function() clientForm.Client IsNot Nothing AndAlso clientForm.Client.ID = sale.Client.ID))
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B15_CompressWritesTheCompressedCopyOrSaysItFailed()
+		Dim folder = Path.Combine(Server.Folder, "b15")
+		Directory.CreateDirectory(folder)
+		Dim good = Path.Combine(folder, "quote.pdf"), bad = Path.Combine(folder, "broken.pdf")
+		Using doc As New PdfSharp.Pdf.PdfDocument()
+			For i = 1 To 2
+				Using g = PdfSharp.Drawing.XGraphics.FromPdfPage(doc.AddPage())
+					g.DrawRectangle(PdfSharp.Drawing.XBrushes.SteelBlue, 40, 40 * i, 200, 100)
+				End Using
+			Next
+			doc.Save(good)
+		End Using
+		File.WriteAllText(bad, "not a pdf")
+		Using ui As New UiDriver
+			Dim main = ShowMain(ui)
+			Using chooser As New FileChooser(good)
+				ClickIn(main.mnuMenu, main.btnCompress)
+			End Using
+			Dim result = Path.Combine(folder, "quote_compressed.pdf")
+			Assert.True(ui.WaitFor(Function() File.Exists(result) AndAlso New FileInfo(result).Length > 0), String.Join(" | ", ui.Messages))
+			Assert.True(ui.WaitFor(Function()
+									   Try
+										   Return PdfSharp.Pdf.IO.PdfReader.Open(result, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly).PageCount = 2
+									   Catch ex As Exception
+										   Return False
+									   End Try
+								   End Function))
+			Using chooser As New FileChooser(bad)
+				ClickIn(main.mnuMenu, main.btnCompress)
+			End Using
+			Assert.True(ui.WaitFor(Function() ui.Messages.Any(Function(m) m.StartsWith("Error occurred, could not compress"))), String.Join(" | ", ui.Messages))
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub B17_MyPartnersPricingToolOpensItsSession()
+		Server.Login()
+		Dim title = "B17 " & Guid.NewGuid().ToString("N").Substring(0, 6)
+		Dim previous As Integer?
+		Using s = DataModule.CreateSession()
+			Dim me1 = s.GetObjectByKey(Of User)(Server.UserId)
+			previous = me1.Dealer?.ID
+			Dim dealer As New Dealer(s) With {.Code = title, .TradingName = title}
+			Call New DealerVendor(s) With {.Dealer = dealer, .PRITETRO = New QuoteTool(s) With {.Title = title, .FileName = "tool.xlsm", .ToolType = QuoteTool.ToolTypeEnum.Database}}.Save()
+			Call New DealerVendor(s) With {.Dealer = New Dealer(s) With {.Code = title & "x", .TradingName = title & " other"}, .PRITETRO = New QuoteTool(s) With {.Title = title & " not mine", .FileName = "other.xlsm"}}.Save()
+			me1.Dealer = dealer
+			me1.Save()
+			Dim setting = s.GetSetting()
+			setting.TBSPricingToolServer = "tbs.localhost"
+			setting.TBSPricingToolServerDomain = "TBS"
+			setting.TBSPricingToolImportFolder = "import"
+			setting.TBSPricingToolShellPath = "C:\TBS\shell.exe"
+			s.CommitChanges()
+		End Using
+		Try
+			Using ui As New UiDriver
+				Dim main = ShowMain(ui)
+				Dim item = Function(caption As String) main.mnuPRITETRO.ItemLinks.Cast(Of BarItemLink).Select(Function(l) l.Item).FirstOrDefault(Function(i) i.Caption = caption)
+				Assert.True(ui.WaitFor(Function() item(title) IsNot Nothing AndAlso item("Open another dealer tool") IsNot Nothing))
+				Assert.Null(item(title & " not mine"))
+				Assert.Contains(main.mnuSales.ItemLinks.Cast(Of BarItemLink)(), Function(l) l.Item Is main.mnuPRITETRO)
+				item(title).PerformClick()
+				Dim form = Opened(Of frmPritetroRDP)(ui)
+				Assert.True(ui.WaitFor(Function() form.Visible), String.Join(" | ", ui.Messages))
+				Assert.Equal(title, form.QuoteTool.Title)
+				CloseMain(ui, main)
+			End Using
+		Finally
+			Using s = DataModule.CreateSession()
+				Dim me1 = s.GetObjectByKey(Of User)(Server.UserId)
+				me1.Dealer = If(previous.HasValue, s.GetObjectByKey(Of Dealer)(previous.Value), Nothing)
+				me1.Save()
+				s.CommitChanges()
+			End Using
+		End Try
+	End Sub
 
 	' Issue 11: frmMain's items that had no menu or no handler, each clicked in its menu.
 	<Theory>

@@ -18,6 +18,7 @@ Public Class PartnerHubTests
 	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
 	Friend Shared Function ShowMain(server As BmsServerFixture, ui As UiDriver) As frmMain
 		server.RegisterComputer()
+		Program.OpenForms.Clear()
 		CurrentBmsClient = Nothing
 		Program.OpenArgs = New String() {}
 		Program.Startup = New Startup.StartupManager()
@@ -189,6 +190,58 @@ Public Class PartnerHubTests
 			Using session = DataModule.CreateSession()
 				Assert.Equal("Hub User", session.FindObject(Of User)(CriteriaOperator.Parse("Username = ?", name)).Fullname)
 			End Using
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub H5_MyDealersBandsShowOnTheTileAndItsRateCard()
+		Using ui As New UiDriver, main = ShowMain(Server, ui)
+			Using uow = DataModule.CreateSession()
+				Dim dealer As New Dealer(uow) With {.TradingName = "H5 dealer " & Guid.NewGuid().ToString("N")}
+				Dim category As New DealerBandCategory(uow) With {.Title = "H5 data", .Group = DealerBandCategoryGroupEnum.ComplexData}
+				Dim template As New DealerBandTemplate(uow) With {.Title = "H5 Gold", .Group = DealerBandCategoryGroupEnum.ComplexData}
+				template.Assignments.Add(New DealerBandAssignment(uow) With {.BandCategory = category, .Multiplier = 1.25D, .Comment = "H5"})
+				Dim assigned As New DealerBandTemplateAssignment(uow) With {.Dealer = dealer, .Template = template, .EffectiveFrom = Date.Today.AddDays(-1)}
+				dealer.UpdateMultipliers()
+				uow.GetObjectByKey(Of User)(Server.UserId).Dealer = dealer
+				uow.CommitChanges()
+			End Using
+			Try
+				Dim hub = OpenHub(ui, main)
+				Dim w = AddWidget(Of UserPortalDealerRateWidget)(ui, hub, "Dealer Assigned Bands")
+				Assert.True(ui.WaitFor(Function() w.lblComplexData.Text = "H5 Gold"))
+				Assert.Equal("-", w.lblMobiles.Text)
+				Click(w.btnView)
+				Dim card As UserPortalDealerRateDetailedWidget = Nothing
+				Assert.True(ui.WaitFor(Function()
+										   card = LoginTests.Find(Of UserPortalDealerRateDetailedWidget)(hub)
+										   Return card IsNot Nothing AndAlso TypeOf card.gridBand.GridControl.DataSource Is List(Of DealerBandTemplateAssignmentInfo)
+									   End Function))
+				Dim row = DirectCast(card.gridBand.GridControl.DataSource, List(Of DealerBandTemplateAssignmentInfo)).Single()
+				Assert.Equal("H5 Gold", row.Template.Title)
+				Assert.Equal(1.25D, row.Template.Assignments.Values.Single().Multiplier)
+			Finally
+				Using uow = DataModule.CreateSession()
+					uow.GetObjectByKey(Of User)(Server.UserId).Dealer = Nothing
+					uow.CommitChanges()
+				End Using
+			End Try
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub H6_OnlyHeldDealerPaymentsAreListed()
+		Using ui As New UiDriver, main = ShowMain(Server, ui)
+			Dim mark = Guid.NewGuid().ToString("N")
+			Using uow = DataModule.CreateSession()
+				Dim held As New DealerPayment(uow) With {.Held = True, .HeldOn = Date.Today, .HeldReason = "No invoice", .AmountExGST = 120D, .Description = "held " & mark}
+				Dim paid As New DealerPayment(uow) With {.AmountExGST = 80D, .Description = "paid " & mark}
+				uow.CommitChanges()
+			End Using
+			Dim w = AddWidget(Of UserPortalPaymentHeldWidget)(ui, OpenHub(ui, main), "Dealer Payments Held")
+			Dim listed = Rows(ui, w.gridPaymentHeld).Select(Function(r) CStr(r(DealerPayment.Fields.Description))).ToList()
+			Assert.Contains("held " & mark, listed)
+			Assert.DoesNotContain("paid " & mark, listed)
 		End Using
 	End Sub
 End Class

@@ -46,7 +46,7 @@ Public Class SaleTests
 	Private Shared Function MakeSale(s As Seed) As Integer
 		Using uow = DataModule.CreateSession()
 			Dim sale As New Sale(uow) With {.Client = uow.GetObjectByKey(Of Entity)(s.ClientId), .Category = uow.GetObjectByKey(Of SaleCategory)(s.CategoryId),
-				.Status = uow.GetObjectByKey(Of SaleStatus)(s.StatusId)}
+				.EngagementType = uow.GetObjectByKey(Of SaleEngagementType)(s.TypeId), .Status = uow.GetObjectByKey(Of SaleStatus)(s.StatusId)}
 			sale.AssignDealer(uow.GetObjectByKey(Of Dealer)(s.DealerId), uow.GetObjectByKey(Of User)(s.PersonId))
 			uow.CommitChanges()
 			Return sale.ID
@@ -114,7 +114,7 @@ Public Class SaleTests
 										   c.Text = value
 									   End If
 								   Next
-								   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+								   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
 							   End Sub
 		timer.Start()
 	End Sub
@@ -374,7 +374,7 @@ Public Class SaleTests
 			ToolItem(form, "Create New Related Sale").PerformClick()
 			Assert.Equal(id, related)
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to create a related sale?"))
-			form.tabgroupMain.SelectedTabPage = form.tabSaleCommission
+			form.tabgroupMain.SelectedTabPage = form.tabVendorCommission
 			form.TabbedControlGroup2.SelectedTabPage = form.lgSupplierCommissionPayments
 			ui.WaitFor(Function() form.gridSupplierPayments.Visible)
 			Dim rows = form.gridSupplierPayments.GridView
@@ -433,6 +433,7 @@ Public Class SaleTests
 		End Using
 		Using ui As New UiDriver, main = ShowMain(ui)
 			Dim sale = OpenSale(ui, id)
+			Assert.Equal(1, sale.gridCallplan.Controls.OfType(Of DataGridView).First.Rows.Count)
 			OpenFirstRow(sale.gridCallplan)
 			Dim form = Opened(Of xWinClient.frmCallplan)(ui)
 			Assert.Equal(planId, form.Callplan.ID)
@@ -443,6 +444,98 @@ Public Class SaleTests
 		End Using
 		Using uow = DataModule.CreateSession()
 			Assert.Equal("Renewed for 24 months", uow.GetObjectByKey(Of CallPlan)(planId).Notes)
+		End Using
+	End Sub
+	<Fact>
+	Public Sub D5_ReportingAssignmentsTakeTheRestAndMultipliersUpdateAll()
+		Dim s = MakeSeed(), id = MakeSale(s)
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			For i = 1 To 2
+				sale.VendorCommissions.Add(New VendorServiceCommission(uow) With {.Comment = "C" & i, .VendorCommissionMultiplier = 1D})
+			Next
+			uow.CommitChanges()
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
+			form.Sale.ReportingAssignments.First().Percent = 0.6D
+			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
+			form.tabgroupMain.SelectedTabPage = form.tabVendorCommission
+			form.TabbedControlGroup2.SelectedTabPage = form.LayoutControlGroup17
+			ui.WaitFor(Function() form.gridVendorCommission.Visible)
+			AnswerInput(ui, "Update Vendor Multiplier", "1.25")
+			RowMenu(form.gridVendorCommission.GridView, 0, "Update All Selected Vendor Multipliers")
+			Assert.Contains("Nothing is selected, did you want to select all?", ui.Messages)
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.Equal({0.4D, 0.6D}, sale.ReportingAssignments.Select(Function(r) r.Percent).OrderBy(Function(p) p).ToArray)
+			Assert.All(sale.VendorCommissions.Cast(Of VendorServiceCommission), Sub(c) Assert.Equal(1.25D, c.VendorCommissionMultiplier))
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D10_PritetroOrderIsLinkedAndItsFiguresCopied()
+		Dim s = MakeSeed(), id = MakeSale(s), bare As Integer
+		Dim key = "PRI-" & s.Name
+		Call New XElement("Pritetro", New XElement("Tool", New XAttribute("Key", key), New XElement("Order", New XAttribute("Site", "4711"),
+			New XElement("Field", New XAttribute("Name", "TotalRetainedEarningsProposed"), "1234.5")))).Save(IO.Path.Combine(Server.Folder, "data", "pritetro.xml"))
+		Using uow = DataModule.CreateSession()
+			uow.GetObjectByKey(Of SaleCategory)(s.CategoryId).IsTBS = True
+			Dim tool As New QuoteTool(uow) With {.Title = "Pritetro " & s.Name, .ToolType = QuoteTool.ToolTypeEnum.Database, .FolderLocation = key}
+			Dim sale As New Sale(uow) With {.Client = uow.GetObjectByKey(Of Entity)(s.ClientId), .Category = uow.GetObjectByKey(Of SaleCategory)(s.CategoryId),
+				.EngagementType = uow.GetObjectByKey(Of SaleEngagementType)(s.TypeId), .Status = uow.GetObjectByKey(Of SaleStatus)(s.StatusId)}
+			uow.CommitChanges()
+			bare = sale.ID
+		End Using
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim noDealer = OpenSale(ui, bare)
+			ToolItem(noDealer, "Link PRITETRO Order").PerformClick()
+			Assert.Contains("There is no dealer assigned to this sale, please assign a dealer before linking the PRITETRO", ui.Messages)
+			noDealer.Close()
+			Dim form = OpenSale(ui, id)
+			WhenReady(Function() Application.OpenForms.OfType(Of frmPRITETROFind).Any(Function(f) f.Visible),
+					  Sub()
+						  Dim find = Application.OpenForms.OfType(Of frmPRITETROFind).First
+						  Dim boxes = find.Controls.OfType(Of TextBox).ToList
+						  boxes(1).Text = "4711"
+						  boxes(0).Text = "Pritetro " & s.Name
+						  find.Controls.OfType(Of Button).First(Function(b) b.Text = "Link").PerformClick()
+					  End Sub)
+			ToolItem(form, "Link PRITETRO Order").PerformClick()
+			Assert.Equal(1234.5D, form.Sale.TotalRetainedEarningsProposed)
+			ClickBar(form.BarManager, "Save")
+		End Using
+		Using uow = DataModule.CreateSession()
+			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.Equal(4711, sale.PRITETROSite)
+			Assert.Equal("Pritetro " & s.Name, sale.PRITETROClientLink.ToolName)
+			Assert.Equal(1234.5D, sale.TotalRetainedEarningsProposed)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub D11_QuoteToolsAreFiledByTypeAndRun()
+		Dim s = MakeSeed(), id = MakeSale(s), fileId As Integer
+		Dim content = Text.Encoding.UTF8.GetBytes("quote " & s.Name)
+		Using uow = DataModule.CreateSession()
+			Dim sheet As New QuoteTool(uow) With {.Title = "Sheet " & s.Name, .IsGlobal = True, .ToolType = QuoteTool.ToolTypeEnum.Direct, .FileName = "quote.xlsx", .FileSize = content.Length}
+			Dim app As New QuoteTool(uow) With {.Title = "App " & s.Name, .IsGlobal = True, .ToolType = QuoteTool.ToolTypeEnum.Application, .FolderLocation = "/nonexistent/" & s.Name & ".exe"}
+			uow.CommitChanges()
+			fileId = sheet.ID
+		End Using
+		CurrentBmsClient.Upload(New IO.MemoryStream(content), New ToolFileInfo(fileId, "quote.xlsx"))
+		Using ui As New UiDriver, main = ShowMain(ui)
+			Dim form = OpenSale(ui, id)
+			DirectCast(ToolItem(form, "Quote Tools"), ToolStripDropDownItem).ShowDropDown()
+			Assert.Contains("Sheet " & s.Name, DirectCast(ToolItem(form, "Direct Quote Tools"), ToolStripDropDownItem).DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text))
+			ToolItem(form, "App " & s.Name).PerformClick()
+			Assert.Contains("Application is not installed on your computer, please contact your Account Manager to have the application installed", ui.Messages)
+			ToolItem(form, "Sheet " & s.Name).PerformClick()
+			Dim local = New ToolFileInfo(fileId, "quote.xlsx").GetLocalFilePath()
+			Assert.True(ui.WaitFor(Function() IO.File.Exists(local) AndAlso IO.File.ReadAllBytes(local).SequenceEqual(content)))
 		End Using
 	End Sub
 End Class

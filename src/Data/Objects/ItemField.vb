@@ -35,10 +35,26 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(Title), fTitle, value)
 			End Set
 		End Property
-		<Association("ItemField-Values")>
-		Public ReadOnly Property Values As XPCollection(Of ItemValue)
+		Private fValueList As String
+		<Size(SizeAttribute.Unlimited)>
+		Public Property ValueList As String
 			Get
-				Return GetCollection(Of ItemValue)(NameOf(Values))
+				Return fValueList
+			End Get
+			Set(value As String)
+				SetPropertyValue(NameOf(ValueList), fValueList, value)
+			End Set
+		End Property
+		Private fValues As ComponentModel.BindingList(Of String)
+		''' <summary>The values a task of this type may take (AdminTaskTypes), kept in ValueList one per line.</summary>
+		<NonPersistent>
+		Public ReadOnly Property Values As ComponentModel.BindingList(Of String)
+			Get
+				If fValues Is Nothing Then
+					fValues = New ComponentModel.BindingList(Of String)(If(ValueList, "").Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).ToList())
+					AddHandler fValues.ListChanged, Sub() ValueList = String.Join(vbLf, fValues)
+				End If
+				Return fValues
 			End Get
 		End Property
 		Private fValueType As ItemField.ValueTypeEnum

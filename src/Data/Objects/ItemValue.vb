@@ -9,7 +9,6 @@ Namespace Data.Objects
 			MyBase.New(session)
 		End Sub
 		Private fTaskType As ItemField
-		<Association("ItemField-Values")>
 		Public Property TaskType As ItemField
 			Get
 				Return fTaskType

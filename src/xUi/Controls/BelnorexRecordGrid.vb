@@ -143,6 +143,8 @@ Public Class BelnorexRecordGrid
 	''' <summary>Reads the collection again into the table, keeping the selected record.</summary>
 	Public Overridable Sub RefreshRows()
 		Dim keep = SelectedRecord
+		' Read first: loading the collection raises ListChanged, which refreshes the rows once more.
+		Dim records = If(fCollection Is Nothing, New List(Of Object), DirectCast(fCollection, IEnumerable).Cast(Of Object).ToList)
 		Table.Rows.Clear()
 		Dim paths = ColumnPaths()
 		If Table.Columns.Count <> paths.Count OrElse Not paths.Select(Function(p) Table.Columns.Contains(p)).All(Function(b) b) Then
@@ -151,14 +153,12 @@ Public Class BelnorexRecordGrid
 				Table.Columns.Add(path, SplitWords(path.Split("."c)(0)))
 			Next
 		End If
-		If fCollection IsNot Nothing Then
-			For Each record In DirectCast(fCollection, IEnumerable).Cast(Of Object).ToList
-				If Not IncludeRecord(record) Then Continue For
-				Dim i = Table.Rows.Add(paths.Select(Function(p) CObj(DisplayText(GetPathValue(record, p)))).ToArray)
-				Table.Rows(i).Tag = record
-				If record Is keep Then Table.CurrentCell = Table.Rows(i).Cells(0)
-			Next
-		End If
+		For Each record In records
+			If Not IncludeRecord(record) Then Continue For
+			Dim i = Table.Rows.Add(paths.Select(Function(p) CObj(DisplayText(GetPathValue(record, p)))).ToArray)
+			Table.Rows(i).Tag = record
+			If record Is keep Then Table.CurrentCell = Table.Rows(i).Cells(0)
+		Next
 		fEmpty.Visible = Table.Rows.Count = 0
 	End Sub
 

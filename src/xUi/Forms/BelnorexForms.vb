@@ -314,10 +314,21 @@ Public Class frmPRITETROFind
 
 	Public ReadOnly Property Server As Object
 
+	''' <summary>Text members take the texts; a sale takes the order number as its site and a link to the
+	''' PRITETRO tool (the quote tool) named in the second box.</summary>
 	Private Sub Link()
 		For Each pair In {Tuple.Create("PRITETROSite", txtSite.Text), Tuple.Create("PRITETROClientLink", txtLink.Text)}
 			Dim p = fRecord?.GetType.GetProperty(pair.Item1)
-			If p IsNot Nothing AndAlso p.CanWrite AndAlso p.PropertyType Is GetType(String) Then p.SetValue(fRecord, pair.Item2, Nothing)
+			If p Is Nothing OrElse Not p.CanWrite Then Continue For
+			If p.PropertyType Is GetType(String) Then
+				p.SetValue(fRecord, pair.Item2, Nothing)
+			ElseIf p.PropertyType Is GetType(Integer) Then
+				p.SetValue(fRecord, CInt(Val(pair.Item2)), Nothing)
+			ElseIf p.PropertyType Is GetType(PritetroClientLink) Then
+				Dim session = DirectCast(fRecord, BaseObject).Session
+				Dim tool = session.FindObject(Of QuoteTool)(New BinaryOperator("Title", pair.Item2.Trim))
+				If tool IsNot Nothing Then p.SetValue(fRecord, New PritetroClientLink(session) With {.QuoteTool = tool, .QuoteNumber = txtSite.Text.Trim}, Nothing)
+			End If
 		Next
 	End Sub
 End Class
