@@ -510,7 +510,12 @@ Public Class LoginController
                 Dim TempFile As String = Path.GetTempFileName() & ".exe"
                 Using DownloadForm As New frmDownloadFile(DownloadUrl, TempFile)
                     If DownloadForm.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-                        Process.Start(TempFile, "/SILENT")
+                        ' A Catch block's own exception passes the Try's other Catch blocks, so it is handed to Failed here.
+                        Try
+                            Process.Start(TempFile, "/SILENT")
+                        Catch ex As Exception
+                            Failed.Invoke(ex)
+                        End Try
                     Else
                         XtraMessageBox.Show("An error occurred while trying to download the update, please contact your BMS Support", "Update failed")
                     End If

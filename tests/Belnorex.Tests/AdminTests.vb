@@ -194,27 +194,62 @@ Public Class AdminTests
 		Return Function() text
 	End Function
 
+	' Answers the next file dialog of that title with the file path, as a user types it and clicks Open/Save.
+	Private Shared Sub AnswerFileDialog(title As String, path As String)
+		Dim timer As New Timer With {.Interval = 50, .Enabled = True}
+		AddHandler timer.Tick, Sub()
+								   Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = title)
+								   If dialog Is Nothing Then Return
+								   timer.Dispose()
+								   Dim all = Descendants(dialog).ToList()
+								   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+								   all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+							   End Sub
+	End Sub
+
+	Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
+		Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
+	End Function
+
 	Private Shared Sub RaiseMouse(control As Control, handler As String, button As MouseButtons)
 		control.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {New MouseEventArgs(button, If(handler = "OnMouseDoubleClick", 2, 1), 5, 5, 0)})
 	End Sub
 
 	<Fact>
-	Public Sub E8_CallplanProductsAreMarkedObsoleteAndSaved()
+	Public Sub E8_CallplanProductsAreImportedFromTheTemplateAndMarkedObsolete()
 		Dim name = Unique("E8 product")
-		Server.Login()
-		Using s = DataModule.CreateSession()
-			Call New CallPlanProduct(s) With {.Title = name, .PlanName = name}.Save(True, False, False)
-		End Using
+		Dim folder = IO.Path.Combine(Server.Folder, "e8")
+		IO.Directory.CreateDirectory(folder)
 		Using ui As New UiDriver, main = ShowMain()
 			Dim page = OpenArea(Of AdminCallplanProduct)(ui, main, "Callplan Products")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
-			page.grdvAdmin.ActiveFilterString = $"[Title] = '{name}'"
+			AnswerFileDialog("Save import file template", IO.Path.Combine(folder, "template.xlsx"))
+			page.BarButtonItem3.PerformClick()
+			Dim sheet As New DevExpress.Spreadsheet.Workbook()
+			sheet.LoadDocument(IO.Path.Combine(folder, "template.xlsx"))
+			For Each row In {1, 2}
+				sheet.Worksheets(0)(row, 0).Value = "Voice"
+				sheet.Worksheets(0)(row, 2).Value = name & " " & row
+				sheet.Worksheets(0)(row, 4).Value = 24.0
+				sheet.Worksheets(0)(row, 5).Value = 100.0 * row
+			Next
+			sheet.SaveDocument(IO.Path.Combine(folder, "import.xlsx"))
+			Dim plain As New DevExpress.Spreadsheet.Workbook()
+			plain.SaveDocument(IO.Path.Combine(folder, "plain.xlsx"))
+			AnswerFileDialog("Select file to import", IO.Path.Combine(folder, "plain.xlsx"))
+			page.BarButtonItem2.PerformClick()
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Not a valid import sheet"))
+			AnswerFileDialog("Select file to import", IO.Path.Combine(folder, "import.xlsx"))
+			page.BarButtonItem2.PerformClick()
+			page.grdvAdmin.ActiveFilterString = $"[Title] = '{name} 2'"
 			Dim asked = AnswerDialog("Mark all records as obsolete", DialogResult.Yes)
 			page.btnObsoleteVisible.PerformClick()
 			Assert.StartsWith("This will mark all currently listed records as obsolete.", asked())
 			page.btnSave.PerformClick()
 		End Using
-		Assert.True(Stored(Of CallPlanProduct)("Title = ?", name).IsObsolete)
+		Assert.Equal(100D, CDec(Stored(Of CallPlanProduct)("Title = ?", name & " 1").TotalRevenue))
+		Assert.False(Stored(Of CallPlanProduct)("Title = ?", name & " 1").IsObsolete)
+		Assert.True(Stored(Of CallPlanProduct)("Title = ?", name & " 2").IsObsolete)
 	End Sub
 
 	<Fact>
@@ -307,7 +342,7 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub E15_MaintenanceRepricesDealersAndRefusesPasswordResetOnRealData()
+	Public Sub E15_PasswordResetIsRefusedOnNonDemoData()
 		Using ui As New UiDriver, main = ShowMain()
 			main.btnSUMaintenance.PerformClick()
 			Dim form = Program.OpenForms.OfType(Of frmMaintenance).Single()

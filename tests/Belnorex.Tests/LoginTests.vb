@@ -64,6 +64,11 @@ Public Class LoginTests
 
 	<Fact>
 	Public Sub A4_AnUnregisteredComputerRegistersThenLogsIn()
+		Server.Login()
+		Using session = Data.DataModule.CreateSession()
+			session.GetSetting().AutoAuthoriseClientHardware = True
+			session.CommitChanges()
+		End Using
 		Server.ForgetComputers()
 		Using ui As New UiDriver, form = StartForm(ui)
 			TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)

@@ -343,37 +343,52 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub A3_ANewerServerVersionOffersTheUpdateAndDownloadsIt()
 		Dim folder = Path.Combine(Server.Folder, "a3")
-		Dim port = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-		port.Start()
-		Dim httpPort = CType(port.LocalEndpoint, Net.IPEndPoint).Port
-		port.Stop()
+		Dim listeners = Enumerable.Range(0, 3).Select(Function(i) New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)).ToList()
+		listeners.ForEach(Sub(l) l.Start())
+		Dim ports = listeners.Select(Function(l) CType(l.LocalEndpoint, Net.IPEndPoint).Port).ToList()
+		listeners.ForEach(Sub(l) l.Stop())
+		Dim httpPort = ports(0)
 		Directory.CreateDirectory(Path.Combine(folder, "data", "updates"))
-		File.WriteAllText(Path.Combine(folder, "data", "updates", "BmsSetup.exe"), "not a program")
-		Call New XElement("BmsServerSettings", New XElement("HttpPort", httpPort), New XElement("SettingsPort", httpPort + 1), New XElement("LiteHttpPort", httpPort + 2),
+		File.WriteAllText(Path.Combine(folder, "data", "updates", "BmsSetup.exe"), "not a program " & httpPort)
+		Call New XElement("BmsServerSettings", New XElement("HttpPort", httpPort), New XElement("SettingsPort", ports(1)), New XElement("LiteHttpPort", ports(2)),
 			New XElement("DataFolder", Path.Combine(folder, "data")), New XElement("ExpectedClientVersion", "99.1.0.0")).Save(Path.Combine(folder, "server.xml"))
 		Dim exe = Path.Combine(Path.GetDirectoryName(GetType(BmsServerFixture).Assembly.Location), "..", "..", "..", "..", "stubs", "BmsServer", "bin", "Debug", "BmsServer.exe")
 		Using other = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" --settings ""{Path.Combine(folder, "server.xml")}""") With {.UseShellExecute = False})
 			Try
-				Program.LocalRemoteHost = New Core.Setting.MemoryRemoteSiteSetting With {.Title = "A3", .DbCode = "A3", .Http = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = httpPort},
-					.LiteHttp = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = httpPort + 2}}
+				Dim site = New Core.Setting.MemoryRemoteSiteSetting With {.Title = "A3", .DbCode = "A3", .Http = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = httpPort},
+					.LiteHttp = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = ports(2)}}
 				Using ui As New UiDriver, form = StartForm(ui)
+					Assert.True(ui.WaitFor(Function() PortOpen(httpPort)))
 					ui.Answer = Function(text) DialogResult.No
+					Program.LocalRemoteHost = site
 					TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
 					Assert.True(ui.WaitFor(Function() form.IsCancelled), String.Join(" | ", ui.Messages))
 					Assert.StartsWith("New version (99.1", ui.Messages.Single())
 				End Using
-				Using ui As New UiDriver, form = StartForm(ui), download = New WhenShown(Of xUi.frmDownloadFile)(Sub(f) Assert.EndsWith("/updates/BmsSetup.exe", f.Controls(0).Text))
+				Using ui As New UiDriver, form = StartForm(ui)
+					Program.LocalRemoteHost = site
 					TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
-					Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1), String.Join(" | ", ui.Messages))
-					download.Check()
-					Assert.False(form.IsConnected)
+					' The downloaded installer is no program here: starting it fails, and the login ends.
+					Assert.True(ui.WaitFor(Function() form.IsCancelled), String.Join(" | ", ui.Messages))
+					Assert.StartsWith("Cannot connect to BMS Server", ui.Messages(1))
+					Assert.Contains(Directory.GetFiles(Path.GetTempPath(), "*.tmp.exe"), Function(f) New FileInfo(f).Length < 100 AndAlso File.ReadAllText(f) = "not a program " & httpPort)
 				End Using
 			Finally
 				Program.LocalRemoteHost = Nothing
-				other.Kill()
+				If Not other.HasExited Then other.Kill()
 			End Try
 		End Using
 	End Sub
+
+	Private Shared Function PortOpen(port As Integer) As Boolean
+		Try
+			Using c As New Net.Sockets.TcpClient("127.0.0.1", port)
+				Return True
+			End Using
+		Catch ex As Net.Sockets.SocketException
+			Return False
+		End Try
+	End Function
 
 	' Picks the row of the record with the given ID in a search dialog and presses OK.
 	Private Shared Sub PickRow(f As frmSelectRecord, id As Integer)
@@ -545,6 +560,7 @@ Public Class MainWindowTests
 				CloseMain(ui, main)
 			End Using
 		Finally
+			Server.Login()
 			Using s = DataModule.CreateSession()
 				Dim me1 = s.GetObjectByKey(Of User)(Server.UserId)
 				me1.Dealer = If(previous.HasValue, s.GetObjectByKey(Of Dealer)(previous.Value), Nothing)

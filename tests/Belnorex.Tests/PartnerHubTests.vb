@@ -56,7 +56,7 @@ Public Class PartnerHubTests
 
 	' Clicks the widget's entry in the hub's accordion and waits for its loaded widget.
 	Private Shared Function AddWidget(Of T As UserPortalBaseWidget)(ui As UiDriver, hub As frmUserPortal, caption As String) As T
-		Click(hub.AccordionControl1.Controls.OfType(Of Label)().Single(Function(l) l.Text = caption))
+		Click(hub.AccordionControl1.Controls.OfType(Of Label)().First(Function(l) l.Text = caption))
 		Dim w As T = Nothing
 		Assert.True(ui.WaitFor(Function()
 								   w = hub.viewUser.Documents.Select(Function(d) TryCast(d.Control, T)).FirstOrDefault(Function(c) c IsNot Nothing)
@@ -109,6 +109,34 @@ Public Class PartnerHubTests
 			Assert.Equal(board, hub.viewUser.Documents.Select(Function(d) d.ControlTypeName).ToList())
 			hub.Close()
 			ui.WaitFor(Function() hub.IsDisposed)
+		End Using
+	End Sub
+
+	<Fact>
+	Public Sub H1_AnAnnouncementOpensInTheHubsViewerAndIsMarkedRead()
+		Using ui As New UiDriver, main = ShowMain(Server, ui)
+			Dim title = "H1 news " & Guid.NewGuid().ToString("N")
+			Dim id As Integer
+			Using uow = DataModule.CreateSession()
+				Dim news As New Announcement(uow) With {.Title = title, .AnnouncedOn = Date.Now.AddYears(1), .Content = "{\rtf1 Hello}"}
+				uow.CommitChanges()
+				id = news.ID
+			End Using
+			Dim hub = OpenHub(ui, main)
+			Dim w = AddWidget(Of UserPortalAnnouncementWidget)(ui, hub, "Announcements")
+			Dim list = w.Controls.OfType(Of ListBox)().Single()
+			Assert.True(ui.WaitFor(Function() list.Items.Count > 0))
+			list.SelectedIndex = 0
+			GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(list, {EventArgs.Empty})
+			Dim viewer As UserPortalAnnouncementDetailedWidget = Nothing
+			Assert.True(ui.WaitFor(Function()
+									   viewer = LoginTests.Find(Of UserPortalAnnouncementDetailedWidget)(hub)
+									   Return viewer IsNot Nothing AndAlso viewer.lblTitle.Text = title
+								   End Function))
+			Assert.True(w.WidgetDocument.IsMaximized)
+			Using session = DataModule.CreateSession()
+				Assert.Equal(1, New XPCollection(Of AnnouncementRead)(session, CriteriaOperator.Parse("AnnouncementId = ? And UserId = ?", id, Server.UserId)).Count)
+			End Using
 		End Using
 	End Sub
 

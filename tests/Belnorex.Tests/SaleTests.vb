@@ -388,7 +388,7 @@ Public Class SaleTests
 			Assert.Equal(1, form.Sale.SupplierCommissionPayments.Count)
 		End Using
 		Using uow = DataModule.CreateSession()
-			Dim payments = New XPCollection(Of SupplierCommissionPayment)(uow).Where(Function(p) p.ProductDescription.EndsWith(s.Name)).ToList
+			Dim payments = New XPCollection(Of SupplierCommissionPayment)(uow).Where(Function(p) If(p.ProductDescription, "").EndsWith(s.Name)).ToList
 			Assert.Equal(1, payments.Where(Function(p) p.Sale.ID = other).Count)
 			Assert.Equal(SupplierCommissionPayment.PaymentStatusEnum.Held, payments.Single(Function(p) p.Sale.ID = id).Status)
 		End Using

@@ -319,6 +319,15 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(UniqueID), fUniqueID, value)
 			End Set
 		End Property
+		Private fVendorServiceCommission As VendorServiceCommission
+		Public Property VendorServiceCommission As VendorServiceCommission
+			Get
+				Return fVendorServiceCommission
+			End Get
+			Set(value As VendorServiceCommission)
+				SetPropertyValue(NameOf(VendorServiceCommission), fVendorServiceCommission, value)
+			End Set
+		End Property
 		Private fVendorComments As String
 		Public Property VendorComments As String
 			Get

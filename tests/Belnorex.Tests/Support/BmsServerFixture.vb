@@ -78,6 +78,15 @@ Public Class BmsServerFixture
 	' Registers this computer for the user (the server authorises it at once).
 	Public Sub RegisterComputer()
 		Call New BmsClient(Site()).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", UserName, Password, 0)
+		' Authorised as an administrator does on the user hardware page, should a test's settings
+		' hold new computers back.
+		Using db As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(Folder, "data", "bms.sqlite"))
+			db.Open()
+			Using command = db.CreateCommand()
+				command.CommandText = "UPDATE tblUserHardware SET IsAuthorised = 1 WHERE IFNULL(IsAccessDenied, 0) = 0"
+				command.ExecuteNonQuery()
+			End Using
+		End Using
 	End Sub
 
 	' Logs in as the program does after the login page.

@@ -10,6 +10,7 @@ Public Module GridDriver
 		Application.DoEvents()
 		Dim presenter = AllControls(view.GridControl).OfType(Of DataGridView).First()
 		Dim cell = presenter.CurrentCell
+		presenter.FirstDisplayedScrollingRowIndex = cell.RowIndex
 		Dim rect = presenter.GetCellDisplayRectangle(cell.ColumnIndex, cell.RowIndex, False)
 		Dim menu As DXPopupMenu = Nothing
 		Dim grab As PopupMenuShowingEventHandler = Sub(s, e)
@@ -31,6 +32,7 @@ Public Module GridDriver
 		view.FocusedRowHandle = rowHandle
 		Application.DoEvents()
 		Dim presenter = AllControls(view.GridControl).OfType(Of DataGridView).First()
+		presenter.FirstDisplayedScrollingRowIndex = presenter.CurrentCell.RowIndex
 		Dim rect = presenter.GetCellDisplayRectangle(presenter.CurrentCell.ColumnIndex, presenter.CurrentCell.RowIndex, False)
 		GetType(Control).GetMethod("OnMouseDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter,
 			{New MouseEventArgs(MouseButtons.Left, 2, rect.X + 2, rect.Y + 2, 0)})

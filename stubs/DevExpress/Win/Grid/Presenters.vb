@@ -387,6 +387,9 @@ Namespace DevExpress.XtraGrid.Internal
 				fView.ToggleGroup(HandleAt(ht.RowIndex))
 				Return
 			End If
+			' the second click of a double-click reaches RowCellClick with Clicks = 2, as in DevExpress
+			Dim c = ColumnAt(ht.ColumnIndex)
+			If ht.RowIndex >= 0 AndAlso c IsNot Nothing Then fView.RaiseRowCellClick(New RowCellClickEventArgs(e, HandleAt(ht.RowIndex), c, fView.GetRowCellValue(HandleAt(ht.RowIndex), c)))
 			fView.RaiseDoubleClick(e)
 			If fView.GridControl IsNot Nothing Then
 				fView.GridControl.RaiseControlDoubleClick(e)
