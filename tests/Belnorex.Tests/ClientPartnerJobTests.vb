@@ -217,7 +217,7 @@ Public Class ClientPartnerJobTests
 	End Sub
 
 
-	<Fact(Skip:="frmMergeClient stays at 'Preparing...' under Mono: its Shown handler's merge never starts (see the D19 note)")>
+	<Fact>
 	Public Sub D19_MergeMovesTheJobsAndDeletesTheClient()
 		Dim sourceId, targetId, jobId As Integer
 		Dim targetName = Unique("Target")

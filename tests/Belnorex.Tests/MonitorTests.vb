@@ -143,16 +143,17 @@ Public Class MonitorTests
 		Assert.Null(bands(1).EffectiveTill)
 	End Sub
 
-	<Fact(Skip:="frmMergeClient stays at 'Preparing...' under Mono: its Shown handler's merge never starts")>
+	<Fact>
 	Public Sub C3_MergeMovesTheSalesAndDeletesTheClient()
 		Dim name = Unique("Merge From")
 		Dim sale = NewSale(name)
 		Dim source = Load(Of Sale)(sale).Client.ID
-		Dim target = Make(Of Entity)(Sub(c) c.TradingName = Unique("Merge To"))
+		Dim targetName = Unique("Merge To")
+		Dim target = Make(Of Entity)(Sub(c) c.TradingName = targetName)
 		Using ui As New UiDriver, main = ShowMain(ui)
 			Dim form = Open(Of frmClientMonitor)(ui, main.mnuClientMonitor)
 			OnDialog("Select", Sub(f)
-								   CType(f, frmSelectRecord).SearchText = CStr(target)
+								   CType(f, frmSelectRecord).SearchText = targetName
 								   CType(f, frmSelectRecord).RunSearch()
 								   ClickOK(f)
 							   End Sub)

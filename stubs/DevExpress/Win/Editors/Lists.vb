@@ -127,6 +127,16 @@ Namespace DevExpress.XtraEditors
 		Public Sub New()
 			IntegralHeight = False
 		End Sub
+		' A list that allows no selection can still be bound (WinForms would select its first row).
+		Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
+			If SelectionMode <> SelectionMode.None Then
+				MyBase.OnDataSourceChanged(e)
+				Return
+			End If
+			SelectionMode = SelectionMode.One
+			MyBase.OnDataSourceChanged(e)
+			SelectionMode = SelectionMode.None
+		End Sub
 		Public ReadOnly Property Appearance As New AppearanceObject
 		Public ReadOnly Property ContextButtonOptions As New ContextButtonOptions
 		Public ReadOnly Property Templates As New List(Of TableLayout.ItemTemplateBase)
