@@ -48,14 +48,7 @@ Namespace xUi
 		''' <summary>"ReminderDue" becomes "Reminder Due"; a path keeps its last part.</summary>
 		Public Function SplitWords(name As String) As String
 			If String.IsNullOrEmpty(name) Then Return ""
-			name = name.Substring(name.LastIndexOf("."c) + 1).Replace("_", " ")
-			Dim sb As New System.Text.StringBuilder
-			For i = 0 To name.Length - 1
-				Dim c = name(i)
-				If i > 0 AndAlso Char.IsUpper(c) AndAlso (Char.IsLower(name(i - 1)) OrElse (i + 1 < name.Length AndAlso Char.IsLower(name(i + 1)) AndAlso Char.IsUpper(name(i - 1)))) Then sb.Append(" "c)
-				sb.Append(c)
-			Next
-			Return sb.ToString.Replace("  ", " ")
+			Return Extensions.DateExtensionModule.SplitPascalCaseString(name.Substring(name.LastIndexOf("."c) + 1).Replace("_", " ")).Replace("  ", " ")
 		End Function
 
 		''' <summary>Value at a dotted property path ("Sale.Client.TradingName"); Nothing when a link is empty.</summary>
