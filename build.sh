@@ -9,16 +9,31 @@ done
 if [ "${1:-}" = "test" ]; then
 	runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 	out=tests/Belnorex.Tests/bin/Debug
-	export MONO_IOMAP=all
+	export MONO_IOMAP=all MONO_DEBUG=no-gdb-backtrace
+	passed=0; failed=0; skipped=0; rc=0
 	set +e
-	xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$out/Belnorex.Tests.dll" -noappdomain -xml "$out/results.xml" | tee "$out/results.txt"
-	rc=${PIPESTATUS[0]}
-	set -e
-	line=$(grep -E "Total: [0-9]+" "$out/results.txt" | tail -n 1)
-	total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
-	failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
-	errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
-	skipped=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
-	echo "$((total - failed - skipped)) passed, $((failed + errors)) failed, $skipped skipped"
+	# One process a test class, so that a crash of Mono's native drawing library (libgdiplus) ends
+	# one class's run, not all; a class whose process ends without its summary runs once more.
+	for class in $(grep -ho "^Public Class [A-Za-z]*Tests" tests/Belnorex.Tests/*.vb | awk '{print $3}'); do
+		for attempt in 1 2; do
+			timeout -k 20 900 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$out/Belnorex.Tests.dll" -noappdomain \
+				-class "Belnorex.Tests.$class" -xml "$out/$class.xml" </dev/null >"$out/$class.txt" 2>&1
+			code=$?
+			# Test servers of a process that crashed are left behind.
+			pkill -f "BmsServer.exe --settings .*bmstest-"
+			cat "$out/$class.txt"
+			line=$(grep -E "Total: [0-9]+" "$out/$class.txt" | tail -n 1)
+			[ -n "$line" ] && break
+			echo "$class: the test process ended with code $code before its summary (attempt $attempt)"
+		done
+		if [ -z "$line" ]; then failed=$((failed + 1)); rc=1; continue; fi
+		total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
+		f=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
+		e=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
+		sk=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
+		passed=$((passed + total - f - sk)); failed=$((failed + f + e)); skipped=$((skipped + sk))
+		[ "$code" -ne 0 ] && rc=1
+	done
+	echo "$passed passed, $failed failed, $skipped skipped"
 	exit $rc
 fi

@@ -583,7 +583,7 @@ Namespace DevExpress.XtraEditors
 
 		Private Sub PaintHeader(sender As Object, e As PaintEventArgs)
 			e.Graphics.Clear(If(AppearanceCaption.BackColor.IsEmpty, SystemColors.ControlLight, AppearanceCaption.BackColor))
-			TextRenderer.DrawText(e.Graphics, Text, If(AppearanceCaption.Options.UseFont, AppearanceCaption.Font, New Font(Font, FontStyle.Bold)),
+			TextRenderer.DrawText(e.Graphics, Text, If(AppearanceCaption.Options.UseFont, AppearanceCaption.Font, BoldFonts.Bold(Font)),
 				New Rectangle(4, 0, fHeader.Width - 8, fHeader.Height), If(AppearanceCaption.ForeColor.IsEmpty, ForeColor, AppearanceCaption.ForeColor),
 				TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.EndEllipsis)
 		End Sub

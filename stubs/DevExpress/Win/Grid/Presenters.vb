@@ -230,7 +230,7 @@ Namespace DevExpress.XtraGrid.Internal
 			Dim h = HandleAt(e.RowIndex)
 			If h < 0 Then
 				e.CellStyle.BackColor = SystemColors.Control
-				e.CellStyle.Font = New Font(Font, FontStyle.Bold)
+				e.CellStyle.Font = BoldFonts.Bold(Font)
 				Return
 			End If
 			Dim c = ColumnAt(e.ColumnIndex)
@@ -262,7 +262,7 @@ Namespace DevExpress.XtraGrid.Internal
 					Dim g = fView.GetGroup(h)
 					Dim r = GetRowDisplayRectangle(e.RowIndex, False)
 					Dim text = If(fView.GetRowExpanded(h), "- ", "+ ") & fView.GetGroupRowText(h)
-					TextRenderer.DrawText(e.Graphics, text, New Font(Font, FontStyle.Bold), New Rectangle(e.CellBounds.X + g.Level * 12, r.Y, r.Right - e.CellBounds.X, r.Height), ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+					TextRenderer.DrawText(e.Graphics, text, BoldFonts.Bold(Font), New Rectangle(e.CellBounds.X + g.Level * 12, r.Y, r.Right - e.CellBounds.X, r.Height), ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
 				End If
 				e.Handled = True
 				Return

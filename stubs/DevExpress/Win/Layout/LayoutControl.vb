@@ -435,7 +435,7 @@ Namespace DevExpress.XtraLayout
 						e.Graphics.DrawImage(img, x, capRect.Y + (capRect.Height - img.Height) \ 2)
 						x += img.Width + 4
 					End If
-					Dim f = If(g.AppearanceGroup.Options.UseFont, g.AppearanceGroup.Font, New Font(Font, FontStyle.Bold))
+					Dim f = If(g.AppearanceGroup.Options.UseFont, g.AppearanceGroup.Font, BoldFonts.Bold(Font))
 					TextRenderer.DrawText(e.Graphics, HtmlText.Strip(g.Text), f, New Rectangle(x, capRect.Y, capRect.Right - x, capRect.Height),
 						If(g.AppearanceGroup.ForeColor.IsEmpty, ForeColor, g.AppearanceGroup.ForeColor), TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
 				End If

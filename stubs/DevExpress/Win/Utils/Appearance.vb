@@ -200,4 +200,19 @@ Namespace DevExpress.Utils
 	Partial Public Class AppearanceDefault
 		Inherits AppearanceObject
 	End Class
+	' One bold copy of each font that painting asks for, rather than a new font at every paint.
+	Friend Module BoldFonts
+		Private ReadOnly Cache As New Dictionary(Of String, Font)
+		Friend Function Bold(f As Font) As Font
+			Dim key = f.Name & "|" & f.Size & "|" & f.Unit & "|" & f.Style
+			SyncLock Cache
+				Dim b As Font = Nothing
+				If Not Cache.TryGetValue(key, b) Then
+					b = New Font(f, f.Style Or FontStyle.Bold)
+					Cache(key) = b
+				End If
+				Return b
+			End SyncLock
+		End Function
+	End Module
 End Namespace
