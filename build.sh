@@ -16,7 +16,7 @@ if [ "${1:-}" = "test" ]; then
 	# one class's run, not all; a class whose process ends without its summary runs once more.
 	for class in $(grep -ho "^Public Class [A-Za-z]*Tests" tests/Belnorex.Tests/*.vb | awk '{print $3}'); do
 		for attempt in 1 2; do
-			timeout -k 20 900 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" "$out/Belnorex.Tests.dll" -noappdomain \
+			xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 20 900 mono "$runner" "$out/Belnorex.Tests.dll" -noappdomain \
 				-class "Belnorex.Tests.$class" -xml "$out/$class.xml" </dev/null >"$out/$class.txt" 2>&1
 			code=$?
 			# Test servers of a process that crashed are left behind.
