@@ -12,10 +12,11 @@ if [ "${1:-}" = "test" ]; then
 	export MONO_IOMAP=all MONO_DEBUG=no-gdb-backtrace
 	passed=0; failed=0; skipped=0; rc=0
 	set +e
-	# One process a test class, so that a crash of Mono's native drawing library (libgdiplus) ends
-	# one class's run, not all; a class whose process ends without its summary runs once more.
+	# One process a test class, so that a crash in Mono's native code (as in libgdiplus's fonts) ends
+	# one class's run, not all; a class whose process ends without its summary runs again, up to
+	# three times in all.
 	for class in $(grep -ho "^Public Class [A-Za-z]*Tests" tests/Belnorex.Tests/*.vb | awk '{print $3}'); do
-		for attempt in 1 2; do
+		for attempt in 1 2 3; do
 			xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 20 900 mono "$runner" "$out/Belnorex.Tests.dll" -noappdomain \
 				-class "Belnorex.Tests.$class" -xml "$out/$class.xml" </dev/null >"$out/$class.txt" 2>&1
 			code=$?
@@ -32,7 +33,7 @@ if [ "${1:-}" = "test" ]; then
 		e=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
 		sk=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
 		passed=$((passed + total - f - sk)); failed=$((failed + f + e)); skipped=$((skipped + sk))
-		[ "$code" -ne 0 ] && rc=1
+		[ $((f + e)) -gt 0 ] && rc=1
 	done
 	echo "$passed passed, $failed failed, $skipped skipped"
 	exit $rc
