@@ -13,23 +13,6 @@ Public Class AdminTests
 		Me.Server = server
 	End Sub
 
-	' Logs in and shows frmMain as Program.RunBMS does.
-	Private Function ShowMain() As frmMain
-		Server.Login()
-		Program.OpenArgs = New String() {}
-		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
-		Program.SetCurrentServerSetting(Server.Site())
-		Program.OpenForms.Clear()
-		xUi.DefaultFormHandler.Handler.RecentItemHandlers.Clear()
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Return Program.MainForm
-	End Function
-
-	Private Shared Function Unique(prefix As String) As String
-		Return prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
-	End Function
-
 	' Reads a record back through a new session, as the program does after a restart.
 	Private Shared Function Stored(Of T As BaseObject)(criteria As String, ParamArray values() As Object) As T
 		Using s = DataModule.CreateSession()
@@ -57,8 +40,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E1_GenericListRowsAreSavedWhenLeavingTheArea()
-		Dim name = Unique("E1 sector")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E1 sector")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminGeneric)(ui, main, "Sector")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.grdvAdmin.AddNewRow()
@@ -72,13 +55,13 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E2_MobilePlanIsSavedWithItsCategoryAndCancelDropsAnother()
-		Dim category = Unique("E2 category")
+		Dim category = UiDriver.Unique("E2 category")
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Call New MobileContractCategory(s) With {.Title = category}.Save(True, False, False)
 		End Using
-		Dim name = Unique("E2 plan")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E2 plan")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminMobilePlan)(ui, main, "Plans")
 			AddAndSave(page, Sub()
 								 page.txtName.EditValue = name
@@ -100,8 +83,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E4_SaleCategoryIsSavedWithItsFlags()
-		Dim name = Unique("E4 category")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E4 category")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminSaleCategory)(ui, main, "Category", "Sale")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name
@@ -113,13 +96,13 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E5_EngagementTypeIsSavedWithItsSaleCategories()
-		Dim category = Unique("E5 category")
+		Dim category = UiDriver.Unique("E5 category")
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Call New SaleCategory(s) With {.Title = category}.Save(True, False, False)
 		End Using
-		Dim name = Unique("E5 type")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E5 type")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminSaleEngagementType)(ui, main, "Engagement Type")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name
@@ -134,8 +117,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E6_FeeCategoryIsSavedFromTheNewRow()
-		Dim name = Unique("E6 fee")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E6 fee")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminFeeCategory)(ui, main, "Fee Category")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.BarButtonItem1.PerformClick()
@@ -148,8 +131,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E12_P2PTermsVersionIsSaved()
-		Dim version = Unique("E12 v")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim version = UiDriver.Unique("E12 v")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminP2P)(ui, main, "P2P Terms")
 			AddAndSave(page, Sub()
 								 page.txtVersion.EditValue = version
@@ -161,8 +144,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E13_SettingsAreSavedAndTheLookupUpdateNeedsAQuoteTool()
-		Dim folder = Unique("E13 import")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim folder = UiDriver.Unique("E13 import")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminBmsSettings)(ui, main, "Settings")
 			page.txtImport.EditValue = folder
 			page.btnSave.PerformClick()
@@ -201,15 +184,11 @@ Public Class AdminTests
 								   Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = title)
 								   If dialog Is Nothing Then Return
 								   timer.Dispose()
-								   Dim all = Descendants(dialog).ToList()
+								   Dim all = AllControls(dialog).ToList()
 								   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
 								   all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
 							   End Sub
 	End Sub
-
-	Private Shared Function Descendants(c As Control) As IEnumerable(Of Control)
-		Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Descendants(x)))
-	End Function
 
 	Private Shared Sub RaiseMouse(control As Control, handler As String, button As MouseButtons)
 		control.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {New MouseEventArgs(button, If(handler = "OnMouseDoubleClick", 2, 1), 5, 5, 0)})
@@ -217,10 +196,10 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E8_CallplanProductsAreImportedFromTheTemplateAndMarkedObsolete()
-		Dim name = Unique("E8 product")
+		Dim name = UiDriver.Unique("E8 product")
 		Dim folder = IO.Path.Combine(Server.Folder, "e8")
 		IO.Directory.CreateDirectory(folder)
-		Using ui As New UiDriver, main = ShowMain()
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminCallplanProduct)(ui, main, "Callplan Products")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			AnswerFileDialog("Save import file template", IO.Path.Combine(folder, "template.xlsx"))
@@ -254,8 +233,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E9_SaleStatusNotificationIsSavedWithItsRecipients()
-		Dim name = Unique("E9 notification")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E9 notification")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminSaleStatusNotification)(ui, main, "Sale Status Notification")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.BarButtonItem1.PerformClick()
@@ -271,8 +250,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E10_TaskTypeValuesAreCheckedAndSavedWithTheTemplate()
-		Dim name = Unique("E10 type")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E10 type")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminTaskTypes)(ui, main, "Task Types")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.BarButtonItem1.PerformClick()
@@ -297,8 +276,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E11_RoleIsSavedWithItsBaseRoleAndDeletedFromItsMenu()
-		Dim name = Unique("E11 role")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E11 role")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of xUi.AdminUserRole)(ui, main, "Roles")
 			Dim super = Stored(Of UserRole)("IsSuperUser = True")
 			AddAndSave(page, Sub()
@@ -318,14 +297,14 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E14_RawAdminShowsReferencesByTextAndSavesEachRow()
-		Dim parent = Unique("E14 parent")
-		Dim child = Unique("E14 child")
+		Dim parent = UiDriver.Unique("E14 parent")
+		Dim child = UiDriver.Unique("E14 child")
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Dim p As New UserRole(s) With {.Title = parent}
 			Call New UserRole(s) With {.Title = child, .BaseRole = p}.Save(True, False, False)
 		End Using
-		Using ui As New UiDriver, main = ShowMain()
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			main.btnSURawAdmin.PerformClick()
 			Dim raw = Program.OpenForms.OfType(Of frmAdministration).Single()
 			raw.liClassNames.SelectedIndex = raw.liClassNames.FindStringExact("UserRole")
@@ -343,7 +322,7 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E15_PasswordResetIsRefusedOnNonDemoData()
-		Using ui As New UiDriver, main = ShowMain()
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			main.btnSUMaintenance.PerformClick()
 			Dim form = Program.OpenForms.OfType(Of frmMaintenance).Single()
 			form.SimpleButton5.PerformClick()
@@ -356,8 +335,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E16_ProductDescriptorIsSavedAndUnsavedChangesKeepTheFormOpen()
-		Dim name = Unique("E16 descriptor")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("E16 descriptor")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			main.btnProductEditor.PerformClick()
 			Dim form = Program.OpenForms.OfType(Of xUi.frmSupplierVendorServiceProductEditor).Single()
 			form.luServiceType.ShowPopup()
@@ -377,8 +356,8 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub Joined_MobileCategoryAndVendorServiceProductAreasOpenFromConfigure()
-		Dim name = Unique("Mobile category")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim name = UiDriver.Unique("Mobile category")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminMobileCategory)(ui, main, "Contract Category")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name
@@ -396,9 +375,9 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E3_QuoteToolsAreSavedAndUploadNeedsASavedTool()
-		Dim link = Unique("E3 link")
-		Dim document = Unique("E3 document")
-		Using ui As New UiDriver, main = ShowMain()
+		Dim link = UiDriver.Unique("E3 link")
+		Dim document = UiDriver.Unique("E3 document")
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminQuotetool)(ui, main, "Quote Tools")
 			page.luTypeFilter.EditValue = QuoteTool.ToolTypeEnum.URL
 			AddAndSave(page, Sub()
@@ -419,18 +398,18 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E7_WorkflowIsSavedWithItsActionAndProcess()
-		Dim category = Unique("E7 category")
+		Dim category = UiDriver.Unique("E7 category")
 		Dim engagementId, statusId As Integer
 		Server.Login()
 		Using s = DataModule.CreateSession()
-			Dim engagement As New SaleEngagementType(s) With {.Title = Unique("E7 engagement")}
+			Dim engagement As New SaleEngagementType(s) With {.Title = UiDriver.Unique("E7 engagement")}
 			engagement.SaleCategories.Add(New SaleCategory(s) With {.Title = category})
-			Dim status As New SaleStatus(s) With {.Title = Unique("E7 status")}
+			Dim status As New SaleStatus(s) With {.Title = UiDriver.Unique("E7 status")}
 			s.CommitChanges()
 			engagementId = engagement.ID
 			statusId = status.ID
 		End Using
-		Using ui As New UiDriver, main = ShowMain()
+		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminSaleWorkflow)(ui, main, "Sale Category Workflow")
 			page.luEngagementFilter.EditValue = engagementId
 			page.lstCategoryFilter.SelectedIndex = 0

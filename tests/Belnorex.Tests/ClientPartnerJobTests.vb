@@ -14,46 +14,9 @@ Public Class ClientPartnerJobTests
 		Me.Server = server
 	End Sub
 
-	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
-	Private Function ShowMain(ui As UiDriver) As frmMain
-		Server.RegisterComputer()
-		CurrentBmsClient = Nothing
-		Program.OpenArgs = New String() {}
-		Program.Startup = New Startup.StartupManager()
-		Using start As New frmStart()
-			start.Show()
-			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
-			Dim page = LoginTests.Find(Of ctlLogin)(start)
-			page.txtServer.EditValue = Server.ServerText
-			page.txtUsername.EditValue = BmsServerFixture.UserName
-			page.txtPassword.EditValue = BmsServerFixture.Password
-			page.btnLogin.PerformClick()
-			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
-		End Using
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
-	' Waits for an MDI child of type T other than those given.
-	Private Shared Function Child(Of T As Form)(ui As UiDriver, main As frmMain, ParamArray except() As Form) As T
-		Dim found As T = Nothing
-		Assert.True(ui.WaitFor(Function()
-								   found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso Not except.Contains(f))
-								   Return found IsNot Nothing
-							   End Function), String.Join(" | ", ui.Messages))
-		ui.WaitFor(Function() False, 1)
-		Return found
-	End Function
-
 	Private Shared Sub ClickBar(manager As DevExpress.XtraBars.BarManager, caption As String)
 		manager.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = caption).PerformClick()
 	End Sub
-
-	Private Shared Function Unique(text As String) As String
-		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
-	End Function
 
 	' Acts once on the next shown window that matches, while the program waits in its modal loop.
 	Private Shared Sub WhenShown(match As Func(Of Form, Boolean), act As Action(Of Form))
@@ -111,7 +74,7 @@ Public Class ClientPartnerJobTests
 
 	Private Shared Function NewDealer() As Integer
 		Using s = DataModule.CreateSession()
-			Dim d As New Dealer(s) With {.Code = Unique("D").Replace(" ", ""), .TradingName = "Dealer"}
+			Dim d As New Dealer(s) With {.Code = UiDriver.Unique("D").Replace(" ", ""), .TradingName = "Dealer"}
 			s.CommitChanges()
 			Return d.ID
 		End Using
@@ -119,10 +82,10 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D14_NewClientFromTheMenuIsSaved()
-		Dim name = Unique("Acme")
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim name = UiDriver.Unique("Acme")
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			main.mnuClientNew.PerformClick()
-			Dim form = Child(Of frmClient)(ui, main)
+			Dim form = ui.Shown(Of frmClient)()
 			form.TradingNameEdit.EditValue = name
 			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
 			form.Contact1FirstNameEdit.EditValue = "Jo"
@@ -140,10 +103,10 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D15_EditedClientIsKeptAndABadEmailIsRefused()
 		Dim id As Integer
-		Using ui As New UiDriver, main = ShowMain(ui)
-			id = NewClient(Unique("Edit"))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
+			id = NewClient(UiDriver.Unique("Edit"))
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
-			Dim form = Child(Of frmClient)(ui, main)
+			Dim form = ui.Shown(Of frmClient)()
 			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
 			form.Contact1EmailEdit.EditValue = "not an address"
 			form.Contact1EmailEdit.ShowBrowser()
@@ -161,11 +124,11 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D16_QuickAddedSiteIsSavedUnderItsParentWithItsAddress()
-		Dim parentName = Unique("Parent")
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim parentName = UiDriver.Unique("Parent")
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim id = NewClient(parentName, "1 George St")
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
-			Dim form = Child(Of frmClient)(ui, main)
+			Dim form = ui.Shown(Of frmClient)()
 			form.tabgroupMain.SelectedTabPage = form.LayoutControlGroup9
 			CType(ButtonOf(form, "quickadd"), Button).PerformClick()
 			Assert.True(ui.WaitFor(Function() form.FlyoutPanel1.Visible), String.Join(" | ", ui.Messages))
@@ -182,9 +145,9 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D17_CreateContactWritesTheClientsVCard()
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(NewClient("Card Co", "5 Pitt St"))
-			Dim form = Child(Of frmClient)(ui, main)
+			Dim form = ui.Shown(Of frmClient)()
 			ClickBar(form.BarManager, "Create Contact")
 			Dim card = IO.File.ReadAllText(IO.Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "vcard", "tempvcard.vcf"))
 			Assert.Contains("BEGIN:VCARD", card)
@@ -198,17 +161,17 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D18_NewSaleNeedsTheSitesAddressThenOpensForTheClient()
 		Dim id As Integer
-		Using ui As New UiDriver, main = ShowMain(ui)
-			id = NewClient(Unique("Buyer"))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
+			id = NewClient(UiDriver.Unique("Buyer"))
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
-			Dim form = Child(Of frmClient)(ui, main)
+			Dim form = ui.Shown(Of frmClient)()
 			ClickBar(form.BarManager, "New")
 			Assert.Contains("Selected Site does not have an address (in Contact Details), please enter an address before proceeding", ui.Messages)
 			form.Client.Street = "9 King St"
 			form.Client.Suburb = "Sydney"
 			form.Client.PostCode = "2000"
 			ClickBar(form.BarManager, "New")
-			Dim sale = Child(Of frmSaleNew)(ui, main)
+			Dim sale = ui.Shown(Of frmSaleNew)()
 			Assert.Equal(id, GetType(frmSaleNew).GetField("ClientForNewSale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sale))
 		End Using
 		Using s = DataModule.CreateSession()
@@ -220,17 +183,17 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D19_MergeMovesTheJobsAndDeletesTheClient()
 		Dim sourceId, targetId, jobId As Integer
-		Dim targetName = Unique("Target")
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim targetName = UiDriver.Unique("Target")
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			main.mnuClientNew.PerformClick()
-			Dim blank = Child(Of frmClient)(ui, main)
+			Dim blank = ui.Shown(Of frmClient)()
 			ClickBar(blank.BarManager, "Merge/Delete Client")
 			Assert.Contains("You cannot delete a new client, please save first", ui.Messages)
-			sourceId = NewClient(Unique("Source"))
+			sourceId = NewClient(UiDriver.Unique("Source"))
 			targetId = NewClient(targetName)
 			jobId = NewJob(sourceId)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(sourceId)
-			Dim form = Child(Of frmClient)(ui, main, blank)
+			Dim form = ui.Shown(Of frmClient)(blank)
 			PickNext(targetName)
 			' The merge window closes itself when done; closed here if it stays open (so the test cannot hang).
 			WhenShown(Function(f) TypeOf f Is frmMergeClient, Sub(f)
@@ -251,13 +214,13 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D20_NewPartnerIsSavedInThePartnerGroup()
-		Dim code = Unique("P").Replace(" ", "")
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim code = UiDriver.Unique("P").Replace(" ", "")
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Using s = DataModule.CreateSession()
 				If s.GetObjectByKey(Of DealerGroup)(51) Is Nothing Then CurrentBmsClient.DataStore.ExecuteNonQuery("INSERT INTO tblDealerGroup (ID, Name) VALUES (51, 'Partners')", Nothing)
 			End Using
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)()
-			Dim form = Child(Of frmDealer)(ui, main)
+			Dim form = ui.Shown(Of frmDealer)()
 			form.CodeEdit.EditValue = code
 			form.TradingNameEdit.EditValue = "Partner " & code
 			ClickBar(form.BarManager, "Save")
@@ -272,13 +235,13 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D21_AddUserFromAPartnerSavesTheUserWithThatPartner()
 		Dim dealerId = NewDealer()
-		Dim login = Unique("u").Replace(" ", "")
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim login = UiDriver.Unique("u").Replace(" ", "")
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
-			Dim partner = Child(Of frmDealer)(ui, main)
+			Dim partner = ui.Shown(Of frmDealer)()
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			partner.btnAddUser.PerformClick()
-			Dim form = Child(Of frmUser)(ui, main)
+			Dim form = ui.Shown(Of frmUser)()
 			form.txtRepName.EditValue = "Sam Field"
 			form.txtuserName.EditValue = login
 			ClickBar(form.BarManager, "Save")
@@ -292,7 +255,7 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D22_PartnersVendorsAreSentToTheirPricingTool()
-		Dim folder = Unique("Tool").Replace(" ", "")
+		Dim folder = UiDriver.Unique("Tool").Replace(" ", "")
 		Dim dealerId = NewDealer()
 		Using s = DataModule.CreateSession()
 			Dim m As New DealerManufacturer(s) With {.Title = "Vendor " & folder, .TBSVendorID = 4711}
@@ -300,9 +263,9 @@ Public Class ClientPartnerJobTests
 			s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Add(New DealerVendor(s) With {.Manufacturer = m})
 			s.CommitChanges()
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
-			Dim form = Child(Of frmDealer)(ui, main)
+			Dim form = ui.Shown(Of frmDealer)()
 			form.TabbedControlGroup1.SelectedTabPage = form.tabVendors
 			form.btnPRITETROUpdate.PerformClick()
 			Assert.Contains("Vendors has been set", ui.Messages)
@@ -316,17 +279,17 @@ Public Class ClientPartnerJobTests
 		Dim usedId = NewDealer()
 		Dim freeId = NewDealer()
 		Using s = DataModule.CreateSession()
-			Dim c = s.GetObjectByKey(Of Entity)(NewClient(Unique("Served")))
+			Dim c = s.GetObjectByKey(Of Entity)(NewClient(UiDriver.Unique("Served")))
 			c.Dealer = s.GetObjectByKey(Of Dealer)(usedId)
 			s.CommitChanges()
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(usedId)
-			Dim used = Child(Of frmDealer)(ui, main)
+			Dim used = ui.Shown(Of frmDealer)()
 			ClickBar(used.BarManager, "Delete Partner")
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("You cannot delete this partner as there are records associated with it") AndAlso m.Contains("1 Clients are allocated to this partner"))
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(freeId)
-			Dim free = Child(Of frmDealer)(ui, main, used)
+			Dim free = ui.Shown(Of frmDealer)(used)
 			ClickBar(free.BarManager, "Delete Partner")
 			Assert.Contains("Are you sure you wish to delete this partner?", ui.Messages)
 		End Using
@@ -338,14 +301,14 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D24_NewJobFromTheMenuIsSavedForTheChosenClient()
-		Dim name = Unique("JobClient")
+		Dim name = UiDriver.Unique("JobClient")
 		Dim clientId As Integer
 		Dim jobId As Integer
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			clientId = NewClient(name)
 			PickNext(name)
 			main.mnuJobNew.PerformClick()
-			Dim form = Child(Of frmJob)(ui, main)
+			Dim form = ui.Shown(Of frmJob)()
 			Assert.Equal("Kim Lee", form.Job.ClientContact)
 			form.txtClientRef.EditValue = "PO-1"
 			ClickBar(form.BarManager, "Save")
@@ -364,10 +327,10 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D25_EditedJobIsKept()
 		Dim jobId As Integer
-		Using ui As New UiDriver, main = ShowMain(ui)
-			jobId = NewJob(NewClient(Unique("Edited")))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
+			jobId = NewJob(NewClient(UiDriver.Unique("Edited")))
 			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
-			Dim form = Child(Of frmJob)(ui, main)
+			Dim form = ui.Shown(Of frmJob)()
 			form.txtClientRef.EditValue = "REF-25"
 			ClickBar(form.BarManager, "Save")
 		End Using
@@ -379,10 +342,10 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D26_ConfirmNeedsHowThenUnconfirmClears()
 		Dim jobId As Integer
-		Using ui As New UiDriver, main = ShowMain(ui)
-			jobId = NewJob(NewClient(Unique("Confirm")))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
+			jobId = NewJob(NewClient(UiDriver.Unique("Confirm")))
 			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
-			Dim form = Child(Of frmJob)(ui, main)
+			Dim form = ui.Shown(Of frmJob)()
 			WhenShown(Function(f) f.Text = "Confirm Job", Sub(f) CType(ButtonOf(f, "OK"), Button).PerformClick())
 			ClickBar(form.BarManager, "Confirm Job")
 			Assert.Null(form.Job.ConfirmedBy)
@@ -409,10 +372,10 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D27_AppointmentIsWrittenForAJobWithAnETA()
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim jobId = NewJob(NewClient("Appointment Co", "3 Bay Rd"))
 			DefaultFormHandler.Handler.OpenDetailForm(Of Job)(jobId)
-			Dim form = Child(Of frmJob)(ui, main)
+			Dim form = ui.Shown(Of frmJob)()
 			ClickBar(form.BarManager, "Create Outlook Appointment")
 			Assert.Contains($"Cannot create an appointment as Job {jobId} does not have a current eta", ui.Messages)
 			form.Job.CurrentETA = New Date(2031, 3, 4, 9, 30, 0)
@@ -432,14 +395,14 @@ Public Class ClientPartnerJobTests
 	Public Sub D28_UserEditsAndAGeneratedPasswordAreSaved()
 		Dim userId As Integer
 		Using s = DataModule.CreateSession()
-			Dim u As New User(s) With {.Username = Unique("edit").Replace(" ", ""), .Fullname = "Old Name", .Password = "old"}
+			Dim u As New User(s) With {.Username = UiDriver.Unique("edit").Replace(" ", ""), .Fullname = "Old Name", .Password = "old"}
 			s.CommitChanges()
 			userId = u.ID
 		End Using
 		Dim shown As String
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of User)(userId)
-			Dim form = Child(Of frmUser)(ui, main)
+			Dim form = ui.Shown(Of frmUser)()
 			form.txtRepName.EditValue = "New Name"
 			form.txtPassword.PerformClick(form.txtPassword.Properties.Buttons(0))
 			shown = CStr(form.txtPassword.EditValue)

@@ -22,19 +22,6 @@ Public Class ImportReportTests
 		ReportModule.InitialiseReportExtensions() ' as the program's startup does after the login
 	End Sub
 
-	' Shows the main window as Program.RunBMS does, for the user logged in (the super user by default).
-	Private Function ShowMain(ui As UiDriver, Optional login As Boolean = True) As frmMain
-		If login Then Server.Login()
-		Program.OpenArgs = New String() {}
-		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
-		DefaultFormHandler.Handler.RecentItemHandlers.Clear()
-		Program.SetCurrentServerSetting(Server.Site())
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
 	' Closes the main window as its user does (its windows close with it and leave Program.OpenForms).
 	Public Sub Dispose() Implements IDisposable.Dispose
 		If Program.MainForm Is Nothing OrElse Program.MainForm.IsDisposed Then Return
@@ -44,19 +31,6 @@ Public Class ImportReportTests
 		End Using
 		Program.MainForm.Dispose()
 	End Sub
-
-	Private Shared Function Shown(Of T As Form)(ui As UiDriver) As T
-		Dim found As T = Nothing
-		Assert.True(ui.WaitFor(Function()
-								   found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
-								   Return found IsNot Nothing
-							   End Function), String.Join(" | ", ui.Messages))
-		Return found
-	End Function
-
-	Private Shared Function Unique(text As String) As String
-		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
-	End Function
 
 	' Zips the sheets' CSV files (ZipFile is reached late-bound: the test project references no compression assembly).
 	Private Sub WriteZip(file As String, ParamArray sheets() As (Name As String, Csv As String))
@@ -79,7 +53,7 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub F1_ClientsOfTheSheetAreSavedWithOneImportId()
-		Dim name = Unique("Imported")
+		Dim name = UiDriver.Unique("Imported")
 		Dim file = Path.Combine(Folder, "clients.xlsx")
 		Dim book As New DevExpress.Spreadsheet.Workbook()
 		book.Worksheets(0).Name = "Wrong"
@@ -88,9 +62,9 @@ Public Class ImportReportTests
 			New Object() {name & " B", "0299990002", 12.0}, New Object() {Nothing, "0299990003", 1.0}})
 		book.SaveDocument(file)
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.mnuImportClient.PerformClick()
-			Dim form = Shown(Of frmClientImport)(ui)
+			Dim form = ui.Shown(Of frmClientImport)()
 			Using New FileChooser(file)
 				form.ButtonEdit1.PerformClick(form.ButtonEdit1.Properties.Buttons(0))
 			End Using
@@ -121,7 +95,7 @@ Public Class ImportReportTests
 
 	Private Function NewSupplier(ParamArray codes() As String) As Integer
 		Using s = DataModule.CreateSession()
-			Dim supplier As New Supplier(s) With {.Company = Unique("Carrier")}
+			Dim supplier As New Supplier(s) With {.Company = UiDriver.Unique("Carrier")}
 			For Each code In codes
 				Dim product As New VendorServiceProduct(s) With {.Supplier = supplier, .ProductCode = code, .ProductType = "BASE_REM", .Title = code & " (old)"}
 			Next
@@ -131,7 +105,7 @@ Public Class ImportReportTests
 	End Function
 
 	Private Function NewPackage() As String
-		Dim zip = Path.Combine(Folder, Unique("Carrier_OIC").Replace(" ", "_") & ".zip")
+		Dim zip = Path.Combine(Folder, UiDriver.Unique("Carrier_OIC").Replace(" ", "_") & ".zip")
 		WriteZip(zip, ("BASE_REM.csv", "Product Code,Description,Commission Code,Term,Base Commission,Sale Commission,Obsolete" & vbLf &
 					   "P1,Plan one,C1,24,""$1,200.50"",900,N" & vbLf & "P2,Plan two,C2,36,300,,N" & vbLf & ",No code,C3,12,10,10,N" & vbLf),
 					  ("REBATES.csv", "Product Code,Description,Base Commission" & vbLf & "R1,Volume rebate,50" & vbLf))
@@ -157,7 +131,7 @@ Public Class ImportReportTests
 				log = CType(f.gcLog.DataSource, IList)
 				f.Close()
 			End Sub)
-			FileChooser.Descendants(form).OfType(Of Button).First(Function(b) b.Text = "Import Telstra Commission Data").PerformClick()
+			AllControls(form).OfType(Of Button).First(Function(b) b.Text = "Import Telstra Commission Data").PerformClick()
 			importer.Check()
 		End Using
 		ui.Answer = Function(text) DialogResult.No
@@ -173,7 +147,7 @@ Public Class ImportReportTests
 	Public Sub F2_CommissionPackageUpdatesTheSuppliersProducts()
 		Dim supplierId As Integer
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			supplierId = NewSupplier("OLD1", "P1")
 			Dim log = ImportPackage(ui, supplierId, NewPackage())
 			Assert.Equal("The line has no product code.", log.Single(Function(l) l.ErrorDescription IsNot Nothing).ErrorDescription)
@@ -194,7 +168,7 @@ Public Class ImportReportTests
 	Public Sub F2_SkipStartDateAndSheetsLimitTheImport()
 		Dim supplierId As Integer
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			supplierId = NewSupplier("P1")
 			ImportPackage(ui, supplierId, NewPackage(), Sub(f)
 															 f.txtSkip.EditValue = 1
@@ -214,9 +188,9 @@ Public Class ImportReportTests
 	' Accounts > Supplier Commission Invoices > Import Invoice, on the file, processed locally (the default).
 	Private Function ImportInvoice(ui As UiDriver, main As frmMain, csv As String) As frmInvoiceImporter
 		main.btnSupplierCommissionInvoiceMonitor.PerformClick()
-		Dim monitor = Shown(Of frmSupplierCommissionInvoiceMonitor)(ui)
+		Dim monitor = ui.Shown(Of frmSupplierCommissionInvoiceMonitor)()
 		monitor.BarManagerBase.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = "Import Invoice").PerformClick()
-		Dim form = Shown(Of frmInvoiceImporter)(ui)
+		Dim form = ui.Shown(Of frmInvoiceImporter)()
 		Assert.False(form.btnStart.Enabled)
 		Using New FileChooser(csv)
 			form.ButtonEdit1.PerformClick(form.ButtonEdit1.Properties.Buttons(0))
@@ -232,11 +206,11 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub F3_AFileWithoutInvoiceNumberIsReportedAndImportsNothing()
-		Dim customer = Unique("Nameless")
-		Dim csv = Path.Combine(Folder, Unique("CCB-COMM").Replace(" ", "-") & ".csv")
+		Dim customer = UiDriver.Unique("Nameless")
+		Dim csv = Path.Combine(Folder, UiDriver.Unique("CCB-COMM").Replace(" ", "-") & ".csv")
 		File.WriteAllText(csv, "Service Identifier,Customer Name,Commission Amount" & vbLf & $"0411,{customer},10" & vbLf)
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim form = ImportInvoice(ui, main, csv)
 			Assert.Equal("The file holds no invoice number.", form.lblError.Text)
 			Assert.Equal(DevExpress.XtraLayout.Utils.LayoutVisibility.Always, form.lciError.Visibility)
@@ -250,14 +224,14 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub F3_InvoiceImportSavesItsPaymentsAndFile()
-		Dim number = Unique("INV").Replace(" ", "-")
-		Dim service = Unique("0400").Replace(" ", "")
+		Dim number = UiDriver.Unique("INV").Replace(" ", "-")
+		Dim service = UiDriver.Unique("0400").Replace(" ", "")
 		Dim csv = Path.Combine(Folder, "CCB-COMM-" & number & ".csv")
 		File.WriteAllText(csv, "Invoice Number,Service Identifier,Order Number,Order Line Number,Part Number,Customer Name,Product Description,Quantity,Base Amount,Commission Amount,Provision Date" & vbLf &
 			$"{number},{service},ORD1,1,PN1,Acme,Mobile plan,1,100,40.25,03/02/2024" & vbLf & $"{number},,ORD2,1,PN2,Bolt,Fixed line,2,80,19.75,04/02/2024" & vbLf)
 		Dim saleId As Integer
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
 				Dim sale As New Sale(s)
 				Dim vs As New VendorService(s) With {.Sale = sale, .ServiceNumber = service}
@@ -287,7 +261,7 @@ Public Class ImportReportTests
 	<Fact>
 	Public Sub F4_AMissingKiaImporterIsReported()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.btnKiaImporter.PerformClick()
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
 			Assert.StartsWith("KiaImporter isn't available", ui.Messages.Single())
@@ -296,11 +270,11 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub G3_TheDesignedReportIsSaved()
-		Dim title = Unique("Suppliers")
+		Dim title = UiDriver.Unique("Suppliers")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.mnuEditReport.PerformClick()
-			Using designer = Shown(Of frmReportDesigner)(ui)
+			Using designer = ui.Shown(Of frmReportDesigner)()
 				designer.txtTitle.Text = title
 				designer.cboType.SelectedItem = GetType(Supplier)
 				designer.txtFilter.Text = "Company = "
@@ -338,9 +312,9 @@ Public Class ImportReportTests
 	<Fact>
 	Public Sub G2_RefreshListsAReportSavedMeanwhile()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Assert.True(ui.WaitFor(Function() ReportItem(main, "Refresh Report Listing") IsNot Nothing))
-			Dim title = Unique("Later report")
+			Dim title = UiDriver.Unique("Later report")
 			SaveReport(title, "Nobody")
 			Assert.Null(ReportItem(main, title))
 			ReportItem(main, "Refresh Report Listing").PerformClick()
@@ -351,21 +325,21 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub G1_AReportOfTheMenuShowsItsRows()
-		Dim company = Unique("Acme")
-		Dim title = Unique("Acme suppliers")
+		Dim company = UiDriver.Unique("Acme")
+		Dim title = UiDriver.Unique("Acme suppliers")
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Dim found As New Supplier(s) With {.Company = company, .Suburb = "Carlton"}
-			Dim other As New Supplier(s) With {.Company = Unique("Other"), .Suburb = "Kew"}
+			Dim other As New Supplier(s) With {.Company = UiDriver.Unique("Other"), .Suburb = "Kew"}
 			s.CommitChanges()
 		End Using
 		SaveReport(title, company)
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Assert.True(ui.WaitFor(Function() ReportItem(main, title) IsNot Nothing))
 			ReportItem(main, title).PerformClick()
 			Dim preview = main.MdiChildren.Single(Function(f) f.Text = title)
-			Dim grid = FileChooser.Descendants(preview).OfType(Of DataGridView).Single()
+			Dim grid = AllControls(preview).OfType(Of DataGridView).Single()
 			Assert.Equal({"Company", "Town"}, grid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText))
 			Assert.Equal({company, "Carlton"}, grid.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
 			Assert.Equal(1, grid.Rows.Count)
@@ -374,17 +348,17 @@ Public Class ImportReportTests
 
 	<Fact>
 	Public Sub G3_F4_WithoutTheirRightsTheItemsRefuse()
-		Dim username = Unique("clerk").Replace(" ", "")
+		Dim username = UiDriver.Unique("clerk").Replace(" ", "")
 		Server.Login()
 		Using s = DataModule.CreateSession()
-			Dim role As New UserRole(s) With {.Title = Unique("Clerks"), .Permissions = "Sale.Access.View=1"}
+			Dim role As New UserRole(s) With {.Title = UiDriver.Unique("Clerks"), .Permissions = "Sale.Access.View=1"}
 			Dim user As New User(s) With {.Username = username, .Password = "Pw-12345", .Fullname = "A Clerk", .Role = role, .AllowLogin = True}
 			s.CommitChanges()
 		End Using
 		Call New BmsClient(Server.Site()).RegisterClient(LicenseHelper.GetHardwareKey(), Environment.UserName, Environment.UserName, "127.0.0.1", "Test", "", username, "Pw-12345", 0)
 		CurrentBmsClient = New BmsClient(Server.Site(), username, "Pw-12345", Nothing)
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui, False)
+			Dim main = Server.OpenMain(ui, False)
 			main.mnuEditReport.PerformClick()
 			main.btnKiaImporter.PerformClick()
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count = 2))

@@ -33,7 +33,7 @@ Public Class LinkSessionTests
 
 	<Fact>
 	Public Sub A1_ASecondCopyHandsItsLinkToTheRunningCopyAndCloses()
-		Using ui As New UiDriver, main = PartnerHubTests.ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			StartRpcServer()
 			Try
 				Dim client = NewClient()
@@ -50,7 +50,7 @@ Public Class LinkSessionTests
 
 	<Fact>
 	Public Sub I1_ALinkOpensItsRecordFromTheCommandLineOrFromASecondCopy()
-		Using ui As New UiDriver, main = PartnerHubTests.ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim client = NewClient()
 			' On the command line, with no copy running: this copy keeps the link and opens it once its main form shows.
 			Program.OpenArgs = {$"pririvel://bms/client/{client.ID}"}
@@ -84,7 +84,7 @@ Public Class LinkSessionTests
 
 	<Fact>
 	Public Sub I2_TheToolSessionNeedsItsServerSettingsThenConnectsAndKeepsItsResolution()
-		Using ui As New UiDriver, main = PartnerHubTests.ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim tool As New QuoteToolInfo With {.ID = 1, .Title = "TBS Tool", .FolderLocation = "tool" & Guid.NewGuid().ToString("N").Substring(0, 6)}
 			Using uow = DataModule.CreateSession()
 				Dim setting = uow.GetSetting()
@@ -126,7 +126,7 @@ Public Class LinkSessionTests
 
 	<Fact>
 	Public Sub I3_TheTestExceptionIsReportedWithTheUserAndUptime()
-		Using ui As New UiDriver, main = PartnerHubTests.ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Assert.True(ui.WaitFor(Function() main.mnuDoTestException.Visibility <> DevExpress.XtraBars.BarItemVisibility.Never))
 			Dim thrown = Assert.Throws(Of Exception)(Sub() main.mnuDoTestException.PerformClick())
 			' The message loop hands an error of a menu click to Application.OnThreadException.

@@ -10,7 +10,7 @@ Public Class LoginTests
 	End Sub
 
 	' Shows frmStart as Program.RunBMS does and waits for its login page.
-	Private Shared Function StartForm(ui As UiDriver) As frmStart
+	Friend Shared Function StartForm(ui As UiDriver) As frmStart
 		CurrentBmsClient = Nothing
 		Program.OpenArgs = New String() {}
 		Program.Startup = New Startup.StartupManager()
@@ -29,18 +29,11 @@ Public Class LoginTests
 		Return Nothing
 	End Function
 
-	Private Sub TypeLogin(page As ctlLogin, username As String, password As String)
-		page.txtServer.EditValue = Server.ServerText
-		page.txtUsername.EditValue = username
-		page.txtPassword.EditValue = password
-		page.btnLogin.PerformClick()
-	End Sub
-
 	<Fact>
 	Public Sub A2_LoginWithTheUsersPasswordConnects()
 		Server.RegisterComputer()
 		Using ui As New UiDriver, form = StartForm(ui)
-			TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)
+			Server.TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)
 			Assert.True(ui.WaitFor(Function() form.IsConnected), String.Join(" | ", ui.Messages))
 			Assert.True(CurrentBmsClient.IsConnected)
 			Assert.Equal(Server.UserId, CurrentBmsClient.CurrentUserID)
@@ -52,10 +45,10 @@ Public Class LoginTests
 		Server.RegisterComputer()
 		Using ui As New UiDriver, form = StartForm(ui)
 			Dim page = Find(Of ctlLogin)(form)
-			TypeLogin(page, BmsServerFixture.UserName, "not-the-password")
+			Server.TypeLogin(page, BmsServerFixture.UserName, "not-the-password")
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
 			Assert.EndsWith(", please check your credentials and try again", ui.Messages(0))
-			TypeLogin(page, "", "x")
+			Server.TypeLogin(page, "", "x")
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 1))
 			Assert.Equal("Please enter your username before proceeding", ui.Messages(1))
 			Assert.False(form.IsConnected)
@@ -71,7 +64,7 @@ Public Class LoginTests
 		End Using
 		Server.ForgetComputers()
 		Using ui As New UiDriver, form = StartForm(ui)
-			TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)
+			Server.TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)
 			Assert.True(ui.WaitFor(Function() Find(Of ctlLoginRegisterClient)(form) IsNot Nothing), String.Join(" | ", ui.Messages))
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("This computer has not been registered"))
 			Dim register = Find(Of ctlLoginRegisterClient)(form)
@@ -80,7 +73,7 @@ Public Class LoginTests
 			register.btnRegister.PerformClick()
 			Assert.True(ui.WaitFor(Function() Find(Of ctlLogin)(form) IsNot Nothing))
 			Assert.Contains(ui.Messages, Function(m) m.Contains("has been authorised"))
-			TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)
+			Server.TypeLogin(Find(Of ctlLogin)(form), BmsServerFixture.UserName, BmsServerFixture.Password)
 			Assert.True(ui.WaitFor(Function() form.IsConnected), String.Join(" | ", ui.Messages))
 		End Using
 	End Sub

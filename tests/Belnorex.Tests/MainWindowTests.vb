@@ -13,37 +13,6 @@ Public Class MainWindowTests
 		Me.Server = server
 	End Sub
 
-	' Shows frmStart as Program.RunBMS does and waits for its login page.
-	Private Shared Function StartForm(ui As UiDriver) As frmStart
-		CurrentBmsClient = Nothing
-		Program.OpenArgs = New String() {}
-		Program.Startup = New Startup.StartupManager()
-		Dim form As New frmStart()
-		form.Show()
-		Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(form) IsNot Nothing))
-		Return form
-	End Function
-
-	Private Sub TypeLogin(page As ctlLogin, username As String, password As String, Optional serverText As String = Nothing)
-		page.txtServer.EditValue = If(serverText, Server.ServerText)
-		page.txtUsername.EditValue = username
-		page.txtPassword.EditValue = password
-		page.btnLogin.PerformClick()
-	End Sub
-
-	' Logs in and shows frmMain as Program.RunBMS does.
-	Private Function ShowMain(ui As UiDriver) As frmMain
-		Server.Login()
-		Program.OpenArgs = New String() {}
-		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
-		Program.SetCurrentServerSetting(Server.Site())
-		xUi.DefaultFormHandler.Handler.RecentItemHandlers.Clear()
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
 	' Closes frmMain, answering Yes to its question.
 	Private Shared Sub CloseMain(ui As UiDriver, main As frmMain)
 		ui.Answer = Function(text) DialogResult.Yes
@@ -100,9 +69,9 @@ Public Class MainWindowTests
 		Dim name = "reset" & Guid.NewGuid().ToString("N").Substring(0, 6)
 		CurrentBmsClient.DataStore.ExecuteNonQuery("INSERT INTO tblUser (Username, Password, Fullname, AllowLogin, Inactive, EmailAddress) VALUES (@p0, 'Old-pass-77', 'Reset Test', 1, 0, 'reset@example.test')",
 			New Dictionary(Of String, Object) From {{"@p0", name}})
-		Using ui As New UiDriver, form = StartForm(ui)
+		Using ui As New UiDriver, form = LoginTests.StartForm(ui)
 			Dim login = LoginTests.Find(Of ctlLogin)(form)
-			TypeLogin(login, name, "forgotten")
+			Server.TypeLogin(login, name, "forgotten")
 			Assert.True(ui.WaitFor(Function() ui.Messages.Count > 0))
 			Assert.EndsWith("please check your credentials and try again", ui.Messages(0))
 			ClickOn(login.HyperlinkLabelControl1)
@@ -121,14 +90,14 @@ Public Class MainWindowTests
 			page.btnResetPassword.PerformClick()
 			Assert.True(ui.WaitFor(Function() ui.Messages.Contains("Password changed successfully")), String.Join(" | ", ui.Messages))
 			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(form) IsNot Nothing))
-			TypeLogin(LoginTests.Find(Of ctlLogin)(form), name, "New-pass-88")
+			Server.TypeLogin(LoginTests.Find(Of ctlLogin)(form), name, "New-pass-88")
 			Assert.True(ui.WaitFor(Function() form.IsConnected), String.Join(" | ", ui.Messages))
 		End Using
 	End Sub
 
 	<Fact>
 	Public Sub A7_CancelOnTheLoginPageEndsTheStart()
-		Using ui As New UiDriver, form = StartForm(ui)
+		Using ui As New UiDriver, form = LoginTests.StartForm(ui)
 			LoginTests.Find(Of ctlLogin)(form).btnCancel.PerformClick()
 			Assert.True(ui.WaitFor(Function() form.IsCancelled))
 			Assert.False(form.IsConnected)
@@ -138,7 +107,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B1_LogoutAsksThenClosesForANewLogin()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Program.ReRun = False
 			ui.Answer = Function(text) DialogResult.No
 			main.mnuExit.PerformClick()
@@ -156,7 +125,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B2_ClearCacheAsksThenRebuildsTheMenus()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			ui.Answer = Function(text) DialogResult.Yes
 			ClickIn(main.mnuOptions, main.mnuClearCache)
 			Assert.Contains(ui.Messages, Function(m) m.EndsWith("Are you sure you wish to clear the cache?"))
@@ -168,7 +137,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B8_MyDetailsOpenOnTheCurrentUser()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			ClickIn(main.mnuMenu, main.mnuUserCurrentOpen)
 			Dim form = Opened(Of frmUser)(ui)
 			Assert.Equal(Server.UserId, form.User.ID)
@@ -179,7 +148,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B13_ReminderManagerOpens()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			ClickIn(main.mnuMenu, main.mnuReminderManager)
 			Opened(Of frmReminderManager)(ui)
 			CloseMain(ui, main)
@@ -189,7 +158,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B16_RemoteSupportFallsBackToItsMessage()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			ClickIn(main.mnuHelp, main.BarButtonItem5)
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Unable to start default web client to run: https://get.teamviewer.com/examplesupport"))
 			' No mail program here: the item's mailto start is what fails.
@@ -201,7 +170,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B19_MyDealerHealthOpens()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			ClickIn(main.mnuMenu, main.BarButtonItem8)
 			Opened(Of frmDealerHealth)(ui)
 			CloseMain(ui, main)
@@ -211,7 +180,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B20_PartnerHubOpens()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.btnPartnerHub.PerformClick()
 			Opened(Of frmUserPortal)(ui)
 			CloseMain(ui, main)
@@ -221,7 +190,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B3_SaleNumberOpensTheSale()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim id As Integer
 			Using s = DataModule.CreateSession()
 				Dim sale As New Sale(s) With {.Client = New Entity(s) With {.TradingName = "B3 " & Guid.NewGuid().ToString("N")}}
@@ -245,7 +214,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B4_JobNumberOpensTheJob()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim id As Integer
 			Using s = DataModule.CreateSession()
 				Dim job As New Job(s) With {.Client = New Entity(s) With {.TradingName = "B4 " & Guid.NewGuid().ToString("N")}, .ClientContact = "Kim"}
@@ -266,7 +235,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B9_MapShows()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.btnMap.PerformClick()
 			Assert.True(ui.WaitFor(Function() main.MapForm.Visible))
 			CloseMain(ui, main)
@@ -276,13 +245,13 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B10_B11_ToolsPanelListsLinksAndOpensItsSettings()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim title = "B10 " & Guid.NewGuid().ToString("N")
 			Using s = DataModule.CreateSession()
 				Call New QuoteTool(s) With {.Title = title, .FileName = "https://tools.example/", .ToolType = QuoteTool.ToolTypeEnum.ToolLink}.Save()
 				s.CommitChanges()
 			End Using
-			Dim header = Function(caption As String) Descendants(main.pnlTools).OfType(Of Button)().First(Function(b) b.Text = caption)
+			Dim header = Function(caption As String) AllControls(main.pnlTools).OfType(Of Button)().First(Function(b) b.Text = caption)
 			ClickOn(header("Refresh"))
 			Assert.Contains(CType(main.gcTools.DataSource, IEnumerable).Cast(Of QuoteTool)(), Function(t) t.Title = title)
 			ClickOn(header("Settings"))
@@ -299,7 +268,7 @@ Public Class MainWindowTests
 			s.CommitChanges()
 		End Using
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Assert.True(ui.WaitFor(Function() main.ReminderPanel.Text.StartsWith("My Reminders (") AndAlso Char.IsDigit(main.ReminderPanel.Text(14))), main.ReminderPanel.Text)
 			CloseMain(ui, main)
 		End Using
@@ -308,7 +277,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B14_FontSizeIsOneChoiceAndIsSaved()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.btnFontLarge.Down = True
 			Assert.False(main.btnFontNormal.Down)
 			Assert.Equal(1, Core.Setting.XmlClientSettingStore.Load(Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "pririVel.settingdata")).Client.FontSize)
@@ -323,21 +292,12 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B18_ProductCatalogShows()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			ClickIn(main.mnuSales, main.BarButtonItem7)
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Vendor Service Product Catalogue")))
 			CloseMain(ui, main)
 		End Using
 	End Sub
-
-	Private Shared Iterator Function Descendants(root As Control) As IEnumerable(Of Control)
-		For Each c As Control In root.Controls
-			Yield c
-			For Each d In Descendants(c)
-				Yield d
-			Next
-		Next
-	End Function
 
 	' A3: a second server that expects a newer client; No cancels the login, Yes downloads its installer.
 	<Fact>
@@ -357,17 +317,17 @@ Public Class MainWindowTests
 			Try
 				Dim site = New Core.Setting.MemoryRemoteSiteSetting With {.Title = "A3", .DbCode = "A3", .Http = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = httpPort},
 					.LiteHttp = New Core.Setting.RemoteEndpointSetting With {.Address = "127.0.0.1", .Port = ports(2)}}
-				Using ui As New UiDriver, form = StartForm(ui)
+				Using ui As New UiDriver, form = LoginTests.StartForm(ui)
 					Assert.True(ui.WaitFor(Function() PortOpen(httpPort)))
 					ui.Answer = Function(text) DialogResult.No
 					Program.LocalRemoteHost = site
-					TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
+					Server.TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
 					Assert.True(ui.WaitFor(Function() form.IsCancelled), String.Join(" | ", ui.Messages))
 					Assert.StartsWith("New version (99.1", ui.Messages.Single())
 				End Using
-				Using ui As New UiDriver, form = StartForm(ui)
+				Using ui As New UiDriver, form = LoginTests.StartForm(ui)
 					Program.LocalRemoteHost = site
-					TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
+					Server.TypeLogin(LoginTests.Find(Of ctlLogin)(form), BmsServerFixture.UserName, "x", "debug")
 					' The downloaded installer is no program here: starting it fails, and the login ends.
 					Assert.True(ui.WaitFor(Function() form.IsCancelled), String.Join(" | ", ui.Messages))
 					Assert.StartsWith("Cannot connect to BMS Server", ui.Messages(1))
@@ -392,15 +352,15 @@ Public Class MainWindowTests
 
 	' Picks the row of the record with the given ID in a search dialog and presses OK.
 	Private Shared Sub PickRow(f As frmSelectRecord, id As Integer)
-		Dim grid = FileChooser.Descendants(f).OfType(Of DataGridView).Single()
+		Dim grid = AllControls(f).OfType(Of DataGridView).Single()
 		grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = id).Cells(0)
-		FileChooser.Descendants(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+		AllControls(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
 	End Sub
 
 	<Fact>
 	Public Sub B5_PartnerSearchTextOpensTheChosenPartner()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim code = "B5" & Guid.NewGuid().ToString("N").Substring(0, 6)
 			Dim ids As New List(Of Integer)
 			Using s = DataModule.CreateSession()
@@ -418,7 +378,7 @@ Public Class MainWindowTests
 			End Using
 			Assert.Empty(Application.OpenForms.OfType(Of xWinClient.frmDealer)())
 			Using pick = New WhenShown(Of frmSelectDealer)(Sub(f)
-															   Assert.Equal(2, FileChooser.Descendants(f).OfType(Of DataGridView).Single().Rows.Count)
+															   Assert.Equal(2, AllControls(f).OfType(Of DataGridView).Single().Rows.Count)
 															   PickRow(f, ids(1))
 														   End Sub)
 				EnterIn(main.mnuDealerOpen, code)
@@ -434,7 +394,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B6_ClientSearchDialogOpensTheChosenClient()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim name = "B6 " & Guid.NewGuid().ToString("N").Substring(0, 6)
 			Dim ids As New List(Of Integer)
 			Using s = DataModule.CreateSession()
@@ -473,7 +433,7 @@ Public Class MainWindowTests
 			s.CommitChanges()
 		End Using
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim recent = Function(menu As BarSubItem, id As Integer) menu.ItemLinks.Cast(Of BarItemLink).Select(Function(l) l.Item).FirstOrDefault(Function(i) i.Caption.StartsWith(id & " "))
 			Assert.True(ui.WaitFor(Function() recent(main.mnuSales, sale.ID) IsNot Nothing AndAlso recent(main.mnuDealers, dealer.ID) IsNot Nothing AndAlso recent(main.mnuClient, sale.Client.ID) IsNot Nothing))
 			Assert.Equal(BarItemVisibility.Always, main.mnuSaleRecent.Visibility)
@@ -505,7 +465,7 @@ Public Class MainWindowTests
 		End Using
 		File.WriteAllText(bad, "not a pdf")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Using chooser As New FileChooser(good)
 				ClickIn(main.mnuMenu, main.btnCompress)
 			End Using
@@ -548,7 +508,7 @@ Public Class MainWindowTests
 		End Using
 		Try
 			Using ui As New UiDriver
-				Dim main = ShowMain(ui)
+				Dim main = Server.OpenMain(ui)
 				Dim item = Function(caption As String) main.mnuPRITETRO.ItemLinks.Cast(Of BarItemLink).Select(Function(l) l.Item).FirstOrDefault(Function(i) i.Caption = caption)
 				Assert.True(ui.WaitFor(Function() item(title) IsNot Nothing AndAlso item("Open another dealer tool") IsNot Nothing))
 				Assert.Null(item(title & " not mine"))
@@ -582,7 +542,7 @@ Public Class MainWindowTests
 	<InlineData("mnuInventory", "BarButtonItem4", GetType(frmPurchaseMonitor))>
 	Public Sub Joined_MenuItemOpensItsForm(menu As String, item As String, form As Type)
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim member = Function(name As String) GetType(frmMain).GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main)
 			ClickIn(CType(member(menu), BarSubItem), CType(member(item), BarItem))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType() Is form)), String.Join(" | ", ui.Messages))
@@ -593,7 +553,7 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub Joined_PurchaseOrderNumberOpensTheOrder()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Dim id As Integer
 			Using s = DataModule.CreateSession()
 				Dim po As New PurchaseOrder(s)

@@ -15,28 +15,6 @@ Public Class MonitorTests
 		server.Login()
 	End Sub
 
-	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
-	Private Function ShowMain(ui As UiDriver) As frmMain
-		Server.RegisterComputer()
-		CurrentBmsClient = Nothing
-		Program.OpenArgs = New String() {}
-		Program.Startup = New Startup.StartupManager()
-		Using start As New frmStart()
-			start.Show()
-			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
-			Dim page = LoginTests.Find(Of ctlLogin)(start)
-			page.txtServer.EditValue = Server.ServerText
-			page.txtUsername.EditValue = BmsServerFixture.UserName
-			page.txtPassword.EditValue = BmsServerFixture.Password
-			page.btnLogin.PerformClick()
-			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
-		End Using
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
 	' Clicks a menu item of frmMain and waits for the window of type T it opens.
 	Private Shared Function Open(Of T As Form)(ui As UiDriver, item As BarItem) As T
 		item?.PerformClick()
@@ -47,10 +25,6 @@ Public Class MonitorTests
 							   End Function), String.Join(" | ", ui.Messages))
 		ui.WaitFor(Function() False, 1)
 		Return found
-	End Function
-
-	Private Shared Function Unique(text As String) As String
-		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
 	End Function
 
 	' Makes a record in its own session and returns its ID.
@@ -107,9 +81,9 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C1_ClientNameFilterShowsThatClientsSales()
-		Dim name = Unique("Zebra Pty")
-		Dim mine = NewSale(name), other = NewSale(Unique("Yak Pty"))
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim name = UiDriver.Unique("Zebra Pty")
+		Dim mine = NewSale(name), other = NewSale(UiDriver.Unique("Yak Pty"))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmSaleMonitor)(ui, main.mnuSaleMonitor)
 			Assert.Contains(mine, Ids(form))
 			Assert.Contains(other, Ids(form))
@@ -121,16 +95,16 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C2_AssigningABandTemplateEndsTheOverlappingOne()
-		Dim code = Unique("P")
-		Dim oldTemplate = Make(Of DealerBandTemplate)(Sub(t) t.Title = Unique("Old")) ' Group Fixed
-		Dim newTitle = Unique("New")
+		Dim code = UiDriver.Unique("P")
+		Dim oldTemplate = Make(Of DealerBandTemplate)(Sub(t) t.Title = UiDriver.Unique("Old")) ' Group Fixed
+		Dim newTitle = UiDriver.Unique("New")
 		Dim newTemplate = Make(Of DealerBandTemplate)(Sub(t) t.Title = newTitle)
 		Dim dealer = Make(Of Dealer)(Sub(d)
 										 d.Code = code
 										 d.TradingName = code
 										 d.BandAssignments.Add(New DealerBandTemplateAssignment(d.Session) With {.Template = d.Session.GetObjectByKey(Of DealerBandTemplate)(oldTemplate), .EffectiveFrom = #2020-01-01#})
 									 End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmDealerMonitor)(ui, main.mnuDealerMonitor)
 			OnDialog("Effective From", AddressOf ClickOK)
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", dealer)), $"Assign Band Template > Fixed > Fixed {newTitle}")
@@ -145,12 +119,12 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C3_MergeMovesTheSalesAndDeletesTheClient()
-		Dim name = Unique("Merge From")
+		Dim name = UiDriver.Unique("Merge From")
 		Dim sale = NewSale(name)
 		Dim source = Load(Of Sale)(sale).Client.ID
-		Dim targetName = Unique("Merge To")
+		Dim targetName = UiDriver.Unique("Merge To")
 		Dim target = Make(Of Entity)(Sub(c) c.TradingName = targetName)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmClientMonitor)(ui, main.mnuClientMonitor)
 			OnDialog("Select", Sub(f)
 								   CType(f, frmSelectRecord).SearchText = targetName
@@ -166,12 +140,12 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C4_RowMenuConfirmsAndUnconfirmsTheJob()
-		Dim client = Make(Of Entity)(Sub(c) c.TradingName = Unique("Job Client"))
+		Dim client = Make(Of Entity)(Sub(c) c.TradingName = UiDriver.Unique("Job Client"))
 		Dim job = Make(Of Job)(Sub(j)
 								   j.Client = j.Session.GetObjectByKey(Of Entity)(client)
 								   j.CallDate = Date.Today
 							   End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmJobMonitor)(ui, main.mnuJobMonitor)
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("You are about to load all records without any pre-filter"))
 			Dim row = GridDriver.RowOf(form.GridView, "ID", job)
@@ -194,8 +168,8 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C5_ProjectMonitorListsAndOpensTheProject()
-		Dim project = Make(Of Project)(Sub(p) p.Title = Unique("Fit-out"))
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim project = Make(Of Project)(Sub(p) p.Title = UiDriver.Unique("Fit-out"))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmProjectMonitor)(ui, main.BarButtonItem1)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", project))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmProject).Any(Function(f) f.Project.ID = project)), String.Join(" | ", ui.Messages))
@@ -205,11 +179,11 @@ Public Class MonitorTests
 	<Fact>
 	Public Sub C6_RowMenuDeniesLoginAndMakesASalePerson()
 		Dim user = Make(Of User)(Sub(u)
-									 u.Username = Unique("u").Replace(" ", "")
-									 u.Fullname = Unique("Sam Seller")
+									 u.Username = UiDriver.Unique("u").Replace(" ", "")
+									 u.Fullname = UiDriver.Unique("Sam Seller")
 									 u.AllowLogin = True
 								 End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmUserMonitor)(ui, main.mnuUserMonitor)
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", user)), "Deny Login")
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", user)), "Add Sale Person Assignment")
@@ -222,11 +196,11 @@ Public Class MonitorTests
 	<Fact>
 	Public Sub C7_RowMenuUnauthorisesAuthorisesAndDeniesAComputer()
 		Dim hardware = Make(Of UserHardware)(Sub(h)
-												 h.Fullname = Unique("Laptop")
+												 h.Fullname = UiDriver.Unique("Laptop")
 												 h.WindowsComputerName = "LAPTOP-7"
 												 h.AuthorisedBy = h.Session.GetObjectByKey(Of User)(Server.UserId)
 											 End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmUserHardwareMonitor)(ui, main.mnuUserHardware)
 			Dim click = Sub(caption As String) GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", hardware)), caption)
 			click("Unauthorise Hardware")
@@ -243,12 +217,12 @@ Public Class MonitorTests
 	<Fact>
 	Public Sub C8_MarkAsReadIsKeptForTheUser()
 		Dim announcement = Make(Of Announcement)(Sub(a)
-													 a.Title = Unique("Office closed")
+													 a.Title = UiDriver.Unique("Office closed")
 													 a.Content = "Closed on Friday"
 													 a.AnnouncedOn = Date.Now
 												 End Sub)
 		Dim readCount = Function() DataModule.CreateSession().GetCollection(Of AnnouncementRead)(New DevExpress.Data.Filtering.BinaryOperator("AnnouncementId", announcement)).Count
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmAnnouncementMonitor)(ui, main.mnuAnnouncementMonitor)
 			ui.WaitFor(Function() False, 2)
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", announcement)), "Mark as Read")
@@ -260,12 +234,12 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C9_EditedStockCostIsSaved()
-		Dim serial = Unique("IMEI")
+		Dim serial = UiDriver.Unique("IMEI")
 		Dim stock = Make(Of StockItem)(Sub(i)
 										   i.SerialNumber = serial
 										   i.Cost = 100
 									   End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmMobileStock)(ui, main.btnMobileStock)
 			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
 			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
@@ -278,15 +252,15 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C10_AllocateFromStockAndAddToANewPurchaseOrder()
-		Dim client = Make(Of Entity)(Sub(c) c.TradingName = Unique("Parts Client"))
+		Dim client = Make(Of Entity)(Sub(c) c.TradingName = UiDriver.Unique("Parts Client"))
 		Dim job = Make(Of Job)(Sub(j) j.Client = j.Session.GetObjectByKey(Of Entity)(client))
 		Dim material = Function(text As String) Make(Of Material)(Sub(m)
 																	   m.Job = m.Session.GetObjectByKey(Of Job)(job)
 																	   m.Description = text
 																	   m.Quantity = 2
 																   End Sub)
-		Dim fromStock = material(Unique("Cable")), toOrder = material(Unique("Router"))
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Dim fromStock = material(UiDriver.Unique("Cable")), toOrder = material(UiDriver.Unique("Router"))
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmPartsRequestedMonitor)(ui, main.mnuPartsRequested)
 			Dim bar = Function(caption As String) form.BarManagerBase.Items.Cast(Of BarItem).First(Function(i) i.Caption = caption)
 			bar("Allocate from stock").PerformClick()
@@ -312,9 +286,9 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C11_ContractsOfThisMonthsSalesAreListed()
-		Dim service = Function(saleDate As Date) Make(Of VendorService)(Sub(v) v.Sale = v.Session.GetObjectByKey(Of Sale)(NewSale(Unique("VS"), saleDate)))
+		Dim service = Function(saleDate As Date) Make(Of VendorService)(Sub(v) v.Sale = v.Session.GetObjectByKey(Of Sale)(NewSale(UiDriver.Unique("VS"), saleDate)))
 		Dim current = service(Date.Today), old = service(#2001-03-01#)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVendorServiceMonitor)(ui, main.btnVendorServiceMonitor)
 			Assert.Contains(current, Ids(form))
 			Assert.DoesNotContain(old, Ids(form))
@@ -323,9 +297,9 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C12_QualificationsAreListedAndOpenTheirSale()
-		Dim sale = NewSale(Unique("VSQ"))
+		Dim sale = NewSale(UiDriver.Unique("VSQ"))
 		Dim qualification = Make(Of VendorServiceQualification)(Sub(q) q.Sale = q.Session.GetObjectByKey(Of Sale)(sale))
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVendorServiceQualificationMonitor)(ui, main.btnVendorServiceQualificationMonitor)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", qualification))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale.ID = sale)), String.Join(" | ", ui.Messages))
@@ -335,7 +309,7 @@ Public Class MonitorTests
 	<Fact>
 	Public Sub C13_ACommissionWithoutSaleSaysSo()
 		Dim commission = Make(Of SaleCommission)(Sub(c) c.DateExpected = Date.Today)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmSaleCommissionMonitor)(ui, main.btnSaleCommissionMonitor)
 			form.lcgSale.CustomHeaderButtons(0).Properties.Checked = False
 			form.RefreshButton.PerformClick()
@@ -348,7 +322,7 @@ Public Class MonitorTests
 	Public Sub C14_CommissionsExpectedThisMonthAreListed()
 		Dim current = Make(Of VendorServiceCommission)(Sub(c) c.DateExpected = Date.Today)
 		Dim old = Make(Of VendorServiceCommission)(Sub(c) c.DateExpected = #2001-03-01#)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVSCMonitor)(ui, main.btnVendorServiceCommissionMonitor)
 			Assert.Contains(current, Ids(form))
 			Assert.DoesNotContain(old, Ids(form))
@@ -359,7 +333,7 @@ Public Class MonitorTests
 	Public Sub C15_RCTIsOfThisFinancialYearLoadOnRefresh()
 		Dim current = Make(Of DealerRCTI)(Sub(r) r.DateIssued = Date.Today)
 		Dim old = Make(Of DealerRCTI)(Sub(r) r.DateIssued = #2001-03-01#)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmDealerRCTIMonitor)(ui, main.btnRCTIMonitor)
 			Assert.Empty(Ids(form))
 			form.RefreshButton.PerformClick()
@@ -373,9 +347,9 @@ Public Class MonitorTests
 		Dim rcti = Make(Of DealerRCTI)(Sub(r) r.DateIssued = Date.Today)
 		Dim payment = Make(Of DealerPayment)(Sub(p)
 												 p.RCTI = p.Session.GetObjectByKey(Of DealerRCTI)(rcti)
-												 p.Description = Unique("Bonus")
+												 p.Description = UiDriver.Unique("Bonus")
 											 End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmDealerPaymentMonitor)(ui, main.btnDealerPayment)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", payment))
 			Assert.Contains("No sale file assigned for this payment", ui.Messages)
@@ -384,7 +358,7 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C17_APaymentItemOpensItsSaleOrSaysItHasNone()
-		Dim sale = NewSale(Unique("SCP"))
+		Dim sale = NewSale(UiDriver.Unique("SCP"))
 		Dim withSale = Make(Of SupplierCommissionPayment)(Sub(p)
 															  p.Sale = p.Session.GetObjectByKey(Of Sale)(sale)
 															  p.SubmissionDate = Date.Today
@@ -394,7 +368,7 @@ Public Class MonitorTests
 															 p.SubmissionDate = Date.Today
 															 p.ProvisionDate = Date.Today
 														 End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVSCInvoiceItemMonitor)(ui, main.btnSupplierCommissionPaymentMonitor)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", without))
 			Assert.Contains("No sale file attached to this item", ui.Messages)
@@ -405,9 +379,9 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C18_PortalShowsUnassignedThenTheChosenStatuses()
-		Dim unassigned = Make(Of SupplierCommissionPayment)(Sub(p) p.CustomerName = Unique("Open"))
+		Dim unassigned = Make(Of SupplierCommissionPayment)(Sub(p) p.CustomerName = UiDriver.Unique("Open"))
 		Dim released = Make(Of SupplierCommissionPayment)(Sub(p) p.Status = CType(50, SupplierCommissionPayment.PaymentStatusEnum))
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmPaymentPortal)(ui, main.btnPaymentPortal)
 			Dim bar = Function(caption As String) form.gridSupplier.Bar.Manager.Items.Cast(Of BarItem).First(Function(i) i.Caption = caption)
 			Dim shown = Function() Enumerable.Range(0, form.gridSupplier.GridView.DataRowCount).Select(Function(h) CInt(form.gridSupplier.GridView.GetRowCellValue(h, "ID"))).ToList()
@@ -422,12 +396,12 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C19_NotesAreListedAndPivoted()
-		Dim client = Make(Of Entity)(Sub(c) c.TradingName = Unique("Noted"))
+		Dim client = Make(Of Entity)(Sub(c) c.TradingName = UiDriver.Unique("Noted"))
 		Dim note = Make(Of Note)(Sub(n)
 									 n.Client = n.Session.GetObjectByKey(Of Entity)(client)
 									 n.Notes = "Called about the renewal"
 								 End Sub)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmNoteActivity)(ui, main.mnuNoteActivity)
 			Assert.Contains(note, Ids(form))
 			form.BarManagerBase.Items.Cast(Of BarItem).First(Function(i) i.Caption = "Note Pivot").PerformClick()
@@ -437,7 +411,7 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C20_TheSaleMonitorsFiltersAreSavedForTheUser()
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmSaleMonitor)(ui, main.mnuSaleMonitor)
 			form.lgFilterStatus.CustomHeaderButtons(0).Properties.Checked = Not form.lgFilterStatus.CustomHeaderButtons(0).IsChecked.Value
 			Dim wanted = form.lgFilterStatus.CustomHeaderButtons(0).IsChecked.Value

@@ -15,29 +15,6 @@ Public Class PartnerHubTests
 		Me.Server = server
 	End Sub
 
-	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
-	Friend Shared Function ShowMain(server As BmsServerFixture, ui As UiDriver) As frmMain
-		server.RegisterComputer()
-		Program.OpenForms.Clear()
-		CurrentBmsClient = Nothing
-		Program.OpenArgs = New String() {}
-		Program.Startup = New Startup.StartupManager()
-		Using start As New frmStart()
-			start.Show()
-			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
-			Dim page = LoginTests.Find(Of ctlLogin)(start)
-			page.txtServer.EditValue = server.ServerText
-			page.txtUsername.EditValue = BmsServerFixture.UserName
-			page.txtPassword.EditValue = BmsServerFixture.Password
-			page.btnLogin.PerformClick()
-			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
-		End Using
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
 	' Hub ▸ Partner Hub, as the user clicks it.
 	Private Shared Function OpenHub(ui As UiDriver, main As frmMain) As frmUserPortal
 		main.btnPartnerHub.PerformClick()
@@ -86,7 +63,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H1_WidgetsAreAddedOnceAndTheBoardIsKeptForTheNextOpening()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim hub = OpenHub(ui, main)
 			Dim offered = hub.elementWidget.Elements.Select(Function(el) CStr(el.Tag)).ToList()
 			For Each t In {GetType(UserPortalSaleStatsWidget), GetType(UserPortalTasksAssignedWidget), GetType(UserPortalPaymentUnallocatedWidget), GetType(UserPortalPaymentHeldWidget)}
@@ -114,7 +91,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H1_AnAnnouncementOpensInTheHubsViewerAndIsMarkedRead()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim title = "H1 news " & Guid.NewGuid().ToString("N")
 			Dim id As Integer
 			Using uow = DataModule.CreateSession()
@@ -146,7 +123,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H2_MyOpenSalesAreListedAndOpenOnDoubleClick()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim mine, closed, others As Sale
 			Using uow = DataModule.CreateSession()
 				Dim user = uow.GetObjectByKey(Of User)(Server.UserId)
@@ -170,7 +147,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H3_AWatchedSaleIsListedUntilItsWatchIsRemoved()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim watched As Sale
 			Using uow = DataModule.CreateSession()
 				watched = New Sale(uow) With {.Client = New Entity(uow) With {.TradingName = "H3 client " & Guid.NewGuid().ToString("N")}}
@@ -193,7 +170,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H4_AUserAddedFromTheHubIsSavedOnlyWhenValid()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim hub = OpenHub(ui, main)
 			Dim w = AddWidget(Of UserPortalUserWidget)(ui, hub, "Users")
 			Assert.True(ui.WaitFor(Function() w.lblUserCount.Text <> "-" AndAlso w.lblLogins.Text <> "-"))
@@ -223,7 +200,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H5_MyDealersBandsShowOnTheTileAndItsRateCard()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Using uow = DataModule.CreateSession()
 				Dim dealer As New Dealer(uow) With {.TradingName = "H5 dealer " & Guid.NewGuid().ToString("N")}
 				Dim category As New DealerBandCategory(uow) With {.Title = "H5 data", .Group = DealerBandCategoryGroupEnum.ComplexData}
@@ -259,7 +236,7 @@ Public Class PartnerHubTests
 
 	<Fact>
 	Public Sub H6_OnlyHeldDealerPaymentsAreListed()
-		Using ui As New UiDriver, main = ShowMain(Server, ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim mark = Guid.NewGuid().ToString("N")
 			Using uow = DataModule.CreateSession()
 				Dim held As New DealerPayment(uow) With {.Held = True, .HeldOn = Date.Today, .HeldReason = "No invoice", .AmountExGST = 120D, .Description = "held " & mark}

@@ -13,18 +13,6 @@ Public Class RecordsTests
 		Me.Server = server
 	End Sub
 
-	' Logs in and shows frmMain as Program.RunBMS does.
-	Private Function ShowMain(ui As UiDriver) As frmMain
-		Program.OpenArgs = New String() {}
-		Program.Startup = New Startup.StartupManager()
-		Server.Login()
-		Program.SetCurrentServerSetting(Server.Site())
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
 	Private Shared Function OpenedForm(Of T As Form)(ui As UiDriver) As T
 		Dim found As T = Nothing
 		Assert.True(ui.WaitFor(Function()
@@ -44,15 +32,11 @@ Public Class RecordsTests
 
 	' Clicks the toolbar or menu item with this caption on a form (any of its bar managers).
 	Private Shared Sub ClickItem(form As Control, caption As String)
-		Dim managers = Descendants(form).OfType(Of DevExpress.XtraBars.BarDockControl)().Select(Function(d) d.Manager).Where(Function(m) m IsNot Nothing).Distinct()
+		Dim managers = AllControls(form).OfType(Of DevExpress.XtraBars.BarDockControl)().Select(Function(d) d.Manager).Where(Function(m) m IsNot Nothing).Distinct()
 		Dim item = managers.SelectMany(Function(m) m.Items.Cast(Of DevExpress.XtraBars.BarItem)()).First(Function(i) i.Caption = caption)
 		Assert.NotEqual(DevExpress.XtraBars.BarItemVisibility.Never, item.Visibility)
 		item.PerformClick()
 	End Sub
-
-	Private Shared Function Descendants(root As Control) As IEnumerable(Of Control)
-		Return root.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
-	End Function
 
 	' Double-clicks the grid row that holds the record with this ID, as a user does.
 	Private Shared Sub DoubleClickRow(view As DevExpress.XtraGrid.Views.Grid.GridView, id As Integer)
@@ -127,15 +111,11 @@ Public Class RecordsTests
 		End Using
 	End Function
 
-	Private Shared Function Unique(prefix As String) As String
-		Return prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
-	End Function
-
 	<Fact>
 	Public Sub D29_LinkedSalesAreSavedWithTheProject()
-		Dim title = Unique("Project"), sales As Integer()
+		Dim title = UiDriver.Unique("Project"), sales As Integer()
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			sales = NewSales(2)
 			main.mnuProjectNew.PerformClick()
 			Dim form = OpenedForm(Of frmProject)(ui)
@@ -158,9 +138,9 @@ Public Class RecordsTests
 	End Sub
 	<Fact>
 	Public Sub D30_AnnouncementIsSavedWithItsAudience()
-		Dim title = Unique("Notice"), dealer = Unique("Dealer")
+		Dim title = UiDriver.Unique("Notice"), dealer = UiDriver.Unique("Dealer")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			NewDealers(dealer)
 			main.mnuAnnouncementMonitor.PerformClick()
 			ClickItem(OpenedForm(Of frmAnnouncementMonitor)(ui), "New Announcement")
@@ -183,9 +163,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D31_BroadcastSetsTheDateOnceAndThePdfPreviewOpens()
-		Dim title = Unique("Broadcast")
+		Dim title = UiDriver.Unique("Broadcast")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.BarButtonItem17.PerformClick()
 			Dim form = OpenedForm(Of xWinClient.frmAnnouncement)(ui)
 			form.txtTitle.EditValue = title
@@ -204,9 +184,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D32_PartnerGroupKeepsTheDealersAdded()
-		Dim name = Unique("Group"), dealers = {Unique("Member"), Unique("Member")}
+		Dim name = UiDriver.Unique("Group"), dealers = {UiDriver.Unique("Member"), UiDriver.Unique("Member")}
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			NewDealers(dealers)
 			main.mnuDealerGroupMonitor.PerformClick()
 			ClickItem(OpenedForm(Of frmDealerGroupMonitor)(ui), "Add Dealer Group")
@@ -227,9 +207,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D33_BandKeepsItsMultipliersToTwoPlaces()
-		Dim code = Unique("B")
+		Dim code = UiDriver.Unique("B")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.btnDealerBand.PerformClick()
 			ClickItem(OpenedForm(Of xWinClient.frmDealerBandMonitor)(ui), "New Band")
 			Dim form = OpenedForm(Of xWinClient.frmDealerBand)(ui)
@@ -250,9 +230,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D34_TemplateAssignmentsAreSupercededAndItsDealersOpen()
-		Dim title = Unique("Template"), dealer = Unique("Banded"), dealerId As Integer
+		Dim title = UiDriver.Unique("Template"), dealer = UiDriver.Unique("Banded"), dealerId As Integer
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.btnDealerBandAssignmentMonitor.PerformClick()
 			ClickItem(OpenedForm(Of xWinClient.frmDealerBandTemplateMonitor)(ui), "New Template")
 			Dim form = OpenedForm(Of xWinClient.frmDealerBandTemplate)(ui)
@@ -292,9 +272,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D35_PartIsSavedWithItsBarcodes()
-		Dim code = Unique("P")
+		Dim code = UiDriver.Unique("P")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.mnuInventoryNew.PerformClick()
 			ClickItem(OpenedForm(Of frmInventoryMonitor)(ui), "New Part")
 			Dim form = OpenedForm(Of frmPart)(ui)
@@ -320,9 +300,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D36_SupplierIsSavedFromTheMonitor()
-		Dim company = Unique("Supplier")
+		Dim company = UiDriver.Unique("Supplier")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			main.mnuSupplierMonitor.PerformClick()
 			ClickItem(OpenedForm(Of frmSupplierMonitor)(ui), "New Supplier")
 			Dim form = OpenedForm(Of xWinClient.frmSupplier)(ui)
@@ -342,9 +322,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D37_PurchaseOrderKeepsItsSupplierAndShipping()
-		Dim company = Unique("PO Supplier"), supplierId As Integer, eta = Unique("ETA")
+		Dim company = UiDriver.Unique("PO Supplier"), supplierId As Integer, eta = UiDriver.Unique("ETA")
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
 				Dim supplier = New Supplier(s) With {.Company = company}
 				s.CommitChanges()
@@ -369,9 +349,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D38_PaymentRunTicksOutstandingCommissionsAndSaves()
-		Dim dealer = Unique("Paid"), processed = Date.Today.AddDays(-3)
+		Dim dealer = UiDriver.Unique("Paid"), processed = Date.Today.AddDays(-3)
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
 				Dim d = New Dealer(s) With {.TradingName = dealer, .Code = dealer}
 				For Each amount In {100D, 50D}
@@ -402,9 +382,9 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D39_InvoiceOpensFromTheMonitorWithItsTotalsAndSaves()
-		Dim reference = Unique("INV"), id As Integer
+		Dim reference = UiDriver.Unique("INV"), id As Integer
 		Using ui As New UiDriver
-			Dim main = ShowMain(ui)
+			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
 				Dim invoice = New SupplierCommissionInvoice(s) With {.ReferenceNumber = reference, .TotalAmountExGST = 100D, .ReceivedDate = Date.Today}
 				For Each amount In {30D, 45D}

@@ -53,43 +53,10 @@ Public Class SaleTests
 		End Using
 	End Function
 
-	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
-	Private Function ShowMain(ui As UiDriver) As frmMain
-		Server.RegisterComputer()
-		CurrentBmsClient = Nothing
-		Program.OpenArgs = New String() {}
-		Program.Startup = New Startup.StartupManager()
-		Using start As New frmStart()
-			start.Show()
-			Assert.True(ui.WaitFor(Function() LoginTests.Find(Of ctlLogin)(start) IsNot Nothing))
-			Dim page = LoginTests.Find(Of ctlLogin)(start)
-			page.txtServer.EditValue = Server.ServerText
-			page.txtUsername.EditValue = BmsServerFixture.UserName
-			page.txtPassword.EditValue = BmsServerFixture.Password
-			page.btnLogin.PerformClick()
-			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
-		End Using
-		Program.MainForm = New frmMain()
-		Program.MainForm.Show()
-		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
-		Return Program.MainForm
-	End Function
-
-	' Waits for an open form of type T other than those given.
-	Private Shared Function Opened(Of T As Form)(ui As UiDriver, ParamArray except() As Form) As T
-		Dim found As T = Nothing
-		Assert.True(ui.WaitFor(Function()
-								   found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) Not except.Contains(f))
-								   Return found IsNot Nothing
-							   End Function), String.Join(" | ", ui.Messages))
-		ui.WaitFor(Function() False, 1)
-		Return found
-	End Function
-
 	' Opens the sale as the Sale Monitor's rows do.
 	Private Shared Function OpenSale(ui As UiDriver, id As Integer) As frmSale
 		DefaultFormHandler.Handler.OpenDetailForm(Of Sale)(id, Nothing)
-		Dim form = Opened(Of frmSale)(ui)
+		Dim form = ui.Shown(Of frmSale)()
 		Assert.True(ui.WaitFor(Function() form.Sale IsNot Nothing AndAlso form.Sale.ID = id))
 		Return form
 	End Function
@@ -157,7 +124,7 @@ Public Class SaleTests
 		Dim all = Function(items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
 					  Return items.Cast(Of ToolStripItem)
 				  End Function
-		For Each strip In Descendants(root).OfType(Of ToolStrip)
+		For Each strip In AllControls(root).OfType(Of ToolStrip)
 			Dim queue As New Queue(Of ToolStripItem)(all(strip.Items))
 			Do While queue.Count > 0
 				Dim item = queue.Dequeue()
@@ -172,17 +139,13 @@ Public Class SaleTests
 		Return Nothing
 	End Function
 
-	Private Shared Function Descendants(root As Control) As IEnumerable(Of Control)
-		Return root.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
-	End Function
-
 	<Fact>
 	Public Sub D1_WizardCreatesTheSaleAndOpensIt()
 		Dim s As Seed, id As Integer
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			s = MakeSeed()
 			main.mnuSaleNew.PerformClick()
-			Dim wizard = Opened(Of frmSaleNew)(ui)
+			Dim wizard = ui.Shown(Of frmSaleNew)()
 			Dim tile = wizard.tcEngagement.Controls.Cast(Of Control).SelectMany(Function(r) r.Controls.Cast(Of Control)).
 				First(Function(b) CType(b.Tag, DevExpress.XtraEditors.TileItem).Id = s.TypeId)
 			DirectCast(tile, Button).PerformClick()
@@ -212,7 +175,7 @@ Public Class SaleTests
 			search.RunSearch()
 			search.Controls.OfType(Of ListBox).First.SelectedIndex = 0
 			Assert.Equal(s.ClientId, search.SelectedClientID)
-			Dim form = Opened(Of frmSale)(ui)
+			Dim form = ui.Shown(Of frmSale)()
 			Assert.False(wizard.Visible)
 			id = wizard.NewSaleId
 			Assert.Equal(id, form.Sale.ID)
@@ -230,7 +193,7 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D2_EditedSaleIsSavedWithItsNewStatus()
 		Dim s = MakeSeed(), id = MakeSale(s)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			form.txtPONReference.EditValue = "PON-" & s.Name
 			form.txtSaleComments.EditValue = "Two handsets and a line"
@@ -250,7 +213,7 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D3_CategoryPrimaryDealerAndAssignmentsChange()
 		Dim s = MakeSeed(), other = MakeSeed(), id = MakeSale(s)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			AnswerInput(ui, "Select New Category", "Cat2 " & s.Name)
 			form.txtCategory.PerformClick(form.txtCategory.Properties.Buttons(0))
@@ -284,7 +247,7 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D4_MultiplierOverrideIsSetWithAReasonNote()
 		Dim s = MakeSeed(), id = MakeSale(s)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			ui.Answer = Function(text) If(text = "Do you wish to save and send an ENS?", DialogResult.No, DialogResult.Yes)
 			AnswerInput(ui, "Set Multiplier Override", "1.5")
@@ -302,7 +265,7 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D7_RemovedSaleIsArchivedAfterConfirmation()
 		Dim s = MakeSeed(), id = MakeSale(s)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			ui.Answer = Function(text) DialogResult.No
 			ClickBar(form.BarManager, "Remove Sale")
@@ -320,7 +283,7 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D9_NewProjectTakesTheSaleAsPrimary()
 		Dim s = MakeSeed(), id = MakeSale(s)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			Dim menu = DirectCast(ToolItem(form, "Add to Project"), ToolStripDropDownItem)
 			menu.ShowDropDown()
@@ -338,7 +301,7 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D12_WatchAndUnwatchASale()
 		Dim s = MakeSeed(), id = MakeSale(s)
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			Assert.True(ui.WaitFor(Function() ToolItem(form, "Watch Sale") IsNot Nothing))
 			ToolItem(form, "Watch Sale").PerformClick()
@@ -362,7 +325,7 @@ Public Class SaleTests
 			uow.GetObjectByKey(Of Sale)(id).SupplierCommissionPayments.Add(New SupplierCommissionPayment(uow) With {.ProductDescription = "Kept " & s.Name})
 			uow.CommitChanges()
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			Dim related = 0
 			WhenReady(Function() Application.OpenForms.OfType(Of frmSaleNew).Any(Function(f) f.Visible),
@@ -401,10 +364,10 @@ Public Class SaleTests
 			uow.GetObjectByKey(Of Sale)(id).MobileContracts.Add(New MobileContract(uow) With {.MobileNumber = "0400000001", .Phone = New Part(uow) With {.Description = "Phone " & s.Name}})
 			uow.CommitChanges()
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim sale = OpenSale(ui, id)
 			OpenFirstRow(sale.gridMobile)
-			Dim form = Opened(Of frmSaleMobileContract)(ui)
+			Dim form = ui.Shown(Of frmSaleMobileContract)()
 			form.txtMobileNumber.EditValue = "0400000002"
 			form.txtComment.EditValue = "New handset"
 			ui.Answer = Function(text) DialogResult.No
@@ -431,16 +394,16 @@ Public Class SaleTests
 			uow.CommitChanges()
 			planId = plan.ID
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim sale = OpenSale(ui, id)
 			Assert.Equal(1, sale.gridCallplan.Controls.OfType(Of DataGridView).First.Rows.Count)
 			OpenFirstRow(sale.gridCallplan)
-			Dim form = Opened(Of xWinClient.frmCallplan)(ui)
+			Dim form = ui.Shown(Of xWinClient.frmCallplan)()
 			Assert.Equal(planId, form.Callplan.ID)
 			form.txtNotes.EditValue = "Renewed for 24 months"
 			ClickBar(form.BarManager, "Save")
 			form.txtClient.PerformClick(form.txtClient.Properties.Buttons(0))
-			Assert.Equal(s.ClientId, Opened(Of xWinClient.frmClient)(ui).Client.ID)
+			Assert.Equal(s.ClientId, ui.Shown(Of xWinClient.frmClient)().Client.ID)
 		End Using
 		Using uow = DataModule.CreateSession()
 			Assert.Equal("Renewed for 24 months", uow.GetObjectByKey(Of CallPlan)(planId).Notes)
@@ -456,7 +419,7 @@ Public Class SaleTests
 			Next
 			uow.CommitChanges()
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
 			form.Sale.ReportingAssignments.First().Percent = 0.6D
@@ -490,7 +453,7 @@ Public Class SaleTests
 			uow.CommitChanges()
 			bare = sale.ID
 		End Using
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim noDealer = OpenSale(ui, bare)
 			ToolItem(noDealer, "Link PRITETRO Order").PerformClick()
 			Assert.Contains("There is no dealer assigned to this sale, please assign a dealer before linking the PRITETRO", ui.Messages)
@@ -527,7 +490,7 @@ Public Class SaleTests
 			fileId = sheet.ID
 		End Using
 		CurrentBmsClient.Upload(New IO.MemoryStream(content), New ToolFileInfo(fileId, "quote.xlsx"))
-		Using ui As New UiDriver, main = ShowMain(ui)
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			DirectCast(ToolItem(form, "Quote Tools"), ToolStripDropDownItem).ShowDropDown()
 			Assert.Contains("Sheet " & s.Name, DirectCast(ToolItem(form, "Direct Quote Tools"), ToolStripDropDownItem).DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text))

@@ -200,8 +200,6 @@ Namespace xUi
 			Unbind(control, prop)
 			Dim source As New FieldValueSource(root, path, asText)
 			Dim b As New Binding(prop, source, source.MemberName, True, If(oneWay, DataSourceUpdateMode.Never, DataSourceUpdateMode.OnPropertyChanged))
-			' WinForms converts a picked value to the bound member's type first: a record's key becomes that record.
-			AddHandler b.Parse, Sub(s, e) If TypeOf e.Value Is Integer AndAlso UiObjectHelper.IsRecord(e.DesiredType) AndAlso TypeOf root() Is XPBaseObject Then e.Value = DirectCast(root(), XPBaseObject).Session.GetObjectByKey(e.DesiredType, e.Value)
 			control.DataBindings.Add(b)
 			fBindings.Add(New KeyValuePair(Of Binding, FieldValueSource)(b, source))
 			If mask IsNot Nothing Then ApplyMask(control, mask)

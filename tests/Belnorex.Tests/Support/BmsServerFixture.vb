@@ -96,6 +96,42 @@ Public Class BmsServerFixture
 		Return CurrentBmsClient
 	End Function
 
+	' Types the user's name and password (and this server, unless another is given) and logs in.
+	Public Sub TypeLogin(page As ctlLogin, username As String, password As String, Optional serverText As String = Nothing)
+		page.txtServer.EditValue = If(serverText, Me.ServerText)
+		page.txtUsername.EditValue = username
+		page.txtPassword.EditValue = password
+		page.btnLogin.PerformClick()
+	End Sub
+
+	' Logs in through frmStart and shows the main window, as Program.RunBMS does.
+	Public Function ShowMain(ui As UiDriver) As frmMain
+		RegisterComputer()
+		Program.OpenForms.Clear()
+		Using start = LoginTests.StartForm(ui)
+			TypeLogin(LoginTests.Find(Of ctlLogin)(start), UserName, Password)
+			Assert.True(ui.WaitFor(Function() start.IsConnected), String.Join(" | ", ui.Messages))
+		End Using
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
+	' Logs in (unless told not to) as the program does after the login page, and shows the main window.
+	Public Function OpenMain(ui As UiDriver, Optional login As Boolean = True) As frmMain
+		If login Then Me.Login()
+		Program.OpenArgs = New String() {}
+		If Program.Startup Is Nothing Then Program.Startup = New Startup.StartupManager()
+		Program.SetCurrentServerSetting(Site())
+		Program.OpenForms.Clear()
+		xUi.DefaultFormHandler.Handler.RecentItemHandlers.Clear()
+		Program.MainForm = New frmMain()
+		Program.MainForm.Show()
+		Assert.True(ui.WaitFor(Function() Program.MainForm.Visible))
+		Return Program.MainForm
+	End Function
+
 	' Makes the server forget every registered computer.
 	Public Sub ForgetComputers()
 		RegisterComputer()

@@ -14,19 +14,10 @@ Public Class FileChooser
 		Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
 		If dialog Is Nothing Then Return
 		Watcher.Stop()
-		Dim all = Descendants(dialog)
+		Dim all = AllControls(dialog).ToList()
 		all.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path
 		all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
 	End Sub
-
-	Public Shared Function Descendants(root As Control) As List(Of Control)
-		Dim all As New List(Of Control)
-		For Each c As Control In root.Controls
-			all.Add(c)
-			all.AddRange(Descendants(c))
-		Next
-		Return all
-	End Function
 
 	Public Sub Dispose() Implements IDisposable.Dispose
 		Watcher.Dispose()

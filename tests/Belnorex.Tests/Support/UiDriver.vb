@@ -32,6 +32,22 @@ Public Class UiDriver
 		Return True
 	End Function
 
+	' Waits for a shown form of type T other than those given, and a second more while it loads.
+	Public Function Shown(Of T As Form)(ParamArray except() As Form) As T
+		Dim found As T = Nothing
+		Assert.True(WaitFor(Function()
+								found = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso Not except.Contains(f))
+								Return found IsNot Nothing
+							End Function), String.Join(" | ", Messages))
+		WaitFor(Function() False, 1)
+		Return found
+	End Function
+
+	' A name no other test has used.
+	Public Shared Function Unique(text As String) As String
+		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+	End Function
+
 	Public Sub Dispose() Implements IDisposable.Dispose
 		Watcher.Dispose()
 	End Sub
