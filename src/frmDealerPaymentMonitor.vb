@@ -88,9 +88,11 @@ Public Class frmDealerPaymentMonitor
 
 
     Public Overrides Function GetCriteria() As xResult(Of CriteriaOperator)
-        ' Only the date filter contributes criteria here.
-        Dim crit = filterDate.GetCriteria()
-        Return ExtensionModule.AddWith(Nothing, crit, GroupOperatorType.And)
+        ' Each group adds its conditions while its "Filter On" header button is checked.
+        Dim crit As CriteriaOperator = Nothing
+        If lgFilterGeneral.CustomHeaderButtons(0).IsChecked Then crit = crit.AddWith(filterDate.GetCriteria(), GroupOperatorType.And)
+        If lgFilterDetail.CustomHeaderButtons(0).IsChecked Then crit = crit.AddWith(filterDetail.FilterCriteria, GroupOperatorType.And)
+        Return crit
     End Function
 
 
@@ -112,7 +114,7 @@ Public Class frmDealerPaymentMonitor
         End If
     End Sub
 
-    Private Sub Filter_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Filter_KeyDown(sender As Object, e As KeyEventArgs) Handles filterDetail.KeyDown
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter Then
             LoadData()
             e.Handled = True

@@ -56,10 +56,9 @@ Public Class frmDealerRCTIMonitor
     Public Overrides Function GetCriteria() As xResult(Of DevExpress.Data.Filtering.CriteriaOperator)
         Dim res As DevExpress.Data.Filtering.CriteriaOperator
         res = Nothing
-        Dim rv = filterDate.GetCriteria()
-        ' res starts as Nothing, so the returned criteria hold only the issue-date condition from
-        ' filterDate.
-        res = res.AddWith(rv)
+        ' Each group adds its conditions while its "Filter On" header button is checked.
+        If lgFilterGeneral.CustomHeaderButtons(0).IsChecked Then res = res.AddWith(filterDate.GetCriteria())
+        If lgFilterDetail.CustomHeaderButtons(0).IsChecked Then res = res.AddWith(filterDetail.FilterCriteria)
         Return res
     End Function
 
@@ -78,7 +77,7 @@ Public Class frmDealerRCTIMonitor
 
     End Sub
 
-    Private Sub Filter_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Filter_KeyDown(sender As Object, e As KeyEventArgs) Handles filterDetail.KeyDown
         If (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Enter) Then
             'filter
             LoadData()

@@ -90,6 +90,18 @@ Public Class frmPaymentRun
         Dim count As Integer = Me.SelectedSaleCommissionForPaymentRun.Count
         Dim isnew = PaymentRun.IsNew
         Dim process = PaymentRun.IsProcessed
+        ' The ticked commissions become the run's dealer payments; a processed run takes no more.
+        If count > 0 AndAlso Not process Then
+            For Each commissionId In SelectedSaleCommissionForPaymentRun
+                Dim commission = Session.GetObjectByKey(Of SaleCommission)(commissionId)
+                PaymentRun.Payments.Add(New DealerPayment(Session) With {.Dealer = commission.Dealer, .Sale = commission.Sale,
+                    .PaymentType = commission.CommissionType, .Description = commission.Description, .ProductDescription = commission.VendorService?.ProductTitle,
+                    .Quantity = commission.Quantity, .BaseAmount = commission.BaseSaleCommission, .CommissionPercent = commission.CommissionPercent,
+                    .Multiplier = commission.Multiplier, .DealPercent = If(commission.SaleDealerAssignment Is Nothing, 0D, commission.SaleDealerAssignment.AssignmentPercent),
+                    .AmountExGST = commission.AmountSubmitted, .Status = DealerPayment.PaymentStatusEnum.Pending})
+            Next
+            SelectedSaleCommissionForPaymentRun.Clear()
+        End If
         Dim result = MyBase.Save()
         ExtensionModule.HideBusyOverlay(Me)
         Return result
@@ -284,7 +296,23 @@ Public Class frmPaymentRun
         Return view
     End Function
 
+    ''' <summary>
+    ''' Saves the ticked commissions as payments, then makes one RCTI a dealer with that dealer's
+    ''' payments and marks the run processed with today's date.
+    ''' </summary>
     Private Async Sub btnProcess_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+        If Not Save() Then Return
+        For Each dealerPayments In PaymentRun.Payments.Where(Function(p) p.RCTI Is Nothing).GroupBy(Function(p) p.Dealer).ToList()
+            Dim rcti As New DealerRCTI(Session) With {.Dealer = dealerPayments.Key, .PaymentRun = PaymentRun, .DateIssued = Date.Today,
+                .ReferenceNumber = String.Format("RCTI-{0}-{1}", PaymentRun.ID, If(dealerPayments.Key?.ID, 0))}
+            For Each payment In dealerPayments
+                payment.RCTI = rcti
+                payment.Status = DealerPayment.PaymentStatusEnum.Invoiced
+            Next
+        Next
+        PaymentRun.IsProcessed = True
+        PaymentRun.DateProcessed = Date.Today
+        If Save() Then frmPaymentRun_ItemChanged()
     End Sub
 
 End Class

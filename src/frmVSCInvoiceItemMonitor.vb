@@ -28,8 +28,8 @@ Public Class frmVSCInvoiceItemMonitor
     End Sub
 
     ''' <summary>
-    ''' Only the date group adds criteria, and only while its first header button ("Filter On") is
-    ''' checked. When it is unchecked the result stays Nothing.
+    ''' Each group adds criteria only while its first header button ("Filter On") is checked, as
+    ''' in frmVSCMonitor. With no group checked the result stays Nothing.
     ''' </summary>
     Public Overrides Function GetCriteria() As xResult(Of CriteriaOperator)
 
@@ -37,6 +37,26 @@ Public Class frmVSCInvoiceItemMonitor
         If lcgDate.CustomHeaderButtons(0).IsChecked Then
             result = result.AddWith(filterDate.GetCriteria, GroupOperatorType.And)
         End If
+        With SupplierCommissionPayment.Fields
+            If lcgSale.CustomHeaderButtons(0).IsChecked Then
+                If chkSold.IsOn Then result = result.AddWith(.Sale.Status.IsSold = True)
+                result = result.AddWith(filterSaleStatus.GetCriteria(.Sale.Status))
+                result = result.AddWith(filterSaleCategory.GetCriteria(.Sale.Category))
+            End If
+            ' A grayed box adds no condition; a checked box requires the flag and a cleared box its absence.
+            If lcgCommission.CustomHeaderButtons(0).IsChecked Then
+                If Not chkReceipted.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.IsReceipted = chkReceipted.Checked)
+                If Not chkProcessed.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.IsProcessed = chkProcessed.Checked)
+                If Not chkHeld.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.IsHeld = chkHeld.Checked)
+                If Not chkWithheld.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.IsWithheld = chkWithheld.Checked)
+                If Not chkReversed.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.IsReversed = chkReversed.Checked)
+            End If
+            If lcgService.CustomHeaderButtons(0).IsChecked Then
+                If Not chkServiceCompleted.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.VendorService.IsCompleted = chkServiceCompleted.Checked)
+                If Not chkServiceReady.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.VendorService.IsReadyForProcessing = chkServiceReady.Checked)
+                If Not chkServiceSubmitted.CheckState = CheckState.Indeterminate Then result = result.AddWith(.VendorServiceCommission.VendorService.IsSubmitted = chkServiceSubmitted.Checked)
+            End If
+        End With
         Return result
 
     End Function

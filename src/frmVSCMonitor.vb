@@ -93,8 +93,15 @@ Public Class frmVSCMonitor
             qo = qo.AddWith(filterSaleCategory.GetCriteria(VendorServiceCommission.Fields.VendorService.Sale.Category))
         End If
         If lcgCommission.CustomHeaderButtons(0).IsChecked Then
+            ' As in the Vendor Service group: a grayed box adds no condition.
             Select Case chkHeld.CheckState
+                Case CheckState.Checked : qo = qo.AddWith(VendorServiceCommission.Fields.IsHeld = True)
+                Case CheckState.Unchecked : qo = qo.AddWith(VendorServiceCommission.Fields.IsHeld = False)
             End Select
+            If Not chkReceipted.CheckState = CheckState.Indeterminate Then qo = qo.AddWith(VendorServiceCommission.Fields.IsReceipted = chkReceipted.Checked)
+            If Not chkProcessed.CheckState = CheckState.Indeterminate Then qo = qo.AddWith(VendorServiceCommission.Fields.IsProcessed = chkProcessed.Checked)
+            If Not chkWithheld.CheckState = CheckState.Indeterminate Then qo = qo.AddWith(VendorServiceCommission.Fields.IsWithheld = chkWithheld.Checked)
+            If Not chkReversed.CheckState = CheckState.Indeterminate Then qo = qo.AddWith(VendorServiceCommission.Fields.IsReversed = chkReversed.Checked)
         End If
         If lcgService.CustomHeaderButtons(0).IsChecked Then
             ' A grayed (indeterminate) box adds no condition. A checked box requires the flag to

@@ -67,9 +67,12 @@ Public Class frmVendorServiceQualificationMonitor
 
     Public Overrides Function GetCriteria() As xResult(Of CriteriaOperator)
 
-        ' The cast sends the return through the conversion from CriteriaOperator into xResult, so
-        ' an empty criteria is wrapped rather than a bare Nothing being returned.
-        Return CType(Nothing, CriteriaOperator)
+        ' The date group adds its condition while its "Filter On" header button is checked. The cast
+        ' sends the return through the conversion from CriteriaOperator into xResult, so an empty
+        ' criteria is wrapped rather than a bare Nothing being returned.
+        Dim qo As CriteriaOperator = Nothing
+        If lcgDate.CustomHeaderButtons(0).IsChecked Then qo = qo.AddWith(filterDate.GetCriteria)
+        Return CType(qo, CriteriaOperator)
 
     End Function
 

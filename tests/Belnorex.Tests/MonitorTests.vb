@@ -298,9 +298,17 @@ Public Class MonitorTests
 	<Fact>
 	Public Sub C12_QualificationsAreListedAndOpenTheirSale()
 		Dim sale = NewSale(UiDriver.Unique("VSQ"))
-		Dim qualification = Make(Of VendorServiceQualification)(Sub(q) q.Sale = q.Session.GetObjectByKey(Of Sale)(sale))
+		Dim qualification = Make(Of VendorServiceQualification)(Sub(q)
+																   q.Sale = q.Session.GetObjectByKey(Of Sale)(sale)
+																   q.StatusLastChanged = Date.Today
+															   End Sub)
+		Dim old = Make(Of VendorServiceQualification)(Sub(q) q.StatusLastChanged = #2001-03-01#)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVendorServiceQualificationMonitor)(ui, main.btnVendorServiceQualificationMonitor)
+			Assert.DoesNotContain(old, Ids(form))
+			form.lcgDate.CustomHeaderButtons(0).Properties.Checked = False
+			form.RefreshButton.PerformClick()
+			Assert.Contains(old, Ids(form))
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", qualification))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale.ID = sale)), String.Join(" | ", ui.Messages))
 		End Using
@@ -322,10 +330,24 @@ Public Class MonitorTests
 	Public Sub C14_CommissionsExpectedThisMonthAreListed()
 		Dim current = Make(Of VendorServiceCommission)(Sub(c) c.DateExpected = Date.Today)
 		Dim old = Make(Of VendorServiceCommission)(Sub(c) c.DateExpected = #2001-03-01#)
+		Dim held = Make(Of VendorServiceCommission)(Sub(c)
+													   c.DateExpected = Date.Today
+													   c.IsHeld = True
+													   c.IsReceipted = True
+												   End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVSCMonitor)(ui, main.btnVendorServiceCommissionMonitor)
 			Assert.Contains(current, Ids(form))
 			Assert.DoesNotContain(old, Ids(form))
+			' The Vendor Commission group: a ticked box asks for the flag, a cleared one for its absence.
+			form.lcgCommission.CustomHeaderButtons(0).Properties.Checked = True
+			form.chkHeld.CheckState = CheckState.Checked
+			form.RefreshButton.PerformClick()
+			Assert.Equal({held}, Ids(form).Where(Function(id) id = held OrElse id = current))
+			form.chkHeld.CheckState = CheckState.Indeterminate
+			form.chkReceipted.CheckState = CheckState.Unchecked
+			form.RefreshButton.PerformClick()
+			Assert.Equal({current}, Ids(form).Where(Function(id) id = held OrElse id = current))
 		End Using
 	End Sub
 
@@ -370,10 +392,59 @@ Public Class MonitorTests
 														 End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenAndLoad(Of frmVSCInvoiceItemMonitor)(ui, main.btnSupplierCommissionPaymentMonitor)
+			' The Sale group lists items of sold sales alone until it is turned off.
+			Assert.Contains(withSale, Ids(form))
+			Assert.DoesNotContain(without, Ids(form))
+			form.lcgSale.CustomHeaderButtons(0).Properties.Checked = False
+			form.RefreshButton.PerformClick()
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", without))
 			Assert.Contains("No sale file attached to this item", ui.Messages)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", withSale))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale.ID = sale)), String.Join(" | ", ui.Messages))
+		End Using
+	End Sub
+
+	' The RCTI and payment monitors' detail filter, loaded by Enter; the payment items' Sale, Vendor
+	' Commission and Vendor Service groups.
+	<Fact>
+	Public Sub C15_C16_C17_DetailAndGroupFiltersNarrowTheLists()
+		Dim reference = UiDriver.Unique("REF")
+		Dim rctis = {reference, "other"}.Select(Function(r) Make(Of DealerRCTI)(Sub(x)
+																					 x.DateIssued = Date.Today
+																					 x.ReferenceNumber = r
+																				 End Sub)).ToArray()
+		Dim payments = rctis.Select(Function(r) Make(Of DealerPayment)(Sub(p) p.RCTI = p.Session.GetObjectByKey(Of DealerRCTI)(r))).ToArray()
+		Dim items = {True, False}.Select(Function(flag) Make(Of SupplierCommissionPayment)(Sub(p)
+																							   p.VendorServiceCommission = New VendorServiceCommission(p.Session) With {.IsReceipted = flag,
+																								   .VendorService = New VendorService(p.Session) With {.IsCompleted = flag}}
+																						   End Sub)).ToArray()
+		Using ui As New UiDriver, main = Server.ShowMain(ui)
+			For Each monitor In {Open(Of frmDealerRCTIMonitor)(ui, main.btnRCTIMonitor), CType(Open(Of frmDealerPaymentMonitor)(ui, main.btnDealerPayment), BaseMonitor)}
+				Dim rcti = TryCast(monitor, frmDealerRCTIMonitor), payment = TryCast(monitor, frmDealerPaymentMonitor)
+				Dim listed = If(rcti IsNot Nothing, rctis, payments)
+				Dim detail = If(rcti?.filterDetail, payment?.filterDetail)
+				detail.FilterCriteria = New DevExpress.Data.Filtering.BinaryOperator(If(rcti IsNot Nothing, "ReferenceNumber", "RCTI.ReferenceNumber"), reference)
+				Dim group = If(rcti?.lgFilterDetail, payment?.lgFilterDetail)
+				group.CustomHeaderButtons(0).Properties.Checked = True
+				PressEnter(GridDriver.AllControls(detail).OfType(Of TextBox)().First(Function(t) t.Multiline))
+				Assert.True(ui.WaitFor(Function() Ids(monitor).Contains(listed(0))))
+				Assert.DoesNotContain(listed(1), Ids(monitor))
+				detail.FilterCriteria = Nothing
+				monitor.RefreshButton.PerformClick()
+				Assert.Contains(listed(1), Ids(monitor))
+			Next
+			Dim form = Open(Of frmVSCInvoiceItemMonitor)(ui, main.btnSupplierCommissionPaymentMonitor)
+			form.lcgDate.CustomHeaderButtons(0).Properties.Checked = False
+			form.lcgSale.CustomHeaderButtons(0).Properties.Checked = False
+			form.lcgService.CustomHeaderButtons(0).Properties.Checked = False
+			form.chkReceipted.CheckState = CheckState.Checked
+			form.RefreshButton.PerformClick()
+			Assert.Equal({items(0)}, Ids(form).Intersect(items))
+			form.lcgCommission.CustomHeaderButtons(0).Properties.Checked = False
+			form.lcgService.CustomHeaderButtons(0).Properties.Checked = True
+			form.chkServiceCompleted.CheckState = CheckState.Unchecked
+			form.RefreshButton.PerformClick()
+			Assert.Equal({items(1)}, Ids(form).Intersect(items))
 		End Using
 	End Sub
 

@@ -348,14 +348,14 @@ Public Class RecordsTests
 	End Sub
 
 	<Fact>
-	Public Sub D38_PaymentRunTicksOutstandingCommissionsAndSaves()
-		Dim dealer = UiDriver.Unique("Paid"), processed = Date.Today.AddDays(-3)
+	Public Sub D38_PaymentRunPaysTickedCommissionsAndProcessesOneRCTIADealer()
+		Dim tag = UiDriver.Unique("Paid"), runCode = UiDriver.Unique("RUN")
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
-				Dim d = New Dealer(s) With {.TradingName = dealer, .Code = dealer}
 				For Each amount In {100D, 50D}
-					Dim commission = New SaleCommission(s) With {.Dealer = d, .AmountSubmitted = amount, .Description = dealer}
+					Dim d = New Dealer(s) With {.TradingName = tag & amount, .Code = tag & amount}
+					Dim commission = New SaleCommission(s) With {.Dealer = d, .AmountSubmitted = amount, .Description = tag}
 				Next
 				s.CommitChanges()
 			End Using
@@ -368,15 +368,37 @@ Public Class RecordsTests
 			Assert.Contains(view.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)(), Function(c) c.Visible AndAlso c.FieldName = "AmountSubmitted")
 			Dim check = view.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().First(Function(c) c.Caption = "Select")
 			For h = 0 To view.DataRowCount - 1
-				If CStr(view.GetRowCellValue(h, "Description")) = dealer Then view.SetRowCellValue(h, check, True)
+				If CStr(view.GetRowCellValue(h, "Description")) = tag Then view.SetRowCellValue(h, check, True)
 			Next
 			Assert.Equal(2, form.SelectedSaleCommissionForPaymentRun.Count)
-			form.dteProcessedDate.EditValue = processed
+			form.txtRunCode.EditValue = runCode
 			Assert.True(form.Save(), Shown(ui))
+			ClickItem(form, "Process and Generate RCTI's")
+			Assert.True(ui.WaitFor(Function() form.PaymentRun.IsProcessed AndAlso Not form.ItemModified), Shown(ui))
+			' Both monitors list what the run made, with the RCTIs' totals.
+			main.btnRCTIMonitor.PerformClick()
+			Dim rctis = OpenedForm(Of frmDealerRCTIMonitor)(ui)
+			ClickItem(rctis, "Refresh")
+			Assert.True(ui.WaitFor(Function() rctis.GetFilteredRecords().Where(Function(r) CStr(r("PaymentRun.RunCode")) = runCode).Count() = 2), Shown(ui))
+			Assert.Equal({50D, 100D}, rctis.GetFilteredRecords().Where(Function(r) CStr(r("PaymentRun.RunCode")) = runCode).Select(Function(r) CDec(r("TotalAmountExGST"))).OrderBy(Function(a) a))
+			main.btnDealerPayment.PerformClick()
+			Dim payments = OpenedForm(Of frmDealerPaymentMonitor)(ui)
+			ClickItem(payments, "Refresh")
+			Assert.True(ui.WaitFor(Function() payments.GetFilteredRecords().Where(Function(r) CStr(r("PaymentRun.RunCode")) = runCode).Count() = 2), Shown(ui))
 			main.Close()
 		End Using
 		Using s = DataModule.CreateSession()
-			Assert.Contains(New XPCollection(Of DealerPaymentRun)(s), Function(r) r.DateProcessed = processed)
+			Dim run = s.FindObject(Of DealerPaymentRun)(DealerPaymentRun.Fields.RunCode = runCode)
+			Assert.True(run.IsProcessed)
+			Assert.Equal(Date.Today, run.DateProcessed)
+			Assert.Equal(2, run.Payments.Count)
+			Dim rctis = New XPCollection(Of DealerRCTI)(s, DealerRCTI.Fields.PaymentRun.ID = run.ID).ToList()
+			Assert.Equal({tag & "100", tag & "50"}, rctis.Select(Function(r) r.Dealer.TradingName).OrderBy(Function(n) n))
+			Assert.All(rctis, Sub(r)
+								  Assert.Equal(r.Dealer.TradingName, tag & r.TotalAmountExGST.ToString("0"))
+								  Assert.Equal(Math.Round(r.TotalAmountExGST * 1.1D, 2), r.TotalAmountIncGST)
+								  Assert.False(String.IsNullOrEmpty(r.ReferenceNumber))
+							  End Sub)
 		End Using
 	End Sub
 

@@ -56,6 +56,16 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(DealPercent), fDealPercent, value)
 			End Set
 		End Property
+		Private fDealer As Dealer
+		'''<summary>The dealer paid: the ticked commission's dealer, whose RCTI takes the payment when the run is processed.</summary>
+		Public Property Dealer As Dealer
+			Get
+				Return fDealer
+			End Get
+			Set(value As Dealer)
+				SetPropertyValue(NameOf(Dealer), fDealer, value)
+			End Set
+		End Property
 		Private fDescription As String
 		Public Property Description As String
 			Get

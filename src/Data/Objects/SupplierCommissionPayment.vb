@@ -555,6 +555,11 @@ Namespace Data.Objects
 					Return New OperandProperty(GetNestedName(NameOf(UniqueID)))
 				End Get
 			End Property
+			Public ReadOnly Property VendorServiceCommission As VendorServiceCommission.FieldsClass
+				Get
+					Return New VendorServiceCommission.FieldsClass(GetNestedName(NameOf(VendorServiceCommission)))
+				End Get
+			End Property
 			Public ReadOnly Property VendorComments As OperandProperty
 				Get
 					Return New OperandProperty(GetNestedName(NameOf(VendorComments)))

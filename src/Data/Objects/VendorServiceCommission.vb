@@ -140,6 +140,51 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(Inactive), fInactive, value)
 			End Set
 		End Property
+		Private fIsHeld As Boolean
+		Public Property IsHeld As Boolean
+			Get
+				Return fIsHeld
+			End Get
+			Set(value As Boolean)
+				SetPropertyValue(NameOf(IsHeld), fIsHeld, value)
+			End Set
+		End Property
+		Private fIsProcessed As Boolean
+		Public Property IsProcessed As Boolean
+			Get
+				Return fIsProcessed
+			End Get
+			Set(value As Boolean)
+				SetPropertyValue(NameOf(IsProcessed), fIsProcessed, value)
+			End Set
+		End Property
+		Private fIsReceipted As Boolean
+		Public Property IsReceipted As Boolean
+			Get
+				Return fIsReceipted
+			End Get
+			Set(value As Boolean)
+				SetPropertyValue(NameOf(IsReceipted), fIsReceipted, value)
+			End Set
+		End Property
+		Private fIsReversed As Boolean
+		Public Property IsReversed As Boolean
+			Get
+				Return fIsReversed
+			End Get
+			Set(value As Boolean)
+				SetPropertyValue(NameOf(IsReversed), fIsReversed, value)
+			End Set
+		End Property
+		Private fIsWithheld As Boolean
+		Public Property IsWithheld As Boolean
+			Get
+				Return fIsWithheld
+			End Get
+			Set(value As Boolean)
+				SetPropertyValue(NameOf(IsWithheld), fIsWithheld, value)
+			End Set
+		End Property
 		Private fPaymentType As PaymentTypeEnum
 		Public Property PaymentType As PaymentTypeEnum
 			Get
@@ -270,6 +315,31 @@ Namespace Data.Objects
 			Public ReadOnly Property DateExpected As OperandProperty
 				Get
 					Return New OperandProperty(GetNestedName(NameOf(DateExpected)))
+				End Get
+			End Property
+			Public ReadOnly Property IsHeld As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(IsHeld)))
+				End Get
+			End Property
+			Public ReadOnly Property IsProcessed As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(IsProcessed)))
+				End Get
+			End Property
+			Public ReadOnly Property IsReceipted As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(IsReceipted)))
+				End Get
+			End Property
+			Public ReadOnly Property IsReversed As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(IsReversed)))
+				End Get
+			End Property
+			Public ReadOnly Property IsWithheld As OperandProperty
+				Get
+					Return New OperandProperty(GetNestedName(NameOf(IsWithheld)))
 				End Get
 			End Property
 			Public ReadOnly Property Product As VendorServiceProduct.FieldsClass

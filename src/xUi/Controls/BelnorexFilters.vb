@@ -450,6 +450,9 @@ Public Class BelnorexFilterControl
 		cboOperator.SelectedIndex = 0
 		AddHandler btnAdd.Click, Sub() AddCondition()
 		AddHandler txtCriteria.Validating, Sub() CheckCriteria()
+		' The form hears a key pressed in the value or criteria box (Enter loads a monitor).
+		AddHandler txtValue.KeyDown, Sub(sender, e) OnKeyDown(e)
+		AddHandler txtCriteria.KeyDown, Sub(sender, e) OnKeyDown(e)
 	End Sub
 
 	Public Property AllowAggregateEditing As DevExpress.XtraEditors.FilterControlAllowAggregateEditing
