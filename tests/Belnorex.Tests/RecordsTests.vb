@@ -349,7 +349,7 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D38_PaymentRunPaysTickedCommissionsAndProcessesOneRCTIADealer()
-		Dim tag = UiDriver.Unique("Paid"), runCode = UiDriver.Unique("RUN")
+		Dim tag = UiDriver.Unique("Paid")
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
@@ -371,34 +371,37 @@ Public Class RecordsTests
 				If CStr(view.GetRowCellValue(h, "Description")) = tag Then view.SetRowCellValue(h, check, True)
 			Next
 			Assert.Equal(2, form.SelectedSaleCommissionForPaymentRun.Count)
-			form.txtRunCode.EditValue = runCode
 			Assert.True(form.Save(), Shown(ui))
 			ClickItem(form, "Process and Generate RCTI's")
 			Assert.True(ui.WaitFor(Function() form.PaymentRun.IsProcessed AndAlso Not form.ItemModified), Shown(ui))
-			' Both monitors list what the run made, with the RCTIs' totals.
+			Dim runId = form.PaymentRun.ID, rctiIds As Integer(), paymentIds As Integer()
+			Using s = DataModule.CreateSession()
+				Dim run = s.GetObjectByKey(Of DealerPaymentRun)(runId)
+				Assert.True(run.IsProcessed)
+				Assert.Equal(Date.Today, run.DateProcessed)
+				paymentIds = run.Payments.Select(Function(p) p.ID).ToArray()
+				Dim rctis = New XPCollection(Of DealerRCTI)(s, DealerRCTI.Fields.PaymentRun.ID = runId).ToList()
+				rctiIds = rctis.Select(Function(r) r.ID).ToArray()
+				Assert.Equal({tag & "100", tag & "50"}, rctis.Select(Function(r) r.Dealer.TradingName).OrderBy(Function(n) n))
+				Assert.All(rctis, Sub(r)
+									  Assert.Equal(tag & r.TotalAmountExGST.ToString("0"), r.Dealer.TradingName)
+									  Assert.Equal(Math.Round(r.TotalAmountExGST * 1.1D, 2), r.TotalAmountIncGST)
+									  Assert.False(String.IsNullOrEmpty(r.ReferenceNumber))
+								  End Sub)
+			End Using
+			Assert.Equal(2, paymentIds.Length)
+			' Both monitors list what the run made, the RCTIs with their totals.
 			main.btnRCTIMonitor.PerformClick()
-			Dim rctis = OpenedForm(Of frmDealerRCTIMonitor)(ui)
-			ClickItem(rctis, "Refresh")
-			Assert.True(ui.WaitFor(Function() rctis.GetFilteredRecords().Where(Function(r) CStr(r("PaymentRun.RunCode")) = runCode).Count() = 2), Shown(ui))
-			Assert.Equal({50D, 100D}, rctis.GetFilteredRecords().Where(Function(r) CStr(r("PaymentRun.RunCode")) = runCode).Select(Function(r) CDec(r("TotalAmountExGST"))).OrderBy(Function(a) a))
+			Dim rctiMonitor = OpenedForm(Of frmDealerRCTIMonitor)(ui)
+			ClickItem(rctiMonitor, "Refresh")
+			Dim listed = Function(m As xUi.BaseMonitor, ids As Integer()) m.GetFilteredRecords().Where(Function(r) ids.Contains(CInt(r("ID")))).ToList()
+			Assert.True(ui.WaitFor(Function() listed(rctiMonitor, rctiIds).Count = 2), Shown(ui))
+			Assert.Equal({50D, 100D}, listed(rctiMonitor, rctiIds).Select(Function(r) CDec(r("TotalAmountExGST"))).OrderBy(Function(a) a))
 			main.btnDealerPayment.PerformClick()
-			Dim payments = OpenedForm(Of frmDealerPaymentMonitor)(ui)
-			ClickItem(payments, "Refresh")
-			Assert.True(ui.WaitFor(Function() payments.GetFilteredRecords().Where(Function(r) CStr(r("PaymentRun.RunCode")) = runCode).Count() = 2), Shown(ui))
+			Dim paymentMonitor = OpenedForm(Of frmDealerPaymentMonitor)(ui)
+			ClickItem(paymentMonitor, "Refresh")
+			Assert.True(ui.WaitFor(Function() listed(paymentMonitor, paymentIds).Count = 2), Shown(ui))
 			main.Close()
-		End Using
-		Using s = DataModule.CreateSession()
-			Dim run = s.FindObject(Of DealerPaymentRun)(DealerPaymentRun.Fields.RunCode = runCode)
-			Assert.True(run.IsProcessed)
-			Assert.Equal(Date.Today, run.DateProcessed)
-			Assert.Equal(2, run.Payments.Count)
-			Dim rctis = New XPCollection(Of DealerRCTI)(s, DealerRCTI.Fields.PaymentRun.ID = run.ID).ToList()
-			Assert.Equal({tag & "100", tag & "50"}, rctis.Select(Function(r) r.Dealer.TradingName).OrderBy(Function(n) n))
-			Assert.All(rctis, Sub(r)
-								  Assert.Equal(r.Dealer.TradingName, tag & r.TotalAmountExGST.ToString("0"))
-								  Assert.Equal(Math.Round(r.TotalAmountExGST * 1.1D, 2), r.TotalAmountIncGST)
-								  Assert.False(String.IsNullOrEmpty(r.ReferenceNumber))
-							  End Sub)
 		End Using
 	End Sub
 
