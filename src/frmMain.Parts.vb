@@ -29,10 +29,25 @@ Partial Public Class frmMain
 		mnuPurchaseOrderOpen.Edit = rtxtPurchaseOrderOpen
 		fIsInitializing = True
 		Try
+			RestoreMenuChoices()
 			MyBase.OnLoad(e)
 		Finally
 			fIsInitializing = False
 		End Try
+	End Sub
+
+	''' <summary>The short-title item stands for Settings.Client.UseShortTitles (its ItemClick saves it).</summary>
+	Private Sub mnuTabUseShortTitles_DownChanged(sender As Object, e As ItemClickEventArgs) Handles mnuTabUseShortTitles.DownChanged
+		Program.Settings.Client.UseShortTitles = mnuTabUseShortTitles.Down
+	End Sub
+
+	''' <summary>Puts the stored short-title choice and the toolbar icons moved to the menu back into their items
+	''' (the items' handlers apply them).</summary>
+	Private Sub RestoreMenuChoices()
+		mnuTabUseShortTitles.Down = Program.Settings.Client.UseShortTitles
+		For Each item In BarSubItem1.ItemLinks.Select(Function(l) l.Item).OfType(Of BarButtonItem)()
+			item.Down = Program.Settings.Client.IconsMoveToMenu.Contains(CStr(item.Tag))
+		Next
 	End Sub
 
 	''' <summary>Fills the Reports menu with the stored reports (read off the UI thread); each item opens

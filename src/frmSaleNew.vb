@@ -51,7 +51,8 @@ Public Class frmSaleNew : Inherits Belnorex.xUi.BaseForm
         lstSalePerson.CheckOnClick = False
 
         Me.groupDirect.Visible = True
-        wizMain.SelectedPage = pageEngagement
+        ' A related sale starts on the sale-type page, its last step.
+        wizMain.SelectedPage = If(RelatedSaleId > 0, pageSaleType, pageEngagement)
     End Sub
     Private Sub SetupEngagementTypes()
         ' Sorted with Telstra types first, because True sorts before False when descending. Within
@@ -200,7 +201,16 @@ Public Class frmSaleNew : Inherits Belnorex.xUi.BaseForm
         End If
 
         NewSale.Category = GetSelectedCategory()
-        NewSale.AssignDealer(GetSelectedDealer(), GetSelectedSalePerson())
+        ' A related sale takes the client and the dealer assignments of its source, the primary one first.
+        If RelatedSaleId > 0 Then
+            Dim related = Session.GetObjectByKey(Of Sale)(RelatedSaleId)
+            NewSale.Client = related.Client
+            For Each assignment In related.DealerAssignments.OrderByDescending(Function(a) a.IsPrimary).ToList()
+                NewSale.AssignDealer(assignment.Dealer, assignment.SalePerson, assignment.AssignmentPercent)
+            Next
+        Else
+            NewSale.AssignDealer(GetSelectedDealer(), GetSelectedSalePerson())
+        End If
 
         ' The sale's ID is only read after the commit, so NewSaleId stays 0 when the wizard is
         ' cancelled or closed early.

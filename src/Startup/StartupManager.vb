@@ -209,6 +209,8 @@ Public Class StartupManager
     End Sub
 
     Public Shared Sub LoadAppearanceSettings()
+        ' Added again below: the default skin set here is not stored over the user's, and a later run adds no second handler.
+        RemoveHandler UserLookAndFeel.Default.StyleChanged, AddressOf UserLookAndFeel_StyleChanged
         ' Any FontSize other than 0, 1 or 2 falls back to 8.25.
         Dim FontSize As Single = 8.25
         'Appearance

@@ -73,6 +73,8 @@ Namespace Core.Setting
 		' 0 standard, -1 no limit, 1 small.
 		Public Property TabSize As Integer
 		Public Property UseSmallMenuIcons As Boolean
+		' Detail forms put TitlePrefixShort before their title.
+		Public Property UseShortTitles As Boolean
 		Public Property UseLegacyRDPClient As Boolean
 		Public Property RDPResolution As String
 		Public Property IconsMoveToMenu As New List(Of String)

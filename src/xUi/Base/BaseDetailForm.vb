@@ -274,10 +274,11 @@ Namespace xUi
 			Return Extensions.DateExtensionModule.SplitPascalCaseString(s)
 		End Function
 
-		''' <summary>Sets the caption from TitlePrefix and GetTitle().</summary>
+		''' <summary>Sets the caption from TitlePrefix (TitlePrefixShort, if any, with short titles chosen) and GetTitle().</summary>
 		Public Sub UpdateTitle()
 			Dim title = GetTitle()
-			Text = If(String.IsNullOrEmpty(TitlePrefix), title, TitlePrefix & " " & title)
+			Dim prefix = If(Program.Settings IsNot Nothing AndAlso Program.Settings.Client.UseShortTitles AndAlso Not String.IsNullOrEmpty(TitlePrefixShort), TitlePrefixShort, TitlePrefix)
+			Text = If(String.IsNullOrEmpty(prefix), title, prefix & " " & title)
 			If fDetailItem IsNot Nothing AndAlso Not fDetailItem.IsNew AndAlso String.IsNullOrEmpty(HeaderID) Then HeaderID = "ID: " & fDetailItem.ID
 			UpdateHeader()
 		End Sub

@@ -42,12 +42,18 @@ Namespace xUi
 		End Sub
 
 #Region "Header"
-		''' <summary>Shows or hides the coloured header on every open form.</summary>
+		''' <summary>Shows or hides the coloured header on every open form; a change is kept in the user's settings.</summary>
 		Public Shared Property ShowHeader As Boolean
 			Get
 				Return fShowHeader
 			End Get
 			Set(value As Boolean)
+				If value <> fShowHeader Then
+					Using session = Data.DataModule.CreateSession()
+						session.GetCurrentUser().Settings.ShowHeader = value
+						session.CommitChanges()
+					End Using
+				End If
 				fShowHeader = value
 				For Each f In Application.OpenForms.OfType(Of BaseForm)().ToList()
 					f.fHeader.Visible = value

@@ -120,7 +120,7 @@ Public Class frmMap
 	Public ReadOnly Property Map As Mapping.BelnorexMapControl
 End Class
 
-''' <summary>Health checks of a partner (or of all partners): runs them and lists the results.</summary>
+''' <summary>Health checks of a partner (the user's own dealer when none is given): runs them and lists the results.</summary>
 Public Class frmDealerHealth
 	Inherits Form
 
@@ -128,12 +128,12 @@ Public Class frmDealerHealth
 	Private ReadOnly btnRun As New Button With {.Text = "Run health check", .Dock = DockStyle.Bottom, .Height = 30}
 
 	Public Sub New()
-		Me.New(0)
+		Me.New(Security.SecuritySystem.GetInfo(Data.DataModule.GetCurrentUserId(), False).DealerId)
 	End Sub
 
 	Public Sub New(dealerId As Integer)
 		Me.DealerId = dealerId
-		Text = If(dealerId > 0, "Partner Health", "Partner Health (all partners)")
+		Text = "Partner Health"
 		Size = New Size(700, 450)
 		StartPosition = FormStartPosition.CenterParent
 		grid.Columns.Add("Partner", "Partner")
@@ -152,7 +152,7 @@ Public Class frmDealerHealth
 		grid.Rows.Clear()
 		Try
 			Using session = Data.DataModule.CreateSession()
-				Dim dealers = LoadObjects(session, GetType(Dealer), If(DealerId > 0, New BinaryOperator("ID", DealerId), Nothing)).Cast(Of Dealer).ToList
+				Dim dealers = LoadObjects(session, GetType(Dealer), New BinaryOperator("ID", DealerId)).Cast(Of Dealer).ToList
 				For Each d In dealers
 					Try
 						For Each check In DealerHealthCheck.PerformAndUpdate(d.ID).Items
@@ -215,9 +215,11 @@ Public Class frmReportDesigner
 		LoadList()
 	End Sub
 
+	''' <summary>Refills the list and selects again the report shown before (the refill selects another one meanwhile).</summary>
 	Private Sub LoadList()
+		Dim shown = fInfo
 		lstReports.DataSource = ReportModule.Storage.GetReports(session).ToList()
-		lstReports.SelectedItem = fInfo
+		lstReports.SelectedItem = shown
 	End Sub
 
 	Private Sub ShowReport(info As ReportInfo)
