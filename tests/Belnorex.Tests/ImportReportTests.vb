@@ -268,9 +268,12 @@ Public Class ImportReportTests
 		End Using
 	End Sub
 
+	' A report is saved, then a second new one is saved twice: each keeps its own text (the list's
+	' refill after a save leaves the saved report selected).
 	<Fact>
 	Public Sub G3_TheDesignedReportIsSaved()
 		Dim title = UiDriver.Unique("Suppliers")
+		Dim second = UiDriver.Unique("Zz second")
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			main.mnuEditReport.PerformClick()
@@ -284,14 +287,23 @@ Public Class ImportReportTests
 				designer.txtFilter.Text = "Company = 'Acme'"
 				designer.btnSave.PerformClick()
 				Assert.Single(ui.Messages)
+				Assert.Equal(title, designer.txtTitle.Text)
+				designer.btnNew.PerformClick()
+				designer.txtTitle.Text = second
+				designer.cboType.SelectedItem = GetType(Supplier)
+				designer.txtColumns.Text = "Company"
+				designer.btnSave.PerformClick()
+				designer.txtFilter.Text = "Company = 'Zeta'"
+				designer.btnSave.PerformClick()
 			End Using
 		End Using
 		Using s = DataModule.CreateSession()
-			Dim info = New XPCollection(Of ReportInfo)(s).Single(Function(r) r.Title = title)
-			Dim report = ReportModule.Storage.Load(info)
-			Assert.Equal(GetType(Supplier), report.DataType)
-			Assert.Equal("Company = 'Acme'", report.FilterString)
-			Assert.Equal({"Company", "Town"}, report.Columns.Select(Function(c) c.Caption))
+			Dim report = Function(t As String) ReportModule.Storage.Load(New XPCollection(Of ReportInfo)(s).Single(Function(r) r.Title = t))
+			Assert.Equal(GetType(Supplier), report(title).DataType)
+			Assert.Equal("Company = 'Acme'", report(title).FilterString)
+			Assert.Equal({"Company", "Town"}, report(title).Columns.Select(Function(c) c.Caption))
+			Assert.Equal("Company = 'Zeta'", report(second).FilterString)
+			Assert.Equal({"Company"}, report(second).Columns.Select(Function(c) c.Caption))
 		End Using
 	End Sub
 

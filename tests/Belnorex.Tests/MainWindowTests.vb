@@ -167,14 +167,32 @@ Public Class MainWindowTests
 		End Using
 	End Sub
 
+	' The user's own dealer is checked, and no other partner.
 	<Fact>
-	Public Sub B19_MyDealerHealthOpens()
-		Using ui As New UiDriver
-			Dim main = Server.OpenMain(ui)
-			ClickIn(main.mnuMenu, main.BarButtonItem8)
-			Opened(Of frmDealerHealth)(ui)
-			CloseMain(ui, main)
-		End Using
+	Public Sub B19_MyDealerHealthChecksTheUsersDealerAlone()
+		Server.Login()
+		Dim name = UiDriver.Unique("Own dealer")
+		Dim setDealer = Sub(title As String)
+							Using s = DataModule.CreateSession()
+								s.GetObjectByKey(Of User)(Server.UserId).Dealer = If(title Is Nothing, Nothing, New Dealer(s) With {.TradingName = title})
+								s.CommitChanges()
+							End Using
+							Security.SecuritySystem.ClearUserCache()
+						End Sub
+		setDealer(name)
+		Try
+			Using ui As New UiDriver
+				Dim main = Server.OpenMain(ui)
+				ClickIn(main.mnuMenu, main.BarButtonItem8)
+				Dim grid = AllControls(Opened(Of frmDealerHealth)(ui)).OfType(Of DataGridView).Single()
+				Assert.True(ui.WaitFor(Function() grid.Rows.Count > 0, 10))
+				Assert.All(grid.Rows.Cast(Of DataGridViewRow), Sub(r) Assert.Equal(name, CStr(r.Cells(0).Value)))
+				CloseMain(ui, main)
+			End Using
+		Finally
+			Server.Login()
+			setDealer(Nothing)
+		End Try
 	End Sub
 
 	<Fact>
@@ -274,18 +292,65 @@ Public Class MainWindowTests
 		End Using
 	End Sub
 
+	' Each display option is saved and holds after a restart: the settings are read again from the file
+	' (and the user's row), the appearance is loaded as each run does, and a new frmMain shows them.
 	<Fact>
-	Public Sub B14_FontSizeIsOneChoiceAndIsSaved()
+	Public Sub B14_DisplayOptionsAreSavedAndHoldAfterARestart()
+		Dim file = Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "pririVel.settingdata")
+		Dim hidden = Function(main As frmMain, item As BarItem) Not main.barMain.ItemLinks.First(Function(l) l.Item Is item).Visible
+		Dim saleTitle = Function(ui As UiDriver, id As Integer)
+							xUi.DefaultFormHandler.Handler.OpenDetailForm(Of Sale)(id, Nothing)
+							Dim form = Opened(Of frmSale)(ui)
+							Assert.True(ui.WaitFor(Function() form.Sale IsNot Nothing AndAlso Not form.Text.EndsWith("loading...")))
+							Return form.Text
+						End Function
+		Dim saleId As Integer
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			main.btnFontLarge.Down = True
 			Assert.False(main.btnFontNormal.Down)
-			Assert.Equal(1, Core.Setting.XmlClientSettingStore.Load(Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "pririVel.settingdata")).Client.FontSize)
+			Assert.Equal(1, Core.Setting.XmlClientSettingStore.Load(file).Client.FontSize)
 			main.btnFontLarge.Down = False
 			Assert.True(main.btnFontLarge.Down)
 			main.btnFontNormal.Down = True
 			Assert.False(main.btnFontLarge.Down)
+			Using s = DataModule.CreateSession()
+				Dim dealer As New Dealer(s) With {.TradingName = UiDriver.Unique("B14")}
+				Dim sale As New Sale(s) With {.Client = New Entity(s) With {.TradingName = dealer.TradingName, .Dealer = dealer}, .Status = New SaleStatus(s) With {.Title = dealer.TradingName}}
+				sale.AssignDealer(dealer, Nothing)
+				s.CommitChanges()
+				saleId = sale.ID
+			End Using
+			Assert.StartsWith("Sale ", saleTitle(ui, saleId))
+			main.mnuTabUseShortTitles.PerformClick()
+			Assert.StartsWith("SF ", Opened(Of frmSale)(ui).Text)
+			main.mnuFormHideHeaders.PerformClick()
+			main.mnuHideMenuMap.PerformClick()
+			main.mnuHideMenuInventory.PerformClick()
+			main.SkinMenu.ItemLinks.First(Function(l) l.Item.Caption = "The Bezier").Item.PerformClick()
 			CloseMain(ui, main)
+		End Using
+		Program.Settings = Core.Setting.XmlClientSettingStore.Load(file)
+		Startup.StartupManager.LoadAppearanceSettings()
+		Using ui As New UiDriver
+			Dim main = Server.OpenMain(ui)
+			Try
+				Assert.Equal("The Bezier", DevExpress.LookAndFeel.UserLookAndFeel.Default.ActiveSkinName)
+				Assert.True(main.mnuTabUseShortTitles.Down)
+				Assert.StartsWith("SF ", saleTitle(ui, saleId))
+				Assert.True(main.mnuFormHideHeaders.Checked)
+				Assert.False(xUi.BaseForm.ShowHeader)
+				Assert.True(hidden(main, main.btnMap) AndAlso hidden(main, main.mnuInventory))
+				Assert.False(hidden(main, main.mnuReports))
+			Finally
+				For Each item In {main.mnuTabUseShortTitles, main.mnuHideMenuMap, main.mnuHideMenuInventory}
+					item.Down = False
+				Next
+				main.mnuFormHideHeaders.Checked = False
+				DevExpress.LookAndFeel.UserLookAndFeel.Default.SetSkinStyle("Office 2016 Colorful")
+				Program.Settings.Save()
+				CloseMain(ui, main)
+			End Try
 		End Using
 	End Sub
 

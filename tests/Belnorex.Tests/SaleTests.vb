@@ -325,18 +325,26 @@ Public Class SaleTests
 			uow.GetObjectByKey(Of Sale)(id).SupplierCommissionPayments.Add(New SupplierCommissionPayment(uow) With {.ProductDescription = "Kept " & s.Name})
 			uow.CommitChanges()
 		End Using
+		Using uow = DataModule.CreateSession()
+			uow.GetObjectByKey(Of Sale)(id).AssignDealer(uow.GetObjectByKey(Of Dealer)(s.DealerId), uow.GetObjectByKey(Of User)(s.Person2Id), 0.5D)
+			uow.CommitChanges()
+		End Using
+		Dim newId = 0, onSaleType = False
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
-			Dim related = 0
+			' The wizard of a related sale starts on its last step, the sale type, and finishes there.
 			WhenReady(Function() Application.OpenForms.OfType(Of frmSaleNew).Any(Function(f) f.Visible),
 					  Sub()
 						  Dim wizard = Application.OpenForms.OfType(Of frmSaleNew).First
-						  related = wizard.RelatedSaleId
-						  wizard.Close()
+						  onSaleType = wizard.wizMain.SelectedPage Is wizard.pageSaleType
+						  AllControls(wizard).OfType(Of Button).First(Function(b) b.Text = "Create Sale").PerformClick()
+						  newId = wizard.NewSaleId
+						  If newId = 0 Then wizard.Close()
 					  End Sub)
 			ToolItem(form, "Create New Related Sale").PerformClick()
-			Assert.Equal(id, related)
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to create a related sale?"))
+			Assert.True(onSaleType)
+			Assert.NotEqual(0, newId)
 			form.tabgroupMain.SelectedTabPage = form.tabVendorCommission
 			form.TabbedControlGroup2.SelectedTabPage = form.lgSupplierCommissionPayments
 			ui.WaitFor(Function() form.gridSupplierPayments.Visible)
@@ -354,6 +362,11 @@ Public Class SaleTests
 			Dim payments = New XPCollection(Of SupplierCommissionPayment)(uow).Where(Function(p) If(p.ProductDescription, "").EndsWith(s.Name)).ToList
 			Assert.Equal(1, payments.Where(Function(p) p.Sale.ID = other).Count)
 			Assert.Equal(SupplierCommissionPayment.PaymentStatusEnum.Held, payments.Single(Function(p) p.Sale.ID = id).Status)
+			Dim made = uow.GetObjectByKey(Of Sale)(newId)
+			Assert.Equal(s.ClientId, made.Client.ID)
+			Assert.Equal(s.DealerId, made.Dealer.ID)
+			Assert.Equal(s.PersonId, made.PrimaryDealerAssignment.SalePerson.ID)
+			Assert.Equal({(s.PersonId, 1D), (s.Person2Id, 0.5D)}, made.DealerAssignments.OrderBy(Function(a) a.SalePerson.ID).Select(Function(a) (a.SalePerson.ID, a.AssignmentPercent)))
 		End Using
 	End Sub
 

@@ -17,7 +17,7 @@ Namespace DevExpress.XtraWizard
 		Inherits Panel
 		Private fAllowNext As Boolean = True
 		Private fAllowBack As Boolean = True
-		Private fAllowFinish As Boolean
+		Private fAllowFinish As Boolean = True
 		Private fAllowCancel As Boolean = True
 
 		Public Property DescriptionText As String = ""
@@ -370,11 +370,11 @@ Namespace DevExpress.XtraWizard
 			Dim last = p IsNot Nothing AndAlso (VisiblePage(i, 1) Is Nothing OrElse TypeOf p Is CompletionWizardPage)
 			BackButton.Visible = True
 			NextButton.Visible = Not last
-			FinishButton.Visible = last OrElse (p IsNot Nothing AndAlso p.AllowFinish)
+			FinishButton.Visible = last
 			CancelButton.Visible = True
 			BackButton.Button.Enabled = p IsNot Nothing AndAlso p.AllowBack AndAlso i > 0
 			NextButton.Button.Enabled = p IsNot Nothing AndAlso p.AllowNext
-			FinishButton.Button.Enabled = p IsNot Nothing AndAlso (p.AllowFinish OrElse last)
+			FinishButton.Button.Enabled = p IsNot Nothing AndAlso p.AllowFinish
 			CancelButton.Button.Enabled = p Is Nothing OrElse p.AllowCancel
 			Dim x = fBottom.Width - 8
 			For Each b In {CancelButton, FinishButton, NextButton, BackButton}
