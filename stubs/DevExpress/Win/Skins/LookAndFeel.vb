@@ -18,12 +18,20 @@ Namespace DevExpress.LookAndFeel
 		WindowsXP
 		Skin
 	End Enum
-	Public Enum SkinStyle
-		[Default]
-		Bezier
-		Office2016Colorful
-		Basic
-	End Enum
+	' A skin named by a shared field; it reads as its skin name where a name is wanted.
+	Public NotInheritable Class SkinStyle
+		Private ReadOnly fName As String
+		Private Sub New(name As String)
+			fName = name
+		End Sub
+		Public Shared ReadOnly Bezier As New SkinStyle("The Bezier")
+		Public Shared Widening Operator CType(skin As SkinStyle) As String
+			Return skin.fName
+		End Operator
+		Public Overrides Function ToString() As String
+			Return fName
+		End Function
+	End Class
 
 	Public Class UserLookAndFeel
 		Private fStyle As LookAndFeelStyle = LookAndFeelStyle.Skin
