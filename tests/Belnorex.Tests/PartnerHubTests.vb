@@ -150,10 +150,19 @@ Public Class PartnerHubTests
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim watched As Sale
 			Using uow = DataModule.CreateSession()
-				watched = New Sale(uow) With {.Client = New Entity(uow) With {.TradingName = "H3 client " & Guid.NewGuid().ToString("N")}}
-				Dim activity As New UserActivity(uow) With {.ActivityType = "WatchingSale", .Sale = watched}
+				watched = New Sale(uow) With {.Client = New Entity(uow) With {.TradingName = "H3 client " & Guid.NewGuid().ToString("N"), .Dealer = New Dealer(uow) With {.TradingName = "H3 dealer"}}, .Status = New SaleStatus(uow) With {.Title = "H3"}}
 				uow.CommitChanges()
 			End Using
+			' The sale form's Watch Sale button.
+			xUi.DefaultFormHandler.Handler.OpenDetailForm(Of Sale)(watched.ID, Nothing)
+			Dim form = ui.Shown(Of frmSale)()
+			Dim watch As DevExpress.XtraBars.BarItem = Nothing
+			Assert.True(ui.WaitFor(Function()
+									   watch = form.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem).FirstOrDefault(Function(i) i.Caption = "Watch Sale")
+									   Return watch IsNot Nothing
+								   End Function), String.Join(" | ", ui.Messages))
+			watch.PerformClick()
+			Assert.True(ui.WaitFor(Function() watch.Caption = "Watching"))
 			Dim w = AddWidget(Of UserPortalSalesWatchedWidget)(ui, OpenHub(ui, main), "Sales Watched")
 			Dim listed = Ids(Rows(ui, w.gridSalesAssigned))
 			Assert.Contains(watched.ID, listed)

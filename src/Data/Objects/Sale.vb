@@ -840,7 +840,7 @@ Namespace Data.Objects
 			Return New XPCollection(Of UserActivity)(uow, CriteriaOperator.And(New BinaryOperator("Sale.ID", ID), New BinaryOperator("CreatedBy.ID", userId), New BinaryOperator(NameOf(UserActivity.ActivityType), UserActivity.WatchActivity)))
 		End Function
 
-		''' <summary>Whether the user watches the sale: a stored "Watch" activity of that user, read from the database.</summary>
+		''' <summary>Whether the user watches the sale: a stored "WatchingSale" activity of that user, read from the database.</summary>
 		Public Function IsUserWatching(userId As Integer) As Task(Of Boolean)
 			Using uow As New UnitOfWork(DataModule.DataLayer)
 				Return Task.FromResult(WatchActivities(uow, userId).Count > 0)

@@ -37,7 +37,7 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(Client), fClient, value)
 			End Set
 		End Property
-		Public Const WatchActivity As String = "Watch"
+		Public Const WatchActivity As String = "WatchingSale"
 		Public Shadows Class FieldsClass
 			Inherits BaseObject.FieldsClass
 			Public Sub New()
