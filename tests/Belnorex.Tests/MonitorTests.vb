@@ -359,6 +359,12 @@ Public Class MonitorTests
 	<Fact>
 	Public Sub C17_APaymentItemOpensItsSaleOrSaysItHasNone()
 		Dim sale = NewSale(UiDriver.Unique("SCP"))
+		Dim invoice = Make(Of SupplierCommissionInvoice)(Sub(i) i.ReferenceNumber = UiDriver.Unique("INV"))
+		Dim invoiced = Make(Of SupplierCommissionPayment)(Sub(p)
+															  p.Invoice = p.Session.GetObjectByKey(Of SupplierCommissionInvoice)(invoice)
+															  p.SubmissionDate = Date.Today
+															  p.ProvisionDate = Date.Today
+														  End Sub)
 		Dim withSale = Make(Of SupplierCommissionPayment)(Sub(p)
 															  p.Sale = p.Session.GetObjectByKey(Of Sale)(sale)
 															  p.SubmissionDate = Date.Today
@@ -374,23 +380,28 @@ Public Class MonitorTests
 			Assert.Contains("No sale file attached to this item", ui.Messages)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", withSale))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale.ID = sale)), String.Join(" | ", ui.Messages))
+			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", invoiced))
+			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSupplierCommissionInvoice).Any(Function(f) f.DetailItem?.ID = invoice)), String.Join(" | ", ui.Messages))
 		End Using
 	End Sub
 
 	<Fact>
 	Public Sub C18_PortalShowsUnassignedThenTheChosenStatuses()
-		Dim unassigned = Make(Of SupplierCommissionPayment)(Sub(p) p.CustomerName = UiDriver.Unique("Open"))
-		Dim released = Make(Of SupplierCommissionPayment)(Sub(p) p.Status = CType(50, SupplierCommissionPayment.PaymentStatusEnum))
+		' One payment of each status; each is listed under the toggle of its status's name.
+		Dim mine = [Enum].GetValues(GetType(SupplierCommissionPayment.PaymentStatusEnum)).Cast(Of SupplierCommissionPayment.PaymentStatusEnum).ToDictionary(Function(st) Make(Of SupplierCommissionPayment)(Sub(p) p.Status = st))
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmPaymentPortal)(ui, main.btnPaymentPortal)
 			Dim bar = Function(caption As String) form.gridSupplier.Bar.Manager.Items.Cast(Of BarItem).First(Function(i) i.Caption = caption)
-			Dim shown = Function() Enumerable.Range(0, form.gridSupplier.GridView.DataRowCount).Select(Function(h) CInt(form.gridSupplier.GridView.GetRowCellValue(h, "ID"))).ToList()
-			bar("Refresh").PerformClick()
-			Assert.True(ui.WaitFor(Function() shown().Contains(unassigned)))
-			Assert.DoesNotContain(released, shown())
-			bar("Released").PerformClick()
-			bar("Refresh").PerformClick()
-			Assert.True(ui.WaitFor(Function() shown().Contains(released)))
+			Dim shown = Function() Enumerable.Range(0, form.gridSupplier.GridView.DataRowCount).Select(Function(h) CInt(form.gridSupplier.GridView.GetRowCellValue(h, "ID"))).Intersect(mine.Keys).ToList()
+			Dim previous = "Unassigned"
+			For Each caption In {"Unassigned", "Assigned", "Withheld", "Internal Queried", "Dealer Queried", "Ready To Release", "Released", "Direct Payment"}
+				If caption <> previous Then bar(caption).PerformClick() : bar(previous).PerformClick()
+				previous = caption
+				bar("Refresh").PerformClick()
+				Assert.True(ui.WaitFor(Function() shown().Count = 1 AndAlso mine(shown()(0)).ToString() = caption.Replace(" ", "")), caption)
+				mine.Remove(shown()(0))
+			Next
+			Assert.Empty(mine)
 		End Using
 	End Sub
 

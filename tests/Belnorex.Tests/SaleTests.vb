@@ -220,8 +220,11 @@ Public Class SaleTests
 			Assert.Equal(s.Category2Id, form.Sale.Category.ID)
 			AnswerInput(ui, "New Primary dealer", "Dealer " & other.Name)
 			AnswerInput(ui, "Sales Person", "Person " & other.Name)
+			' "No" keeps the old assignment; the new one alone is primary and the sale's dealer.
+			ui.Answer = Function(text) If(text.StartsWith("Do you wish to remove"), DialogResult.No, DialogResult.Yes)
 			form.txtDealer.PerformClick(form.txtDealer.Properties.Buttons.Cast(Of DevExpress.XtraEditors.Controls.EditorButton).First(Function(b) CStr(b.Tag) = "change"))
 			Assert.Contains($"Do you wish to remove the Dealer {s.Name} from the sale?", ui.Messages)
+			Assert.Equal("Dealer " & other.Name, form.txtDealer.Text)
 			' The assignment flyout checks its dealer and sales person.
 			form.tgTop.SelectedTabPage = form.lcgSaleDealerAssignment
 			ui.WaitFor(Function() form.gcDealerAssignment.Visible)
@@ -239,7 +242,8 @@ Public Class SaleTests
 			Assert.Equal(s.Category2Id, sale.Category.ID)
 			Assert.Equal(other.DealerId, sale.PrimaryDealerAssignment.Dealer.ID)
 			Assert.Equal(other.PersonId, sale.PrimaryDealerAssignment.SalePerson.ID)
-			Assert.Equal(1, sale.DealerAssignments.Count)
+			Assert.Equal(2, sale.DealerAssignments.Count)
+			Assert.Single(sale.DealerAssignments.Where(Function(a) a.IsPrimary))
 			Assert.Equal(other.DealerId, sale.Dealer.ID)
 		End Using
 	End Sub
@@ -345,7 +349,7 @@ Public Class SaleTests
 			AnswerInput(ui, "Reallocate", CStr(other))
 			RowMenu(rows, 0, "Reallocate")
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Do you wish to allocate to"))
-			AnswerInput(ui, "Change Payment Status", "Held")
+			AnswerInput(ui, "Change Payment Status", "Withheld")
 			RowMenu(rows, 0, "Change Status")
 			ClickBar(form.BarManager, "Save")
 			Assert.Equal(1, form.Sale.SupplierCommissionPayments.Count)
@@ -353,7 +357,7 @@ Public Class SaleTests
 		Using uow = DataModule.CreateSession()
 			Dim payments = New XPCollection(Of SupplierCommissionPayment)(uow).Where(Function(p) If(p.ProductDescription, "").EndsWith(s.Name)).ToList
 			Assert.Equal(1, payments.Where(Function(p) p.Sale.ID = other).Count)
-			Assert.Equal(SupplierCommissionPayment.PaymentStatusEnum.Held, payments.Single(Function(p) p.Sale.ID = id).Status)
+			Assert.Equal(SupplierCommissionPayment.PaymentStatusEnum.Withheld, payments.Single(Function(p) p.Sale.ID = id).Status)
 		End Using
 	End Sub
 

@@ -338,11 +338,14 @@ Namespace Data.Objects
 			End Set
 		End Property
 		Public Enum PaymentStatusEnum
-			Unallocated = 0
-			Allocated = 1
-			Held = 2
-			Paid = 3
-			Rejected = 4
+			Unassigned = 0
+			Assigned = 10
+			ReadyToRelease = 20
+			InternalQueried = 30
+			DealerQueried = 31
+			Withheld = 40
+			Released = 50
+			DirectPayment = 90
 		End Enum
 
 		Private Function Search(Of T)(criteria As CriteriaOperator) As Task(Of XPCollection(Of T))
