@@ -53,7 +53,13 @@ Namespace Data.Objects
 				Return fIsPrimary
 			End Get
 			Set(value As Boolean)
-				SetPropertyValue(NameOf(IsPrimary), fIsPrimary, value)
+				' A sale has one primary assignment, and the sale's dealer is its dealer.
+				If SetPropertyValue(NameOf(IsPrimary), fIsPrimary, value) AndAlso value AndAlso Sale IsNot Nothing Then
+					For Each other In Sale.DealerAssignments
+						If other IsNot Me Then other.IsPrimary = False
+					Next
+					Sale.Dealer = Dealer
+				End If
 			End Set
 		End Property
 		Private fIsPrivate As Boolean
