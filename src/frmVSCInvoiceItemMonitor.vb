@@ -71,7 +71,7 @@ Public Class frmVSCInvoiceItemMonitor
         End Try
         ' A row with an invoice never reaches the sale lookup, even when it also has a sale.
         If invoiceID IsNot Nothing Then
-            DefaultFormHandler.Handler.OpenDetailForm(Of SupplierCommissionPayment)(CInt(invoiceID), Nothing)
+            DefaultFormHandler.Handler.OpenDetailForm(Of SupplierCommissionInvoice)(CInt(invoiceID), Nothing)
             Exit Sub
         End If
 

@@ -354,6 +354,9 @@ Public Class ClientPartnerJobTests
 															  CType(ButtonOf(f, "OK"), Button).PerformClick()
 														  End Sub)
 			ClickBar(form.BarManager, "Confirm Job")
+			' The button's caption follows the confirmation.
+			Dim caption = Function() form.BarManager.Items.Cast(Of DevExpress.XtraBars.BarItem).Select(Function(i) i.Caption).Intersect({"Confirm Job", "Unconfirm Job"}).Single()
+			Assert.Equal("Unconfirm Job", caption())
 			ClickBar(form.BarManager, "Save")
 			Using s = DataModule.CreateSession()
 				Dim j = s.GetObjectByKey(Of Job)(jobId)
@@ -362,6 +365,7 @@ Public Class ClientPartnerJobTests
 				Assert.True(j.Confirmed)
 			End Using
 			form.btnUnconfirm.PerformClick()
+			Assert.Equal("Confirm Job", caption())
 			ClickBar(form.BarManager, "Save")
 			Assert.Contains("Are you sure you wish to unconfirm this job?", ui.Messages)
 		End Using

@@ -263,13 +263,25 @@ Public Class MainWindowTests
 	<Fact>
 	Public Sub B12_MyRemindersCountShowsInThePanel()
 		Server.Login()
-		Using s = DataModule.CreateSession()
-			Call New Note(s) With {.Notes = "B12", .ReminderDue = Date.Now, .ReminderFor = s.GetObjectByKey(Of User)(Server.UserId)}.Save()
-			s.CommitChanges()
-		End Using
+		Dim remind = Sub()
+						 Using s = DataModule.CreateSession()
+							 Call New Note(s) With {.Notes = "B12", .ReminderDue = Date.Now, .ReminderFor = s.GetObjectByKey(Of User)(Server.UserId)}.Save()
+							 s.CommitChanges()
+						 End Using
+					 End Sub
+		remind() : remind() : remind()
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			Assert.True(ui.WaitFor(Function() main.ReminderPanel.Text.StartsWith("My Reminders (") AndAlso Char.IsDigit(main.ReminderPanel.Text(14))), main.ReminderPanel.Text)
+			Dim count = CInt(main.ReminderPanel.Text.Substring(14).TrimEnd(")"c))
+			' frmMain's poll timer, made to poll now: a poll that finds the same number re-arms it.
+			Dim timer = CType(GetType(frmMain).GetProperty("ReminderTimer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(main), Timers.Timer)
+			timer.Interval = 100
+			Assert.True(ui.WaitFor(Function() timer.Enabled AndAlso timer.Interval = TimeSpan.FromMinutes(5).TotalMilliseconds))
+			remind()
+			timer.Interval = 100
+			Assert.True(ui.WaitFor(Function() main.ReminderPanel.Text = $"My Reminders ({count + 1})"), main.ReminderPanel.Text)
+			Assert.Equal(count + 1, main.GridCallbackManager1.Controls.OfType(Of DataGridView).Single().Rows.Count)
 			CloseMain(ui, main)
 		End Using
 	End Sub

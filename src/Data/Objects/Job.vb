@@ -232,7 +232,9 @@ Namespace Data.Objects
 				Return fConfirmedBy
 			End Get
 			Set(value As User)
-				If SetPropertyValue(NameOf(ConfirmedBy), fConfirmedBy, value) AndAlso Not IsLoading Then Confirmed = value IsNot Nothing
+				' Confirmed is set first: the job form reads it when ConfirmedBy changes.
+				If Not IsLoading AndAlso fConfirmedBy IsNot value Then Confirmed = value IsNot Nothing
+				SetPropertyValue(NameOf(ConfirmedBy), fConfirmedBy, value)
 			End Set
 		End Property
 		<NonPersistent>

@@ -88,7 +88,6 @@ Namespace xUi
 		Inherits BelnorexRecordGrid
 
 		Private fSession As Session
-		Private fCount As Integer = -1
 
 		Public Event ReminderCountChanged(newCount As Integer)
 
@@ -123,8 +122,11 @@ Namespace xUi
 			End Get
 		End Property
 
-		''' <summary>Reloads the open reminders and raises ReminderCountChanged when their number changes.</summary>
+		''' <summary>Reloads the open reminders on the UI thread (a poll calls from a timer's thread) and
+		''' raises ReminderCountChanged with their number.</summary>
 		Public Sub RefreshMyReminderCount()
+			Dim ui = If(TopLevelControl, Me)
+			If ui.IsHandleCreated AndAlso ui.InvokeRequired Then ui.BeginInvoke(New MethodInvoker(AddressOf RefreshMyReminderCount)) : Return
 			If fSession IsNot Nothing Then fSession.Dispose()
 			fSession = Data.DataModule.CreateSession()
 			Dim criteria = CriteriaOperator.And(New NotOperator(New NullOperator("ReminderDue")), New NullOperator("ReminderDoneOn"))
@@ -134,11 +136,7 @@ Namespace xUi
 			Catch ex As Exception
 				Collection = Nothing
 			End Try
-			Dim count = If(Collection Is Nothing, 0, DirectCast(Collection, ICollection).Count)
-			If count <> fCount Then
-				fCount = count
-				RaiseEvent ReminderCountChanged(count)
-			End If
+			RaiseEvent ReminderCountChanged(If(Collection Is Nothing, 0, DirectCast(Collection, ICollection).Count))
 		End Sub
 
 		Protected Overrides Sub OnLoad(e As EventArgs)
