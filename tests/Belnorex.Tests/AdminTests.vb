@@ -130,16 +130,27 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub E12_P2PTermsVersionIsSaved()
-		Dim version = UiDriver.Unique("E12 v")
+	Public Sub E12_P2PTermsVersionIsSavedAndDeletedFromItsMenu()
+		Dim version = UiDriver.Unique("E12 v"), old = UiDriver.Unique("E12 old")
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminP2P)(ui, main, "P2P Terms")
-			AddAndSave(page, Sub()
-								 page.txtVersion.EditValue = version
-								 page.txtTermsHTML.EditValue = "<p>Terms</p>"
-							 End Sub)
+			For Each v In {old, version}
+				AddAndSave(page, Sub()
+									 page.txtVersion.EditValue = v
+									 page.txtTermsHTML.EditValue = "<p>Terms</p>"
+								 End Sub)
+				CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			Next
+			' A right click (a button up) on the old version, then Delete from the menu it shows.
+			Assert.True(ui.WaitFor(Function() page.lstCategory.FindStringExact(old) >= 0))
+			page.lstCategory.ClearSelected()
+			page.lstCategory.SetSelected(page.lstCategory.FindStringExact(old), True)
+			RaiseMouse(page.lstCategory, "OnMouseUp", MouseButtons.Right)
+			ClickPopupItem("Delete")
+			Assert.True(ui.WaitFor(Function() page.lstCategory.FindStringExact(old) < 0))
 		End Using
 		Assert.Equal("<p>Terms</p>", Stored(Of DealerP2PTerms)("TermVersion = ?", version).TermsHtml)
+		Assert.Null(Stored(Of DealerP2PTerms)("TermVersion = ?", old))
 	End Sub
 
 	<Fact>

@@ -256,19 +256,28 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D22_PartnersVendorsAreSentToTheirPricingTool()
 		Dim folder = UiDriver.Unique("Tool").Replace(" ", "")
+		Server.Login()
 		Dim dealerId = NewDealer()
 		Using s = DataModule.CreateSession()
 			Dim m As New DealerManufacturer(s) With {.Title = "Vendor " & folder, .TBSVendorID = 4711}
 			m.QuoteTools.Add(New QuoteTool(s) With {.Title = folder, .FolderLocation = folder})
-			s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Add(New DealerVendor(s) With {.Manufacturer = m})
 			s.CommitChanges()
 		End Using
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
 			Dim form = ui.Shown(Of frmDealer)()
 			form.TabbedControlGroup1.SelectedTabPage = form.tabVendors
+			' The vendor is added in the grid's new row, its name typed into the Vendor cell.
+			Dim link = form.VendorGrid.Controls.OfType(Of LinkLabel)().First()
+			Assert.True(ui.WaitFor(Function() link.Visible), String.Join(" | ", ui.Messages))
+			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+			GridDriver.TypeInto(form.VendorGridView, form.VendorGridView.FocusedRowHandle, "Manufacturer!Key", "Vendor " & folder)
+			ClickBar(form.BarManager, "Save")
 			form.btnPRITETROUpdate.PerformClick()
 			Assert.Contains("Vendors has been set", ui.Messages)
+		End Using
+		Using s = DataModule.CreateSession()
+			Assert.Equal("Vendor " & folder, s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Cast(Of DealerVendor).Single().Manufacturer.Title)
 		End Using
 		Dim tool = XElement.Load(IO.Path.Combine(Server.Folder, "data", "pritetro.xml")).Elements("Tool").Single(Function(t) CStr(t.Attribute("Key")) = folder)
 		Assert.Equal({"4711"}, tool.Element("Vendors").Elements("Vendor").Select(Function(v) v.Value))

@@ -52,14 +52,15 @@ Public Class ImportReportTests
 	End Sub
 
 	<Fact>
-	Public Sub F1_ClientsOfTheSheetAreSavedWithOneImportId()
+	Public Sub F1_ClientsOfTheSheetAreImportedWithTheirMappedFieldsAndTheLogIsSaved()
 		Dim name = UiDriver.Unique("Imported")
-		Dim file = Path.Combine(Folder, "clients.xlsx")
+		Dim file = Path.Combine(Folder, "clients.xlsx"), log = Path.Combine(Folder, "import.txt")
 		Dim book As New DevExpress.Spreadsheet.Workbook()
 		book.Worksheets(0).Name = "Wrong"
 		WriteSheet(book.Worksheets(0), {New Object() {"Business", "Main Phone"}, New Object() {"Somebody", "0299990000"}})
-		WriteSheet(book.Worksheets.Add("Clients"), {New Object() {"Trading Name", "Main Phone", "Employees"}, New Object() {name & " A", "0299990001", 5.0},
-			New Object() {name & " B", "0299990002", 12.0}, New Object() {Nothing, "0299990003", 1.0}})
+		WriteSheet(book.Worksheets.Add("Clients"), {New Object() {"Trading Name", "ABN", "Phone", "Suburb"},
+			New Object() {name & " A", "11 111 111 111", "0299990001", "Parramatta"}, New Object() {name & " B", "22 222 222 222", "0299990002", "Penrith"},
+			New Object() {Nothing, "33 333 333 333", "0299990003", "Ryde"}})
 		book.SaveDocument(file)
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
@@ -78,16 +79,38 @@ Public Class ImportReportTests
 			wizard.SetPreviousPage()
 			form.luSheets.EditValue = "Clients"
 			wizard.SetNextPage()
+			' Main Phone and State are dragged from the available fields onto the mapping; Main Phone is
+			' given the sheet's Phone column and State a value entered for every row, typed into the grid.
+			Dim view = form.grdvMapping
+			Dim rowOf = Function(field As String) Enumerable.Range(0, view.DataRowCount).Single(Function(h) CType(view.GetRow(h), Importer.ImportColumn).Field.MemberInfo.Name = field)
+			For Each field In {"MainPhone", "State"}
+				Dim item = Enumerable.Range(0, form.lstFields.ItemCount).Select(Function(i) CType(form.lstFields.GetItem(i), Importer.DataField)).Single(Function(f) f.MemberInfo.Name = field)
+				GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.grdMapping,
+					{New DragEventArgs(New DataObject(item), 0, 20, 40, DragDropEffects.Move, DragDropEffects.Move)})
+			Next
+			Application.DoEvents()
+			GridDriver.TypeInto(view, rowOf("MainPhone"), "colValue", "Phone")
+			GridDriver.TypeInto(view, rowOf("State"), "ValueType", "Entered")
+			GridDriver.TypeInto(view, rowOf("State"), "colValue", "NSW")
+			Assert.Equal({"Trading Name", "ABN", "Phone", "Suburb", "NSW"}, {"TradingName", "ABN", "MainPhone", "Suburb", "State"}.Select(Function(f) view.GetRowCellDisplayText(rowOf(f), form.colValue)))
 			wizard.SetNextPage()
 			Assert.Equal("Are you sure you wish to start the import?", ui.Messages.Last())
 			Assert.True(ui.WaitFor(Function() wizard.SelectedPage Is form.pgeResult), String.Join(" | ", ui.Messages))
 			Assert.Equal({"3", "2", "1"}, {form.lblResultTotal.Text, form.lblResultSuccess.Text, form.lblResultFailed.Text})
+			Using New FileChooser(log)
+				form.btnSaveLog.PerformClick()
+			End Using
+			Assert.Contains("Log file saved to: " & log, ui.Messages)
 			form.Close()
 		End Using
+		Assert.Equal(2, IO.File.ReadAllLines(log).Count(Function(l) l.EndsWith("success")))
+		Assert.Single(IO.File.ReadAllLines(log), Function(l) l.EndsWith("failed, exception: Invalid data"))
 		Using s = DataModule.CreateSession()
 			Dim saved = New XPCollection(Of Entity)(s).Where(Function(x) If(x.TradingName, "").StartsWith(name)).OrderBy(Function(x) x.TradingName).ToList()
 			Assert.Equal({"0299990001", "0299990002"}, saved.Select(Function(x) x.MainPhone))
-			Assert.Equal({5, 12}, saved.Select(Function(x) x.Employees))
+			Assert.Equal({"11 111 111 111", "22 222 222 222"}, saved.Select(Function(x) x.ABN))
+			Assert.Equal({"Parramatta", "Penrith"}, saved.Select(Function(x) x.Suburb))
+			Assert.Equal({"NSW", "NSW"}, saved.Select(Function(x) x.State))
 			Assert.NotEqual(0L, saved(0).ImportId)
 			Assert.Equal(saved(0).ImportId, saved(1).ImportId)
 		End Using

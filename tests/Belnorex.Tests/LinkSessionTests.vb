@@ -120,6 +120,30 @@ Public Class LinkSessionTests
 			Assert.Contains("Preference saved, please close and reopen the TBS Pricing Tool to use this setting", ui.Messages)
 			Dim reloaded = XmlClientSettingStore.Load(Path.Combine(Paths.DataPathsModule.GetBaseStoragePath(), "pririVel.settingdata"))
 			Assert.Equal(saved, reloaded.Client.RDPResolution)
+			' Download Files from server lists the tool's folder on the server, each row drawn with its icon.
+			Dim folder = Path.Combine(Server.Folder, "data", "files", "Pritetro", tool.FolderLocation)
+			Directory.CreateDirectory(Path.Combine(folder, "Quotes"))
+			File.WriteAllText(Path.Combine(folder, "prices.txt"), "prices")
+			Dim listed As String() = Nothing, failure As Exception = Nothing
+			Dim browse As New Timer With {.Interval = 100, .Enabled = True}
+			AddHandler browse.Tick, Sub()
+										Dim b = Application.OpenForms.OfType(Of frmTSFileBrowser).FirstOrDefault(Function(f) f.Visible AndAlso f.GridView1.DataRowCount = 2)
+										If b Is Nothing Then Return
+										browse.Dispose()
+										Try
+											Dim grid = GridDriver.AllControls(b.GridControl1).OfType(Of DataGridView).First()
+											Using picture As New Bitmap(grid.Width, grid.Height)
+												grid.DrawToBitmap(picture, New Rectangle(Point.Empty, grid.Size))
+											End Using
+											listed = {0, 1}.Select(Function(h) CStr(b.GridView1.GetRowCellValue(h, b.colName))).OrderBy(Function(n) n).ToArray()
+										Catch ex As Exception
+											failure = ex
+										End Try
+										b.Close()
+									End Sub
+			form.SimpleButton1.PerformClick()
+			Assert.Null(failure)
+			Assert.Equal({"prices.txt", "Quotes"}, listed)
 			form.Close()
 		End Using
 	End Sub

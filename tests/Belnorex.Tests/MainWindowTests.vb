@@ -254,6 +254,8 @@ Public Class MainWindowTests
 			Dim header = Function(caption As String) AllControls(main.pnlTools).OfType(Of Button)().First(Function(b) b.Text = caption)
 			ClickOn(header("Refresh"))
 			Assert.Contains(CType(main.gcTools.DataSource, IEnumerable).Cast(Of QuoteTool)(), Function(t) t.Title = title)
+			main.pnlTools.ShowSliding()
+			Assert.True(ui.WaitFor(Function() AllControls(main.gcTools).OfType(Of Label)().Any(Function(l) l.Text = title)), "no card shows the tool's title")
 			ClickOn(header("Settings"))
 			Opened(Of frmAdminTools)(ui)
 			CloseMain(ui, main)

@@ -90,6 +90,14 @@ Public Class MonitorTests
 			form.txtClient.EditValue = name
 			PressEnter(form.txtClient)
 			Assert.Equal({mine}, Ids(form))
+			' Show Sale Pivot shows the tab strip; a click on the pivot tab shows the pivot.
+			form.BarManagerBase.Items.OfType(Of BarCheckItem)().First(Function(i) i.Caption = "Show Sale Pivot").PerformClick()
+			Application.DoEvents()
+			Dim tab = form.tgMain.GetTabRect(1)
+			Assert.True(tab.Height >= form.tgMain.Font.Height, tab.ToString())
+			GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.tgMain,
+				{New MouseEventArgs(MouseButtons.Left, 1, tab.X + tab.Width \ 2, tab.Y + tab.Height \ 2, 0)})
+			Assert.True(ui.WaitFor(Function() form.gvPivot.Visible))
 		End Using
 	End Sub
 

@@ -238,9 +238,11 @@ Public Class RecordsTests
 			Dim form = OpenedForm(Of xWinClient.frmDealerBandTemplate)(ui)
 			form.txtTitle.EditValue = title
 			Dim view = form.gridBand.GridView
-			For Each multiplier In {1.1D, 1.2D}
+			' Two band rows, each typed into the grid's new row.
+			For Each multiplier In {"1.1", "1.2"}
 				view.AddNewRow()
-				view.SetFocusedRowCellValue("Multiplier", multiplier)
+				GridDriver.TypeInto(view, view.FocusedRowHandle, "Multiplier", multiplier)
+				GridDriver.TypeInto(view, view.FocusedRowHandle, "Comment", "Band " & multiplier)
 			Next
 			ClickItem(form, "Supercede selected")
 			Assert.Equal({"Nothing selected"}, ui.Messages)
@@ -267,6 +269,7 @@ Public Class RecordsTests
 			Dim saved = s.FindObject(Of DealerBandTemplate)(DealerBandTemplate.Fields.Title = title)
 			Assert.Equal({1.1D, 1.2D, 1.2D, 1.35D}, saved.Assignments.Select(Function(a) a.Multiplier).OrderBy(Function(m) m).ToArray())
 			Assert.Equal(2, saved.Assignments.Where(Function(a) a.Comment = "For dealers").Count())
+			Assert.Equal({"Band 1.1", "Band 1.2"}, saved.Assignments.Select(Function(a) a.Comment).Where(Function(c) c.StartsWith("Band")).OrderBy(Function(c) c).ToArray())
 		End Using
 	End Sub
 

@@ -421,10 +421,12 @@ Public Class SaleTests
 		End Using
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
-			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
-			form.Sale.ReportingAssignments.First().Percent = 0.6D
-			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
 			form.tabgroupMain.SelectedTabPage = form.tabVendorCommission
+			form.TabbedControlGroup2.SelectedTabPage = form.LayoutControlGroup9
+			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
+			Assert.True(ui.WaitFor(Function() form.gridReportingAssignment.GridView.DataRowCount = 1))
+			GridDriver.TypeInto(form.gridReportingAssignment.GridView, 0, "Percent", "0.6")
+			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
 			form.TabbedControlGroup2.SelectedTabPage = form.LayoutControlGroup17
 			ui.WaitFor(Function() form.gridVendorCommission.Visible)
 			AnswerInput(ui, "Update Vendor Multiplier", "1.25")

@@ -105,7 +105,6 @@ Namespace xUi
 			End If
 			col.Caption = If(caption, CaptionOf(fieldName))
 			col.OptionsColumn.AllowEdit = allowEdit
-			col.OptionsColumn.ReadOnly = Not allowEdit
 			If columnEdit IsNot Nothing Then
 				col.ColumnEdit = columnEdit
 				If Not fView.GridControl Is Nothing AndAlso Not fView.GridControl.RepositoryItems.Contains(columnEdit) Then fView.GridControl.RepositoryItems.Add(columnEdit)

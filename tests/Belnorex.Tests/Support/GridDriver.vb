@@ -54,6 +54,20 @@ Public Module GridDriver
 		item.PerformClick()
 	End Sub
 
+	' Types text into a cell as a user does: clicks the cell, types (which opens its editor) and presses Enter.
+	Public Sub TypeInto(view As GridView, rowHandle As Integer, field As String, text As String)
+		view.FocusedRowHandle = rowHandle
+		Application.DoEvents()
+		Dim presenter = view.GridControl.Controls.OfType(Of DataGridView).First()
+		Dim column = presenter.Columns.Cast(Of DataGridViewColumn).First(Function(c) CType(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = field)
+		presenter.Focus()
+		presenter.CurrentCell = presenter(column.Index, view.GetVisibleIndex(rowHandle))
+		Assert.True(presenter.BeginEdit(True), field & " takes no typing")
+		presenter.EditingControl.Text = text
+		GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {Keys.Enter})
+		Application.DoEvents()
+	End Sub
+
 	' The row handle of the loaded row whose field has that value (-1 when none).
 	Public Function RowOf(view As GridView, field As String, value As Object) As Integer
 		For h = 0 To view.DataRowCount - 1

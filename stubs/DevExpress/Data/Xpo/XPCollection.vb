@@ -700,6 +700,8 @@ Namespace DevExpress.Xpo
 		Public Overrides Sub SetValue(component As Object, value As Object)
 			Dim obj = TryCast(Target(component), PersistentBase)
 			If obj Is Nothing Then Return
+			' A key, or the record itself (a lookup listing records gives the record).
+			If fSuffix = "!Key" AndAlso TypeOf value Is PersistentBase Then value = Member.ReferenceType.KeyProperty.GetValue(value)
 			If fSuffix = "!Key" Then value = If(value Is Nothing OrElse TypeOf value Is DBNull, Nothing, obj.Session.GetObjectByKey(Member.ReferenceType, value))
 			Member.SetValue(obj, value)
 			OnValueChanged(component, EventArgs.Empty)

@@ -137,6 +137,11 @@ Namespace DevExpress.XtraEditors
 			MyBase.OnDataSourceChanged(e)
 			SelectionMode = SelectionMode.None
 		End Sub
+		' A right click raises MouseClick too, as in DevExpress (a WinForms list raises only MouseUp).
+		Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+			MyBase.OnMouseUp(e)
+			If e.Button = MouseButtons.Right Then OnMouseClick(e)
+		End Sub
 		Public ReadOnly Property Appearance As New AppearanceObject
 		Public ReadOnly Property ContextButtonOptions As New ContextButtonOptions
 		Public ReadOnly Property Templates As New List(Of TableLayout.ItemTemplateBase)

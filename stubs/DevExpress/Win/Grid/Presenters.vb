@@ -52,7 +52,8 @@ Namespace DevExpress.XtraGrid.Internal
 						dc.SortMode = DataGridViewColumnSortMode.Programmatic
 						dc.ToolTipText = If(c.ToolTip, "")
 						dc.Frozen = c.Fixed = FixedStyle.Left
-						If c.Fixed = FixedStyle.Left Then dc.DisplayIndex = 0
+						' A frozen column keeps its width: the others fill the grid (Mono refuses Fill over a frozen column).
+						If c.Fixed = FixedStyle.Left Then dc.DisplayIndex = 0 : dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
 						Columns.Add(dc)
 					Next
 				End If
@@ -179,7 +180,17 @@ Namespace DevExpress.XtraGrid.Internal
 			Dim h = HandleAt(e.RowIndex)
 			Dim c = ColumnAt(e.ColumnIndex)
 			If c Is Nothing OrElse h < 0 Then Return
-			Dim v = ListData.ConvertTo(e.Value, c.ColumnType)
+			Dim v As Object
+			' A lookup cell takes the text of one of its rows and keeps that row's value; other text leaves the cell as it was.
+			Dim lookup = TryCast(fView.GetCellEdit(h, c, True), DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase)
+			If lookup IsNot Nothing AndAlso TypeOf e.Value Is String Then
+				Dim text = DirectCast(e.Value, String)
+				Dim row = lookup.GetRows().Cast(Of Object)().FirstOrDefault(Function(r) String.Equals(lookup.GetRowText(r), text, StringComparison.CurrentCultureIgnoreCase))
+				If row Is Nothing AndAlso text <> "" Then Return
+				v = If(row Is Nothing, Nothing, ListData.ConvertTo(lookup.GetRowValue(row), c.ColumnType))
+			Else
+				v = ListData.ConvertTo(e.Value, c.ColumnType)
+			End If
 			fView.RaiseCellValueChanging(h, c, v)
 			fView.SetRowCellValue(h, c, v)
 			fEditedRow = h
@@ -215,7 +226,8 @@ Namespace DevExpress.XtraGrid.Internal
 			Dim tb = TryCast(e.Control, TextBox)
 			If tb IsNot Nothing AndAlso c IsNot Nothing Then
 				Dim v = fView.GetRowCellValue(h, c)
-				tb.Text = If(v Is Nothing, "", v.ToString())
+				Dim lookup = TryCast(fView.GetCellEdit(h, c, True), DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase)
+				tb.Text = If(lookup IsNot Nothing, lookup.GetDisplayText(v), If(v Is Nothing, "", v.ToString()))
 			End If
 			fView.RaiseShownEditor()
 		End Sub
@@ -452,7 +464,8 @@ Namespace DevExpress.XtraGrid.Internal
 			Dim card As New Panel With {.Tag = h, .BorderStyle = BorderStyle.FixedSingle}
 			Dim y = 2
 			Dim right = fView.CardMinSize.Width
-			For Each c In fView.VisibleColumnsOrdered
+			' The fields the template card places show whether or not their columns are made Visible.
+			For Each c In fView.Columns.Where(Function(x) x.Visible OrElse TryCast(x, LayoutViewColumn)?.LayoutViewField IsNot Nothing).ToList()
 				Dim field = TryCast(c, LayoutViewColumn)?.LayoutViewField
 				Dim bounds = If(field IsNot Nothing AndAlso field.Size.Width > 0, New Rectangle(field.Location, field.Size), New Rectangle(2, y, Math.Max(120, fView.CardMinSize.Width - 4), 20))
 				y = Math.Max(y, bounds.Bottom + 2)

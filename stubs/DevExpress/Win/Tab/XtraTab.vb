@@ -78,6 +78,8 @@ Namespace DevExpress.XtraTab
 				Else
 					Appearance = TabAppearance.Normal
 					SizeMode = TabSizeMode.Normal
+					' Mono keeps a size once set: a hidden strip gets back a row of the font's height.
+					If ItemSize.Height = 1 Then ItemSize = New Size(0, Font.Height + 10)
 				End If
 			End Set
 		End Property

@@ -112,7 +112,7 @@ Namespace DevExpress.Utils
 		Inherits ImageOptions
 	End Class
 
-	' Holds designer image streams; the stand-in cannot decode them and yields no images.
+	' Holds designer image streams; the stand-in cannot decode them (the named images are blank placeholders).
 	<Serializable>
 	Public Class ImageCollectionStreamer
 	End Class
@@ -120,7 +120,11 @@ Namespace DevExpress.Utils
 	Public Class ImageCollectionImages
 		Inherits List(Of Image)
 		Private ReadOnly fKeys As New Dictionary(Of Integer, String)
+		' The designer names its images; their stream can't be decoded here, so each is a blank placeholder.
 		Public Sub SetKeyName(index As Integer, name As String)
+			Do While Count <= index
+				MyBase.Add(New Bitmap(16, 16))
+			Loop
 			fKeys(index) = name
 		End Sub
 		Public Overloads Function Add(image As Image, name As String) As Integer
