@@ -61,7 +61,15 @@ Public Module GridDriver
 		Dim presenter = view.GridControl.Controls.OfType(Of DataGridView).First()
 		Dim column = presenter.Columns.Cast(Of DataGridViewColumn).First(Function(c) CType(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = field)
 		presenter.Focus()
-		presenter.CurrentCell = presenter(column.Index, view.GetVisibleIndex(rowHandle))
+		Dim index = view.GetVisibleIndex(rowHandle)
+		presenter.FirstDisplayedScrollingRowIndex = index
+		Dim rect = presenter.GetCellDisplayRectangle(column.Index, index, False)
+		Dim click As New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)
+		For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+			GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {click})
+		Next
+		Application.DoEvents()
+		Assert.Equal(New Point(column.Index, index), presenter.CurrentCellAddress)
 		Assert.True(presenter.BeginEdit(True), field & " takes no typing")
 		presenter.EditingControl.Text = text
 		GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {Keys.Enter})

@@ -20,6 +20,7 @@ Namespace DevExpress.XtraGrid.Internal
 		Private ReadOnly fView As GridView
 		Private fSyncing As Boolean
 		Private fSignature As String
+		Private fColumn As Integer = -1
 
 		Public Sub New(view As GridView)
 			fView = view
@@ -74,9 +75,13 @@ Namespace DevExpress.XtraGrid.Internal
 				SelectionMode = If(fView.FocusRectStyle = DrawFocusRectStyle.CellFocus AndAlso fView.OptionsBehavior.Editable, DataGridViewSelectionMode.CellSelect, DataGridViewSelectionMode.FullRowSelect)
 				[ReadOnly] = Not fView.OptionsBehavior.Editable OrElse fView.OptionsBehavior.ReadOnly
 				If fView.RowHeight > 0 Then RowTemplate.Height = fView.RowHeight
+				fColumn = If(CurrentCell Is Nothing, -1, CurrentCell.ColumnIndex)
 				If IsCurrentCellInEditMode Then EndEdit()
-				RowCount = 0
-				RowCount = fView.RowCount
+				' The rows are made again only when their number changes, so the cell the user is in stays current.
+				If RowCount <> fView.RowCount Then
+					RowCount = 0
+					RowCount = fView.RowCount
+				End If
 				Invalidate()
 			Finally
 				fSyncing = False
@@ -101,7 +106,7 @@ Namespace DevExpress.XtraGrid.Internal
 			Try
 				Dim i = fView.GetVisibleIndex(fView.FocusedRowHandle)
 				If i >= 0 AndAlso i < RowCount AndAlso ColumnCount > 0 Then
-					Dim col = If(CurrentCell IsNot Nothing, CurrentCell.ColumnIndex, FirstDisplayedColumn())
+					Dim col = If(CurrentCell IsNot Nothing, CurrentCell.ColumnIndex, If(fColumn >= 0 AndAlso fColumn < ColumnCount, fColumn, FirstDisplayedColumn()))
 					If CurrentCell Is Nothing OrElse CurrentCell.RowIndex <> i Then CurrentCell = Rows(i).Cells(col)
 				End If
 				Dim sel = fView.GetSelectedRows()
