@@ -25,8 +25,7 @@ Public Class frmDealerPaymentMonitor
         Me.Text = "Dealer Payments"
         Me.HeaderTitle = "Dealer Payments"
         Me.ShortTitle = "Dealer Payments"
-        ' Nothing loads when the form opens; the grid stays empty until LoadData runs, for example
-        ' from Enter in a filter box.
+        ' The rows load once the form is shown, after its Load handler has set the filters.
         Me.LoadDataOnOpen = False
     End Sub
 

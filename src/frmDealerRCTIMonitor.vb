@@ -22,7 +22,7 @@ Public Class frmDealerRCTIMonitor
         HeaderColor = Global.Belnorex.Resources.Colors.Account.Lighter(40)
         HeaderTitle = "Dealer RCTIs"
         ShortTitle = "RCTIs"
-        ' Data is not loaded when the form opens; Enter in a filter editor calls LoadData.
+        ' The rows load once the form is shown, after its Load handler has set the filters.
         LoadDataOnOpen = False
     End Sub
 

@@ -22,8 +22,7 @@ Public Class frmVSCInvoiceItemMonitor
         InitializeComponent()
         HeaderColor = Colors.Sale.Lighter(40)
         Text = "VSC Invoice Items"
-        ' The grid stays empty on open until a load is triggered, such as pressing Enter in a
-        ' filter box.
+        ' The rows load once the form is shown, after its Load handler has set the filters.
         LoadDataOnOpen = False
     End Sub
 

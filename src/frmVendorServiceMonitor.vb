@@ -26,7 +26,7 @@ Public Class frmVendorServiceMonitor
         ' hides or removes that column.
         RequiredFields.Add(VendorService.Fields.Sale.ID)
         Text = "Vendor Services"
-        ' The grid stays empty until the user loads data, so the filters can be set first.
+        ' The rows load once the form is shown, after its Load handler has set the filters.
         LoadDataOnOpen = False
     End Sub
 

@@ -26,6 +26,15 @@ Namespace Data
 
 		Public Property UserId As Integer Implements IBelnorexSession.UserId
 
+		''' <summary>Set for a monitor's session: like a plain XPO session, each Save and Delete is written at once.</summary>
+		Public Property WritesAtOnce As Boolean
+
+		Public Overrides ReadOnly Property IsUnitOfWork As Boolean
+			Get
+				Return Not WritesAtOnce
+			End Get
+		End Property
+
 		Public ReadOnly Property This As UnitOfWork
 			Get
 				Return Me
@@ -95,10 +104,10 @@ Namespace Data
 			Return New BelnorexNestedSession(Me)
 		End Function
 
-		''' <summary>Adds "not inactive/obsolete" to the criteria unless inactive records are wanted.</summary>
+		''' <summary>Adds "not inactive/obsolete/unavailable" to the criteria unless inactive records are wanted.</summary>
 		Friend Shared Function WithActiveFilter(objectType As Type, criteria As CriteriaOperator, showInactive As Boolean) As CriteriaOperator
 			If showInactive Then Return criteria
-			For Each name In {"Inactive", "IsInactive", "IsObsolete"}
+			For Each name In {"Inactive", "IsInactive", "IsObsolete", "IsUnavailable"}
 				Dim p = objectType.GetProperty(name)
 				If p IsNot Nothing AndAlso p.PropertyType Is GetType(Boolean) Then
 					criteria = CriteriaOperator.And(criteria, New BinaryOperator(name, False))

@@ -34,6 +34,7 @@ Namespace xUi
 		Public ReadOnly Property GridCustomisation As New GridCustomisationHelper
 		''' <summary>Fields always fetched, whether or not a column shows them.</summary>
 		Public ReadOnly Property RequiredFields As New List(Of OperandProperty)
+		''' <summary>Loads the rows while the form opens; when False they load once it is shown.</summary>
 		Public Property LoadDataOnOpen As Boolean = True
 		Public Property IncludeInactiveRecords As Boolean
 		Public Property AllowDetailOpen As Boolean = True
@@ -126,6 +127,11 @@ Namespace xUi
 #End Region
 
 #Region "Overridables"
+		Protected Overrides Sub OnSessionChanged()
+			MyBase.OnSessionChanged()
+			If HasSession Then Session.WritesAtOnce = True
+		End Sub
+
 		''' <summary>The persistent type the monitor lists.</summary>
 		Public Overridable Function MonitorType() As Type
 			Return GetType(Data.Objects.BaseObject)
@@ -394,6 +400,11 @@ Namespace xUi
 			RestoreViewInfo()
 			If LoadDataOnOpen Then LoadData()
 			FormLoaded()
+		End Sub
+
+		Protected Overrides Sub OnShown(e As EventArgs)
+			MyBase.OnShown(e)
+			If Not LoadDataOnOpen AndAlso Not DesignMode AndAlso GridView IsNot Nothing Then LoadData()
 		End Sub
 
 		Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)

@@ -147,6 +147,7 @@ Public Class BelnorexFilterDate
 
 	Public ReadOnly Property CurrentFilterBy As OperandProperty
 		Get
+			SyncFields()
 			Return fCurrent
 		End Get
 	End Property
@@ -162,6 +163,17 @@ Public Class BelnorexFilterDate
 		End If
 		cboField.SelectedIndex = i
 		fCurrent = fFilterBy(i)
+	End Sub
+
+	''' <summary>Lists the fields added to FilterBy directly and, while none is chosen, chooses the first.</summary>
+	Private Sub SyncFields()
+		If cboField.Items.Count <> fFilterBy.Count Then RefreshFields()
+		If fCurrent Is Nothing AndAlso fFilterBy.Count > 0 Then cboField.SelectedIndex = 0
+	End Sub
+
+	Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+		MyBase.OnVisibleChanged(e)
+		SyncFields()
 	End Sub
 
 	Private Sub RefreshFields()
@@ -200,7 +212,7 @@ Public Class BelnorexFilterDate
 	End Sub
 
 	Private Sub ShowEditors()
-		If fFilterBy.Count > 0 AndAlso cboField.Items.Count <> fFilterBy.Count Then RefreshFields()
+		SyncFields()
 		dteFrom.Visible = fType = FilterDateTypeEnum.Date OrElse fType = FilterDateTypeEnum.Month OrElse fType = FilterDateTypeEnum.Period OrElse fType = FilterDateTypeEnum.CustomRange OrElse fType = FilterDateTypeEnum.SelectedNextYear
 		dteTo.Visible = fType = FilterDateTypeEnum.Period OrElse fType = FilterDateTypeEnum.CustomRange
 		numYear.Visible = fType = FilterDateTypeEnum.Year OrElse fType = FilterDateTypeEnum.FinYear
@@ -273,6 +285,7 @@ Public Class BelnorexFilterDate
 
 	Public Function GetCriteria() As CriteriaOperator
 		Dim fromDate, toDate As Date
+		SyncFields()
 		If fCurrent Is Nothing OrElse Not GetRange(fromDate, toDate) Then Return Nothing
 		Return CriteriaOperator.And(New BinaryOperator(fCurrent.PropertyName, fromDate, BinaryOperatorType.GreaterOrEqual), New BinaryOperator(fCurrent.PropertyName, toDate, BinaryOperatorType.Less))
 	End Function

@@ -23,7 +23,7 @@ Public Class BelnorexGrid
 	Private fBar As Bar
 	Private fRefresh As BarButtonItem
 	Private fShowRefresh As Boolean
-	Private fCollection As Object
+	Private fCollection As IEnumerable
 	Private fDataType As Type
 	Private fReadOnly As Boolean
 	Private fViewLoaded As Boolean
@@ -103,11 +103,11 @@ Public Class BelnorexGrid
 
 	''' <summary>The rows: any list of records (typically an XPCollection of the detail item).</summary>
 	<Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
-	Public Property Collection As Object
+	Public Property Collection As IEnumerable
 		Get
 			Return fCollection
 		End Get
-		Set(value As Object)
+		Set(value As IEnumerable)
 			fCollection = value
 			' The designer sets Nothing while the owner is still being built: the view then loads on Load.
 			If value IsNot Nothing Then EnsureView()

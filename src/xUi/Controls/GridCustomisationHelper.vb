@@ -59,6 +59,9 @@ Namespace xUi
 			Me.DataType = dataType
 			Me.Key = key
 			Me.Bar = bar
+			' A monitor's view keeps the designer's editing: its designer columns disallow focus where
+			' not edited in place, and the columns added here are read-only.
+			fEditable = view.OptionsBehavior.Editable
 			Attach(view)
 		End Sub
 

@@ -66,6 +66,13 @@ Namespace DevExpress.Xpo
 			End Get
 		End Property
 
+		''' <summary>False for a plain session, which writes each Save and Delete outside BeginTransaction at once.</summary>
+		Public Overridable ReadOnly Property IsUnitOfWork As Boolean
+			Get
+				Return False
+			End Get
+		End Property
+
 #Region "Values and keys"
 		Friend Shared Function IsEmptyKey(key As Object) As Boolean
 			Return key Is Nothing OrElse (TypeOf key Is Long AndAlso CLng(key) = 0) OrElse (TypeOf key Is String AndAlso CStr(key) = "") OrElse (TypeOf key Is Guid AndAlso CType(key, Guid) = Guid.Empty)
@@ -496,7 +503,7 @@ Namespace DevExpress.Xpo
 		End Sub
 
 		Private Sub AutoCommit()
-			If Not TypeOf Me Is UnitOfWork AndAlso Not fExplicitTransaction Then CommitTransaction()
+			If Not IsUnitOfWork AndAlso Not fExplicitTransaction Then CommitTransaction()
 		End Sub
 
 		Public Sub Save(theObject As Object)
@@ -808,6 +815,12 @@ Namespace DevExpress.Xpo
 		Public Sub New(layer As IDataLayer)
 			MyBase.New(layer)
 		End Sub
+
+		Public Overrides ReadOnly Property IsUnitOfWork As Boolean
+			Get
+				Return True
+			End Get
+		End Property
 
 		Public Function CommitChangesAsync() As Task
 			CommitChanges()

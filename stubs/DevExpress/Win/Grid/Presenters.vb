@@ -225,6 +225,12 @@ Namespace DevExpress.XtraGrid.Internal
 			If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
 		End Sub
 
+		' A click on a check box writes its tick at once, as the check editor of DevExpress does.
+		Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+			MyBase.OnCellContentClick(e)
+			If IsCurrentCellInEditMode AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+		End Sub
+
 		Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
 			MyBase.OnCellFormatting(e)
 			Dim h = HandleAt(e.RowIndex)
