@@ -42,7 +42,10 @@ Public Class MonitorTests
 	End Function
 
 	Private Shared Function NewSale(clientName As String, Optional saleDate As Date? = Nothing) As Integer
-		Dim client = Make(Of Entity)(Sub(c) c.TradingName = clientName)
+		Dim client = Make(Of Entity)(Sub(c)
+										 c.TradingName = clientName
+										 c.Dealer = New Dealer(c.Session) With {.TradingName = clientName}
+									 End Sub)
 		Dim sold = Make(Of SaleStatus)(Sub(x)
 										   x.Title = "Sold"
 										   x.IsSold = True
@@ -215,12 +218,14 @@ Public Class MonitorTests
 	End Sub
 
 	<Fact>
-	Public Sub C8_MarkAsReadIsKeptForTheUser()
-		Dim announcement = Make(Of Announcement)(Sub(a)
-													 a.Title = UiDriver.Unique("Office closed")
-													 a.Content = "Closed on Friday"
-													 a.AnnouncedOn = Date.Now
-												 End Sub)
+	Public Sub C8_MarkAsReadIsKeptForTheUserAndADeleteStays()
+		Dim announce = Function(title As String) Make(Of Announcement)(Sub(a)
+																		   a.Title = UiDriver.Unique(title)
+																		   a.Content = "Closed on Friday"
+																		   a.AnnouncedOn = Date.Now
+																		   a.AnnouncedBy = a.Session.GetObjectByKey(Of User)(Server.UserId)
+																	   End Sub)
+		Dim announcement = announce("Office closed"), other = announce("Stocktake")
 		Dim readCount = Function() DataModule.CreateSession().GetCollection(Of AnnouncementRead)(New DevExpress.Data.Filtering.BinaryOperator("AnnouncementId", announcement)).Count
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmAnnouncementMonitor)(ui, main.mnuAnnouncementMonitor)
@@ -229,19 +234,31 @@ Public Class MonitorTests
 			Assert.Equal(1, readCount())
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", announcement)), "Mark as Unread")
 			Assert.Equal(0, readCount())
+			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", announcement)), "Delete Announcement")
+			Assert.Null(Load(Of Announcement)(announcement))
+			form.Close()
+			form = Open(Of frmAnnouncementMonitor)(ui, main.mnuAnnouncementMonitor)
+			Assert.DoesNotContain(announcement, Ids(form))
+			Assert.Contains(other, Ids(form))
 		End Using
 	End Sub
 
 	<Fact>
-	Public Sub C9_EditedStockCostIsSaved()
+	Public Sub C9_UnavailableStockIsShownByItsToggleAndEditedCostIsSaved()
 		Dim serial = UiDriver.Unique("IMEI")
 		Dim stock = Make(Of StockItem)(Sub(i)
 										   i.SerialNumber = serial
 										   i.Cost = 100
 									   End Sub)
+		Dim unavailable = Make(Of StockItem)(Sub(i) i.IsUnavailable = True)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmMobileStock)(ui, main.btnMobileStock)
 			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
+			Assert.Equal(-1, GridDriver.RowOf(form.grdvStock, "ID", unavailable))
+			form.chkShowUnavailable.PerformClick()
+			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", unavailable) >= 0))
+			form.chkShowUnavailable.PerformClick()
+			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", unavailable) = -1 AndAlso GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
 			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
 			Assert.Equal(stock, form.EditStockItem.ID)
 			form.txtCost.EditValue = 250D
@@ -259,37 +276,48 @@ Public Class MonitorTests
 																	   m.Description = text
 																	   m.Quantity = 2
 																   End Sub)
-		Dim fromStock = material(UiDriver.Unique("Cable")), toOrder = material(UiDriver.Unique("Router"))
+		Dim fromStock = {material(UiDriver.Unique("Cable")), material(UiDriver.Unique("Plug"))}
+		Dim toOrder = {material(UiDriver.Unique("Router")), material(UiDriver.Unique("Switch"))}
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmPartsRequestedMonitor)(ui, main.mnuPartsRequested)
 			Dim bar = Function(caption As String) form.BarManagerBase.Items.Cast(Of BarItem).First(Function(i) i.Caption = caption)
+			Dim tick = Sub(ids As Integer()) Array.ForEach(ids, Sub(id) ClickCell(form.grdvPart, GridDriver.RowOf(form.GridView, "ID", id), form.colSelect))
 			bar("Allocate from stock").PerformClick()
 			Assert.Contains("There are no items selected, please select items before continuing", ui.Messages)
-			form.grdvPart.SetRowCellValue(GridDriver.RowOf(form.GridView, "ID", fromStock), form.colSelect, True)
+			tick(fromStock)
 			bar("Allocate from stock").PerformClick()
-			Assert.DoesNotContain(fromStock, Ids(form))
-			form.grdvPart.SetRowCellValue(GridDriver.RowOf(form.GridView, "ID", toOrder), form.colSelect, True)
+			Assert.Empty(Ids(form).Intersect(fromStock))
+			tick(toOrder)
 			ui.Answer = Function(text) DialogResult.No
 			bar("Add to New PO").PerformClick()
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Transactions added to new Purchase Order"))
 		End Using
-		Assert.Equal(2, Load(Of Material)(fromStock).QuantityStock)
-		Assert.NotNull(Load(Of Material)(toOrder).PurchaseOrder)
+		Assert.All(fromStock, Sub(id) Assert.Equal(2, Load(Of Material)(id).QuantityStock))
+		Dim orders = toOrder.Select(Function(id) Load(Of Material)(id).PurchaseOrder?.ID).ToList()
+		Assert.NotNull(orders(0))
+		Assert.Equal(orders(0), orders(1))
 	End Sub
 
-	' Opens a monitor that loads on Refresh and loads it.
-	Private Shared Function OpenAndLoad(Of T As BaseMonitor)(ui As UiDriver, item As BarItem) As T
-		Dim form = Open(Of T)(ui, item)
-		form.RefreshButton.PerformClick()
-		Return form
-	End Function
+	' Clicks the cell of the row and column with the mouse.
+	Private Shared Sub ClickCell(view As DevExpress.XtraGrid.Views.Grid.GridView, rowHandle As Integer, column As DevExpress.XtraGrid.Columns.GridColumn)
+		view.FocusedRowHandle = rowHandle
+		Application.DoEvents()
+		Dim presenter = GridDriver.AllControls(view.GridControl).OfType(Of DataGridView).First()
+		Dim cell = presenter(presenter.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Tag Is column).Index, presenter.CurrentCell.RowIndex)
+		Dim rect = presenter.GetCellDisplayRectangle(cell.ColumnIndex, cell.RowIndex, False)
+		For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+			GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(presenter,
+				{New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)})
+		Next
+		Application.DoEvents()
+	End Sub
 
 	<Fact>
 	Public Sub C11_ContractsOfThisMonthsSalesAreListed()
 		Dim service = Function(saleDate As Date) Make(Of VendorService)(Sub(v) v.Sale = v.Session.GetObjectByKey(Of Sale)(NewSale(UiDriver.Unique("VS"), saleDate)))
 		Dim current = service(Date.Today), old = service(#2001-03-01#)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
-			Dim form = OpenAndLoad(Of frmVendorServiceMonitor)(ui, main.btnVendorServiceMonitor)
+			Dim form = Open(Of frmVendorServiceMonitor)(ui, main.btnVendorServiceMonitor)
 			Assert.Contains(current, Ids(form))
 			Assert.DoesNotContain(old, Ids(form))
 		End Using
@@ -300,17 +328,24 @@ Public Class MonitorTests
 		Dim sale = NewSale(UiDriver.Unique("VSQ"))
 		Dim qualification = Make(Of VendorServiceQualification)(Sub(q) q.Sale = q.Session.GetObjectByKey(Of Sale)(sale))
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
-			Dim form = OpenAndLoad(Of frmVendorServiceQualificationMonitor)(ui, main.btnVendorServiceQualificationMonitor)
+			Dim form = Open(Of frmVendorServiceQualificationMonitor)(ui, main.btnVendorServiceQualificationMonitor)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", qualification))
 			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale.ID = sale)), String.Join(" | ", ui.Messages))
 		End Using
 	End Sub
 
 	<Fact>
-	Public Sub C13_ACommissionWithoutSaleSaysSo()
+	Public Sub C13_CommissionsOfThisMonthAreListedAndOneWithoutSaleSaysSo()
 		Dim commission = Make(Of SaleCommission)(Sub(c) c.DateExpected = Date.Today)
+		Dim sold = Function(expected As Date) Make(Of SaleCommission)(Sub(c)
+																		  c.DateExpected = expected
+																		  c.Sale = c.Session.GetObjectByKey(Of Sale)(NewSale(UiDriver.Unique("SC")))
+																	  End Sub)
+		Dim current = sold(Date.Today), old = sold(#2001-03-01#)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmSaleCommissionMonitor)(ui, main.btnSaleCommissionMonitor)
+			Assert.Contains(current, Ids(form))
+			Assert.DoesNotContain(old, Ids(form))
 			form.lcgSale.CustomHeaderButtons(0).Properties.Checked = False
 			form.RefreshButton.PerformClick()
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", commission))
@@ -323,20 +358,18 @@ Public Class MonitorTests
 		Dim current = Make(Of VendorServiceCommission)(Sub(c) c.DateExpected = Date.Today)
 		Dim old = Make(Of VendorServiceCommission)(Sub(c) c.DateExpected = #2001-03-01#)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
-			Dim form = OpenAndLoad(Of frmVSCMonitor)(ui, main.btnVendorServiceCommissionMonitor)
+			Dim form = Open(Of frmVSCMonitor)(ui, main.btnVendorServiceCommissionMonitor)
 			Assert.Contains(current, Ids(form))
 			Assert.DoesNotContain(old, Ids(form))
 		End Using
 	End Sub
 
 	<Fact>
-	Public Sub C15_RCTIsOfThisFinancialYearLoadOnRefresh()
+	Public Sub C15_RCTIsOfThisFinancialYearAreListed()
 		Dim current = Make(Of DealerRCTI)(Sub(r) r.DateIssued = Date.Today)
 		Dim old = Make(Of DealerRCTI)(Sub(r) r.DateIssued = #2001-03-01#)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmDealerRCTIMonitor)(ui, main.btnRCTIMonitor)
-			Assert.Empty(Ids(form))
-			form.RefreshButton.PerformClick()
 			Assert.Contains(current, Ids(form))
 			Assert.DoesNotContain(old, Ids(form))
 		End Using
@@ -350,15 +383,17 @@ Public Class MonitorTests
 												 p.Description = UiDriver.Unique("Bonus")
 											 End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
-			Dim form = OpenAndLoad(Of frmDealerPaymentMonitor)(ui, main.btnDealerPayment)
+			Dim form = Open(Of frmDealerPaymentMonitor)(ui, main.btnDealerPayment)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", payment))
 			Assert.Contains("No sale file assigned for this payment", ui.Messages)
 		End Using
 	End Sub
 
 	<Fact>
-	Public Sub C17_APaymentItemOpensItsSaleOrSaysItHasNone()
+	Public Sub C17_TodaysPaymentItemsAreListedAndOpenTheirSaleOrSayTheyHaveNone()
 		Dim sale = NewSale(UiDriver.Unique("SCP"))
+		Make(Of VendorService)(Sub(v) v.Sale = v.Session.GetObjectByKey(Of Sale)(sale))
+		Dim old = Make(Of SupplierCommissionPayment)(Sub(p) p.CreatedOn = #2001-03-01#)
 		Dim withSale = Make(Of SupplierCommissionPayment)(Sub(p)
 															  p.Sale = p.Session.GetObjectByKey(Of Sale)(sale)
 															  p.SubmissionDate = Date.Today
@@ -369,11 +404,13 @@ Public Class MonitorTests
 															 p.ProvisionDate = Date.Today
 														 End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
-			Dim form = OpenAndLoad(Of frmVSCInvoiceItemMonitor)(ui, main.btnSupplierCommissionPaymentMonitor)
+			Dim form = Open(Of frmVSCInvoiceItemMonitor)(ui, main.btnSupplierCommissionPaymentMonitor)
+			Assert.DoesNotContain(old, Ids(form))
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", without))
-			Assert.Contains("No sale file attached to this item", ui.Messages)
+			Assert.Equal({"No sale file attached to this item"}, ui.Messages)
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", withSale))
-			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale.ID = sale)), String.Join(" | ", ui.Messages))
+			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale?.ID = sale AndAlso f.Text <> "Sale loading...")), String.Join(" | ", ui.Messages))
+			Assert.Single(ui.Messages)
 		End Using
 	End Sub
 
