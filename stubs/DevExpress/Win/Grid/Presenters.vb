@@ -96,8 +96,10 @@ Namespace DevExpress.XtraGrid.Internal
 			Return t Is GetType(Boolean) OrElse t Is GetType(Boolean?)
 		End Function
 
+		' A column that takes no focus is not edited, nor is a bound column of a list that takes no edits (an XPView).
 		Private Function CanEdit(c As GridColumn) As Boolean
-			Return fView.OptionsBehavior.Editable AndAlso Not fView.OptionsBehavior.ReadOnly AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly
+			Return fView.OptionsBehavior.Editable AndAlso Not fView.OptionsBehavior.ReadOnly AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly AndAlso c.OptionsColumn.AllowFocus AndAlso
+				(c.UnboundType <> DevExpress.Data.UnboundColumnType.Bound OrElse If(TryCast(fView.GridControl?.DataSource, System.ComponentModel.IBindingList)?.AllowEdit, True))
 		End Function
 
 		Public Sub SyncFocus() Implements IViewPresenter.SyncFocus
@@ -240,6 +242,12 @@ Namespace DevExpress.XtraGrid.Internal
 		Protected Overrides Sub OnCurrentCellDirtyStateChanged(e As EventArgs)
 			MyBase.OnCurrentCellDirtyStateChanged(e)
 			If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+		End Sub
+
+		' A click on a check box writes its tick at once, as the check editor of DevExpress does.
+		Protected Overrides Sub OnCellContentClick(e As DataGridViewCellEventArgs)
+			MyBase.OnCellContentClick(e)
+			If IsCurrentCellInEditMode AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
 		End Sub
 
 		Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
