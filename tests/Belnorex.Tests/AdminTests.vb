@@ -116,17 +116,28 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub E6_FeeCategoryIsSavedFromTheNewRow()
+	Public Sub E6_FeeCategoriesAreSavedEachFromItsOwnRow()
 		Dim name = UiDriver.Unique("E6 fee")
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminFeeCategory)(ui, main, "Fee Category")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
 			page.BarButtonItem1.PerformClick()
-			page.txtTitle.EditValue = name
-			page.txtPercent.EditValue = 12.5
+			page.txtTitle.EditValue = name & " install"
+			page.txtAmount.EditValue = 150D
+			' The editors are bound again to the second row: the first keeps its own values.
+			page.BarButtonItem1.PerformClick()
+			page.txtTitle.EditValue = name & " admin"
+			page.txtPercent.EditValue = 5D
+			page.btnSave.PerformClick()
+			page.grdvAdmin.FocusedRowHandle = page.grdvAdmin.LocateByValue("Title", name & " install")
+			Assert.Equal(name & " install", page.txtTitle.EditValue)
+			page.txtAmount.EditValue = 175D
 			page.btnSave.PerformClick()
 		End Using
-		Assert.Equal(12.5, Stored(Of SaleFeeCategory)("Title = ?", name).DefaultPercent)
+		Dim install = Stored(Of SaleFeeCategory)("Title = ?", name & " install")
+		Assert.Equal({175D, 0D}, {CDec(install.DefaultAmount), CDec(install.DefaultPercent)})
+		Dim admin = Stored(Of SaleFeeCategory)("Title = ?", name & " admin")
+		Assert.Equal({0D, 5D}, {CDec(admin.DefaultAmount), CDec(admin.DefaultPercent)})
 	End Sub
 
 	<Fact>

@@ -132,6 +132,7 @@ Namespace xUi
 
 		''' <summary>Follows a new root object and tells the binding to read again.</summary>
 		Public Sub Refresh()
+			If fDetached Then Return
 			Hook()
 			RaiseEvent ValueChanged(Me, EventArgs.Empty)
 		End Sub
@@ -212,7 +213,9 @@ Namespace xUi
 				kv.Value.Detach()
 				fBindings.Remove(kv)
 			Next
+			' A binding another binder made (e.g. an earlier Bind on the same control) is replaced too.
 			For Each b In control.DataBindings.Cast(Of Binding).Where(Function(x) x.PropertyName = prop).ToList()
+				TryCast(b.DataSource, FieldValueSource)?.Detach()
 				control.DataBindings.Remove(b)
 			Next
 		End Sub
