@@ -233,21 +233,30 @@ Public Class MonitorTests
 	End Sub
 
 	<Fact>
-	Public Sub C9_EditedStockCostIsSaved()
-		Dim serial = UiDriver.Unique("IMEI")
-		Dim stock = Make(Of StockItem)(Sub(i)
-										   i.SerialNumber = serial
-										   i.Cost = 100
-									   End Sub)
+	Public Sub C9_EditedStockItemsAreSavedEachWithItsOwnValues()
+		Dim location = Make(Of StockLocation)(Sub(l) l.Title = UiDriver.Unique("Shelf"))
+		Dim item = Function(serial As String) Make(Of StockItem)(Sub(i)
+																	  i.SerialNumber = serial
+																	  i.Cost = 100
+																  End Sub)
+		Dim first = item(UiDriver.Unique("IMEI")), second = item(UiDriver.Unique("IMEI"))
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmMobileStock)(ui, main.btnMobileStock)
-			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
-			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
-			Assert.Equal(stock, form.EditStockItem.ID)
-			form.txtCost.EditValue = 250D
-			form.btnSave.PerformClick()
+			' The edit panel binds its editors again for each item, the location by its key ("StockLocation!Key").
+			For Each stock In {first, second}
+				Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
+				GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
+				Assert.Equal(stock, form.EditStockItem.ID)
+				form.txtCost.EditValue = If(stock = first, 250D, 300D)
+				If stock = first Then form.luLocation.EditValue = location
+				form.btnSave.PerformClick()
+			Next
+			Assert.Empty(ui.Messages)
 		End Using
-		Assert.Equal(250D, Load(Of StockItem)(stock).Cost)
+		Assert.Equal(250D, Load(Of StockItem)(first).Cost)
+		Assert.Equal(location, Load(Of StockItem)(first).StockLocation.ID)
+		Assert.Equal(300D, Load(Of StockItem)(second).Cost)
+		Assert.Null(Load(Of StockItem)(second).StockLocation)
 	End Sub
 
 	<Fact>

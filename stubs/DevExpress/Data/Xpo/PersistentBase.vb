@@ -5,6 +5,7 @@ Imports DevExpress.Data.Filtering
 Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
+	<TypeDescriptionProvider(GetType(PersistentTypeDescriptionProvider))>
 	Public MustInherit Class PersistentBase
 		Implements INotifyPropertyChanged
 

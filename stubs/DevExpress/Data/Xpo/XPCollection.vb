@@ -637,6 +637,38 @@ Namespace DevExpress.Xpo
 		End Function
 	End Class
 
+	''' <summary>Data binding sees a persistent object through its class's members, as its collections
+	''' show them, so a Binding to one record also takes paths such as "Ref!Key".</summary>
+	Friend Class PersistentTypeDescriptionProvider
+		Inherits TypeDescriptionProvider
+
+		Public Sub New()
+			MyBase.New(TypeDescriptor.GetProvider(GetType(Object)))
+		End Sub
+
+		Public Overrides Function GetTypeDescriptor(objectType As Type, instance As Object) As ICustomTypeDescriptor
+			Return New Descriptor(MyBase.GetTypeDescriptor(objectType, instance), XPClassInfo.Get(objectType))
+		End Function
+
+		Private Class Descriptor
+			Inherits CustomTypeDescriptor
+			Private ReadOnly fClassInfo As XPClassInfo
+
+			Public Sub New(parent As ICustomTypeDescriptor, ci As XPClassInfo)
+				MyBase.New(parent)
+				fClassInfo = ci
+			End Sub
+
+			Public Overrides Function GetProperties() As PropertyDescriptorCollection
+				Return If(fClassInfo Is Nothing, MyBase.GetProperties(), XPPropertyDescriptorCollection.For(fClassInfo))
+			End Function
+
+			Public Overrides Function GetProperties(attributes() As Attribute) As PropertyDescriptorCollection
+				Return If(fClassInfo Is Nothing, MyBase.GetProperties(attributes), XPPropertyDescriptorCollection.For(fClassInfo))
+			End Function
+		End Class
+	End Class
+
 	''' <summary>A member path of persistent objects: "Title", "Client.TradingName", "Dealer!Key" (the key), "Dealer!" (the object).</summary>
 	Friend Class XPPropertyDescriptor
 		Inherits PropertyDescriptor

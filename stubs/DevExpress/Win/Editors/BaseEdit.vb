@@ -28,6 +28,14 @@ Namespace DevExpress.XtraEditors
 				Controls.Add(InnerControl)
 				HookInner(InnerControl)
 			End If
+			' Mono leaves a binding removed from DataBindings listening to this editor and its record; it is
+			' stilled, so an editor bound again writes only to its new record.
+			AddHandler DataBindings.CollectionChanged, Sub(s, e)
+														   Dim removed = TryCast(e.Element, Binding)
+														   If e.Action <> CollectionChangeAction.Remove OrElse removed Is Nothing Then Return
+														   removed.DataSourceUpdateMode = DataSourceUpdateMode.Never
+														   removed.ControlUpdateMode = ControlUpdateMode.Never
+													   End Sub
 		End Sub
 
 		Protected Overrides ReadOnly Property DefaultSize As Size
