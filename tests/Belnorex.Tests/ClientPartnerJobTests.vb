@@ -80,8 +80,17 @@ Public Class ClientPartnerJobTests
 		End Using
 	End Function
 
+	' Types the lines into the client's street address block, each box within the block's size.
+	Private Shared Sub TypeStreet(form As frmClient, ParamArray lines() As String)
+		Dim boxes = form.adrStreet.Controls.OfType(Of TableLayoutPanel).Single().Controls.OfType(Of TextBox).ToList()
+		For i = 0 To lines.Length - 1
+			Assert.True(form.adrStreet.ClientRectangle.Contains(form.adrStreet.RectangleToClient(boxes(i).RectangleToScreen(boxes(i).ClientRectangle))), $"box {i} lies outside the block")
+			boxes(i).Text = lines(i)
+		Next
+	End Sub
+
 	<Fact>
-	Public Sub D14_NewClientFromTheMenuIsSaved()
+	Public Sub D14_NewClientFromTheMenuIsSavedWithItsAddress()
 		Dim name = UiDriver.Unique("Acme")
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			main.mnuClientNew.PerformClick()
@@ -90,6 +99,7 @@ Public Class ClientPartnerJobTests
 			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
 			form.Contact1FirstNameEdit.EditValue = "Jo"
 			form.MainPhoneEdit.EditValue = "0299990000"
+			TypeStreet(form, "Level 2", "1 George St", "Sydney", "NSW", "2000")
 			ClickBar(form.BarManager, "Save")
 			Assert.False(form.Client.IsNew, String.Join(" | ", ui.Messages))
 		End Using
@@ -97,6 +107,7 @@ Public Class ClientPartnerJobTests
 			Dim c = s.FindObject(Of Entity)(Entity.Fields.TradingName = name)
 			Assert.Equal("Jo", c.Contact1FirstName)
 			Assert.Equal("0299990000", c.MainPhone)
+			Assert.Equal({"Level 2", "1 George St", "Sydney", "NSW", "2000"}, {c.Street, c.Street2, c.Suburb, c.State, c.PostCode})
 		End Using
 	End Sub
 
@@ -167,9 +178,8 @@ Public Class ClientPartnerJobTests
 			Dim form = ui.Shown(Of frmClient)()
 			ClickBar(form.BarManager, "New")
 			Assert.Contains("Selected Site does not have an address (in Contact Details), please enter an address before proceeding", ui.Messages)
-			form.Client.Street = "9 King St"
-			form.Client.Suburb = "Sydney"
-			form.Client.PostCode = "2000"
+			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
+			TypeStreet(form, "9 King St", "", "Sydney", "NSW", "2000")
 			ClickBar(form.BarManager, "New")
 			Dim sale = ui.Shown(Of frmSaleNew)()
 			Assert.Equal(id, GetType(frmSaleNew).GetField("ClientForNewSale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sale))

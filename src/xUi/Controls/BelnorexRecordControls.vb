@@ -305,13 +305,15 @@ Public Class BelnorexAddress
 	Inherits UserControl
 
 	Private ReadOnly caption As New Label With {.Dock = DockStyle.Top, .Height = 18}
-	Private ReadOnly table As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 2}
+	Private ReadOnly table As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 4}
 	Private ReadOnly boxes As New List(Of TextBox)
 	Private fReadOnly As Boolean
 
 	Public Sub New()
-		table.ColumnStyles.Add(New ColumnStyle(SizeType.Absolute, 80))
-		table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
+		For i = 1 To 2
+			table.ColumnStyles.Add(New ColumnStyle(SizeType.AutoSize))
+			table.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 50))
+		Next
 		Controls.Add(table)
 		Controls.Add(caption)
 	End Sub
@@ -340,17 +342,19 @@ Public Class BelnorexAddress
 		End Set
 	End Property
 
-	''' <summary>Binds one text box per field (two-way) to the record.</summary>
+	''' <summary>Binds one text box per field (two-way) to the record, two fields to a row so that all show
+	''' within the block's size.</summary>
 	Public Sub BindObject(record As Object, ParamArray fields As OperandProperty())
 		table.SuspendLayout()
 		table.Controls.Clear()
 		boxes.Clear()
 		If LabelAppearance?.Font IsNot Nothing Then caption.Font = LabelAppearance.Font
 		For Each f In fields.Where(Function(x) x IsNot Nothing)
-			Dim box As New TextBox With {.Dock = DockStyle.Fill, .ReadOnly = fReadOnly}
-			If record IsNot Nothing Then box.DataBindings.Add("Text", record, f.PropertyName, True, DataSourceUpdateMode.OnPropertyChanged, "")
+			Dim box As New TextBox With {.Dock = DockStyle.Fill, .ReadOnly = fReadOnly, .Margin = New Padding(1, 0, 1, 0)}
 			table.Controls.Add(New Label With {.Text = SplitWords(f.PropertyName), .AutoSize = True, .Anchor = AnchorStyles.Left})
 			table.Controls.Add(box)
+			' Bound once it is in the block, where it finds the form's binding context.
+			If record IsNot Nothing Then box.DataBindings.Add("Text", record, f.PropertyName, True, DataSourceUpdateMode.OnPropertyChanged, "")
 			boxes.Add(box)
 		Next
 		table.ResumeLayout()
