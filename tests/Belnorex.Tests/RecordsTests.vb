@@ -137,7 +137,7 @@ Public Class RecordsTests
 		End Using
 	End Sub
 	<Fact>
-	Public Sub D30_AnnouncementIsSavedWithItsAudience()
+	Public Sub D30_AnnouncementIsSavedWithItsBodyAndAudience()
 		Dim title = UiDriver.Unique("Notice"), dealer = UiDriver.Unique("Dealer")
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
@@ -152,12 +152,28 @@ Public Class RecordsTests
 				form.btnAddDealerGroup.PerformClick()
 			End Using
 			Assert.Equal(2, form.Announcement.Filter.Count)
+			form.BelnorexRichEdit1.Edit.AppendText("Body of the notice")
+			' Ticks "Filtered" in the visibility list, as a user does in its dropdown.
+			form.chkUserVisibility.ShowPopup()
+			Dim list = Application.OpenForms.Cast(Of Form).SelectMany(Function(f) f.Controls.OfType(Of CheckedListBox)).Single()
+			list.SetItemChecked(list.FindStringExact("Filtered"), True)
+			form.chkUserVisibility.ClosePopup()
 			Assert.True(form.Save(), Shown(ui))
+			Assert.Contains("Body of the notice", form.BelnorexRichEdit1.Edit.Text)
 			main.Close()
 		End Using
 		Using s = DataModule.CreateSession()
 			Dim saved = s.FindObject(Of Announcement)(Announcement.Fields.Title = title)
 			Assert.Equal({"Dealer: " & dealer, "User: Admin"}, saved.Filter.Select(Function(f) f.Title).OrderBy(Function(t) t).ToArray())
+			Assert.Contains("Body of the notice", saved.Content)
+			Assert.Equal(AnnouncementUserVisibilityEnum.Filtered, saved.UserVisibility)
+			' The body as the PDF preview shows it.
+			Using pdf As New IO.MemoryStream
+				saved.ExportToPDF(pdf)
+				Dim shown = System.Text.Encoding.ASCII.GetString(pdf.ToArray())
+				Assert.Contains("(Body of the notice)", shown)
+				Assert.DoesNotContain("rtf1", shown)
+			End Using
 		End Using
 	End Sub
 

@@ -137,8 +137,13 @@ Namespace Data.Objects
 		End Property
 		''' <summary>Writes the announcement (title, date, author, text of the content) as a PDF document to the stream.</summary>
 		Public Sub ExportToPDF(stream As IO.Stream)
-			Dim body = Text.RegularExpressions.Regex.Replace(If(Content, ""), "<br\s*/?>|</p>|</div>", vbLf, Text.RegularExpressions.RegexOptions.IgnoreCase)
-			body = Net.WebUtility.HtmlDecode(Text.RegularExpressions.Regex.Replace(body, "<[^>]+>", ""))
+			' Content is the rich editor's RTF.
+			Dim body = If(Content, "")
+			If body.StartsWith("{\rtf") Then
+				Using box As New RichTextBox With {.Rtf = body}
+					body = box.Text
+				End Using
+			End If
 			PdfText.Write(stream, Title, {$"{AnnouncedOn:d}  {AnnouncedBy?.Fullname}", ""}.Concat(body.Split(ChrW(10))))
 		End Sub
 		Public Shadows Class FieldsClass

@@ -18,6 +18,7 @@ Namespace xUi
 		Private ReadOnly fAsText As Boolean
 		Private fHooked As XPBaseObject
 		Private fDetached As Boolean
+		Private fSetting As Boolean
 
 		Public Sub New(root As Func(Of Object), path As String, asText As Boolean)
 			fRoot = root
@@ -38,7 +39,14 @@ Namespace xUi
 				Return If(fAsText, UiObjectHelper.DisplayText(v), v)
 			End Get
 			Set(value As Object)
-				If Not fAsText AndAlso Not fDetached Then SetPathValue(fRoot(), fPath, value)
+				If fAsText OrElse fDetached Then Return
+				' The control is not told again of the value it gives (a rich editor's RTF comes back changed).
+				fSetting = True
+				Try
+					SetPathValue(fRoot(), fPath, value)
+				Finally
+					fSetting = False
+				End Try
 			End Set
 		End Property
 
@@ -157,6 +165,7 @@ Namespace xUi
 		End Sub
 
 		Private Sub RootChanged(sender As Object, e As ObjectChangeEventArgs)
+			If fSetting Then Return
 			RaiseEvent ValueChanged(Me, EventArgs.Empty)
 		End Sub
 
@@ -197,7 +206,9 @@ Namespace xUi
 			Dim hasRecordProperty = HoldsRecords(control, prop, memberType)
 			Dim asText = (prop = "Text" AndAlso Not TypeOf control Is DevExpress.XtraEditors.BaseEdit) OrElse
 				(bindType = BindType.Lookup AndAlso Not hasRecordProperty AndAlso Not TypeOf control Is DevExpress.XtraEditors.LookUpEditBase AndAlso Not TypeOf control Is TreeListPopupEdit)
-			Dim oneWay = readOnlyValue OrElse asText OrElse bindType = BindType.Read OrElse Not String.IsNullOrEmpty(propertyName)
+			' A property named by the caller is written back when the control tells of its changes (RtfText), not
+			' when only the record sets it (a header title, a tool tip).
+			Dim oneWay = readOnlyValue OrElse asText OrElse bindType = BindType.Read OrElse (Not String.IsNullOrEmpty(propertyName) AndAlso control.GetType().GetEvent(prop & "Changed") Is Nothing)
 			Unbind(control, prop)
 			Dim source As New FieldValueSource(root, path, asText)
 			Dim b As New Binding(prop, source, source.MemberName, True, If(oneWay, DataSourceUpdateMode.Never, DataSourceUpdateMode.OnPropertyChanged))

@@ -730,11 +730,14 @@ Namespace DevExpress.XtraEditors
 		Protected Overrides Sub OnPopupClosed(content As Control)
 			If Properties.ReadOnly Then Return
 			Dim list = DirectCast(content, CheckedListBox)
+			' The ticks are not shown again from the old value before the new value is set.
+			Properties.BeginUpdate()
 			For i = 0 To list.Items.Count - 1
 				DirectCast(list.Items(i), CheckedListBoxItem).Checked = list.GetItemChecked(i)
 			Next
 			Dim v = Properties.GetCheckedItems()
 			EditValue = If(TypeOf v Is String AndAlso CStr(v) = "", Nothing, v)
+			Properties.EndUpdate()
 		End Sub
 		Public Sub SetEditValue(value As Object)
 			EditValue = value
