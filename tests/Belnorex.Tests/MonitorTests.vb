@@ -234,7 +234,8 @@ Public Class MonitorTests
 
 	<Fact>
 	Public Sub C9_EditedStockItemsAreSavedEachWithItsOwnValues()
-		Dim location = Make(Of StockLocation)(Sub(l) l.Title = UiDriver.Unique("Shelf"))
+		Dim shelf = UiDriver.Unique("Shelf")
+		Dim location = Make(Of StockLocation)(Sub(l) l.Title = shelf)
 		Dim item = Function(serial As String) Make(Of StockItem)(Sub(i)
 																	  i.SerialNumber = serial
 																	  i.Cost = 100
@@ -248,9 +249,12 @@ Public Class MonitorTests
 				GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
 				Assert.Equal(stock, form.EditStockItem.ID)
 				form.txtCost.EditValue = If(stock = first, 250D, 300D)
-				If stock = first Then form.luLocation.EditValue = location
+				' Picks the location's row in the lookup.
+				If stock = first Then form.luLocation.EditValue = CType(form.luLocation.Properties.DataSource, IEnumerable).Cast(Of StockLocation).Single(Function(l) l.ID = location)
 				form.btnSave.PerformClick()
 			Next
+			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", first))
+			Assert.Equal(shelf, form.luLocation.Text)
 			Assert.Empty(ui.Messages)
 		End Using
 		Assert.Equal(250D, Load(Of StockItem)(first).Cost)

@@ -666,6 +666,29 @@ Namespace DevExpress.Xpo
 			Public Overrides Function GetProperties(attributes() As Attribute) As PropertyDescriptorCollection
 				Return If(fClassInfo Is Nothing, MyBase.GetProperties(attributes), XPPropertyDescriptorCollection.For(fClassInfo))
 			End Function
+
+			Public Overrides Function GetConverter() As TypeConverter
+				Return If(fClassInfo?.KeyProperty Is Nothing, MyBase.GetConverter(), New KeyConverter(fClassInfo.KeyProperty))
+			End Function
+		End Class
+
+		''' <summary>A record picked in a lookup becomes its key where a binding wants the key ("Ref!Key").</summary>
+		Private Class KeyConverter
+			Inherits TypeConverter
+			Private ReadOnly fKey As XPMemberInfo
+
+			Public Sub New(key As XPMemberInfo)
+				fKey = key
+			End Sub
+
+			Public Overrides Function CanConvertTo(context As ITypeDescriptorContext, destinationType As Type) As Boolean
+				Return destinationType Is fKey.MemberType OrElse MyBase.CanConvertTo(context, destinationType)
+			End Function
+
+			Public Overrides Function ConvertTo(context As ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object, destinationType As Type) As Object
+				If destinationType Is fKey.MemberType AndAlso TypeOf value Is PersistentBase Then Return fKey.GetValue(value)
+				Return MyBase.ConvertTo(context, culture, value, destinationType)
+			End Function
 		End Class
 	End Class
 

@@ -49,6 +49,9 @@ Namespace DevExpress.XtraEditors
 			If a Is Nothing OrElse TypeOf a Is DBNull Then Return b Is Nothing OrElse TypeOf b Is DBNull
 			If b Is Nothing OrElse TypeOf b Is DBNull Then Return False
 			If a.Equals(b) Then Return True
+			' A record is the same as its key (a lookup of records bound to a "Ref!Key" path).
+			Dim ra = TryCast(a, Xpo.PersistentBase), rb = TryCast(b, Xpo.PersistentBase)
+			If (ra Is Nothing) <> (rb Is Nothing) Then Return Same(If(ra?.ClassInfo.KeyProperty.GetValue(ra), a), If(rb?.ClassInfo.KeyProperty.GetValue(rb), b))
 			If IsNumeric(a) AndAlso IsNumeric(b) AndAlso Not TypeOf a Is String AndAlso Not TypeOf b Is String Then
 				Return CDec(a) = CDec(b)
 			End If

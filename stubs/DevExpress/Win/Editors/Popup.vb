@@ -461,7 +461,8 @@ Namespace DevExpress.XtraEditors
 
 		Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
 			MyBase.OnButtonClick(e)
-			If e.Button.Kind = ButtonPredefines.Combo AndAlso e.Button.Index = Properties.ActionButtonIndex Then ShowPopup()
+			' The button closes an open popup (where no window manager closes it on leaving).
+			If e.Button.Kind = ButtonPredefines.Combo AndAlso e.Button.Index = Properties.ActionButtonIndex Then If IsPopupOpen Then ClosePopup() Else ShowPopup()
 		End Sub
 	End Class
 
