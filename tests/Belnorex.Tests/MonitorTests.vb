@@ -252,27 +252,41 @@ Public Class MonitorTests
 	End Sub
 
 	<Fact>
-	Public Sub C9_UnavailableStockIsShownByItsToggleAndEditedCostIsSaved()
-		Dim serial = UiDriver.Unique("IMEI")
-		Dim stock = Make(Of StockItem)(Sub(i)
-										   i.SerialNumber = serial
-										   i.Cost = 100
-									   End Sub)
+	Public Sub C9_UnavailableStockIsShownByItsToggleAndEditedItemsKeepTheirOwnValues()
+		Dim shelf = UiDriver.Unique("Shelf")
+		Dim location = Make(Of StockLocation)(Sub(l) l.Title = shelf)
+		Dim item = Function(serial As String) Make(Of StockItem)(Sub(i)
+																	  i.SerialNumber = serial
+																	  i.Cost = 100
+																  End Sub)
+		Dim first = item(UiDriver.Unique("IMEI")), second = item(UiDriver.Unique("IMEI"))
 		Dim unavailable = Make(Of StockItem)(Sub(i) i.IsUnavailable = True)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmMobileStock)(ui, main.btnMobileStock)
-			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
+			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", first) >= 0))
 			Assert.Equal(-1, GridDriver.RowOf(form.grdvStock, "ID", unavailable))
 			form.chkShowUnavailable.PerformClick()
 			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", unavailable) >= 0))
 			form.chkShowUnavailable.PerformClick()
-			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", unavailable) = -1 AndAlso GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
-			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
-			Assert.Equal(stock, form.EditStockItem.ID)
-			form.txtCost.EditValue = 250D
-			form.btnSave.PerformClick()
+			Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", unavailable) = -1 AndAlso GridDriver.RowOf(form.grdvStock, "ID", first) >= 0))
+			' The edit panel binds its editors again for each item, the location by its key ("StockLocation!Key").
+			For Each stock In {first, second}
+				Assert.True(ui.WaitFor(Function() GridDriver.RowOf(form.grdvStock, "ID", stock) >= 0))
+				GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", stock))
+				Assert.Equal(stock, form.EditStockItem.ID)
+				form.txtCost.EditValue = If(stock = first, 250D, 300D)
+				' Picks the location's row in the lookup.
+				If stock = first Then form.luLocation.EditValue = CType(form.luLocation.Properties.DataSource, IEnumerable).Cast(Of StockLocation).Single(Function(l) l.ID = location)
+				form.btnSave.PerformClick()
+			Next
+			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", first))
+			Assert.Equal(shelf, form.luLocation.Text)
+			Assert.Empty(ui.Messages)
 		End Using
-		Assert.Equal(250D, Load(Of StockItem)(stock).Cost)
+		Assert.Equal(250D, Load(Of StockItem)(first).Cost)
+		Assert.Equal(location, Load(Of StockItem)(first).StockLocation.ID)
+		Assert.Equal(300D, Load(Of StockItem)(second).Cost)
+		Assert.Null(Load(Of StockItem)(second).StockLocation)
 	End Sub
 
 	<Fact>

@@ -637,6 +637,61 @@ Namespace DevExpress.Xpo
 		End Function
 	End Class
 
+	''' <summary>Data binding sees a persistent object through its class's members, as its collections
+	''' show them, so a Binding to one record also takes paths such as "Ref!Key".</summary>
+	Friend Class PersistentTypeDescriptionProvider
+		Inherits TypeDescriptionProvider
+
+		Public Sub New()
+			MyBase.New(TypeDescriptor.GetProvider(GetType(Object)))
+		End Sub
+
+		Public Overrides Function GetTypeDescriptor(objectType As Type, instance As Object) As ICustomTypeDescriptor
+			Return New Descriptor(MyBase.GetTypeDescriptor(objectType, instance), XPClassInfo.Get(objectType))
+		End Function
+
+		Private Class Descriptor
+			Inherits CustomTypeDescriptor
+			Private ReadOnly fClassInfo As XPClassInfo
+
+			Public Sub New(parent As ICustomTypeDescriptor, ci As XPClassInfo)
+				MyBase.New(parent)
+				fClassInfo = ci
+			End Sub
+
+			Public Overrides Function GetProperties() As PropertyDescriptorCollection
+				Return If(fClassInfo Is Nothing, MyBase.GetProperties(), XPPropertyDescriptorCollection.For(fClassInfo))
+			End Function
+
+			Public Overrides Function GetProperties(attributes() As Attribute) As PropertyDescriptorCollection
+				Return If(fClassInfo Is Nothing, MyBase.GetProperties(attributes), XPPropertyDescriptorCollection.For(fClassInfo))
+			End Function
+
+			Public Overrides Function GetConverter() As TypeConverter
+				Return If(fClassInfo?.KeyProperty Is Nothing, MyBase.GetConverter(), New KeyConverter(fClassInfo.KeyProperty))
+			End Function
+		End Class
+
+		''' <summary>A record picked in a lookup becomes its key where a binding wants the key ("Ref!Key").</summary>
+		Private Class KeyConverter
+			Inherits TypeConverter
+			Private ReadOnly fKey As XPMemberInfo
+
+			Public Sub New(key As XPMemberInfo)
+				fKey = key
+			End Sub
+
+			Public Overrides Function CanConvertTo(context As ITypeDescriptorContext, destinationType As Type) As Boolean
+				Return destinationType Is fKey.MemberType OrElse MyBase.CanConvertTo(context, destinationType)
+			End Function
+
+			Public Overrides Function ConvertTo(context As ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object, destinationType As Type) As Object
+				If destinationType Is fKey.MemberType AndAlso TypeOf value Is PersistentBase Then Return fKey.GetValue(value)
+				Return MyBase.ConvertTo(context, culture, value, destinationType)
+			End Function
+		End Class
+	End Class
+
 	''' <summary>A member path of persistent objects: "Title", "Client.TradingName", "Dealer!Key" (the key), "Dealer!" (the object).</summary>
 	Friend Class XPPropertyDescriptor
 		Inherits PropertyDescriptor

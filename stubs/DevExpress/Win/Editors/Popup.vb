@@ -461,7 +461,8 @@ Namespace DevExpress.XtraEditors
 
 		Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
 			MyBase.OnButtonClick(e)
-			If e.Button.Kind = ButtonPredefines.Combo AndAlso e.Button.Index = Properties.ActionButtonIndex Then ShowPopup()
+			' The button closes an open popup (where no window manager closes it on leaving).
+			If e.Button.Kind = ButtonPredefines.Combo AndAlso e.Button.Index = Properties.ActionButtonIndex Then If IsPopupOpen Then ClosePopup() Else ShowPopup()
 		End Sub
 	End Class
 
@@ -730,11 +731,14 @@ Namespace DevExpress.XtraEditors
 		Protected Overrides Sub OnPopupClosed(content As Control)
 			If Properties.ReadOnly Then Return
 			Dim list = DirectCast(content, CheckedListBox)
+			' The ticks are not shown again from the old value before the new value is set.
+			Properties.BeginUpdate()
 			For i = 0 To list.Items.Count - 1
 				DirectCast(list.Items(i), CheckedListBoxItem).Checked = list.GetItemChecked(i)
 			Next
 			Dim v = Properties.GetCheckedItems()
 			EditValue = If(TypeOf v Is String AndAlso CStr(v) = "", Nothing, v)
+			Properties.EndUpdate()
 		End Sub
 		Public Sub SetEditValue(value As Object)
 			EditValue = value
