@@ -378,14 +378,14 @@ Public Class ClientPartnerJobTests
 			Dim form = ui.Shown(Of frmJob)()
 			ClickBar(form.BarManager, "Create Outlook Appointment")
 			Assert.Contains($"Cannot create an appointment as Job {jobId} does not have a current eta", ui.Messages)
-			form.Job.CurrentETA = New Date(2031, 3, 4, 9, 30, 0)
+			UiDriver.TypeInto(form.dteCurrentETA, "04/03/28 09:30")
 			ui.Answer = Function(text) DialogResult.No
 			ClickBar(form.BarManager, "Create Outlook Appointment")
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Appointment Created"))
 			Dim folder = IO.Path.Combine(Environment.GetEnvironmentVariable("BELNOREX_DATA"), "Outlook", "Calendar")
 			Dim ics = IO.Directory.GetFiles(folder, "*.ics").Select(Function(f) IO.File.ReadAllText(f)).Single(Function(t) t.Contains($"SUMMARY:({jobId})-Appointment Co"))
-			Assert.Contains("DTSTART:20310304T093000", ics)
-			Assert.Contains("DTEND:20310304T103000", ics)
+			Assert.Contains("DTSTART:20280304T093000", ics)
+			Assert.Contains("DTEND:20280304T103000", ics)
 			Assert.Contains("LOCATION:Sydney", ics)
 			Assert.Contains($"DESCRIPTION:Job #{jobId}", ics)
 		End Using

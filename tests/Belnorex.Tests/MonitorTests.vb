@@ -106,14 +106,18 @@ Public Class MonitorTests
 									 End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmDealerMonitor)(ui, main.mnuDealerMonitor)
-			OnDialog("Effective From", AddressOf ClickOK)
+			OnDialog("Effective From", Sub(f)
+										   UiDriver.TypeInto(f.Controls.OfType(Of DevExpress.XtraEditors.DateEdit)().Single(), #2027-06-30#.ToString("d"))
+										   ClickOK(f)
+									   End Sub)
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", dealer)), $"Assign Band Template > Fixed > Fixed {newTitle}")
+			Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) f.Text = "Effective From")
 		End Using
 		Dim bands = Load(Of Dealer)(dealer).BandAssignments.OrderBy(Function(b) b.EffectiveFrom).ToList()
 		Assert.Equal(2, bands.Count)
-		Assert.Equal(Date.Today, bands(0).EffectiveTill.Value)
+		Assert.Equal(#2027-06-30#, bands(0).EffectiveTill.Value)
 		Assert.Equal(newTemplate, bands(1).Template.ID)
-		Assert.Equal(Date.Today, bands(1).EffectiveFrom)
+		Assert.Equal(#2027-06-30#, bands(1).EffectiveFrom)
 		Assert.Null(bands(1).EffectiveTill)
 	End Sub
 

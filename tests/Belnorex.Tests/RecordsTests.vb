@@ -65,8 +65,6 @@ Public Class RecordsTests
 			ElseIf TypeOf editor Is ComboBox Then
 				Dim combo = DirectCast(editor, ComboBox)
 				combo.SelectedItem = combo.Items.Cast(Of Object)().First(Function(i) i.ToString().Contains(value))
-			ElseIf TypeOf editor Is DateTimePicker Then
-				DirectCast(editor, DateTimePicker).Value = Date.Parse(value)
 			Else
 				editor.Text = value
 			End If
@@ -120,6 +118,7 @@ Public Class RecordsTests
 			main.mnuProjectNew.PerformClick()
 			Dim form = OpenedForm(Of frmProject)(ui)
 			form.txtTitle.EditValue = title
+			UiDriver.TypeInto(form.dteCommencement, #2027-06-30#.ToString("d"))
 			form.TabbedControlGroup1.SelectedTabPage = form.LayoutControlGroup4
 			For Each id In {sales(0), sales(1), sales(0), 999999}
 				ClickPanelButton(form.btnsSaleLink, "Link Sale")
@@ -134,6 +133,7 @@ Public Class RecordsTests
 			Dim saved = s.FindObject(Of Project)(Project.Fields.Title = title)
 			Assert.Equal(sales, saved.Sales.Select(Function(x) x.ID).OrderBy(Function(x) x).ToArray())
 			Assert.Equal(sales(0), saved.PrimarySale.ID)
+			Assert.Equal(#2027-06-30#, saved.CommencementDate)
 		End Using
 	End Sub
 	<Fact>

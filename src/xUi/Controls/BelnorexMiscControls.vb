@@ -440,7 +440,9 @@ Public Class BelnorexGridVendorServiceProduct
 	''' <summary>Opens the catalogue in its own window.</summary>
 	Public Shared Sub ShowProductCatalog()
 		Dim f As New Form With {.Text = "Vendor Service Product Catalogue", .Size = New Size(900, 600), .StartPosition = FormStartPosition.CenterScreen}
-		f.Controls.Add(New BelnorexGridVendorServiceProduct With {.Dock = DockStyle.Fill, .HideAdd = True})
+		Dim grid As New BelnorexGridVendorServiceProduct With {.Dock = DockStyle.Fill, .HideAdd = True}
+		AddHandler grid.CloseButtonClick, Sub() f.Close()
+		f.Controls.Add(grid)
 		f.Show()
 	End Sub
 

@@ -147,6 +147,15 @@ Public Class frmDealerHealth
 
 	Public Property DealerId As Integer
 
+	' Its own way to close, as the window may have no title bar.
+	Private ReadOnly btnClose As New Button With {.Text = "Close", .Dock = DockStyle.Bottom, .Height = 30}
+	Protected Overrides Sub OnLoad(e As EventArgs)
+		Controls.Add(btnClose)
+		AddHandler btnClose.Click, Sub() Close()
+		CancelButton = btnClose
+		MyBase.OnLoad(e)
+	End Sub
+
 	Private Sub RunChecks()
 		Cursor = Cursors.WaitCursor
 		grid.Rows.Clear()

@@ -30,8 +30,9 @@ Public NotInheritable Class XtraInputBoxHelper
 												e.Cancel = True
 											End If
 										End Sub
-			AddHandler dlg.Shown, Sub() editor.Focus()
-			Return dlg.ShowDialog(Form.ActiveForm) = DialogResult.OK
+			AddHandler dlg.Shown, Sub() dlg.SelectNextControl(label, True, True, True, False)
+			' Centred on the asking window (the main window when no window is active).
+			Return dlg.ShowDialog(AskingForm()) = DialogResult.OK
 		End Using
 	End Function
 
@@ -60,14 +61,18 @@ Public NotInheritable Class XtraInputBoxHelper
 	End Function
 
 	Public Shared Function ShowDateTime(caption As String, prompt As String, Optional defaultValue As Date? = Nothing) As Date?
-		Dim picker As New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Value = If(defaultValue, Date.Today)}
-		If Not Ask(caption, prompt, picker) Then Return Nothing
-		Return picker.Value.Date
+		Dim picker As New DevExpress.XtraEditors.DateEdit With {.EditValue = If(defaultValue, Date.Today).Date}
+		If Not Ask(caption, prompt, picker, Function() TypeOf picker.EditValue Is Date) Then Return Nothing
+		Return picker.DateTime.Date
+	End Function
+
+	Private Shared Function AskingForm() As Form
+		Return If(Form.ActiveForm, Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.IsMdiContainer))
 	End Function
 
 	''' <summary>Picks one record of T (optionally filtered); without a session, in the asking form's session (a new one when it has none).</summary>
 	Public Shared Function ShowLookup(Of T As Class)(caption As String, prompt As String, Optional defaultId As Integer? = Nothing, Optional session As Session = Nothing, Optional filter As CriteriaOperator = Nothing) As T
-		Dim asking = If(Form.ActiveForm, Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.IsMdiContainer))
+		Dim asking = AskingForm()
 		If session Is Nothing Then session = If(TryCast(If(asking?.ActiveMdiChild, asking), BaseForm)?.Session, Data.DataModule.CreateSession())
 		Dim combo = PickerCombo(PickerItems(GetType(T), session, filter), Function(i) defaultId.HasValue AndAlso i.Id = defaultId.Value)
 		If Not Ask(caption, prompt, combo, Function() combo.SelectedItem IsNot Nothing) Then Return Nothing

@@ -43,6 +43,17 @@ Public Class UiDriver
 		Return found
 	End Function
 
+	' Types the text into an editor key by key, each key inserted where the caret stands, as a keyboard does.
+	Public Shared Sub TypeInto(editor As Control, text As String)
+		Dim box = If(TryCast(editor, TextBox), editor.Controls.OfType(Of TextBox)().First())
+		box.Focus()
+		box.SelectAll()
+		For Each key In text
+			box.SelectedText = key
+			Application.DoEvents()
+		Next
+	End Sub
+
 	' A name no other test has used.
 	Public Shared Function Unique(text As String) As String
 		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -366,9 +366,8 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
 				AddHandler f.TextChanged, Sub() OnDocumentChanged(doc)
 				AddHandler f.FormClosing, Sub(s, e) If Not e.Cancel AndAlso Not RaiseDocumentClosing(doc) Then e.Cancel = True
 				AddHandler f.FormClosed, Sub() RemoveDocument(doc)
-				AddHandler f.Shown, Sub()
-					If f.MdiParent IsNot Nothing Then f.WindowState = FormWindowState.Maximized
-				End Sub
+				' Mono maximizes an MDI child only once its showing has ended.
+				AddHandler f.Shown, Sub() f.BeginInvoke(New MethodInvoker(Sub() ActivateDocument(f)))
 				If f.MdiParent IsNot Nothing AndAlso f.Visible Then f.WindowState = FormWindowState.Maximized
 			End If
 			RaiseDocumentAdded(doc)

@@ -358,10 +358,21 @@ Namespace DevExpress.XtraEditors
 			End Get
 		End Property
 
+		' The value read from the text being typed: shown as typed, not re-formatted, until the editor is left.
+		Private fTypedValue As Object
+		Private fTyping As Boolean
+
 		Private Sub InnerTextChanged(sender As Object, e As EventArgs)
 			If fUpdatingDisplay > 0 Then Return
-			SetEditValue(ParseText(InnerControl.Text), False)
+			fTypedValue = ParseText(InnerControl.Text)
+			fTyping = True
+			SetEditValue(fTypedValue, False)
 			OnTextChanged(EventArgs.Empty)
+		End Sub
+
+		Protected Overrides Sub OnLeave(e As EventArgs)
+			fTyping = False
+			MyBase.OnLeave(e)
 		End Sub
 
 		' Typed text becomes a number or date where the mask or the current value says so; empty such text is Nothing.
@@ -396,6 +407,7 @@ Namespace DevExpress.XtraEditors
 		Protected Overrides Sub UpdateDisplay()
 			If InnerControl Is Nothing Then Return
 			Dim v = EditValue
+			If fTyping AndAlso Object.Equals(v, fTypedValue) Then Return
 			Dim t As String
 			If v Is Nothing OrElse TypeOf v Is DBNull Then
 				t = If(ContainsFocus, "", GetDisplayText(v))

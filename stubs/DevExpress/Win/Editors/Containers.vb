@@ -434,6 +434,8 @@ Namespace DevExpress.XtraEditors
 			MyBase.OnHandleCreated(e)
 			ApplyImage()
 			Appearance.ApplyTo(Me)
+			' Wide enough for its caption and image.
+			If AutoWidthInLayoutControl Then MinimumSize = New Size(GetPreferredSize(Size.Empty).Width, 0)
 		End Sub
 	End Class
 

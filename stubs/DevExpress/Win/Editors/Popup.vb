@@ -443,8 +443,11 @@ Namespace DevExpress.XtraEditors
 			content.Dock = DockStyle.Fill
 			dd.Controls.Add(content)
 			fDropDown = dd
+			Dim outside As New OutsideClick(Me, dd)
+			Application.AddMessageFilter(outside)
 			AddHandler dd.Deactivate, Sub() dd.Close()
 			AddHandler dd.FormClosed, Sub()
+										  Application.RemoveMessageFilter(outside)
 										  OnPopupClosed(content)
 										  RaiseClosed(PopupCloseMode.Normal)
 										  If fDropDown Is dd Then fDropDown = Nothing
@@ -455,6 +458,26 @@ Namespace DevExpress.XtraEditors
 		Public Overridable Sub ClosePopup()
 			fDropDown?.Close()
 		End Sub
+
+		' Closes the dropdown at a mouse press outside it (a window manager may never deactivate it); the press goes
+		' on to where it was aimed, except on the editor itself, where it only closes the dropdown.
+		Private Class OutsideClick
+			Implements IMessageFilter
+			Private ReadOnly fEdit As PopupBaseEdit
+			Private ReadOnly fDropDown As Form
+			Public Sub New(edit As PopupBaseEdit, dropDown As Form)
+				fEdit = edit
+				fDropDown = dropDown
+			End Sub
+			Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+				' WM_LBUTTONDOWN, WM_RBUTTONDOWN, WM_MBUTTONDOWN, WM_NCLBUTTONDOWN
+				If m.Msg <> &H201 AndAlso m.Msg <> &H204 AndAlso m.Msg <> &H207 AndAlso m.Msg <> &HA1 Then Return False
+				Dim target = Control.FromChildHandle(m.HWnd)
+				If target IsNot Nothing AndAlso (target Is fDropDown OrElse target.FindForm() Is fDropDown) Then Return False
+				fDropDown.Close()
+				Return target IsNot Nothing AndAlso (target Is fEdit OrElse fEdit.Contains(target))
+			End Function
+		End Class
 		Public Sub CancelPopup()
 			ClosePopup()
 		End Sub

@@ -293,7 +293,10 @@ Namespace DevExpress.XtraLayout
 			End If
 			Dim cb = lci.Control.Bounds
 			Dim gap = Math.Max(2, If(item.TextToControlDistance > 0, item.TextToControlDistance, 5))
-			Select Case item.TextLocation
+			Dim where = item.TextLocation
+			' A caption beside a control that the designer gave the item's whole width goes where the designer left room: above.
+			If where <> Locations.Top AndAlso where <> Locations.Bottom AndAlso item.Width > 0 AndAlso item.Width - cb.Width < w AndAlso item.Height - cb.Height >= h Then where = Locations.Top
+			Select Case where
 				Case Locations.Top
 					l.Bounds = New Rectangle(cb.Left, cb.Top - h - 2, Math.Max(w, cb.Width), h)
 				Case Locations.Bottom

@@ -134,6 +134,12 @@ Namespace DevExpress.Utils
 			If host Is Nothing Then Return
 			If Parent IsNot host Then host.Controls.Add(Me)
 			BuildButtons()
+			' A button row gets the height of its buttons, and the panel the height of its content.
+			Dim content = Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)())
+			For Each row In content.OfType(Of FlowLayoutPanel)()
+				row.Height = Math.Max(row.Height, row.GetPreferredSize(Size.Empty).Height)
+			Next
+			If content.Any() Then Height = Math.Max(Height, content.Max(Function(c) c.Bottom) + Height - ClientSize.Height + 4)
 			RaiseEvent Showing(Me, New FlyoutPanelEventArgs())
 			Dim r = host.RectangleToClient(owner.RectangleToScreen(owner.ClientRectangle))
 			Dim p As Point
@@ -141,7 +147,7 @@ Namespace DevExpress.Utils
 				Case Win.PopupToolWindowAnchor.Center : p = New Point(r.Left + (r.Width - Width) \ 2, r.Top + (r.Height - Height) \ 2)
 				Case Win.PopupToolWindowAnchor.Bottom : p = New Point(r.Left + (r.Width - Width) \ 2, r.Bottom)
 				Case Win.PopupToolWindowAnchor.Right : p = New Point(r.Right - Width, r.Top)
-				Case Win.PopupToolWindowAnchor.Manual : p = Options.Location
+				Case Win.PopupToolWindowAnchor.Manual : p = r.Location + New Size(Options.Location)
 				Case Else : p = New Point(r.Left, r.Top - Height)
 			End Select
 			p.X = Math.Max(0, Math.Min(p.X, host.ClientSize.Width - Width))
