@@ -192,10 +192,12 @@ Namespace DevExpress.XtraLayout
 				If c Is Nothing Then Continue For
 				If c.Parent Is Nothing Then Controls.Add(c)
 				If c.Parent IsNot Me OrElse fOriginal.ContainsKey(c) Then Continue For
+				' A designer that saved the layout scrolled (the root above or left of the top corner) placed the controls as scrolled.
+				c.Location -= New Size(Math.Min(0, fRoot.Location.X), Math.Min(0, fRoot.Location.Y))
 				Dim b = c.Bounds
 				fOriginal(c) = b
 				Dim a As AnchorStyles = AnchorStyles.None
-				Dim fixedWidth = lci.SizeConstraintsType = SizeConstraintsType.Custom AndAlso lci.MaxSize.Width > 0
+				Dim fixedWidth = TypeOf c Is ButtonBase OrElse (lci.SizeConstraintsType = SizeConstraintsType.Custom AndAlso lci.MaxSize.Width > 0)
 				Dim fixedHeight = b.Height <= 30 OrElse (lci.SizeConstraintsType = SizeConstraintsType.Custom AndAlso lci.MaxSize.Height > 0)
 				If b.Right >= fDesignSize.Width - 24 Then a = a Or If(fixedWidth, AnchorStyles.Right, AnchorStyles.Left Or AnchorStyles.Right)
 				If b.Bottom >= fDesignSize.Height - 24 Then a = a Or If(fixedHeight, AnchorStyles.Bottom, AnchorStyles.Top Or AnchorStyles.Bottom)
@@ -224,6 +226,12 @@ Namespace DevExpress.XtraLayout
 			MyBase.OnSizeChanged(e)
 			If fOriginal.Count > 0 Then RefreshLayout()
 		End Sub
+		' The form's font scaling leaves the designer's positions alone (stretching works from them, unscaled).
+		Protected Overrides ReadOnly Property ScaleChildren As Boolean
+			Get
+				Return False
+			End Get
+		End Property
 		Protected Overrides Sub OnHandleCreated(e As EventArgs)
 			MyBase.OnHandleCreated(e)
 			RefreshLayout()
@@ -235,7 +243,7 @@ Namespace DevExpress.XtraLayout
 
 		' Shows or hides each item's control and caption label.
 		Private Sub ApplyItems(group As LayoutControlGroup, visible As Boolean)
-			Dim contentVisible = visible AndAlso (group.Expanded OrElse Not group.BelnorexButtonVisible OrElse group Is fRoot)
+			Dim contentVisible = visible AndAlso (group.Expanded OrElse group Is fRoot)
 			For Each item In group.Items
 				Dim v = contentVisible AndAlso Not Hidden(item)
 				Dim lci = TryCast(item, LayoutControlItem)
@@ -339,17 +347,19 @@ Namespace DevExpress.XtraLayout
 		' Places frames of captioned groups, their header buttons and the tab headers of tabbed groups.
 		Private Sub Arrange(group As LayoutControlGroup, visible As Boolean)
 			For Each item In group.Items
-				Dim v = visible AndAlso Not Hidden(item) AndAlso (group.Expanded OrElse Not group.BelnorexButtonVisible OrElse group Is fRoot)
+				Dim v = visible AndAlso Not Hidden(item) AndAlso (group.Expanded OrElse group Is fRoot)
 				Dim g = TryCast(item, LayoutControlGroup)
 				If g IsNot Nothing Then
 					Dim framed = g.GroupBordersVisible AndAlso v
 					Dim content = ContentBounds(g)
 					Dim frame = Rectangle.Empty
 					If framed Then
-						If content.IsEmpty Then content = New Rectangle(ItemOrigin(g) + New Size(6, CaptionHeight + 4), New Size(Math.Max(20, g.Width - 12), Math.Max(0, g.Height - CaptionHeight - 10)))
+						' A collapsed group shows its caption where the designer placed the group.
+						If content.IsEmpty OrElse Not g.Expanded Then content = New Rectangle(ItemOrigin(g) + New Size(6, CaptionHeight + 4), New Size(Math.Max(20, If(content.IsEmpty, g.Width - 12, content.Width)), Math.Max(0, g.Height - CaptionHeight - 10)))
 						frame = Rectangle.FromLTRB(content.Left - 6, content.Top - CaptionHeight - 4, content.Right + 6, content.Bottom + 6)
-						If Not (g.Expanded OrElse Not g.BelnorexButtonVisible) Then frame.Height = CaptionHeight
-						fFrames.Add(New KeyValuePair(Of LayoutControlGroup, Rectangle)(g, frame))
+						If Not g.Expanded Then frame.Height = CaptionHeight
+						' Kept unscrolled: drawn where the scrolled controls are.
+						fFrames.Add(New KeyValuePair(Of LayoutControlGroup, Rectangle)(g, New Rectangle(frame.Location - New Size(AutoScrollPosition), frame.Size)))
 					End If
 					PlaceHeaderButtons(g, framed, frame)
 					Arrange(g, v)
@@ -424,6 +434,7 @@ Namespace DevExpress.XtraLayout
 			For Each kv In fFrames
 				Dim g = kv.Key
 				Dim r = kv.Value
+				r.Offset(AutoScrollPosition)
 				Using p As New Pen(SystemColors.ControlDark)
 					e.Graphics.DrawRectangle(p, r.X, r.Y, r.Width - 1, r.Height - 1)
 				End Using
@@ -445,10 +456,15 @@ Namespace DevExpress.XtraLayout
 			Next
 		End Sub
 
+		Protected Overrides Sub OnScroll(se As ScrollEventArgs)
+			MyBase.OnScroll(se)
+			Invalidate()
+		End Sub
+
 		Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
 			MyBase.OnMouseDoubleClick(e)
 			For Each kv In fFrames
-				If kv.Key.BelnorexButtonVisible AndAlso kv.Key.BelnorexOnDoubleClick AndAlso New Rectangle(kv.Value.Location, New Size(kv.Value.Width, CaptionHeight)).Contains(e.Location) Then
+				If kv.Key.BelnorexButtonVisible AndAlso kv.Key.BelnorexOnDoubleClick AndAlso New Rectangle(kv.Value.Location + New Size(AutoScrollPosition), New Size(kv.Value.Width, CaptionHeight)).Contains(e.Location) Then
 					kv.Key.Expanded = Not kv.Key.Expanded
 					Return
 				End If
