@@ -152,12 +152,18 @@ Public Class RecordsTests
 				form.btnAddDealerGroup.PerformClick()
 			End Using
 			Assert.Equal(2, form.Announcement.Filter.Count)
+			form.chkUserVisibility.ShowPopup()
+			Dim choices = Application.OpenForms.Cast(Of Form)().SelectMany(Function(f) f.Controls.OfType(Of CheckedListBox)()).Single()
+			choices.SetItemChecked(0, True)
+			form.chkUserVisibility.ClosePopup()
+			Assert.True(ui.WaitFor(Function() Not form.chkUserVisibility.IsPopupOpen))
 			Assert.True(form.Save(), Shown(ui))
 			main.Close()
 		End Using
 		Using s = DataModule.CreateSession()
 			Dim saved = s.FindObject(Of Announcement)(Announcement.Fields.Title = title)
 			Assert.Equal({"Dealer: " & dealer, "User: Admin"}, saved.Filter.Select(Function(f) f.Title).OrderBy(Function(t) t).ToArray())
+			Assert.Equal(AnnouncementUserVisibilityEnum.Filtered, saved.UserVisibility)
 		End Using
 	End Sub
 

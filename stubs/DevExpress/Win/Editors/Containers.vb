@@ -438,12 +438,7 @@ Namespace DevExpress.XtraEditors
 		End Sub
 		' Wide enough for its caption and image.
 		Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
-			If AutoWidthInLayoutControl Then
-				Dim wide = Math.Max(width, GetPreferredSize(Size.Empty).Width)
-				' Grown to the left where it would pass its container's right edge.
-				If Parent IsNot Nothing AndAlso x + wide > Parent.ClientSize.Width Then x = Math.Max(0, x + width - wide)
-				width = wide
-			End If
+			If AutoWidthInLayoutControl Then width = Math.Max(width, GetPreferredSize(Size.Empty).Width)
 			MyBase.SetBoundsCore(x, y, width, height, specified)
 		End Sub
 	End Class

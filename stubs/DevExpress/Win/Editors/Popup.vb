@@ -737,9 +737,10 @@ Namespace DevExpress.XtraEditors
 		Protected Overrides Function IsTextLocked() As Boolean
 			Return True
 		End Function
+		Private fTakingChoice As Boolean
 		Protected Overrides Sub UpdateDisplay()
 			If Properties Is Nothing Then Return
-			Properties.SetCheckedFrom(EditValue)
+			If Not fTakingChoice Then Properties.SetCheckedFrom(EditValue)
 			MyBase.UpdateDisplay()
 		End Sub
 		Protected Overrides Function CreatePopupContent() As Control
@@ -753,9 +754,15 @@ Namespace DevExpress.XtraEditors
 		Protected Overrides Sub OnPopupClosed(content As Control)
 			If Properties.ReadOnly Then Return
 			Dim list = DirectCast(content, CheckedListBox)
-			For i = 0 To list.Items.Count - 1
-				DirectCast(list.Items(i), CheckedListBoxItem).Checked = list.GetItemChecked(i)
-			Next
+			' The items take the list's checks without being reset from the value they replace.
+			fTakingChoice = True
+			Try
+				For i = 0 To list.Items.Count - 1
+					DirectCast(list.Items(i), CheckedListBoxItem).Checked = list.GetItemChecked(i)
+				Next
+			Finally
+				fTakingChoice = False
+			End Try
 			Dim v = Properties.GetCheckedItems()
 			EditValue = If(TypeOf v Is String AndAlso CStr(v) = "", Nothing, v)
 		End Sub

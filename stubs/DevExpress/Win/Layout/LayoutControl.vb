@@ -194,6 +194,8 @@ Namespace DevExpress.XtraLayout
 				If c.Parent IsNot Me OrElse fOriginal.ContainsKey(c) Then Continue For
 				' A designer that saved the layout scrolled (the root above or left of the top corner) placed the controls as scrolled.
 				c.Location -= New Size(Math.Min(0, fRoot.Location.X), Math.Min(0, fRoot.Location.Y))
+				' A control grown past the designed width (a button fitted to its caption) is pulled back inside.
+				If c.Right > fDesignSize.Width AndAlso c.Left < fDesignSize.Width Then c.Left = Math.Max(0, fDesignSize.Width - c.Width)
 				Dim b = c.Bounds
 				fOriginal(c) = b
 				Dim a As AnchorStyles = AnchorStyles.None

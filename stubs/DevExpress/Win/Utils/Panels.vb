@@ -134,12 +134,13 @@ Namespace DevExpress.Utils
 			If host Is Nothing Then Return
 			If Parent IsNot host Then host.Controls.Add(Me)
 			BuildButtons()
-			' A button row gets the height of its buttons, and the panel the height of its content.
+			' A button row gets the size of its buttons, and the panel the size of its content.
 			Dim content = Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)())
 			For Each row In content.OfType(Of FlowLayoutPanel)()
-				row.Height = Math.Max(row.Height, row.GetPreferredSize(Size.Empty).Height)
+				Dim fit = row.GetPreferredSize(Size.Empty)
+				row.Size = New Size(Math.Max(row.Width, fit.Width), Math.Max(row.Height, fit.Height))
 			Next
-			If content.Any() Then Height = Math.Max(Height, content.Max(Function(c) c.Bottom) + Height - ClientSize.Height + 4)
+			If content.Any() Then Size = New Size(Math.Max(Width, content.Max(Function(c) c.Right) + Width - ClientSize.Width + 4), Math.Max(Height, content.Max(Function(c) c.Bottom) + Height - ClientSize.Height + 4))
 			RaiseEvent Showing(Me, New FlyoutPanelEventArgs())
 			Dim r = host.RectangleToClient(owner.RectangleToScreen(owner.ClientRectangle))
 			Dim p As Point
