@@ -359,6 +359,8 @@ Namespace DevExpress.XtraLayout
 						' A collapsed group shows its caption where the designer placed the group.
 						If content.IsEmpty OrElse Not g.Expanded Then content = New Rectangle(ItemOrigin(g) + New Size(6, CaptionHeight + 4), New Size(Math.Max(20, If(content.IsEmpty, g.Width - 12, content.Width)), Math.Max(0, g.Height - CaptionHeight - 10)))
 						frame = Rectangle.FromLTRB(content.Left - 6, content.Top - CaptionHeight - 4, content.Right + 6, content.Bottom + 6)
+						' As wide as the designer made the group, so its caption and header buttons both fit.
+						frame.Width = Math.Max(frame.Width, g.Width)
 						If Not g.Expanded Then frame.Height = CaptionHeight
 						' Kept unscrolled: drawn where the scrolled controls are.
 						fFrames.Add(New KeyValuePair(Of LayoutControlGroup, Rectangle)(g, New Rectangle(frame.Location - New Size(AutoScrollPosition), frame.Size)))
