@@ -434,6 +434,12 @@ Namespace DevExpress.XtraEditors
 			MyBase.OnHandleCreated(e)
 			ApplyImage()
 			Appearance.ApplyTo(Me)
+			If AutoWidthInLayoutControl Then Width = Math.Max(Width, GetPreferredSize(Size.Empty).Width)
+		End Sub
+		' Wide enough for its caption and image.
+		Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+			If AutoWidthInLayoutControl Then width = Math.Max(width, GetPreferredSize(Size.Empty).Width)
+			MyBase.SetBoundsCore(x, y, width, height, specified)
 		End Sub
 	End Class
 

@@ -134,6 +134,13 @@ Namespace DevExpress.Utils
 			If host Is Nothing Then Return
 			If Parent IsNot host Then host.Controls.Add(Me)
 			BuildButtons()
+			' A button row gets the size of its buttons, and the panel the size of its content.
+			Dim content = Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.Cast(Of Control)())
+			For Each row In content.OfType(Of FlowLayoutPanel)()
+				Dim fit = row.GetPreferredSize(Size.Empty)
+				row.Size = New Size(Math.Max(row.Width, fit.Width), Math.Max(row.Height, fit.Height))
+			Next
+			If content.Any() Then Size = New Size(Math.Max(Width, content.Max(Function(c) c.Right) + Width - ClientSize.Width + 4), Math.Max(Height, content.Max(Function(c) c.Bottom) + Height - ClientSize.Height + 4))
 			RaiseEvent Showing(Me, New FlyoutPanelEventArgs())
 			Dim r = host.RectangleToClient(owner.RectangleToScreen(owner.ClientRectangle))
 			Dim p As Point
@@ -141,7 +148,7 @@ Namespace DevExpress.Utils
 				Case Win.PopupToolWindowAnchor.Center : p = New Point(r.Left + (r.Width - Width) \ 2, r.Top + (r.Height - Height) \ 2)
 				Case Win.PopupToolWindowAnchor.Bottom : p = New Point(r.Left + (r.Width - Width) \ 2, r.Bottom)
 				Case Win.PopupToolWindowAnchor.Right : p = New Point(r.Right - Width, r.Top)
-				Case Win.PopupToolWindowAnchor.Manual : p = Options.Location
+				Case Win.PopupToolWindowAnchor.Manual : p = r.Location + New Size(Options.Location)
 				Case Else : p = New Point(r.Left, r.Top - Height)
 			End Select
 			p.X = Math.Max(0, Math.Min(p.X, host.ClientSize.Width - Width))
