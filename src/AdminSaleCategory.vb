@@ -43,9 +43,9 @@ Public Class AdminSaleCategory
             Bind(chkMobile, SelectedSaleCategory, SaleCategory.Fields.HasMobile, xUtils.BindType.Default, "")
             Bind(chkServiceContract, SelectedSaleCategory, SaleCategory.Fields.HasServiceContract, xUtils.BindType.Default, "")
 
-            ' Every DealerBandCategory in the session is offered as a choice, and the category's
+            ' Every SaleEngagementType in the session is offered as a choice, and the category's
             ' own SaleEngagementTypes collection marks which are chosen.
-            lstSaleEngagementType.BaseCollection = Me.Session.GetCollection(Of DealerBandCategory)(Nothing, False, Nothing, False, False)
+            lstSaleEngagementType.BaseCollection = Me.Session.GetCollection(Of SaleEngagementType)(Nothing, False, Nothing, False, False)
             lstSaleEngagementType.SelectedCollection = SelectedSaleCategory.SaleEngagementTypes
         End If
     End Sub

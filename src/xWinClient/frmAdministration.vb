@@ -78,14 +78,6 @@ Public Class frmAdministration
 	Private Sub liClassNames_SelectedindexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles liClassNames.SelectedIndexChanged
 	End Sub
 
-	Private Sub grdvAdministration_CustomColumnDisplayText(sender As Object, e As CustomColumnDisplayTextEventArgs) Handles grdvAdministration.CustomColumnDisplayText
-		' A "!Key" column holds the referenced record's key while its lookup lists the records, so the
-		' cell shows the text of the listed record with that key.
-		Dim lookup = TryCast(e.Column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
-		If lookup Is Nothing OrElse e.Value Is Nothing OrElse IsDBNull(e.Value) Then Return
-		e.DisplayText = lookup.GetDisplayText(CType(lookup.DataSource, IEnumerable).Cast(Of BaseObject).FirstOrDefault(Function(r) r.ID = CInt(e.Value)))
-	End Sub
-
 	Private Sub grdvAdministration_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles grdvAdministration.RowUpdated
 		Save()
 	End Sub

@@ -82,16 +82,26 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub E4_SaleCategoryIsSavedWithItsFlags()
-		Dim name = UiDriver.Unique("E4 category")
+	Public Sub E4_SaleCategoryIsSavedWithItsFlagsAndEngagementTypes()
+		Dim name = UiDriver.Unique("E4 category"), types = {UiDriver.Unique("E4 type"), UiDriver.Unique("E4 type")}
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			For Each t In types
+				Call New SaleEngagementType(s) With {.Title = t}.Save(True, False, False)
+			Next
+		End Using
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminSaleCategory)(ui, main, "Category", "Sale")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name
 								 page.chkTBS.Checked = True
+								 Check(page.lstSaleEngagementType, types(0))
+								 Check(page.lstSaleEngagementType, types(1))
 							 End Sub)
 		End Using
-		Assert.True(Stored(Of SaleCategory)("Title = ?", name).IsTBS)
+		Dim saved = Stored(Of SaleCategory)("Title = ?", name)
+		Assert.True(saved.IsTBS)
+		Assert.Equal(types.OrderBy(Function(t) t), saved.SaleEngagementTypes.Select(Function(t) t.Title).OrderBy(Function(t) t))
 	End Sub
 
 	<Fact>
@@ -143,15 +153,23 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub E13_SettingsAreSavedAndTheLookupUpdateNeedsAQuoteTool()
-		Dim folder = UiDriver.Unique("E13 import")
+	Public Sub E13_SettingsAreSavedAndTheLookupUpdateAsksTheChosenQuoteTool()
+		Dim folder = UiDriver.Unique("E13 import"), tool = UiDriver.Unique("E13 tool")
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Call New QuoteTool(s) With {.Title = tool, .FolderLocation = tool, .ToolType = QuoteTool.ToolTypeEnum.Database}.Save(True, False, False)
+		End Using
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminBmsSettings)(ui, main, "Settings")
 			page.txtImport.EditValue = folder
 			page.btnSave.PerformClick()
 			page.btnUpdateTBSLookup.PerformClick()
 			Assert.Contains("Please select a quote tool before continuing", ui.Messages)
+			UiDriver.Pick(page.luQuoteTool, tool)
+			page.btnUpdateTBSLookup.PerformClick()
+			Assert.Equal(1, ui.Messages.Count)
 		End Using
+		Assert.Contains($"PRITETRO lookups of tool '{tool}': 0", IO.File.ReadAllText(IO.Path.Combine(Server.Folder, "data", "server.log")))
 		Using s = DataModule.CreateSession()
 			Assert.Equal(folder, s.GetSetting().TBSPricingToolImportFolder)
 		End Using
@@ -397,38 +415,47 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub E7_WorkflowIsSavedWithItsActionAndProcess()
-		Dim category = UiDriver.Unique("E7 category")
-		Dim engagementId, statusId As Integer
+	Public Sub E7_WorkflowsAreSavedForTwoCategoriesWithTheirActionAndProcess()
+		Dim category = UiDriver.Unique("E7 category"), category2 = UiDriver.Unique("E7 category")
+		Dim engagement = UiDriver.Unique("E7 engagement"), status = UiDriver.Unique("E7 status")
 		Server.Login()
 		Using s = DataModule.CreateSession()
-			Dim engagement As New SaleEngagementType(s) With {.Title = UiDriver.Unique("E7 engagement")}
-			engagement.SaleCategories.Add(New SaleCategory(s) With {.Title = category})
-			Dim status As New SaleStatus(s) With {.Title = UiDriver.Unique("E7 status")}
+			Dim type As New SaleEngagementType(s) With {.Title = engagement}
+			type.SaleCategories.Add(New SaleCategory(s) With {.Title = category})
+			type.SaleCategories.Add(New SaleCategory(s) With {.Title = category2})
+			Call New SaleStatus(s) With {.Title = status}.Save(True, False, False)
 			s.CommitChanges()
-			engagementId = engagement.ID
-			statusId = status.ID
 		End Using
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminSaleWorkflow)(ui, main, "Sale Category Workflow")
-			page.luEngagementFilter.EditValue = engagementId
-			page.lstCategoryFilter.SelectedIndex = 0
-			ClickHeader(page.lcgWorkflowStatus)
-			page.luWorkflowStatus.EditValue = page.Session.GetObjectByKey(Of SaleStatus)(statusId)
-			ClickHeader(page.lcgWorkflowStatus)
-			ClickHeader(page.grpWorkflowActions)
-			page.txtActionTitle.EditValue = "Approve"
-			ClickHeader(page.grpActionProcessAll)
-			ClickHeader(page.grpActionProcessAny)
-			ClickHeader(page.lcgProcessSelect)
-			page.txtProcessTitle.EditValue = "Checks"
-			CType(page.SaveLayoutItem.Control, SimpleButton).PerformClick()
+			UiDriver.Pick(page.luEngagementFilter, engagement)
+			For Each title In {category, category2}
+				' As a click does: the category alone is selected.
+				page.lstCategoryFilter.ClearSelected()
+				page.lstCategoryFilter.SelectedIndex = page.lstCategoryFilter.Items.Cast(Of SaleCategory).ToList().FindIndex(Function(c) c.Title = title)
+				ClickHeader(page.lcgWorkflowStatus)
+				UiDriver.Pick(page.luWorkflowStatus, status)
+				If title = category Then
+					ClickHeader(page.lcgWorkflowStatus)
+					ClickHeader(page.grpWorkflowActions)
+					page.txtActionTitle.EditValue = "Approve"
+					ClickHeader(page.grpActionProcessAll)
+					ClickHeader(page.grpActionProcessAny)
+					ClickHeader(page.lcgProcessSelect)
+					page.txtProcessTitle.EditValue = "Checks"
+				End If
+				CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			Next
 			Assert.Equal({"Save current workflow first before creating new workflow", "Finalise current process first before adding a new process"}, ui.Messages)
 		End Using
 		Using s = DataModule.CreateSession()
-			Dim saved = s.FindObject(Of SaleCategoryWorkflow)(CriteriaOperator.Parse("Category.Title = ?", category))
-			Assert.Equal(statusId, saved.Status.ID)
-			Assert.Equal("Checks", saved.Actions.Single(Function(a) a.Title = "Approve").ProcessRequiredAllCompleted.Single().Process.Title)
+			For Each title In {category, category2}
+				Dim saved = s.FindObject(Of SaleCategoryWorkflow)(CriteriaOperator.Parse("Category.Title = ?", title))
+				Assert.Equal(status, saved.Status.Title)
+				Assert.Equal(engagement, saved.EngagementType.Title)
+			Next
+			Dim first = s.FindObject(Of SaleCategoryWorkflow)(CriteriaOperator.Parse("Category.Title = ?", category))
+			Assert.Equal("Checks", first.Actions.Single(Function(a) a.Title = "Approve").ProcessRequiredAllCompleted.Single().Process.Title)
 		End Using
 	End Sub
 End Class

@@ -205,7 +205,7 @@ Public Class PartnerHubTests
 				Dim dealer As New Dealer(uow) With {.TradingName = "H5 dealer " & Guid.NewGuid().ToString("N")}
 				Dim category As New DealerBandCategory(uow) With {.Title = "H5 data", .Group = DealerBandCategoryGroupEnum.ComplexData}
 				Dim template As New DealerBandTemplate(uow) With {.Title = "H5 Gold", .Group = DealerBandCategoryGroupEnum.ComplexData}
-				template.Assignments.Add(New DealerBandAssignment(uow) With {.BandCategory = category, .Multiplier = 1.25D, .Comment = "H5"})
+				template.Assignments.Add(New DealerBandAssignment(uow) With {.BandCategory = category, .Band = New DealerBand(uow) With {.Title = "H5 band"}, .Multiplier = 1.25D, .Comment = "H5"})
 				Dim assigned As New DealerBandTemplateAssignment(uow) With {.Dealer = dealer, .Template = template, .EffectiveFrom = Date.Today.AddDays(-1)}
 				dealer.UpdateMultipliers()
 				uow.GetObjectByKey(Of User)(Server.UserId).Dealer = dealer
@@ -225,6 +225,12 @@ Public Class PartnerHubTests
 				Dim row = DirectCast(card.gridBand.GridControl.DataSource, List(Of DealerBandTemplateAssignmentInfo)).Single()
 				Assert.Equal("H5 Gold", row.Template.Title)
 				Assert.Equal(1.25D, row.Template.Assignments.Values.Single().Multiplier)
+				' The rate card's detail rows show the category and band by name.
+				Dim detail = AllControls(card.gridBand.GridControl).OfType(Of DataGridView).Last()
+				Assert.True(ui.WaitFor(Function() detail.RowCount > 0))
+				Dim texts = detail.Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.FormattedValue)).ToList()
+				Assert.Contains("H5 data", texts)
+				Assert.Contains("H5 band", texts)
 			Finally
 				Using uow = DataModule.CreateSession()
 					uow.GetObjectByKey(Of User)(Server.UserId).Dealer = Nothing

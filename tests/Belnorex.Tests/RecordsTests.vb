@@ -77,17 +77,6 @@ Public Class RecordsTests
 		End Sub
 	End Class
 
-	' Picks, in a lookup editor, the record its list shows with this ID (waiting for the list to load).
-	Private Shared Sub PickLookup(ui As UiDriver, edit As DevExpress.XtraEditors.LookUpEdit, id As Integer)
-		Dim found As Object = Nothing
-		Assert.True(ui.WaitFor(Function()
-								   Dim list = TryCast(edit.Properties.DataSource, IEnumerable)
-								   found = list?.Cast(Of BaseObject)().FirstOrDefault(Function(o) o.ID = id)
-								   Return found IsNot Nothing
-							   End Function))
-		edit.EditValue = found
-	End Sub
-
 	Private Shared Function NewDealers(ParamArray names As String()) As Integer()
 		Using s = DataModule.CreateSession()
 			Dim dealers = names.Select(Function(n) New Dealer(s) With {.TradingName = n, .Code = n}).ToList()
@@ -322,18 +311,17 @@ Public Class RecordsTests
 
 	<Fact>
 	Public Sub D37_PurchaseOrderKeepsItsSupplierAndShipping()
-		Dim company = UiDriver.Unique("PO Supplier"), supplierId As Integer, eta = UiDriver.Unique("ETA")
+		Dim company = UiDriver.Unique("PO Supplier"), eta = UiDriver.Unique("ETA")
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			Using s = DataModule.CreateSession()
-				Dim supplier = New Supplier(s) With {.Company = company}
-				s.CommitChanges()
-				supplierId = supplier.ID
+				Call New Supplier(s) With {.Company = company}.Save(True, False, False)
 			End Using
 			main.BarButtonItem4.PerformClick()
 			ClickItem(OpenedForm(Of frmPurchaseMonitor)(ui), "Create New Purchase Order")
 			Dim form = OpenedForm(Of xWinClient.frmPurchase)(ui)
-			PickLookup(ui, form.luSupplier, supplierId)
+			UiDriver.Pick(form.luSupplier, company)
+			Assert.Equal(company, form.luSupplier.Text)
 			form.txtEtaComment.EditValue = eta
 			form.LayoutControlGroup8.Expanded = True
 			form.txtShipToCompany.EditValue = "Warehouse"

@@ -139,54 +139,65 @@ Public Class SaleTests
 		Return Nothing
 	End Function
 
+	' Ticks the entry of the wizard's list that reads as text.
+	Private Shared Sub Tick(list As DevExpress.XtraEditors.CheckedListBoxControl, text As String)
+		Dim shown = list.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList()
+		Assert.True(shown.Contains(text), $"No '{text}' in: {String.Join(", ", shown)}")
+		list.SetItemChecked(shown.IndexOf(text), True)
+	End Sub
+
 	<Fact>
-	Public Sub D1_WizardCreatesTheSaleAndOpensIt()
-		Dim s As Seed, id As Integer
+	Public Sub D1_WizardCreatesTheSalesAndOpensThem()
+		Dim s As Seed, made As New List(Of Tuple(Of Integer, Integer, Integer))
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			s = MakeSeed()
-			main.mnuSaleNew.PerformClick()
-			Dim wizard = ui.Shown(Of frmSaleNew)()
-			Dim tile = wizard.tcEngagement.Controls.Cast(Of Control).SelectMany(Function(r) r.Controls.Cast(Of Control)).
-				First(Function(b) CType(b.Tag, DevExpress.XtraEditors.TileItem).Id = s.TypeId)
-			DirectCast(tile, Button).PerformClick()
-			Assert.Same(wizard.pageSaleCategory, wizard.wizMain.SelectedPage)
-			' Only one category stays checked.
-			wizard.lstCategory.SetItemChecked(0, True)
-			wizard.lstCategory.SetItemChecked(1, True)
-			Assert.Equal(1, wizard.lstCategory.CheckedItems.Count)
-			Assert.Equal(s.Category2Id, CType(wizard.lstCategory.CheckedItems(0), SaleCategory).ID)
-			wizard.wizMain.SetNextPage()
-			' The dealer page is skipped when there is one dealer only.
-			If wizard.wizMain.SelectedPage Is wizard.pageDealer Then
-				Dim dealers = DirectCast(wizard.lstDealer.DataSource, XPView).Cast(Of ViewRecord).ToList
-				wizard.lstDealer.SetItemChecked(dealers.FindIndex(Function(r) CInt(r(Dealer.Fields.ID)) = s.DealerId), True)
+			Dim forms As New List(Of Form)
+			For Each chosen In {Tuple.Create("Cat2 ", s.Category2Id, "Person2 ", s.Person2Id), Tuple.Create("Cat ", s.CategoryId, "Person ", s.PersonId)}
+				main.mnuSaleNew.PerformClick()
+				Dim wizard = ui.Shown(Of frmSaleNew)()
+				Dim tile = wizard.tcEngagement.Controls.Cast(Of Control).SelectMany(Function(r) r.Controls.Cast(Of Control)).
+					First(Function(b) CType(b.Tag, DevExpress.XtraEditors.TileItem).Id = s.TypeId)
+				DirectCast(tile, Button).PerformClick()
+				Assert.Same(wizard.pageSaleCategory, wizard.wizMain.SelectedPage)
+				' Only one category stays checked.
+				Tick(wizard.lstCategory, If(chosen.Item1 = "Cat ", "Cat2 ", "Cat ") & s.Name)
+				Tick(wizard.lstCategory, chosen.Item1 & s.Name)
+				Assert.Equal(1, wizard.lstCategory.CheckedItems.Count)
+				Assert.Equal(chosen.Item2, CType(wizard.lstCategory.CheckedItems(0), SaleCategory).ID)
 				wizard.wizMain.SetNextPage()
-			End If
-			Assert.True(ui.WaitFor(Function() wizard.lstSalePerson.DataSource IsNot Nothing AndAlso wizard.lstSalePerson.ItemCount = 2))
-			' No sales person yet: neither Next nor Finish.
-			Assert.False(wizard.pageSalePerson.AllowNext)
-			Dim people = DirectCast(wizard.lstSalePerson.DataSource, XPView).Cast(Of ViewRecord).ToList
-			wizard.lstSalePerson.SetItemChecked(people.FindIndex(Function(r) CInt(r(User.Fields.ID)) = s.Person2Id), True)
-			Assert.True(wizard.pageSalePerson.AllowNext)
-			wizard.wizMain.SetNextPage()
-			Dim search = wizard.BelnorexClientSelect1
-			Assert.Same(wizard.pageClient, wizard.wizMain.SelectedPage)
-			search.Controls.OfType(Of TextBox).First.Text = s.Name
-			search.RunSearch()
-			search.Controls.OfType(Of ListBox).First.SelectedIndex = 0
-			Assert.Equal(s.ClientId, search.SelectedClientID)
-			Dim form = ui.Shown(Of frmSale)()
-			Assert.False(wizard.Visible)
-			id = wizard.NewSaleId
-			Assert.Equal(id, form.Sale.ID)
+				' The dealer page is skipped when there is one dealer only.
+				If wizard.wizMain.SelectedPage Is wizard.pageDealer Then
+					Tick(wizard.lstDealer, "Dealer " & s.Name)
+					wizard.wizMain.SetNextPage()
+				End If
+				Assert.True(ui.WaitFor(Function() wizard.lstSalePerson.DataSource IsNot Nothing AndAlso wizard.lstSalePerson.ItemCount = 2))
+				' No sales person yet: neither Next nor Finish.
+				Assert.False(wizard.pageSalePerson.AllowNext)
+				Tick(wizard.lstSalePerson, chosen.Item3 & s.Name)
+				Assert.True(wizard.pageSalePerson.AllowNext)
+				wizard.wizMain.SetNextPage()
+				Dim search = wizard.BelnorexClientSelect1
+				Assert.Same(wizard.pageClient, wizard.wizMain.SelectedPage)
+				search.Controls.OfType(Of TextBox).First.Text = s.Name
+				search.RunSearch()
+				search.Controls.OfType(Of ListBox).First.SelectedIndex = 0
+				Assert.Equal(s.ClientId, search.SelectedClientID)
+				Dim form = ui.Shown(Of frmSale)(forms.ToArray())
+				forms.Add(form)
+				Assert.False(wizard.Visible)
+				Assert.Equal(wizard.NewSaleId, form.Sale.ID)
+				made.Add(Tuple.Create(form.Sale.ID, chosen.Item2, chosen.Item4))
+			Next
 		End Using
 		Using uow = DataModule.CreateSession()
-			Dim sale = uow.GetObjectByKey(Of Sale)(id)
-			Assert.Equal(s.ClientId, sale.Client.ID)
-			Assert.Equal(s.Category2Id, sale.Category.ID)
-			Assert.Equal(s.TypeId, sale.EngagementType.ID)
-			Assert.Equal(s.DealerId, sale.Dealer.ID)
-			Assert.Equal(s.Person2Id, sale.PrimaryDealerAssignment.SalePerson.ID)
+			For Each m In made
+				Dim sale = uow.GetObjectByKey(Of Sale)(m.Item1)
+				Assert.Equal(s.ClientId, sale.Client.ID)
+				Assert.Equal(m.Item2, sale.Category.ID)
+				Assert.Equal(s.TypeId, sale.EngagementType.ID)
+				Assert.Equal(s.DealerId, sale.Dealer.ID)
+				Assert.Equal(m.Item3, sale.PrimaryDealerAssignment.SalePerson.ID)
+			Next
 		End Using
 	End Sub
 
@@ -229,9 +240,11 @@ Public Class SaleTests
 			Dim ok = form.pnlAssignment.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Button)).First(Function(b) b.Text = "Save")
 			ok.PerformClick()
 			Assert.Contains("Please select a dealer", ui.Messages)
-			form.luDealer.EditValue = s.DealerId
+			UiDriver.Pick(form.luDealer, "Dealer " & s.Name)
 			ok.PerformClick()
 			Assert.Contains("Please select a sales person", ui.Messages)
+			UiDriver.Pick(form.luSalePerson, $"Person2 {s.Name} (Dealer {s.Name})")
+			ok.PerformClick()
 			ClickBar(form.BarManager, "Save")
 		End Using
 		Using uow = DataModule.CreateSession()
@@ -239,7 +252,8 @@ Public Class SaleTests
 			Assert.Equal(s.Category2Id, sale.Category.ID)
 			Assert.Equal(other.DealerId, sale.PrimaryDealerAssignment.Dealer.ID)
 			Assert.Equal(other.PersonId, sale.PrimaryDealerAssignment.SalePerson.ID)
-			Assert.Equal(1, sale.DealerAssignments.Count)
+			Assert.Equal(s.Person2Id, sale.DealerAssignments.Single(Function(a) a.Dealer.ID = s.DealerId).SalePerson.ID)
+			Assert.Equal(2, sale.DealerAssignments.Count)
 			Assert.Equal(other.DealerId, sale.Dealer.ID)
 		End Using
 	End Sub

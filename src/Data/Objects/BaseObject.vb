@@ -14,6 +14,11 @@ Namespace Data.Objects
 			AddHandler Changed, AddressOf TrackChange
 		End Sub
 
+		''' <summary>The text a user reads for the record (its title, name...), wherever it is shown as text.</summary>
+		Public Overrides Function ToString() As String
+			Return xUi.UiObjectHelper.DisplayText(Me)
+		End Function
+
 		Public Overrides Sub AfterConstruction()
 			MyBase.AfterConstruction()
 			GUID = Guid.NewGuid()

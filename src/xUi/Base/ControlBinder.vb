@@ -16,13 +16,16 @@ Namespace xUi
 		Private ReadOnly fRoot As Func(Of Object)
 		Private ReadOnly fPath As String
 		Private ReadOnly fAsText As Boolean
+		Private ReadOnly fAsKey As Func(Of Boolean)
 		Private fHooked As XPBaseObject
 		Private fDetached As Boolean
 
-		Public Sub New(root As Func(Of Object), path As String, asText As Boolean)
+		''' <summary>asKey (when given) tells, at each read, whether a record is read as its key.</summary>
+		Public Sub New(root As Func(Of Object), path As String, asText As Boolean, Optional asKey As Func(Of Boolean) = Nothing)
 			fRoot = root
 			fPath = path
 			fAsText = asText
+			fAsKey = asKey
 			Hook()
 		End Sub
 
@@ -35,6 +38,7 @@ Namespace xUi
 		Public Property Value As Object
 			Get
 				Dim v = UiObjectHelper.GetPathValue(fRoot(), fPath)
+				If v IsNot Nothing AndAlso fAsKey IsNot Nothing AndAlso fAsKey() Then Return UiObjectHelper.GetId(v)
 				Return If(fAsText, UiObjectHelper.DisplayText(v), v)
 			End Get
 			Set(value As Object)
@@ -189,7 +193,8 @@ Namespace xUi
 		Private ReadOnly fBindings As New List(Of KeyValuePair(Of Binding, FieldValueSource))
 
 		''' <summary>Binds property (Nothing = the control's natural value property) of control to path of the
-		''' object root() gives. bindType Lookup shows a record as its text unless the control holds records.</summary>
+		''' object root() gives. bindType Lookup shows a record as its text unless the control holds records; a
+		''' lookup editor listing keys (or bound as LookupKey) holds the record's key.</summary>
 		Public Function Bind(control As Control, propertyName As String, root As Func(Of Object), path As String, bindType As BindType, readOnlyValue As Boolean, mask As Object, Optional memberType As Type = Nothing) As Binding
 			If control Is Nothing OrElse String.IsNullOrEmpty(path) Then Return Nothing
 			Dim prop = If(String.IsNullOrEmpty(propertyName), ValuePropertyOf(control, bindType, memberType), propertyName)
@@ -198,7 +203,9 @@ Namespace xUi
 				(bindType = BindType.Lookup AndAlso Not hasRecordProperty AndAlso Not TypeOf control Is DevExpress.XtraEditors.LookUpEditBase AndAlso Not TypeOf control Is TreeListPopupEdit)
 			Dim oneWay = readOnlyValue OrElse asText OrElse bindType = BindType.Read OrElse Not String.IsNullOrEmpty(propertyName)
 			Unbind(control, prop)
-			Dim source As New FieldValueSource(root, path, asText)
+			Dim lookup = TryCast(control, DevExpress.XtraEditors.LookUpEditBase)
+			Dim source As New FieldValueSource(root, path, asText, If(lookup Is Nothing OrElse Not UiObjectHelper.IsRecord(memberType), Nothing,
+				Function() bindType = BindType.LookupKey OrElse Not {"", "This"}.Contains(lookup.Properties.ValueMember)))
 			Dim b As New Binding(prop, source, source.MemberName, True, If(oneWay, DataSourceUpdateMode.Never, DataSourceUpdateMode.OnPropertyChanged))
 			control.DataBindings.Add(b)
 			fBindings.Add(New KeyValuePair(Of Binding, FieldValueSource)(b, source))

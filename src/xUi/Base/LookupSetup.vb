@@ -9,10 +9,10 @@ Imports DevExpress.XtraEditors.Repository
 Namespace xUi
 
 	''' <summary>Fills lookup editors for the base forms and controls: records of a session (value = the
-	''' record itself, "This") or the values of an enum.</summary>
+	''' record's key, ID) or the values of an enum.</summary>
 	Friend Module LookupSetup
 
-		Private ReadOnly DisplayNames As String() = {"DisplayName", "Title", "Fullname", "FullName", "TradingName", "Name", "Code", "Description"}
+		Private ReadOnly DisplayNames As String() = {"DisplayName", "Title", "Fullname", "FullName", "TradingName", "Name", "Company", "Code", "Description"}
 
 		''' <summary>An enum value with its readable name.</summary>
 		Public Class EnumItem
@@ -35,15 +35,20 @@ Namespace xUi
 			Return "ID"
 		End Function
 
+		''' <summary>Each value of the enum once, named by the first name declared for it.</summary>
 		Public Function EnumItems(type As Type) As List(Of EnumItem)
-			Return [Enum].GetValues(type).Cast(Of Object).Select(Function(v) New EnumItem With {.Value = v, .Name = Extensions.DateExtensionModule.SplitPascalCaseString(v.ToString()).Replace("_", " ")}).ToList()
+			Return type.GetFields(BindingFlags.Public Or BindingFlags.Static).GroupBy(Function(f) f.GetValue(Nothing)).
+				Select(Function(g) New EnumItem With {.Value = g.Key, .Name = Extensions.DateExtensionModule.SplitPascalCaseString(g.First().Name).Replace("_", " ")}).ToList()
 		End Function
 
-		''' <summary>Records of type in session matching criteria (active ones only unless includeInactive),
-		''' sorted by the display member.</summary>
-		Public Function LoadRecords(session As Session, type As Type, criteria As CriteriaOperator, includeInactive As Boolean, sortDescending As Boolean) As XPCollection
-			Dim records As New XPCollection(session, type, ActiveCriteria(type, criteria, includeInactive))
-			records.Sorting.Add(New SortProperty(DisplayMemberOf(type), If(sortDescending, DevExpress.Xpo.DB.SortingDirection.Descending, DevExpress.Xpo.DB.SortingDirection.Ascending)))
+		''' <summary>ID and display member of the records of type in session matching criteria (active ones
+		''' only unless includeInactive), sorted by the display member.</summary>
+		Public Function LoadRecords(session As Session, type As Type, criteria As CriteriaOperator, includeInactive As Boolean, sortDescending As Boolean) As XPView
+			Dim display = DisplayMemberOf(type)
+			Dim records As New XPView(session, type) With {.Criteria = ActiveCriteria(type, criteria, includeInactive)}
+			records.AddProperty("ID")
+			If display <> "ID" Then records.AddProperty(display)
+			records.Sorting.Add(New SortProperty(display, If(sortDescending, DevExpress.Xpo.DB.SortingDirection.Descending, DevExpress.Xpo.DB.SortingDirection.Ascending)))
 			Return records
 		End Function
 
@@ -65,7 +70,7 @@ Namespace xUi
 			Else
 				display = DisplayMemberOf(type)
 				props.DataSource = LoadRecords(session, type, criteria, includeInactive, sortDescending)
-				props.ValueMember = "This"
+				props.ValueMember = "ID"
 			End If
 			props.DisplayMember = display
 			Dim lookup = TryCast(props, RepositoryItemLookUpEdit)

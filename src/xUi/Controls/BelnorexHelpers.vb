@@ -202,10 +202,10 @@ Namespace xUtils
 			End If
 		End Sub
 
-		''' <summary>A lookup row: Value is the record (or enum value) itself.</summary>
+		''' <summary>A lookup row: Value is the record's key (or the enum value itself).</summary>
 		Public Class LookupRow
 			Friend Sub New(item As PickerItem, withCode As Boolean)
-				Value = item.Value
+				Value = If(TypeOf item.Value Is [Enum], item.Value, item.Id)
 				Text = item.Text
 				If withCode Then Code = DisplayText(GetPathValue(item.Value, "Code"))
 			End Sub

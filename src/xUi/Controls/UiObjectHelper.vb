@@ -7,7 +7,7 @@ Namespace xUi
 	''' <summary>Reflection helpers shared by the own grids, pickers and editors.</summary>
 	Friend Module UiObjectHelper
 
-		Private ReadOnly DisplayProperties As String() = {"DisplayName", "Title", "TradingName", "Fullname", "FullName", "Name", "Code", "Description"}
+		Private ReadOnly DisplayProperties As String() = {"DisplayName", "Title", "TradingName", "Fullname", "FullName", "Name", "Company", "Code", "Description"}
 		Private ReadOnly HiddenProperties As String() = {"ID", "GUID", "Fields", "This", "Session", "ClassInfo", "IsLoading", "IsDeleted", "IsNew", "IsModified",
 			"HasErrors", "ChangedMembers", "ISession", "LockedBy", "LockedOn", "LastModifiedBy", "CreatedBy", "IsRecordArchived", "Error", "ObjectType", "Loading"}
 
@@ -121,8 +121,8 @@ Namespace xUi
 		Public Function PickerItems(t As Type, session As Session, criteria As CriteriaOperator) As List(Of PickerItem)
 			Dim items As New List(Of PickerItem)
 			If t.IsEnum Then
-				For Each v In [Enum].GetValues(t)
-					items.Add(New PickerItem(Convert.ToInt32(v), SplitWords(v.ToString), v))
+				For Each v In LookupSetup.EnumItems(t)
+					items.Add(New PickerItem(Convert.ToInt32(v.Value), v.Name, v.Value))
 				Next
 				Return items
 			End If

@@ -43,6 +43,15 @@ Public Class UiDriver
 		Return found
 	End Function
 
+	' Chooses, in a lookup or combo editor's drop-down, the entry that reads as text.
+	Public Shared Sub Pick(edit As Control, text As String)
+		Dim combo = edit.Controls.OfType(Of ComboBox).First()
+		Dim shown = combo.Items.Cast(Of Object).Select(Function(i) combo.GetItemText(i)).ToList()
+		Assert.True(shown.Contains(text), $"No '{text}' in: {String.Join(", ", shown)}")
+		combo.SelectedIndex = shown.IndexOf(text)
+		GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(combo, {EventArgs.Empty})
+	End Sub
+
 	' A name no other test has used.
 	Public Shared Function Unique(text As String) As String
 		Return text & " " & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -700,7 +700,8 @@ Namespace DevExpress.Xpo
 		Public Overrides Sub SetValue(component As Object, value As Object)
 			Dim obj = TryCast(Target(component), PersistentBase)
 			If obj Is Nothing Then Return
-			If fSuffix = "!Key" Then value = If(value Is Nothing OrElse TypeOf value Is DBNull, Nothing, obj.Session.GetObjectByKey(Member.ReferenceType, value))
+			' A key given for a reference (a lookup listing keys) sets the record with that key.
+			If fSuffix = "!Key" OrElse (Member.ReferenceType IsNot Nothing AndAlso Not TypeOf value Is PersistentBase) Then value = If(value Is Nothing OrElse TypeOf value Is DBNull, Nothing, obj.Session.GetObjectByKey(Member.ReferenceType, value))
 			Member.SetValue(obj, value)
 			OnValueChanged(component, EventArgs.Empty)
 		End Sub

@@ -99,6 +99,11 @@ Namespace DevExpress.Xpo
 			End Get
 		End Property
 
+		''' <summary>The row's object as text; a grouped row, its values.</summary>
+		Public Overrides Function ToString() As String
+			Return If(fSource IsNot Nothing, fSource.ToString(), String.Join(" ", fValues))
+		End Function
+
 		''' <summary>The object the row was read from (Nothing for a grouped row).</summary>
 		Public Function GetObject() As Object
 			Return fSource

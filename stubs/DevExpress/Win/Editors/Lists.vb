@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress list editors (not served here): ListBoxControl on ListBox and CheckedListBoxControl on
-' CheckedListBox, listing Items or the rows of DataSource by DisplayMember, plus their events and item templates (kept).
+' CheckedListBox, listing Items or the rows of DataSource by DisplayMember (else by the fields of the first item
+' template, on one line), plus their events.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -272,7 +273,8 @@ Namespace DevExpress.XtraEditors
 			fSyncing = True
 			Items.Clear()
 			For Each r In ListSource.Rows(fDataSource)
-				Dim text = If(fDisplayMember = "", r, ListSource.GetValue(fDataSource, r, fDisplayMember))
+				Dim text = If(fDisplayMember <> "", ListSource.GetValue(fDataSource, r, fDisplayMember), If(Templates.Count = 0, r,
+					String.Join(" - ", Templates(0).Elements.OrderBy(Function(e) e.RowIndex).Select(Function(e) ListSource.GetValue(fDataSource, r, e.FieldName)).Where(Function(v) v IsNot Nothing AndAlso v.ToString() <> ""))))
 				Items.Add(New CheckedListBoxItem(ListSource.GetValue(fDataSource, r, fValueMember), If(text, "").ToString()))
 			Next
 			fSyncing = False

@@ -219,7 +219,7 @@ Namespace DevExpress.XtraEditors.Repository
 			Return If(v Is Nothing, "", v.ToString())
 		End Function
 
-		' The row whose ValueMember value is the given key, or Nothing.
+		' The row whose ValueMember value is the given key (or, for a record given, its ValueMember value), or Nothing.
 		Public Function GetDataSourceRowByKeyValue(keyValue As Object) As Object
 			If keyValue Is Nothing OrElse TypeOf keyValue Is DBNull Then Return Nothing
 			If fCache Is Nothing Then
@@ -235,6 +235,7 @@ Namespace DevExpress.XtraEditors.Repository
 			For Each kv In fCache
 				If ListSource.Same(kv.Key, keyValue) Then Return kv.Value
 			Next
+			If TypeOf keyValue Is Xpo.PersistentBase AndAlso ValueMember <> "" AndAlso ValueMember <> "This" Then Return GetDataSourceRowByKeyValue(ListSource.GetValue(Nothing, keyValue, ValueMember))
 			Return Nothing
 		End Function
 
