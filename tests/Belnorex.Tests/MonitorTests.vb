@@ -106,6 +106,17 @@ Public Class MonitorTests
 									 End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmDealerMonitor)(ui, main.mnuDealerMonitor)
+			' Opened on hovering and again on clicking, the submenu lists each band group once.
+			GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", dealer)).ShowPopup(form.GridControl, Point.Empty)
+			Dim shown = CType(GetType(ToolStripManager).GetField("toolstrips", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing), List(Of WeakReference)).
+				Select(Function(w) TryCast(w.Target, ContextMenuStrip)).Last(Function(m) m IsNot Nothing AndAlso m.Visible)
+			Dim assign = CType(shown.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Assign Band Template"), ToolStripMenuItem)
+			assign.ShowDropDown()
+			assign.HideDropDown()
+			assign.ShowDropDown()
+			Dim groups = assign.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToList()
+			Assert.Equal(groups.Distinct(), groups)
+			shown.Close()
 			OnDialog("Effective From", AddressOf ClickOK)
 			GridDriver.ClickItem(GridDriver.RowMenu(form.GridView, GridDriver.RowOf(form.GridView, "ID", dealer)), $"Assign Band Template > Fixed > Fixed {newTitle}")
 		End Using

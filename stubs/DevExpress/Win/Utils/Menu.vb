@@ -128,8 +128,11 @@ Namespace DevExpress.Utils.Menu
 		Friend Overrides Function CreateToolStripItem() As ToolStripItem
 			Dim t As New ToolStripMenuItem(Caption, ImageOptions.GetImage()) With {.Enabled = Enabled, .Tag = Me}
 			t.DropDownItems.Add(New ToolStripMenuItem(""))
+			' Mono raises DropDownOpening on hovering and again on clicking the item; BeforePopup comes once a menu shown.
+			Dim opened = False
 			AddHandler t.DropDownOpening, Sub()
-											  OnBeforePopup()
+											  If Not opened Then OnBeforePopup()
+											  opened = True
 											  t.DropDownItems.Clear()
 											  Fill(t.DropDownItems, Items)
 										  End Sub
