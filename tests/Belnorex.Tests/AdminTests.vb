@@ -59,10 +59,14 @@ Public Class AdminTests
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Call New MobileContractCategory(s) With {.Title = category}.Save(True, False, False)
+			Call New MobilePlan(s).Save(True, False, False)
 		End Using
 		Dim name = UiDriver.Unique("E2 plan")
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminMobilePlan)(ui, main, "Plans")
+			' A plan with no name is listed by its display text, not as a view row.
+			Assert.True(ui.WaitFor(Function() page.lstPlan.Items.Count > 0))
+			Assert.DoesNotContain(GetType(DevExpress.Xpo.ViewRecord).FullName, page.lstPlan.Items.Cast(Of Object).Select(Function(i) page.lstPlan.GetItemText(i)))
 			AddAndSave(page, Sub()
 								 page.txtName.EditValue = name
 								 Check(page.lstContractCategory, category)
