@@ -224,6 +224,10 @@ Public Class SaleTests
 	<Fact>
 	Public Sub D3_CategoryPrimaryDealerAndAssignmentsChange()
 		Dim s = MakeSeed(), other = MakeSeed(), id = MakeSale(s)
+		Using uow = DataModule.CreateSession()
+			uow.GetObjectByKey(Of Dealer)(s.DealerId).Code = "C" & s.Name
+			uow.CommitChanges()
+		End Using
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			AnswerInput(ui, "Select New Category", "Cat2 " & s.Name)

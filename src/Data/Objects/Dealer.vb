@@ -2,7 +2,8 @@ Imports DevExpress.Xpo
 Imports DevExpress.Data.Filtering
 
 Namespace Data.Objects
-	<Persistent("tblDealer")>
+	' Lookups show the trading name (a sale's sales person list is filtered by the dealer lookup's text).
+	<Persistent("tblDealer"), ComponentModel.DefaultProperty("TradingName")>
 	Public Class Dealer
 		Inherits BaseObject
 		Public Sub New(session As Session)

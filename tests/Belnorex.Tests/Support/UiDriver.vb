@@ -46,6 +46,7 @@ Public Class UiDriver
 	' Chooses, in a lookup or combo editor's drop-down, the entry that reads as text.
 	Public Shared Sub Pick(edit As Control, text As String)
 		Dim combo = edit.Controls.OfType(Of ComboBox).First()
+		GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(combo, {EventArgs.Empty})
 		Dim shown = combo.Items.Cast(Of Object).Select(Function(i) combo.GetItemText(i)).ToList()
 		Assert.True(shown.Contains(text), $"No '{text}' in: {String.Join(", ", shown)}")
 		combo.SelectedIndex = shown.IndexOf(text)
