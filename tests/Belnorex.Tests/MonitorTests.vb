@@ -291,7 +291,7 @@ Public Class MonitorTests
 				Assert.Equal(stock, form.EditStockItem.ID)
 				form.txtCost.EditValue = If(stock = first, 250D, 300D)
 				' Picks the location's row in the lookup.
-				If stock = first Then form.luLocation.EditValue = CType(form.luLocation.Properties.DataSource, IEnumerable).Cast(Of StockLocation).Single(Function(l) l.ID = location)
+				If stock = first Then UiDriver.Pick(form.luLocation, shelf)
 				form.btnSave.PerformClick()
 			Next
 			GridDriver.DoubleClickRow(form.grdvStock, GridDriver.RowOf(form.grdvStock, "ID", first))

@@ -259,8 +259,9 @@ Public Class SaleTests
 			Assert.Equal(s.Category2Id, sale.Category.ID)
 			Assert.Equal(other.DealerId, sale.PrimaryDealerAssignment.Dealer.ID)
 			Assert.Equal(other.PersonId, sale.PrimaryDealerAssignment.SalePerson.ID)
-			Assert.Equal(s.Person2Id, sale.DealerAssignments.Single(Function(a) a.Dealer.ID = s.DealerId).SalePerson.ID)
-			Assert.Equal(2, sale.DealerAssignments.Count)
+			' The old assignment kept ("No") and the one added in the flyout, beside the new primary.
+			Assert.Equal({s.PersonId, s.Person2Id}.OrderBy(Function(x) x), sale.DealerAssignments.Where(Function(a) a.Dealer.ID = s.DealerId).Select(Function(a) a.SalePerson.ID).OrderBy(Function(x) x))
+			Assert.Equal(3, sale.DealerAssignments.Count)
 			Assert.Single(sale.DealerAssignments.Where(Function(a) a.IsPrimary))
 			Assert.Equal(other.DealerId, sale.Dealer.ID)
 		End Using
