@@ -9,7 +9,7 @@ done
 if [ "${1:-}" = "test" ]; then
 	runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 	out=tests/Belnorex.Tests/bin/Debug
-	export MONO_IOMAP=all MONO_DEBUG=no-gdb-backtrace
+	export MONO_IOMAP=all MONO_DEBUG=no-gdb-backtrace TMPDIR=$(mktemp -d)
 	passed=0; failed=0; skipped=0; rc=0
 	set +e
 	# One process a test class, so that a crash in Mono's native code (as in libgdiplus's fonts) ends
@@ -20,8 +20,8 @@ if [ "${1:-}" = "test" ]; then
 			xvfb-run -a -s "-screen 0 1280x1024x24" timeout -k 20 900 mono "$runner" "$out/Belnorex.Tests.dll" -noappdomain \
 				-class "Belnorex.Tests.$class" -xml "$out/$class.xml" </dev/null >"$out/$class.txt" 2>&1
 			code=$?
-			# Test servers of a process that crashed are left behind.
-			pkill -f "BmsServer.exe --settings .*bmstest-"
+			# Test servers of a process that crashed are left behind (this run's alone: its own TMPDIR).
+			pkill -f "BmsServer.exe --settings $TMPDIR/bmstest-"
 			cat "$out/$class.txt"
 			line=$(grep -E "Total: [0-9]+" "$out/$class.txt" | tail -n 1)
 			[ -n "$line" ] && break
