@@ -166,29 +166,12 @@ Public Class AdminTests
 	' Answers the next dialog of that caption (XtraMessageBox with own buttons); gives its text.
 	Private Shared Function AnswerDialog(caption As String, result As DialogResult) As Func(Of String)
 		Dim text As String = Nothing
-		Dim timer As New Timer With {.Interval = 50, .Enabled = True}
-		AddHandler timer.Tick, Sub()
-								   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = caption)
-								   If box Is Nothing Then Return
-								   timer.Dispose()
-								   text = String.Join(" ", box.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Label)).Select(Function(l) l.Text))
-								   box.DialogResult = result
-							   End Sub
+		Dim answer As New Answerer(Function(f) f.Text = caption, Sub(box)
+																	text = String.Join(" ", box.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of Label)).Select(Function(l) l.Text))
+																	box.DialogResult = result
+																End Sub)
 		Return Function() text
 	End Function
-
-	' Answers the next file dialog of that title with the file path, as a user types it and clicks Open/Save.
-	Private Shared Sub AnswerFileDialog(title As String, path As String)
-		Dim timer As New Timer With {.Interval = 50, .Enabled = True}
-		AddHandler timer.Tick, Sub()
-								   Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = title)
-								   If dialog Is Nothing Then Return
-								   timer.Dispose()
-								   Dim all = AllControls(dialog).ToList()
-								   all.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-								   all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-							   End Sub
-	End Sub
 
 	Private Shared Sub RaiseMouse(control As Control, handler As String, button As MouseButtons)
 		control.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(control, {New MouseEventArgs(button, If(handler = "OnMouseDoubleClick", 2, 1), 5, 5, 0)})
@@ -202,8 +185,9 @@ Public Class AdminTests
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminCallplanProduct)(ui, main, "Callplan Products")
 			Assert.True(ui.WaitFor(Function() page.grdAdmin.Visible))
-			AnswerFileDialog("Save import file template", IO.Path.Combine(folder, "template.xlsx"))
-			page.BarButtonItem3.PerformClick()
+			Using New FileChooser(IO.Path.Combine(folder, "template.xlsx"))
+				page.BarButtonItem3.PerformClick()
+			End Using
 			Dim sheet As New DevExpress.Spreadsheet.Workbook()
 			sheet.LoadDocument(IO.Path.Combine(folder, "template.xlsx"))
 			For Each row In {1, 2}
@@ -215,11 +199,13 @@ Public Class AdminTests
 			sheet.SaveDocument(IO.Path.Combine(folder, "import.xlsx"))
 			Dim plain As New DevExpress.Spreadsheet.Workbook()
 			plain.SaveDocument(IO.Path.Combine(folder, "plain.xlsx"))
-			AnswerFileDialog("Select file to import", IO.Path.Combine(folder, "plain.xlsx"))
-			page.BarButtonItem2.PerformClick()
+			Using New FileChooser(IO.Path.Combine(folder, "plain.xlsx"))
+				page.BarButtonItem2.PerformClick()
+			End Using
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Not a valid import sheet"))
-			AnswerFileDialog("Select file to import", IO.Path.Combine(folder, "import.xlsx"))
-			page.BarButtonItem2.PerformClick()
+			Using New FileChooser(IO.Path.Combine(folder, "import.xlsx"))
+				page.BarButtonItem2.PerformClick()
+			End Using
 			page.grdvAdmin.ActiveFilterString = $"[Title] = '{name} 2'"
 			Dim asked = AnswerDialog("Mark all records as obsolete", DialogResult.Yes)
 			page.btnObsoleteVisible.PerformClick()

@@ -18,17 +18,9 @@ Public Class ClientPartnerJobTests
 		manager.Items.Cast(Of DevExpress.XtraBars.BarItem).First(Function(i) i.Caption = caption).PerformClick()
 	End Sub
 
-	' Acts once on the next shown window that matches, while the program waits in its modal loop.
+	' Answers the next shown window that matches, while the program waits in its modal loop.
 	Private Shared Sub WhenShown(match As Func(Of Form, Boolean), act As Action(Of Form))
-		Dim t As New Timer With {.Interval = 100}
-		AddHandler t.Tick, Sub()
-							   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
-							   If f Is Nothing Then Return
-							   t.Stop()
-							   t.Dispose()
-							   act(f)
-						   End Sub
-		t.Start()
+		Dim answer As New Answerer(match, act)
 	End Sub
 
 	' Answers the next record picker by searching for text and choosing the first match.
@@ -195,14 +187,6 @@ Public Class ClientPartnerJobTests
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(sourceId)
 			Dim form = ui.Shown(Of frmClient)(blank)
 			PickNext(targetName)
-			' The merge window closes itself when done; closed here if it stays open (so the test cannot hang).
-			WhenShown(Function(f) TypeOf f Is frmMergeClient, Sub(f)
-																  Dim guard As New Timer With {.Interval = 30000, .Enabled = True}
-																  AddHandler guard.Tick, Sub()
-																							 guard.Dispose()
-																							 If Not f.IsDisposed Then f.Close()
-																						 End Sub
-															  End Sub)
 			ClickBar(form.BarManager, "Merge/Delete Client")
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to transfer all related items from"))
 		End Using

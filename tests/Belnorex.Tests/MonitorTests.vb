@@ -59,16 +59,9 @@ Public Class MonitorTests
 		Return form.GetFilteredRecords().Select(Function(r) CInt(r("ID"))).ToList()
 	End Function
 
-	' Runs act on the next dialog with that title the program shows (the dialog's own loop runs the timer).
+	' Runs act on the next dialog with that title the program shows, until it closes (the dialog's own loop runs the timer).
 	Private Shared Sub OnDialog(title As String, act As Action(Of Form))
-		Dim timer As New Timer With {.Interval = 100}
-		AddHandler timer.Tick, Sub()
-								   Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso x.Text.StartsWith(title))
-								   If f Is Nothing Then Return
-								   timer.Dispose()
-								   act(f)
-							   End Sub
-		timer.Start()
+		Dim answer As New Answerer(Function(x) x.Modal AndAlso x.Text.StartsWith(title), act)
 	End Sub
 
 	Private Shared Sub ClickOK(f As Form)

@@ -47,35 +47,30 @@ Public Class RecordsTests
 
 	' Answers the program's small input dialogs (XtraInputBoxHelper) in order: the text to type or
 	' the list entry to pick; Nothing cancels.
-	Private Class InputAnswers
-		Implements IDisposable
-		Private ReadOnly Answers As Queue(Of String)
-		Private WithEvents Watcher As New Timer With {.Interval = 50, .Enabled = True}
-		Public Sub New(ParamArray answers As String())
-			Me.Answers = New Queue(Of String)(answers)
-		End Sub
-		Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
-			Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing AndAlso f.Visible)
-			If dlg Is Nothing OrElse Answers.Count = 0 Then Return
-			Dim value = Answers.Dequeue()
-			Dim editor = dlg.Controls(1)
-			If value Is Nothing Then
-				dlg.DialogResult = DialogResult.Cancel
-				Return
-			ElseIf TypeOf editor Is ComboBox Then
-				Dim combo = DirectCast(editor, ComboBox)
-				combo.SelectedItem = combo.Items.Cast(Of Object)().First(Function(i) i.ToString().Contains(value))
-			ElseIf TypeOf editor Is DateTimePicker Then
-				DirectCast(editor, DateTimePicker).Value = Date.Parse(value)
-			Else
-				editor.Text = value
-			End If
-			DirectCast(dlg.AcceptButton, Button).PerformClick()
-		End Sub
-		Public Sub Dispose() Implements IDisposable.Dispose
-			Watcher.Dispose()
-		End Sub
-	End Class
+	Private Shared Function InputAnswers(ParamArray answers As String()) As Answerer
+		Dim queue As New Queue(Of String)(answers)
+		Dim last As Form = Nothing, value As String = Nothing
+		Return New Answerer(Function(f) f.Modal AndAlso f.AcceptButton IsNot Nothing AndAlso (f Is last OrElse queue.Count > 0),
+			Sub(dlg)
+				If dlg IsNot last Then
+					last = dlg
+					value = queue.Dequeue()
+				End If
+				Dim editor = dlg.Controls(1)
+				If value Is Nothing Then
+					dlg.DialogResult = DialogResult.Cancel
+					Return
+				ElseIf TypeOf editor Is ComboBox Then
+					Dim combo = DirectCast(editor, ComboBox)
+					combo.SelectedItem = combo.Items.Cast(Of Object)().First(Function(i) i.ToString().Contains(value))
+				ElseIf TypeOf editor Is DateTimePicker Then
+					DirectCast(editor, DateTimePicker).Value = Date.Parse(value)
+				Else
+					editor.Text = value
+				End If
+				DirectCast(dlg.AcceptButton, Button).PerformClick()
+			End Sub, every:=True)
+	End Function
 
 	' Picks, in a lookup editor, the record its list shows with this ID (waiting for the list to load).
 	Private Shared Sub PickLookup(ui As UiDriver, edit As DevExpress.XtraEditors.LookUpEdit, id As Integer)
@@ -146,7 +141,7 @@ Public Class RecordsTests
 			ClickItem(OpenedForm(Of frmAnnouncementMonitor)(ui), "New Announcement")
 			Dim form = OpenedForm(Of xWinClient.frmAnnouncement)(ui)
 			form.txtTitle.EditValue = title
-			Using New InputAnswers("Admin", dealer, Nothing)
+			Using InputAnswers("Admin", dealer, Nothing)
 				form.btnAddUser.PerformClick()
 				form.btnAddDealer.PerformClick()
 				form.btnAddDealerGroup.PerformClick()
@@ -192,7 +187,7 @@ Public Class RecordsTests
 			ClickItem(OpenedForm(Of frmDealerGroupMonitor)(ui), "Add Dealer Group")
 			Dim form = OpenedForm(Of xWinClient.frmDealerGroup)(ui)
 			form.txtTitle.EditValue = name
-			Using New InputAnswers(dealers(0), dealers(1))
+			Using InputAnswers(dealers(0), dealers(1))
 				form.SimpleButton1.PerformClick()
 				form.SimpleButton1.PerformClick()
 			End Using
@@ -253,7 +248,7 @@ Public Class RecordsTests
 			For h = 0 To 1
 				form.gridBand.Info.Selection.SelectRow(h, True)
 			Next
-			Using New InputAnswers(Date.Today.ToString("d"), "For dealers", "Internal", "1.35", Nothing)
+			Using InputAnswers(Date.Today.ToString("d"), "For dealers", "Internal", "1.35", Nothing)
 				ClickItem(form, "Supercede selected")
 			End Using
 			Assert.True(form.Save(), Shown(ui))

@@ -68,33 +68,17 @@ Public Class SaleTests
 	' Answers the next input box (XtraInputBoxHelper) whose caption is given: types the text into
 	' its box or picks the first list entry containing it, then presses OK.
 	Private Shared Sub AnswerInput(ui As UiDriver, caption As String, value As String)
-		Dim timer As New Timer With {.Interval = 50}
-		AddHandler timer.Tick, Sub()
-								   Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = caption AndAlso f.Visible)
-								   If dlg Is Nothing Then Return
-								   timer.Dispose()
-								   For Each c As Control In dlg.Controls
-									   If TypeOf c Is ComboBox Then
-										   Dim combo = DirectCast(c, ComboBox)
-										   combo.SelectedIndex = combo.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString.Contains(value))
-									   ElseIf TypeOf c Is TextBox Then
-										   c.Text = value
-									   End If
-								   Next
-								   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-							   End Sub
-		timer.Start()
-	End Sub
-
-	' Runs the action once the condition holds, while a modal dialog may be running.
-	Private Shared Sub WhenReady(condition As Func(Of Boolean), action As System.Action)
-		Dim timer As New Timer With {.Interval = 50}
-		AddHandler timer.Tick, Sub()
-								   If Not condition() Then Return
-								   timer.Dispose()
-								   action()
-							   End Sub
-		timer.Start()
+		Dim answer As New Answerer(Function(f) f.Text = caption, Sub(dlg)
+																   For Each c As Control In dlg.Controls
+																	   If TypeOf c Is ComboBox Then
+																		   Dim combo = DirectCast(c, ComboBox)
+																		   combo.SelectedIndex = combo.Items.Cast(Of Object).ToList.FindIndex(Function(i) i.ToString.Contains(value))
+																	   ElseIf TypeOf c Is TextBox Then
+																		   c.Text = value
+																	   End If
+																   Next
+																   dlg.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+															   End Sub)
 	End Sub
 
 	' Right-clicks the view's row as a user does and clicks the menu item with the caption.
@@ -328,13 +312,13 @@ Public Class SaleTests
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = OpenSale(ui, id)
 			Dim related = 0
-			WhenReady(Function() Application.OpenForms.OfType(Of frmSaleNew).Any(Function(f) f.Visible),
-					  Sub()
-						  Dim wizard = Application.OpenForms.OfType(Of frmSaleNew).First
-						  related = wizard.RelatedSaleId
-						  wizard.Close()
-					  End Sub)
-			ToolItem(form, "Create New Related Sale").PerformClick()
+			Using wizard As New WhenShown(Of frmSaleNew)(Sub(f)
+															 related = f.RelatedSaleId
+															 f.Close()
+														 End Sub)
+				ToolItem(form, "Create New Related Sale").PerformClick()
+				wizard.Check()
+			End Using
 			Assert.Equal(id, related)
 			Assert.Contains(ui.Messages, Function(m) m.StartsWith("Are you sure you wish to create a related sale?"))
 			form.tabgroupMain.SelectedTabPage = form.tabVendorCommission
@@ -459,15 +443,15 @@ Public Class SaleTests
 			Assert.Contains("There is no dealer assigned to this sale, please assign a dealer before linking the PRITETRO", ui.Messages)
 			noDealer.Close()
 			Dim form = OpenSale(ui, id)
-			WhenReady(Function() Application.OpenForms.OfType(Of frmPRITETROFind).Any(Function(f) f.Visible),
-					  Sub()
-						  Dim find = Application.OpenForms.OfType(Of frmPRITETROFind).First
-						  Dim boxes = find.Controls.OfType(Of TextBox).ToList
-						  boxes(1).Text = "4711"
-						  boxes(0).Text = "Pritetro " & s.Name
-						  find.Controls.OfType(Of Button).First(Function(b) b.Text = "Link").PerformClick()
-					  End Sub)
-			ToolItem(form, "Link PRITETRO Order").PerformClick()
+			Using find As New WhenShown(Of frmPRITETROFind)(Sub(f)
+																Dim boxes = f.Controls.OfType(Of TextBox).ToList
+																boxes(1).Text = "4711"
+																boxes(0).Text = "Pritetro " & s.Name
+																f.Controls.OfType(Of Button).First(Function(b) b.Text = "Link").PerformClick()
+															End Sub)
+				ToolItem(form, "Link PRITETRO Order").PerformClick()
+				find.Check()
+			End Using
 			Assert.Equal(1234.5D, form.Sale.TotalRetainedEarningsProposed)
 			ClickBar(form.BarManager, "Save")
 		End Using

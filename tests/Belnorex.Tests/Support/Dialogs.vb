@@ -1,22 +1,59 @@
-' Answers what the program shows modally while a test's own code waits for it: the next open/save
-' file dialog (Mono's own dialog form) with a path, or the first form of a type with the test's steps.
-Public Class FileChooser
+' Answers what the program shows modally while a test's own code waits for it: runs the steps on the
+' first shown form that matches (or on every one), and again each second while that form stays open,
+' so that steps that came before the form was ready, or whose press did not take, are tried again; it
+' stops once the form has closed. Check rethrows the last run's failure.
+Public Class Answerer
 	Implements IDisposable
 
-	Private ReadOnly Path As String
+	' The forms whose steps are running, and those whose last steps failed (for UiDriver's watchdog).
+	Friend Shared ReadOnly Answering As New HashSet(Of Form)
+	Friend Shared ReadOnly Failed As New Dictionary(Of Form, Exception)
+	Private ReadOnly Match As Func(Of Form, Boolean)
+	Private ReadOnly Steps As Action(Of Form)
+	Private ReadOnly Every As Boolean
 	Private WithEvents Watcher As New Timer With {.Interval = 50, .Enabled = True}
+	Private Target As Form
+	Private NextTry As Date
+	Private Busy As Boolean
+	Private Failure As Exception
+	Public Ran As Boolean
 
-	Public Sub New(path As String)
-		Me.Path = path
+	Public Sub New(match As Func(Of Form, Boolean), steps As Action(Of Form), Optional every As Boolean = False)
+		Me.Match = match
+		Me.Steps = steps
+		Me.Every = every
 	End Sub
 
 	Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
-		Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "DialogForm" AndAlso f.Visible)
-		If dialog Is Nothing Then Return
-		Watcher.Stop()
-		Dim all = AllControls(dialog).ToList()
-		all.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path
-		all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+		If Busy Then Return
+		If Target IsNot Nothing AndAlso Not Target.Visible Then
+			Target = Nothing
+			If Not Every Then Watcher.Stop()
+			Return
+		End If
+		Dim form = If(Target, Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso Match(f)))
+		If form Is Nothing OrElse (form Is Target AndAlso Date.Now < NextTry) Then Return
+		Target = form
+		Busy = True
+		Answering.Add(form)
+		Try
+			Steps(form)
+			Failure = Nothing
+			Failed.Remove(form)
+		Catch ex As Exception
+			Failure = ex
+			Failed(form) = ex
+		Finally
+			Answering.Remove(form)
+			Busy = False
+		End Try
+		Ran = True
+		NextTry = Date.Now.AddSeconds(1)
+	End Sub
+
+	Public Sub Check()
+		If Failure IsNot Nothing Then Throw New Exception("The steps on " & Target?.GetType().Name & " failed", Failure)
+		Assert.True(Ran, "The form to answer was not shown")
 	End Sub
 
 	Public Sub Dispose() Implements IDisposable.Dispose
@@ -24,38 +61,25 @@ Public Class FileChooser
 	End Sub
 End Class
 
-' Runs the steps once on the first shown form of type T; a failure closes the form and is rethrown by Check.
-Public Class WhenShown(Of T As Form)
-	Implements IDisposable
+' Answers the next open/save file dialog (Mono's own dialog form) with a path, as a user types it and clicks Open/Save.
+Public Class FileChooser
+	Inherits Answerer
 
-	Private ReadOnly Steps As Action(Of T)
-	Private WithEvents Watcher As New Timer With {.Interval = 50, .Enabled = True}
-	Private Failure As Exception
-	Public Ran As Boolean
+	Public Sub New(path As String)
+		MyBase.New(Function(f) f.GetType().Name = "DialogForm",
+			Sub(dialog)
+				Dim all = AllControls(dialog).ToList()
+				all.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+				all.OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+			End Sub)
+	End Sub
+End Class
+
+' Answers the first shown form of type T with the test's steps.
+Public Class WhenShown(Of T As Form)
+	Inherits Answerer
 
 	Public Sub New(steps As Action(Of T))
-		Me.Steps = steps
-	End Sub
-
-	Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
-		Dim form = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
-		If form Is Nothing Then Return
-		Watcher.Stop()
-		Try
-			Steps(form)
-		Catch ex As Exception
-			Failure = ex
-			form.Close()
-		End Try
-		Ran = True
-	End Sub
-
-	Public Sub Check()
-		If Failure IsNot Nothing Then Throw New Exception("The steps on " & GetType(T).Name & " failed", Failure)
-		Assert.True(Ran, GetType(T).Name & " was not shown")
-	End Sub
-
-	Public Sub Dispose() Implements IDisposable.Dispose
-		Watcher.Dispose()
+		MyBase.New(Function(f) TypeOf f Is T, Sub(f) steps(CType(f, T)))
 	End Sub
 End Class

@@ -1,24 +1,48 @@
 Imports System.Reflection
 
-' Drives forms as a user does: pumps the message loop until something happens, and answers the
-' message boxes the program shows (keeping their texts for the test to check).
+' Drives forms as a user does: pumps the message loop until something happens, answers the
+' message boxes the program shows (keeping their texts for the test to check), and closes a modal
+' form that is left unanswered for Patience, which fails the test when the driver is disposed.
 Public Class UiDriver
 	Implements IDisposable
 
 	Public ReadOnly Messages As New List(Of String)
 	' The answer to give a message box, from its text; OK/Yes unless the test says otherwise.
 	Public Answer As Func(Of String, DialogResult) = Function(text) DialogResult.Yes
-	Private WithEvents Watcher As New Timer With {.Interval = 50, .Enabled = True}
+	Private ReadOnly Boxes As Answerer
+	Private ReadOnly Answered As New HashSet(Of Form)
+	Private Shared ReadOnly Patience As TimeSpan = TimeSpan.FromSeconds(30)
+	Private ReadOnly Unanswered As New List(Of String)
+	Private WithEvents Watchdog As New Timer With {.Interval = 200, .Enabled = True}
+	Private Top As Form
+	Private TopSince As Date
 
-	Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
-		For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-			Dim text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
-			Messages.Add(text)
-			Dim result = Answer(text)
-			Dim buttons = CType(box.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box), MessageBoxButtons)
-			If result = DialogResult.Yes AndAlso buttons = MessageBoxButtons.OK Then result = DialogResult.OK
-			box.DialogResult = result
-		Next
+	Public Sub New()
+		Boxes = New Answerer(Function(f) f.GetType().Name = "MessageBoxForm", AddressOf AnswerBox, every:=True)
+	End Sub
+
+	Private Sub AnswerBox(box As Form)
+		Dim text = CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box))
+		If Answered.Add(box) Then Messages.Add(text)
+		Dim result = Answer(text)
+		Dim buttons = CType(box.GetType().GetField("msgbox_buttons", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box), MessageBoxButtons)
+		If result = DialogResult.Yes AndAlso buttons = MessageBoxButtons.OK Then result = DialogResult.OK
+		box.DialogResult = result
+	End Sub
+
+	' The topmost modal form, when it has been so for Patience with no steps running on it, is closed.
+	Private Sub Watchdog_Tick(sender As Object, e As EventArgs) Handles Watchdog.Tick
+		Dim form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+		If form IsNot Top Then
+			Top = form
+			TopSince = Date.Now
+		ElseIf form IsNot Nothing AndAlso Date.Now - TopSince > Patience AndAlso Not Answerer.Answering.Contains(form) Then
+			Dim failure As Exception = Nothing
+			Answerer.Failed.TryGetValue(form, failure)
+			Unanswered.Add($"{form.GetType().Name} ""{form.Text}"" was left unanswered for {Patience.TotalSeconds} s and closed{If(failure Is Nothing, "", "; its answer failed: " & failure.ToString())}")
+			form.Close()
+			TopSince = Date.Now
+		End If
 	End Sub
 
 	' Pumps messages until the condition holds; False when the time runs out first.
@@ -49,6 +73,8 @@ Public Class UiDriver
 	End Function
 
 	Public Sub Dispose() Implements IDisposable.Dispose
-		Watcher.Dispose()
+		Boxes.Dispose()
+		Watchdog.Dispose()
+		Assert.True(Unanswered.Count = 0, String.Join(" | ", Unanswered.Concat(Messages)))
 	End Sub
 End Class
