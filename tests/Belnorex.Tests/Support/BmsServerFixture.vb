@@ -21,6 +21,10 @@ Public Class BmsServerFixture
 	Private ReadOnly Server As Process
 
 	Public Sub New()
+		' Under Mono a server call on the UI thread needs a free pool thread, while the main windows'
+		' background tasks hold pool threads waiting on the UI thread (Control.Invoke); on a busy machine
+		' Mono adds no thread beyond its minimum (one a CPU) and the call waits out its 100 s time-out.
+		Threading.ThreadPool.SetMinThreads(50, 50)
 		Folder = Path.Combine(Path.GetTempPath(), "bmstest-" & Guid.NewGuid().ToString("N"))
 		Directory.CreateDirectory(Folder)
 		Environment.SetEnvironmentVariable("BELNOREX_DATA", Path.Combine(Folder, "client"))
