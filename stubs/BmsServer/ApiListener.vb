@@ -81,9 +81,6 @@ Public Class ApiListener
 
 	Private Shared Sub Send(ctx As HttpListenerContext, status As Integer, contentType As String, body As Byte())
 		ctx.Response.StatusCode = status
-		' A new connection a call: Mono's HttpListener now and then loses a request sent on a kept-alive
-		' connection, and the client waits out its 100 s time-out.
-		ctx.Response.KeepAlive = False
 		ctx.Response.ContentType = contentType
 		ctx.Response.ContentLength64 = body.Length
 		ctx.Response.OutputStream.Write(body, 0, body.Length)
