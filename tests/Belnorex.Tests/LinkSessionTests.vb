@@ -124,25 +124,20 @@ Public Class LinkSessionTests
 			Dim folder = Path.Combine(Server.Folder, "data", "files", "Pritetro", tool.FolderLocation)
 			Directory.CreateDirectory(Path.Combine(folder, "Quotes"))
 			File.WriteAllText(Path.Combine(folder, "prices.txt"), "prices")
-			Dim listed As String() = Nothing, failure As Exception = Nothing
-			Dim browse As New Timer With {.Interval = 100, .Enabled = True}
-			AddHandler browse.Tick, Sub()
-										Dim b = Application.OpenForms.OfType(Of frmTSFileBrowser).FirstOrDefault(Function(f) f.Visible AndAlso f.GridView1.DataRowCount = 2)
-										If b Is Nothing Then Return
-										browse.Dispose()
-										Try
-											Dim grid = GridDriver.AllControls(b.GridControl1).OfType(Of DataGridView).First()
-											Using picture As New Bitmap(grid.Width, grid.Height)
-												grid.DrawToBitmap(picture, New Rectangle(Point.Empty, grid.Size))
-											End Using
-											listed = {0, 1}.Select(Function(h) CStr(b.GridView1.GetRowCellValue(h, b.colName))).OrderBy(Function(n) n).ToArray()
-										Catch ex As Exception
-											failure = ex
-										End Try
-										b.Close()
-									End Sub
-			form.SimpleButton1.PerformClick()
-			Assert.Null(failure)
+			Dim listed As String() = Nothing
+			Using browser As New Answerer(Function(f) TypeOf f Is frmTSFileBrowser AndAlso DirectCast(f, frmTSFileBrowser).GridView1.DataRowCount = 2,
+										  Sub(f)
+											  Dim b = DirectCast(f, frmTSFileBrowser)
+											  Dim grid = GridDriver.AllControls(b.GridControl1).OfType(Of DataGridView).First()
+											  Using picture As New Bitmap(grid.Width, grid.Height)
+												  grid.DrawToBitmap(picture, New Rectangle(Point.Empty, grid.Size))
+											  End Using
+											  listed = {0, 1}.Select(Function(h) CStr(b.GridView1.GetRowCellValue(h, b.colName))).OrderBy(Function(n) n).ToArray()
+											  b.Close()
+										  End Sub)
+				form.SimpleButton1.PerformClick()
+				browser.Check()
+			End Using
 			Assert.Equal({"prices.txt", "Quotes"}, listed)
 			form.Close()
 		End Using
