@@ -243,9 +243,15 @@ Namespace DevExpress.XtraLayout
 			Return item.IsHidden
 		End Function
 
+		' A collapsed group shows only its caption where a user can expand it again (its expand button or
+		' a double-click on its caption); one that nothing can expand stays open.
+		Private Shared Function Collapsed(group As LayoutControlGroup) As Boolean
+			Return Not group.Expanded AndAlso (group.BelnorexButtonVisible OrElse group.BelnorexOnDoubleClick)
+		End Function
+
 		' Shows or hides each item's control and caption label.
 		Private Sub ApplyItems(group As LayoutControlGroup, visible As Boolean)
-			Dim contentVisible = visible AndAlso (group.Expanded OrElse group Is fRoot)
+			Dim contentVisible = visible AndAlso (Not Collapsed(group) OrElse group Is fRoot)
 			For Each item In group.Items
 				Dim v = contentVisible AndAlso Not Hidden(item)
 				Dim lci = TryCast(item, LayoutControlItem)
@@ -349,7 +355,7 @@ Namespace DevExpress.XtraLayout
 		' Places frames of captioned groups, their header buttons and the tab headers of tabbed groups.
 		Private Sub Arrange(group As LayoutControlGroup, visible As Boolean)
 			For Each item In group.Items
-				Dim v = visible AndAlso Not Hidden(item) AndAlso (group.Expanded OrElse group Is fRoot)
+				Dim v = visible AndAlso Not Hidden(item) AndAlso (Not Collapsed(group) OrElse group Is fRoot)
 				Dim g = TryCast(item, LayoutControlGroup)
 				If g IsNot Nothing Then
 					Dim framed = g.GroupBordersVisible AndAlso v
@@ -357,11 +363,11 @@ Namespace DevExpress.XtraLayout
 					Dim frame = Rectangle.Empty
 					If framed Then
 						' A collapsed group shows its caption where the designer placed the group.
-						If content.IsEmpty OrElse Not g.Expanded Then content = New Rectangle(ItemOrigin(g) + New Size(6, CaptionHeight + 4), New Size(Math.Max(20, If(content.IsEmpty, g.Width - 12, content.Width)), Math.Max(0, g.Height - CaptionHeight - 10)))
+						If content.IsEmpty OrElse Collapsed(g) Then content = New Rectangle(ItemOrigin(g) + New Size(6, CaptionHeight + 4), New Size(Math.Max(20, If(content.IsEmpty, g.Width - 12, content.Width)), Math.Max(0, g.Height - CaptionHeight - 10)))
 						frame = Rectangle.FromLTRB(content.Left - 6, content.Top - CaptionHeight - 4, content.Right + 6, content.Bottom + 6)
 						' As wide as the designer made the group, so its caption and header buttons both fit.
 						frame.Width = Math.Max(frame.Width, g.Width)
-						If Not g.Expanded Then frame.Height = CaptionHeight
+						If Collapsed(g) Then frame.Height = CaptionHeight
 						' Kept unscrolled: drawn where the scrolled controls are.
 						fFrames.Add(New KeyValuePair(Of LayoutControlGroup, Rectangle)(g, New Rectangle(frame.Location - New Size(AutoScrollPosition), frame.Size)))
 					End If
@@ -468,7 +474,7 @@ Namespace DevExpress.XtraLayout
 		Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
 			MyBase.OnMouseDoubleClick(e)
 			For Each kv In fFrames
-				If kv.Key.BelnorexButtonVisible AndAlso kv.Key.BelnorexOnDoubleClick AndAlso New Rectangle(kv.Value.Location + New Size(AutoScrollPosition), New Size(kv.Value.Width, CaptionHeight)).Contains(e.Location) Then
+				If kv.Key.BelnorexOnDoubleClick AndAlso New Rectangle(kv.Value.Location + New Size(AutoScrollPosition), New Size(kv.Value.Width, CaptionHeight)).Contains(e.Location) Then
 					kv.Key.Expanded = Not kv.Key.Expanded
 					Return
 				End If
