@@ -10,6 +10,7 @@ if [ "${1:-}" = "test" ]; then
 	runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 	out=tests/Belnorex.Tests/bin/Debug
 	export MONO_IOMAP=all MONO_DEBUG=no-gdb-backtrace TMPDIR=$(mktemp -d)
+	trap 'rm -rf "$TMPDIR"' EXIT
 	passed=0; failed=0; skipped=0; rc=0
 	set +e
 	# One process a test class, so that a crash in Mono's native code (as in libgdiplus's fonts) ends
