@@ -65,6 +65,12 @@ End Class
 Public Class FileChooser
 	Inherits Answerer
 
+	' Mono's file dialog opens in the user's Desktop folder and refuses to save or open while that folder
+	' is missing, as on a new machine (it says so in a message box and stays open); a user's machine has one.
+	Shared Sub New()
+		IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
+	End Sub
+
 	Public Sub New(path As String)
 		MyBase.New(Function(f) f.GetType().Name = "DialogForm",
 			Sub(dialog)
