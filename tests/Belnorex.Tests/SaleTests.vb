@@ -446,6 +446,7 @@ Public Class SaleTests
 			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
 			Assert.True(ui.WaitFor(Function() form.gridReportingAssignment.GridView.DataRowCount = 1))
 			GridDriver.TypeInto(form.gridReportingAssignment.GridView, 0, "Percent", "0.6")
+			GridDriver.TypeInto(form.gridReportingAssignment.GridView, 0, "AssignedTo!Key", $"Person {s.Name} (Dealer {s.Name})")
 			ToolItem(form.gridReportingAssignment, "New Assignment").PerformClick()
 			form.TabbedControlGroup2.SelectedTabPage = form.LayoutControlGroup17
 			ui.WaitFor(Function() form.gridVendorCommission.Visible)
@@ -457,6 +458,7 @@ Public Class SaleTests
 		Using uow = DataModule.CreateSession()
 			Dim sale = uow.GetObjectByKey(Of Sale)(id)
 			Assert.Equal({0.4D, 0.6D}, sale.ReportingAssignments.Select(Function(r) r.Percent).OrderBy(Function(p) p).ToArray)
+			Assert.Equal(s.PersonId, sale.ReportingAssignments.Single(Function(r) r.Percent = 0.6D).AssignedTo?.ID)
 			Assert.All(sale.VendorCommissions.Cast(Of VendorServiceCommission), Sub(c) Assert.Equal(1.25D, c.VendorCommissionMultiplier))
 		End Using
 	End Sub

@@ -47,6 +47,7 @@ Public Class BelnorexGrid
 		fInfo.Attach(fView)
 		AddHandler fInfo.LoadDefaultView, Sub(s, e) RaiseEvent LoadDefaultView(Me, e)
 		AddHandler fInfo.LoadDefaultViewCompleted, Sub(s, e)
+													   BindReferenceKeys()
 													   RaiseEvent LoadDefaultViewCompleted(Me, e)
 													   RaiseEvent ViewChanged(Me, e)
 												   End Sub
@@ -115,6 +116,17 @@ Public Class BelnorexGrid
 			UpdateEmptyText()
 		End Set
 	End Property
+
+	''' <summary>In a view that is editable once its columns are built, a column of a bare reference of the records is
+	''' bound to its key ("Ref!Key"), which the lookup editor its form gives it holds (frmSale's reporting assignments).</summary>
+	Private Sub BindReferenceKeys()
+		If Not fView.OptionsBehavior.Editable Then Return
+		Dim recordType = TryCast(fCollection, DevExpress.Xpo.XPBaseCollection)?.ObjectClassInfo?.ClassType
+		For Each col As DevExpress.XtraGrid.Columns.GridColumn In fView.Columns
+			Dim type = ControlBinder.MemberTypeOf(recordType, col.FieldName)
+			If type IsNot Nothing AndAlso GetType(DevExpress.Xpo.PersistentBase).IsAssignableFrom(type) Then col.FieldName &= "!Key"
+		Next
+	End Sub
 
 	Public Property IsReadOnly As Boolean
 		Get
