@@ -34,23 +34,28 @@ Public Class SiteSettingsListener
 	End Sub
 
 	Private Shared Sub MakeCertificate(pfxFile As String, pemFile As String)
-		Dim rsa As New RSACryptoServiceProvider(2048)
-		Dim serial = Guid.NewGuid().ToByteArray()
-		serial(0) = CByte(serial(0) And &H7F)
-		' Each certificate gets a name of its own, so that trust stores (which file certificates by
-		' a hash of the name) keep every one made on this machine apart.
-		Dim name = $"CN=localhost, OU={New Guid(serial):N}"
-		Dim builder As New MonoX509.X509CertificateBuilder(3) With {
-			.SerialNumber = serial, .IssuerName = name, .SubjectName = name,
-			.NotBefore = DateTime.UtcNow.AddDays(-1), .NotAfter = DateTime.UtcNow.AddYears(10),
-			.SubjectPublicKey = rsa, .Hash = "SHA256"}
-		builder.Extensions.Add(New MonoX509.Extensions.BasicConstraintsExtension() With {.CertificateAuthority = True})
-		builder.Extensions.Add(New MonoX509.Extensions.SubjectAltNameExtension(Nothing, {"localhost"}, {"127.0.0.1", ServerProgram.Settings.Address}.Distinct().ToArray(), Nothing))
-		Dim raw = builder.Sign(rsa)
-		Dim p12 As New MonoX509.PKCS12() With {.Password = PfxPassword}
-		p12.AddCertificate(New MonoX509.X509Certificate(raw))
-		p12.AddPkcs8ShroudedKeyBag(rsa)
-		p12.SaveToFile(pfxFile)
+		' Mono reads no private key back from about one PFX in fifty that it writes (the settings endpoint
+		' then fails every handshake), so the key and certificate are made again until it does.
+		Dim raw As Byte()
+		Do
+			Dim rsa As New RSACryptoServiceProvider(2048)
+			Dim serial = Guid.NewGuid().ToByteArray()
+			serial(0) = CByte(serial(0) And &H7F)
+			' Each certificate gets a name of its own, so that trust stores (which file certificates by
+			' a hash of the name) keep every one made on this machine apart.
+			Dim name = $"CN=localhost, OU={New Guid(serial):N}"
+			Dim builder As New MonoX509.X509CertificateBuilder(3) With {
+				.SerialNumber = serial, .IssuerName = name, .SubjectName = name,
+				.NotBefore = DateTime.UtcNow.AddDays(-1), .NotAfter = DateTime.UtcNow.AddYears(10),
+				.SubjectPublicKey = rsa, .Hash = "SHA256"}
+			builder.Extensions.Add(New MonoX509.Extensions.BasicConstraintsExtension() With {.CertificateAuthority = True})
+			builder.Extensions.Add(New MonoX509.Extensions.SubjectAltNameExtension(Nothing, {"localhost"}, {"127.0.0.1", ServerProgram.Settings.Address}.Distinct().ToArray(), Nothing))
+			raw = builder.Sign(rsa)
+			Dim p12 As New MonoX509.PKCS12() With {.Password = PfxPassword}
+			p12.AddCertificate(New MonoX509.X509Certificate(raw))
+			p12.AddPkcs8ShroudedKeyBag(rsa)
+			p12.SaveToFile(pfxFile)
+		Loop While New X509Certificate2(pfxFile, PfxPassword, X509KeyStorageFlags.Exportable).PrivateKey Is Nothing
 		File.WriteAllText(pemFile, "-----BEGIN CERTIFICATE-----" & vbLf & Convert.ToBase64String(raw, Base64FormattingOptions.InsertLineBreaks).Replace(vbCrLf, vbLf) & vbLf & "-----END CERTIFICATE-----" & vbLf)
 		ServerProgram.Log($"Made the self-signed certificate {pemFile}; trust it with: cert-sync --user {pemFile}")
 	End Sub
