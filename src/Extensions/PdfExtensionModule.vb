@@ -12,6 +12,10 @@ Namespace Extensions
 				document.Options.NoCompression = False
 				document.Options.CompressContentStreams = True
 				document.Options.FlateEncodeMode = PdfFlateEncodeMode.BestCompression
+				' The options cover only what PDFsharp writes itself; the file's own unfiltered streams are zipped here.
+				For Each aDictionary In document.Internals.GetAllObjects().OfType(Of PdfDictionary)().Where(Function(d) d.Stream IsNot Nothing)
+					aDictionary.Stream.Zip()
+				Next
 				document.Save(destinationPath)
 			End Using
 		End Sub

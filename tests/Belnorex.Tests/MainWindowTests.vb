@@ -534,10 +534,15 @@ Public Class MainWindowTests
 		Dim folder = Path.Combine(Server.Folder, "b15")
 		Directory.CreateDirectory(folder)
 		Dim good = Path.Combine(folder, "quote.pdf"), bad = Path.Combine(folder, "broken.pdf")
+		If PdfSharp.Fonts.GlobalFontSettings.FontResolver Is Nothing Then PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfSharp.Snippets.Font.FailsafeFontResolver()
 		Using doc As New PdfSharp.Pdf.PdfDocument()
-			For i = 1 To 2
+			doc.Options.NoCompression = True
+			For i = 1 To 3
 				Using g = PdfSharp.Drawing.XGraphics.FromPdfPage(doc.AddPage())
 					g.DrawRectangle(PdfSharp.Drawing.XBrushes.SteelBlue, 40, 40 * i, 200, 100)
+					For l = 1 To 40
+						g.DrawString("Quote line " & l & " of page " & i, New PdfSharp.Drawing.XFont("Arial", 10), PdfSharp.Drawing.XBrushes.Black, 40, 160 + 14 * l)
+					Next
 				End Using
 			Next
 			doc.Save(good)
@@ -552,11 +557,12 @@ Public Class MainWindowTests
 			Assert.True(ui.WaitFor(Function() File.Exists(result) AndAlso New FileInfo(result).Length > 0), String.Join(" | ", ui.Messages))
 			Assert.True(ui.WaitFor(Function()
 									   Try
-										   Return PdfSharp.Pdf.IO.PdfReader.Open(result, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly).PageCount = 2
+										   Return PdfSharp.Pdf.IO.PdfReader.Open(result, PdfSharp.Pdf.IO.PdfDocumentOpenMode.ReadOnly).PageCount = 3
 									   Catch ex As Exception
 										   Return False
 									   End Try
 								   End Function))
+			Assert.True(New FileInfo(result).Length < New FileInfo(good).Length, New FileInfo(good).Length & " -> " & New FileInfo(result).Length)
 			Using chooser As New FileChooser(bad)
 				ClickIn(main.mnuMenu, main.btnCompress)
 			End Using
