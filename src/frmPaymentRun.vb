@@ -98,7 +98,7 @@ Public Class frmPaymentRun
                     .PaymentType = commission.CommissionType, .Description = commission.Description, .ProductDescription = commission.VendorService?.ProductTitle,
                     .Quantity = commission.Quantity, .BaseAmount = commission.BaseSaleCommission, .CommissionPercent = commission.CommissionPercent,
                     .Multiplier = commission.Multiplier, .DealPercent = If(commission.SaleDealerAssignment Is Nothing, 0D, commission.SaleDealerAssignment.AssignmentPercent),
-                    .AmountExGST = commission.AmountSubmitted, .Status = DealerPayment.PaymentStatusEnum.Pending})
+                    .AmountExGST = commission.AmountSubmitted, .VendorServiceCommission = commission.VendorServiceCommission, .Status = DealerPayment.PaymentStatusEnum.Pending})
             Next
             SelectedSaleCommissionForPaymentRun.Clear()
         End If

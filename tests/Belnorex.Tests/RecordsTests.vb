@@ -358,7 +358,10 @@ Public Class RecordsTests
 			Using s = DataModule.CreateSession()
 				For Each amount In {100D, 50D}
 					Dim d = New Dealer(s) With {.TradingName = tag & amount, .Code = tag & amount}
-					Dim commission = New SaleCommission(s) With {.Dealer = d, .AmountSubmitted = amount, .Description = tag}
+					Dim commission = New SaleCommission(s) With {.Dealer = d, .AmountSubmitted = amount, .Description = tag,
+						.CommissionType = PaymentTypeEnum.Bonus, .BaseSaleCommission = amount * 10}
+					If amount = 100D Then commission.VendorServiceCommission = New VendorServiceCommission(s) With {
+						.VendorService = New VendorService(s) With {.Site = New Entity(s) With {.DisplayName = tag & "Site"}}}
 				Next
 				s.CommitChanges()
 			End Using
@@ -378,6 +381,12 @@ Public Class RecordsTests
 			ClickItem(form, "Process and Generate RCTI's")
 			Assert.True(ui.WaitFor(Function() form.PaymentRun.IsProcessed AndAlso Not form.ItemModified), Shown(ui))
 			Dim runId = form.PaymentRun.ID, rctiIds As Integer(), paymentIds As Integer()
+			' The Linked Commissions tab lists both with their type, base, amount and site.
+			Dim linked = form.gvLinkedCommissions, cell = Function(h As Integer, f As String) linked.GetRowCellDisplayText(h, f)
+			Assert.Equal(2, linked.DataRowCount)
+			Assert.Equal({"100|1000|Bonus|" & tag & "Site", "50|500|Bonus|"}, Enumerable.Range(0, 2).Select(Function(h) String.Join("|",
+				CDec(linked.GetRowCellValue(h, "AmountSubmitted")).ToString("0"), CDec(linked.GetRowCellValue(h, "BaseSaleCommission")).ToString("0"),
+				cell(h, "CommissionType"), cell(h, "VendorServiceCommission.VendorService.Site.DisplayName"))).OrderBy(Function(r) r))
 			Using s = DataModule.CreateSession()
 				Dim run = s.GetObjectByKey(Of DealerPaymentRun)(runId)
 				Assert.True(run.IsProcessed)

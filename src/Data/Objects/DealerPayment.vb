@@ -29,6 +29,13 @@ Namespace Data.Objects
 				Return AmountExGST + AmountGST
 			End Get
 		End Property
+		'''<summary>AmountExGST under the commission's name, which the payment run's Linked Commissions grid reads.</summary>
+		<NonPersistent>
+		Public ReadOnly Property AmountSubmitted As Decimal
+			Get
+				Return AmountExGST
+			End Get
+		End Property
 		Private fBaseAmount As Decimal
 		Public Property BaseAmount As Decimal
 			Get
@@ -38,6 +45,13 @@ Namespace Data.Objects
 				SetPropertyValue(NameOf(BaseAmount), fBaseAmount, value)
 			End Set
 		End Property
+		'''<summary>BaseAmount under the commission's name, for the Linked Commissions grid.</summary>
+		<NonPersistent>
+		Public ReadOnly Property BaseSaleCommission As Decimal
+			Get
+				Return BaseAmount
+			End Get
+		End Property
 		Private fCommissionPercent As Decimal
 		Public Property CommissionPercent As Decimal
 			Get
@@ -46,6 +60,13 @@ Namespace Data.Objects
 			Set(value As Decimal)
 				SetPropertyValue(NameOf(CommissionPercent), fCommissionPercent, value)
 			End Set
+		End Property
+		'''<summary>PaymentType under the commission's name, for the Linked Commissions grid.</summary>
+		<NonPersistent>
+		Public ReadOnly Property CommissionType As PaymentTypeEnum
+			Get
+				Return PaymentType
+			End Get
 		End Property
 		Private fDealPercent As Decimal
 		Public Property DealPercent As Decimal
@@ -184,6 +205,16 @@ Namespace Data.Objects
 			End Get
 			Set(value As DealerPayment.PaymentStatusEnum)
 				SetPropertyValue(NameOf(Status), fStatus, value)
+			End Set
+		End Property
+		Private fVendorServiceCommission As VendorServiceCommission
+		'''<summary>The paid commission's vendor service commission, whose service's site the Linked Commissions grid shows.</summary>
+		Public Property VendorServiceCommission As VendorServiceCommission
+			Get
+				Return fVendorServiceCommission
+			End Get
+			Set(value As VendorServiceCommission)
+				SetPropertyValue(NameOf(VendorServiceCommission), fVendorServiceCommission, value)
 			End Set
 		End Property
 		Public Enum PaymentStatusEnum
