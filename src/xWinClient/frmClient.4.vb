@@ -104,7 +104,7 @@ Partial Public Class frmClient
                                                  Exit Sub
                                              End If
 
-                                             DefaultFormHandler.Handler.OpenForm(Of frmSaleNew)(True, Nothing, , New Object() {Client.ID})
+                                             DefaultFormHandler.Handler.OpenForm(Of frmSaleNew)(True, Nothing, , New Object() {s.ID})
 
                                          End Sub
         GridDataHelper.EnableOpenRecordOnRowDoubleClick(gcSale, GetType(Sale))
