@@ -546,15 +546,16 @@ Namespace DevExpress.Xpo
 			AutoCommit()
 		End Sub
 
-		''' <summary>Keeps the association collection on the other side in step with a reference.</summary>
+		''' <summary>Keeps the association collection on the other side in step with a reference. An owner of
+		''' another session (a nested unit's parent) gets the change when the nested unit commits.</summary>
 		Friend Sub SyncReference(obj As PersistentBase, propertyName As String, oldOwner As PersistentBase, newOwner As PersistentBase)
 			Dim m = obj.ClassInfo.FindMember(propertyName)
 			If m Is Nothing OrElse m.ReferenceType Is Nothing OrElse Not m.IsAssociation Then Return
 			Dim coll = m.GetAssociatedMember()
 			If coll Is Nothing OrElse Not coll.IsCollection Then Return
 			Dim c As XPBaseCollection = Nothing
-			If oldOwner IsNot Nothing AndAlso oldOwner.Collections.TryGetValue(coll.Name, c) AndAlso c.IsLoaded Then c.BaseRemove(obj)
-			If newOwner IsNot Nothing AndAlso Not obj.IsDeleted AndAlso newOwner.Collections.TryGetValue(coll.Name, c) AndAlso c.IsLoaded Then c.BaseAdd(obj)
+			If oldOwner IsNot Nothing AndAlso oldOwner.Session Is Me AndAlso oldOwner.Collections.TryGetValue(coll.Name, c) AndAlso c.IsLoaded Then c.BaseRemove(obj)
+			If newOwner IsNot Nothing AndAlso newOwner.Session Is Me AndAlso Not obj.IsDeleted AndAlso newOwner.Collections.TryGetValue(coll.Name, c) AndAlso c.IsLoaded Then c.BaseAdd(obj)
 		End Sub
 
 		''' <summary>Records a many-to-many link change (written on commit) and updates the other side.</summary>
