@@ -138,6 +138,8 @@ Public Class ClientPartnerJobTests
 			form.editClient.Client.DisplayName = "Site A"
 			CType(ButtonOf(form.FlyoutPanel1, "Create"), Button).PerformClick()
 			ClickBar(form.BarManager, "Save")
+			Dim rows = form.gvLinkedClients
+			Assert.Equal(1, Enumerable.Range(0, rows.DataRowCount).Count(Function(i) CType(rows.GetRow(i), Entity).DisplayName = "Site A"))
 		End Using
 		Using s = DataModule.CreateSession()
 			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = parentName And Entity.Fields.ParentEntity.IsNotNull())
@@ -162,19 +164,35 @@ Public Class ClientPartnerJobTests
 	End Sub
 
 	<Fact>
-	Public Sub D18_NewSaleNeedsTheSitesAddressThenOpensForTheClient()
+	Public Sub D18_NewSaleNeedsTheSitesAddressThenOpensForThePickedSite()
 		Dim id As Integer
+		Dim name = UiDriver.Unique("Buyer")
+		' Answers the site picker with the entry holding the text.
+		Dim pickSite = Sub(text As String) WhenShown(Function(f) f.Text = "Multiple Sites", Sub(f)
+																								 Dim combo = f.Controls.OfType(Of ComboBox).Single()
+																								 combo.SelectedItem = combo.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith(text))
+																								 CType(ButtonOf(f, "OK"), Button).PerformClick()
+																							 End Sub)
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
-			id = NewClient(UiDriver.Unique("Buyer"))
+			id = NewClient(name)
+			Dim sites = {NewClient("Site 1 " & name, "1 Site St"), NewClient("Site 2 " & name, "2 Site St")}
+			Using s = DataModule.CreateSession()
+				For Each site In sites
+					s.GetObjectByKey(Of Entity)(site).ParentEntity = s.GetObjectByKey(Of Entity)(id)
+				Next
+				s.CommitChanges()
+			End Using
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
 			Dim form = ui.Shown(Of frmClient)()
+			pickSite(name)
 			ClickBar(form.BarManager, "New")
 			Assert.Contains("Selected Site does not have an address (in Contact Details), please enter an address before proceeding", ui.Messages)
 			form.tabgroupMain.SelectedTabPage = form.tabContactDetails
 			TypeStreet(form, "9 King St", "", "Sydney", "NSW", "2000")
+			pickSite("Site 2 ")
 			ClickBar(form.BarManager, "New")
 			Dim sale = ui.Shown(Of frmSaleNew)()
-			Assert.Equal(id, GetType(frmSaleNew).GetField("ClientForNewSale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sale))
+			Assert.Equal(sites(1), GetType(frmSaleNew).GetField("ClientForNewSale", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sale))
 		End Using
 		Using s = DataModule.CreateSession()
 			Assert.Equal("9 King St", s.GetObjectByKey(Of Entity)(id).Street)
