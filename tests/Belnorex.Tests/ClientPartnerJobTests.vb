@@ -228,11 +228,35 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D21_AddUserFromAPartnerSavesTheUserWithThatPartner()
+		Server.Login()
 		Dim dealerId = NewDealer()
 		Dim login = UiDriver.Unique("u").Replace(" ", "")
+		Dim kept = UiDriver.Unique("Kept")
+		Using s = DataModule.CreateSession()
+			For Each title In {UiDriver.Unique("Removed"), kept}
+				Dim v As New DealerVendor(s) With {.Dealer = s.GetObjectByKey(Of Dealer)(dealerId), .Manufacturer = New DealerManufacturer(s) With {.Title = title}}
+			Next
+			s.CommitChanges()
+		End Using
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
 			Dim partner = ui.Shown(Of frmDealer)()
+			' The first vendor is removed with its row's button; the grid repaints as the message box closes.
+			partner.TabbedControlGroup1.SelectedTabPage = partner.tabVendors
+			Dim rows = partner.VendorGrid.Controls.OfType(Of DataGridView)().First()
+			Assert.True(ui.WaitFor(Function() rows.RowCount = 2))
+			Dim action = rows.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Tag Is partner.colVendorAction)
+			Dim cell = rows.GetCellDisplayRectangle(action.Index, 0, False)
+			Dim click As New MouseEventArgs(MouseButtons.Left, 1, cell.Right - 4, cell.Y + cell.Height \ 2, 0)
+			For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+				GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {click})
+			Next
+			rows.Refresh()
+			Assert.Equal({"Are you sure you wish to remove this Vendor from this Partner?"}, ui.Messages)
+			ClickBar(partner.BarManager, "Save")
+			Using s = DataModule.CreateSession()
+				Assert.Equal({kept}, s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Cast(Of DealerVendor).Select(Function(v) v.Manufacturer.Title))
+			End Using
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			partner.btnAddUser.PerformClick()
 			Dim form = ui.Shown(Of frmUser)()

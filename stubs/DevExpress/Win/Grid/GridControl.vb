@@ -204,7 +204,13 @@ Namespace DevExpress.XtraGrid
 			If fInit > 0 OrElse fRefreshPending Then Return
 			If Not IsHandleCreated Then Return
 			fRefreshPending = True
-			BeginInvoke(New MethodInvoker(AddressOf RefreshNow))
+			BeginInvoke(New MethodInvoker(AddressOf RefreshIfPending))
+		End Sub
+
+		' The refresh asked for is done at the latest before the rows are painted: a repaint can come first (as a
+		' message box closes, after which a row is deleted) and would show rows the view no longer has.
+		Friend Sub RefreshIfPending()
+			If fRefreshPending Then RefreshNow()
 		End Sub
 
 		Protected Overrides Sub OnHandleCreated(e As EventArgs)

@@ -89,6 +89,11 @@ Namespace DevExpress.XtraGrid.Internal
 			SyncFocus()
 		End Sub
 
+		Protected Overrides Sub OnPaint(e As PaintEventArgs)
+			fView.GridControl?.RefreshIfPending()
+			MyBase.OnPaint(e)
+		End Sub
+
 		Private Function IsCheck(c As GridColumn) As Boolean
 			If TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit Then Return True
 			If c.ColumnEdit IsNot Nothing Then Return False
