@@ -262,6 +262,11 @@ Public Class RecordsTests
 			Assert.True(form.Save(), Shown(ui))
 			ClickItem(form.gridDealers, "Refresh")
 			Assert.True(ui.WaitFor(Function() form.gridDealers.GridView.DataRowCount = 1))
+			' The tab's first opening lists the dealer, with no error.
+			form.tabMain.SelectedTabPage = form.tabDealersAssigned
+			Dim shownRows = AllControls(form.gridDealers).OfType(Of DataGridView).First()
+			Assert.True(ui.WaitFor(Function() shownRows.RowCount = 1 AndAlso shownRows.Rows(0).Cells.Cast(Of DataGridViewCell).Any(Function(c) CStr(c.FormattedValue) = dealer), 5), Shown(ui))
+			Assert.Equal({"Nothing selected"}, ui.Messages)
 			DoubleClickRow(form.gridDealers.GridView, dealerId)
 			Assert.Equal(dealerId, OpenedForm(Of xWinClient.frmDealer)(ui).ID)
 			main.Close()

@@ -210,6 +210,12 @@ Public Class BelnorexGrid
 		If Not e.Handled Then fInfo.LoadUserDefaultView()
 	End Sub
 
+	''' <summary>Builds the default columns now when the record type is known: GridDataHelper loads one property per
+	''' column, also into a grid not shown yet (one on a tab not opened yet is loaded only when the tab opens).</summary>
+	Friend Sub EnsureColumns()
+		If fDataType IsNot Nothing Then EnsureView()
+	End Sub
+
 	''' <summary>Builds the default view again (e.g. after the user changed columns).</summary>
 	Public Sub ResetView()
 		fViewLoaded = False

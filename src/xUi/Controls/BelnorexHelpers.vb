@@ -34,6 +34,7 @@ Namespace xUi
 		Public Shared Function LoadData(grid As GridControl, session As Session, type As Type, criteria As CriteriaOperator, Optional view As GridView = Nothing,
 										Optional extraFields As FieldNameCollection = Nothing, Optional keepFocusedRow As Boolean = False) As Task
 			If view Is Nothing Then view = TryCast(grid.MainView, GridView)
+			TryCast(grid.Parent, BelnorexGrid)?.EnsureColumns()
 			Dim xpView As New XPView(session, type) With {.Criteria = criteria}
 			Dim names As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 			xpView.AddProperty("ID", "ID")
