@@ -230,9 +230,25 @@ Public Class ClientPartnerJobTests
 	Public Sub D21_AddUserFromAPartnerSavesTheUserWithThatPartner()
 		Dim dealerId = NewDealer()
 		Dim login = UiDriver.Unique("u").Replace(" ", "")
+		Dim groups = {UiDriver.Unique("Group"), UiDriver.Unique("Group")}
+		Using s = DataModule.CreateSession()
+			For Each name In groups
+				Dim g As New DealerGroup(s) With {.Name = name}
+			Next
+			s.CommitChanges()
+		End Using
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
 			Dim partner = ui.Shown(Of frmDealer)()
+			' Each group is added in the partner's group grid: its new row, the group's name typed into the cell.
+			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup9
+			Dim link = partner.grdDealer.Controls.OfType(Of LinkLabel)().First()
+			Assert.True(ui.WaitFor(Function() link.Visible), String.Join(" | ", ui.Messages))
+			For Each name In groups
+				GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+				GridDriver.TypeInto(partner.grdvDealer, partner.grdvDealer.FocusedRowHandle, "DealerGroup", name)
+			Next
+			ClickBar(partner.BarManager, "Save")
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			partner.btnAddUser.PerformClick()
 			Dim form = ui.Shown(Of frmUser)()
@@ -244,6 +260,7 @@ Public Class ClientPartnerJobTests
 			Dim u = s.FindObject(Of User)(User.Fields.Username = login)
 			Assert.Equal("Sam Field", u.Fullname)
 			Assert.Equal(dealerId, u.Dealer.ID)
+			Assert.Equal(groups, s.GetObjectByKey(Of Dealer)(dealerId).DealerGroups.Select(Function(m) m.DealerGroup.Name).OrderBy(Function(n) Array.IndexOf(groups, n)))
 		End Using
 	End Sub
 

@@ -70,7 +70,8 @@ Public Module GridDriver
 		Next
 		Application.DoEvents()
 		Assert.Equal(New Point(column.Index, index), presenter.CurrentCellAddress)
-		Assert.True(presenter.BeginEdit(True), field & " takes no typing")
+		' A click on the cell already current opens its editor (Mono).
+		Assert.True(presenter.IsCurrentCellInEditMode OrElse presenter.BeginEdit(True), field & " takes no typing")
 		presenter.EditingControl.Text = text
 		GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {Keys.Enter})
 		Application.DoEvents()

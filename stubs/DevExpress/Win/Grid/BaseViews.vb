@@ -206,6 +206,8 @@ Namespace DevExpress.XtraGrid.Views.Base
 		Private fDisplay As List(Of Integer)
 		Private fGroups As List(Of GroupRow)
 		Private fFocused As Integer = GridControl.InvalidRowHandle
+		' The row AddNewRow added: it goes by the new-item row's handle until it is accepted.
+		Private fNewItem As Object
 		Private ReadOnly fSelected As New List(Of Integer)
 		Private fFilterText As String = ""
 		Private fFilterEnabled As Boolean = True
@@ -377,6 +379,9 @@ Namespace DevExpress.XtraGrid.Views.Base
 			End If
 			fRows = rows
 			BuildDisplay()
+			' The row added shows as the new-item row.
+			Dim n = If(fNewItem Is Nothing, -1, rows.IndexOf(l.IndexOf(fNewItem)))
+			If n >= 0 AndAlso fDisplay.Contains(n) Then fDisplay(fDisplay.IndexOf(n)) = GridControl.NewItemRowHandle
 		End Sub
 
 		Friend Class GroupRow
@@ -539,6 +544,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 		End Function
 
 		Public Function GetDataSourceRowIndex(rowHandle As Integer) As Integer
+			If rowHandle = GridControl.NewItemRowHandle AndAlso fNewItem IsNot Nothing Then Return List.IndexOf(fNewItem)
 			If Not IsDataRow(rowHandle) Then Return -1
 			Return fRows(rowHandle)
 		End Function
@@ -722,6 +728,8 @@ Namespace DevExpress.XtraGrid.Views.Base
 			If value = fFocused Then Return
 			Dim prev = fFocused
 			fFocused = value
+			' Focus leaving the new row accepts it.
+			If prev = GridControl.NewItemRowHandle Then fNewItem = Nothing : InvalidateRows()
 			If Not OptionsSelection.MultiSelect Then
 				fSelected.Clear()
 				If IsValidRowHandle(value) Then fSelected.Add(value)
@@ -909,6 +917,8 @@ Namespace DevExpress.XtraGrid.Views.Base
 				Return False
 			End If
 			RaiseEvent RowUpdated(Me, New RowObjectEventArgs(fFocused, row))
+			' The new row, accepted, takes its own handle.
+			If fFocused = GridControl.NewItemRowHandle Then SetFocus(FindRow(row))
 			Return True
 		End Function
 		Public Function ValidateEditor() As Boolean
@@ -936,6 +946,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 			Next
 		End Sub
 		Public Sub AddNewRow()
+			If fNewItem IsNot Nothing AndAlso Not UpdateCurrentRow() Then Return
 			Dim bl = TryCast(List, IBindingList)
 			Dim row As Object = Nothing
 			If bl IsNot Nothing AndAlso bl.AllowNew Then
@@ -947,10 +958,10 @@ Namespace DevExpress.XtraGrid.Views.Base
 				List.Add(row)
 			End If
 			If TypeOf row Is IEditableObject Then DirectCast(row, IEditableObject).EndEdit()
+			fNewItem = row
 			InvalidateRows()
-			Dim h = FindRow(row)
-			FocusedRowHandle = h
-			RaiseEvent InitNewRow(Me, New Grid.InitNewRowEventArgs(h))
+			FocusedRowHandle = GridControl.NewItemRowHandle
+			RaiseEvent InitNewRow(Me, New Grid.InitNewRowEventArgs(GridControl.NewItemRowHandle))
 			LayoutChanged()
 		End Sub
 		Friend Function RaiseShowingEditor() As Boolean

@@ -166,7 +166,7 @@ Namespace DevExpress.XtraGrid.Internal
 			Dim h = HandleAt(e.RowIndex)
 			Dim c = ColumnAt(e.ColumnIndex)
 			If c Is Nothing Then Return
-			If h < 0 Then
+			If h < 0 AndAlso Not fView.IsNewItemRow(h) Then
 				e.Value = If(e.ColumnIndex = FirstDisplayedColumn(), fView.GetGroupRowText(h), Nothing)
 				Return
 			End If
@@ -186,7 +186,7 @@ Namespace DevExpress.XtraGrid.Internal
 		Protected Overrides Sub OnCellValuePushed(e As DataGridViewCellValueEventArgs)
 			Dim h = HandleAt(e.RowIndex)
 			Dim c = ColumnAt(e.ColumnIndex)
-			If c Is Nothing OrElse h < 0 Then Return
+			If c Is Nothing OrElse (h < 0 AndAlso Not fView.IsNewItemRow(h)) Then Return
 			Dim v As Object
 			' A lookup cell takes the text of one of its rows and keeps that row's value; other text leaves the cell as it was.
 			Dim lookup = TryCast(fView.GetCellEdit(h, c, True), DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase)
@@ -218,7 +218,7 @@ Namespace DevExpress.XtraGrid.Internal
 
 		Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
 			Dim h = HandleAt(e.RowIndex)
-			If h < 0 OrElse Not CanEdit(ColumnAt(e.ColumnIndex)) OrElse Not fView.RaiseShowingEditor() Then
+			If (h < 0 AndAlso Not fView.IsNewItemRow(h)) OrElse Not CanEdit(ColumnAt(e.ColumnIndex)) OrElse Not fView.RaiseShowingEditor() Then
 				e.Cancel = True
 				Return
 			End If
@@ -253,7 +253,7 @@ Namespace DevExpress.XtraGrid.Internal
 		Protected Overrides Sub OnCellFormatting(e As DataGridViewCellFormattingEventArgs)
 			MyBase.OnCellFormatting(e)
 			Dim h = HandleAt(e.RowIndex)
-			If h < 0 Then
+			If h < 0 AndAlso Not fView.IsNewItemRow(h) Then
 				e.CellStyle.BackColor = SystemColors.Control
 				e.CellStyle.Font = BoldFonts.Bold(Font)
 				Return
@@ -280,7 +280,7 @@ Namespace DevExpress.XtraGrid.Internal
 			MyBase.OnCellPainting(e)
 			If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
 			Dim h = HandleAt(e.RowIndex)
-			If h < 0 Then
+			If h < 0 AndAlso Not fView.IsNewItemRow(h) Then
 				' A group row: its text spans the whole row.
 				e.PaintBackground(e.ClipBounds, False)
 				If e.ColumnIndex = FirstDisplayedColumn() Then
