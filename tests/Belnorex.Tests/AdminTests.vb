@@ -329,18 +329,41 @@ Public Class AdminTests
 	Public Sub E14_RawAdminShowsReferencesByTextAndSavesEachRow()
 		Dim parent = UiDriver.Unique("E14 parent")
 		Dim child = UiDriver.Unique("E14 child")
+		Dim dealers = {UiDriver.Unique("E14 dealer"), UiDriver.Unique("E14 dealer")}
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Dim p As New UserRole(s) With {.Title = parent}
 			Call New UserRole(s) With {.Title = child, .BaseRole = p}.Save(True, False, False)
+			For Each name In dealers
+				Dim client As New Entity(s) With {.TradingName = name & " client", .Dealer = New Dealer(s) With {.Code = name.Replace(" ", ""), .TradingName = name}}
+			Next
+			s.CommitChanges()
 		End Using
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			main.btnSURawAdmin.PerformClick()
 			Dim raw = Program.OpenForms.OfType(Of frmAdministration).Single()
-			raw.liClassNames.SelectedIndex = raw.liClassNames.FindStringExact("UserRole")
-			RaiseMouse(raw.liClassNames, "OnMouseDoubleClick", MouseButtons.Left)
 			Dim view = raw.grdvAdministration
-			Assert.True(ui.WaitFor(Function() view.DataRowCount > 0))
+			Dim show = Sub(type As String)
+						   raw.liClassNames.SelectedIndex = raw.liClassNames.FindStringExact(type)
+						   RaiseMouse(raw.liClassNames, "OnMouseDoubleClick", MouseButtons.Left)
+						   ui.WaitFor(Function() False, 1)
+					   End Sub
+			' Each client's Dealer cell reads its dealer; the grid, scrolled right to it, then shows other types.
+			show("Entity")
+			Dim grid = raw.grdAdministration.Controls.OfType(Of DataGridView).Single()
+			Dim dealerColumn = grid.Columns.Cast(Of DataGridViewColumn).Single(Function(c) CType(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = "Dealer!Key")
+			Dim cell = Function(name As String) CStr(grid.Rows(view.GetVisibleIndex(GridDriver.RowOf(view, "TradingName", name & " client"))).Cells(dealerColumn.Index).FormattedValue)
+			Assert.True(ui.WaitFor(Function() dealers.All(Function(d) cell(d) = d), 10), String.Join(", ", dealers.Select(cell)))
+			grid.Refresh()
+			Dim bar = grid.Controls.OfType(Of HScrollBar)().Single()
+			bar.Value = grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Index < dealerColumn.Index).Sum(Function(c) c.Width)
+			GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(bar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, bar.Value)})
+			' A type without rows (none are made of BankBSB) shows from the first column, as do the types after it.
+			For Each type In {"BankBSB", "Dealer", "UserRole"}
+				show(type)
+				grid.Refresh()
+				Assert.True(grid.RowCount = view.RowCount AndAlso Not ui.Messages.Any(), type & ": " & String.Join(" | ", ui.Messages))
+			Next
 			view.ActiveFilterString = $"[Title] = '{child}'"
 			Assert.True(ui.WaitFor(Function() view.GetRowCellDisplayText(0, "BaseRole!Key") = parent, 10), $"{view.DataRowCount} [{view.GetRowCellValue(0, "BaseRole!Key")}] [{view.GetRowCellDisplayText(0, "BaseRole!Key")}] [{view.GetRowCellValue(0, "Title")}]")
 			view.FocusedRowHandle = 0

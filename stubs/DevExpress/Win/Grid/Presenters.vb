@@ -57,6 +57,10 @@ Namespace DevExpress.XtraGrid.Internal
 						If c.Fixed = FixedStyle.Left Then dc.DisplayIndex = 0 : dc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None
 						Columns.Add(dc)
 					Next
+					' Mono's grid keeps the first column it was scrolled to across new columns (and fails to paint when
+					' there are fewer now): it is scrolled back to the first.
+					HorizontalScrollBar.Value = 0
+					OnResize(EventArgs.Empty)
 				End If
 				For Each dc As DataGridViewColumn In Columns
 					Dim c = DirectCast(dc.Tag, GridColumn)
