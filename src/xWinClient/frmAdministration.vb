@@ -78,6 +78,14 @@ Public Class frmAdministration
 	Private Sub liClassNames_SelectedindexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles liClassNames.SelectedIndexChanged
 	End Sub
 
+	Private Sub grdvAdministration_CustomColumnDisplayText(sender As Object, e As CustomColumnDisplayTextEventArgs) Handles grdvAdministration.CustomColumnDisplayText
+		' A "!Key" column holds the referenced record's key while its lookup lists the records of that type, so the
+		' cell shows the display text of the record with that key.
+		Dim lookup = TryCast(e.Column.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit)
+		If lookup Is Nothing OrElse e.Value Is Nothing OrElse IsDBNull(e.Value) Then Return
+		e.DisplayText = Session.GetObjectByKey(CType(lookup.DataSource, DevExpress.Xpo.XPView).ObjectClassInfo, e.Value)?.ToString()
+	End Sub
+
 	Private Sub grdvAdministration_RowUpdated(sender As Object, e As DevExpress.XtraGrid.Views.Base.RowObjectEventArgs) Handles grdvAdministration.RowUpdated
 		Save()
 	End Sub

@@ -348,12 +348,12 @@ Public Class AdminTests
 						   RaiseMouse(raw.liClassNames, "OnMouseDoubleClick", MouseButtons.Left)
 						   ui.WaitFor(Function() False, 1)
 					   End Sub
-			' Each client's Dealer cell reads its dealer; the grid, scrolled right to it, then shows other types.
+			' Each client's Dealer cell reads its dealer's text (code and name); the grid, scrolled right to it, then shows other types.
 			show("Entity")
 			Dim grid = raw.grdAdministration.Controls.OfType(Of DataGridView).Single()
 			Dim dealerColumn = grid.Columns.Cast(Of DataGridViewColumn).Single(Function(c) CType(c.Tag, DevExpress.XtraGrid.Columns.GridColumn).FieldName = "Dealer!Key")
 			Dim cell = Function(name As String) CStr(grid.Rows(view.GetVisibleIndex(GridDriver.RowOf(view, "TradingName", name & " client"))).Cells(dealerColumn.Index).FormattedValue)
-			Assert.True(ui.WaitFor(Function() dealers.All(Function(d) cell(d) = d), 10), String.Join(", ", dealers.Select(cell)))
+			Assert.True(ui.WaitFor(Function() dealers.All(Function(d) cell(d) = d.Replace(" ", "") & " - " & d), 10), String.Join(", ", dealers.Select(cell)))
 			grid.Refresh()
 			Dim bar = grid.Controls.OfType(Of HScrollBar)().Single()
 			bar.Value = grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Index < dealerColumn.Index).Sum(Function(c) c.Width)
