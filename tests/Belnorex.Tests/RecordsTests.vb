@@ -93,6 +93,34 @@ Public Class RecordsTests
 		End Using
 	End Function
 
+	' A record of each kind, saved, opened and closed untouched: nothing is asked and its row stays as saved.
+	<Fact>
+	Public Sub SavedRecordsOpenedAndClosedUntouchedAskNothingAndStayAsSaved()
+		Using ui As New UiDriver
+			Dim main = Server.OpenMain(ui)
+			Dim records As BaseObject()
+			Using s = DataModule.CreateSession()
+				Dim dealer As New Dealer(s) With {.TradingName = "Untouched", .Code = UiDriver.Unique("U").Replace(" ", "")}
+				Dim client As New Entity(s) With {.TradingName = "Untouched", .Dealer = dealer}
+				records = {client, dealer, New Sale(s) With {.Client = client, .Status = New SaleStatus(s) With {.Title = "Open"}},
+					New PurchaseOrder(s) With {.Supplier = New Supplier(s) With {.Company = "Untouched"}, .EtaComment = "Soon"},
+					New SupplierCommissionInvoice(s) With {.ReferenceNumber = "U1", .TotalAmountExGST = 100D, .ReceivedDate = Date.Today},
+					New Project(s) With {.Title = "Untouched", .CommencementDate = Date.Today}}
+				s.CommitChanges()
+			End Using
+			For Each record In records
+				Dim row = Function() String.Join("|", CurrentBmsClient.DataStore.ExecuteQuery($"SELECT * FROM [{record.ClassInfo.TableName}] WHERE ID = @p0", New Dictionary(Of String, Object) From {{"p0", record.ID}}).Rows(0).ItemArray)
+				Dim saved = row()
+				Dim form = CType(xUi.DefaultFormHandler.Handler.OpenDetailForm(record.GetType(), record.ID, Nothing), xUi.BaseDetailForm)
+				Assert.True(ui.WaitFor(Function() form.Visible AndAlso form.DetailItem IsNot Nothing), Shown(ui))
+				form.Close()
+				Assert.True(form.IsDisposed AndAlso ui.Messages.Count = 0, record.GetType().Name & ": " & Shown(ui))
+				Assert.Equal(saved, row())
+			Next
+			main.Close()
+		End Using
+	End Sub
+
 	<Fact>
 	Public Sub D29_LinkedSalesAreSavedWithTheProject()
 		Dim title = UiDriver.Unique("Project"), sales As Integer()

@@ -407,7 +407,11 @@ Namespace xUi
 			If client Is Nothing Then Return
 			Try
 				Dim result = SetServerLock(client, True)
+				' The lock shown on the record is no change of it: it is neither asked about on close nor saved.
+				Dim wasModified = fModified, pending = Session.IsObjectToSave(fDetailItem)
 				fDetailItem.SetLock(result.LockedByUserId, result.LockedOn)
+				If Not pending Then Session.RemoveFromSaveList(fDetailItem)
+				SetModified(wasModified)
 				fHoldsLock = result.LockedByUserId = Session.UserId
 				DetailFormReadOnly = Not fHoldsLock
 				If Not fHoldsLock Then HeaderID = $"Locked by {fDetailItem.LockedBy?.Fullname}"

@@ -427,6 +427,17 @@ Namespace DevExpress.Xpo
 			Return ToSave.Where(Function(o) Not o.IsDeleted).ToList()
 		End Function
 
+		Public Function IsObjectToSave(theObject As Object) As Boolean
+			Return fToSaveSet.Contains(TryCast(theObject, PersistentBase))
+		End Function
+
+		''' <summary>Drops the object from the objects to save: its changes so far stay in it but are not written.</summary>
+		Public Sub RemoveFromSaveList(theObject As Object)
+			Dim o = CType(theObject, PersistentBase)
+			RemoveFromSave(o)
+			o.Originals.Clear()
+		End Sub
+
 		Public Function GetObjectsToDelete() As ICollection
 			Return ToDelete.ToList()
 		End Function
