@@ -445,7 +445,10 @@ Public Class AdminTests
 				' As a click does: the category alone is selected.
 				page.lstCategoryFilter.ClearSelected()
 				page.lstCategoryFilter.SelectedIndex = page.lstCategoryFilter.Items.Cast(Of SaleCategory).ToList().FindIndex(Function(c) c.Title = title)
-				ClickHeader(page.lcgWorkflowStatus)
+				' The group's caption shows New Workflow as soon as a category is picked.
+				Dim newWorkflow = AllControls(page).OfType(Of Button).FirstOrDefault(Function(b) b.Text = "New Workflow" AndAlso b.Visible)
+				Assert.NotNull(newWorkflow)
+				newWorkflow.PerformClick()
 				UiDriver.Pick(page.luWorkflowStatus, status)
 				If title = category Then
 					ClickHeader(page.lcgWorkflowStatus)

@@ -33,10 +33,16 @@ Namespace DevExpress.XtraEditors.ButtonsPanelControl
 		End Property
 	End Class
 
+	' Tells its owner also when one of its buttons changes (is shown or hidden, checked, enabled), so the caption bar shows it.
 	Public Class HeaderButtonCollection
 		Inherits Controls.NotifyingCollection(Of IBaseButton)
 		Public Overloads Sub AddRange(buttons As IBaseButton())
 			MyBase.AddRange(buttons)
+		End Sub
+		Protected Overrides Sub InsertItem(index As Integer, item As IBaseButton)
+			Dim b = TryCast(item, BaseButton)
+			If b IsNot Nothing Then AddHandler b.Changed, Sub() OnCollectionChanged()
+			MyBase.InsertItem(index, item)
 		End Sub
 	End Class
 End Namespace
