@@ -113,9 +113,27 @@ Public Class MainWindowTests
 			main.mnuExit.PerformClick()
 			Assert.Contains("Are you sure you wish to close BMS?", ui.Messages)
 			Assert.True(main.Visible)
-			ui.Answer = Function(text) DialogResult.Yes
+			' Two untouched sales, a client and a partner open; the client and the partner changed: each form holding changes is asked about once.
+			Dim forms As New List(Of Form)
+			Using s = DataModule.CreateSession()
+				Dim records As New List(Of BaseObject) From {New Sale(s), New Sale(s), New Entity(s) With {.TradingName = "B1 client"}, New Dealer(s) With {.TradingName = "B1 partner"}}
+				s.CommitChanges()
+				For Each r In records
+					forms.Add(xUi.DefaultFormHandler.Handler.OpenDetailForm(r.GetType(), r.ID, Nothing))
+					Assert.True(ui.WaitFor(Function() forms.Last().Visible))
+				Next
+			End Using
+			CType(forms(2), xWinClient.frmClient).LegalNameEdit.EditValue = "B1 changed"
+			CType(forms(3), xWinClient.frmDealer).TradingNameEdit.EditValue = "B1 changed"
+			' Counts the forms holding changes: the two changed ones, and untouched ones a binding marks changed (34.6).
+			Dim changed = forms.Where(Function(f) CType(f, xUi.BaseDetailForm).ItemModified).Count()
+			Assert.InRange(changed, 2, 4)
+			ui.Messages.Clear()
+			ui.Answer = Function(text) If(text = "Do you wish to save your changes?", DialogResult.No, DialogResult.Yes)
 			ClickIn(main.mnuMenu, main.mnuLogout)
 			Assert.True(ui.WaitFor(Function() main.IsDisposed OrElse Not main.Visible))
+			Assert.Equal(changed, ui.Messages.Where(Function(m) m = "Do you wish to save your changes?").Count())
+			Assert.True(forms.All(Function(f) f.IsDisposed))
 			Assert.True(Program.ReRun)
 			Program.ReRun = False
 			CurrentBmsClient.Dispose()
