@@ -125,14 +125,11 @@ Public Class MainWindowTests
 			End Using
 			CType(forms(2), xWinClient.frmClient).LegalNameEdit.EditValue = "B1 changed"
 			CType(forms(3), xWinClient.frmDealer).TradingNameEdit.EditValue = "B1 changed"
-			' Counts the forms holding changes: the two changed ones, and untouched ones a binding marks changed (34.6).
-			Dim changed = forms.Where(Function(f) CType(f, xUi.BaseDetailForm).ItemModified).Count()
-			Assert.InRange(changed, 2, 4)
 			ui.Messages.Clear()
 			ui.Answer = Function(text) If(text = "Do you wish to save your changes?", DialogResult.No, DialogResult.Yes)
 			ClickIn(main.mnuMenu, main.mnuLogout)
 			Assert.True(ui.WaitFor(Function() main.IsDisposed OrElse Not main.Visible))
-			Assert.Equal(changed, ui.Messages.Where(Function(m) m = "Do you wish to save your changes?").Count())
+			Assert.Equal(2, ui.Messages.Where(Function(m) m = "Do you wish to save your changes?").Count())
 			Assert.True(forms.All(Function(f) f.IsDisposed))
 			Assert.True(Program.ReRun)
 			Program.ReRun = False
