@@ -279,13 +279,14 @@ Public Class ClientPartnerJobTests
 			Using s = DataModule.CreateSession()
 				Assert.Equal({kept}, s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Cast(Of DealerVendor).Select(Function(v) v.Manufacturer.Title))
 			End Using
-			' Each group is added in the partner's group grid: its new row, the group's name typed into the cell.
+			' Each group is added in the partner's group grid: its new row, the group's name typed into the cell
+			' (the last one saved straight from its cell).
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup9
 			Dim link = partner.grdDealer.Controls.OfType(Of LinkLabel)().First()
 			Assert.True(ui.WaitFor(Function() link.Visible), String.Join(" | ", ui.Messages))
 			For Each name In groups
 				GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
-				GridDriver.TypeInto(partner.grdvDealer, partner.grdvDealer.FocusedRowHandle, "DealerGroup", name)
+				GridDriver.TypeInto(partner.grdvDealer, partner.grdvDealer.FocusedRowHandle, "DealerGroup", name, name <> groups.Last())
 			Next
 			ClickBar(partner.BarManager, "Save")
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7

@@ -351,9 +351,18 @@ Namespace xUi
 			fBinder.UnbindAll()
 		End Sub
 
-		''' <summary>Writes the values still held in editors into the record.</summary>
+		''' <summary>Writes the values still held in editors into the record, a grid's open cell editor too
+		''' (a user may save straight from the cell).</summary>
 		Public Sub PostAllValues()
+			PostGridEditors(Controls)
 			fBinder.PostAll()
+		End Sub
+
+		Private Shared Sub PostGridEditors(controls As Control.ControlCollection)
+			For Each c As Control In controls
+				If TypeOf c Is DevExpress.XtraGrid.GridControl Then TryCast(CType(c, DevExpress.XtraGrid.GridControl).FocusedView, DevExpress.XtraGrid.Views.Base.ColumnView)?.PostEditor()
+				PostGridEditors(c.Controls)
+			Next
 		End Sub
 #End Region
 

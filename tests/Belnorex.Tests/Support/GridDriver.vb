@@ -55,7 +55,7 @@ Public Module GridDriver
 	End Sub
 
 	' Types text into a cell as a user does: clicks the cell, types (which opens its editor) and presses Enter.
-	Public Sub TypeInto(view As GridView, rowHandle As Integer, field As String, text As String)
+	Public Sub TypeInto(view As GridView, rowHandle As Integer, field As String, text As String, Optional pressEnter As Boolean = True)
 		view.FocusedRowHandle = rowHandle
 		Application.DoEvents()
 		Dim presenter = view.GridControl.Controls.OfType(Of DataGridView).First()
@@ -73,7 +73,7 @@ Public Module GridDriver
 		' A click on the cell already current opens its editor (Mono).
 		Assert.True(presenter.IsCurrentCellInEditMode OrElse presenter.BeginEdit(True), field & " takes no typing")
 		presenter.EditingControl.Text = text
-		GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {Keys.Enter})
+		If pressEnter Then GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {Keys.Enter})
 		Application.DoEvents()
 	End Sub
 
