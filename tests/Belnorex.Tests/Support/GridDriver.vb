@@ -54,7 +54,7 @@ Public Module GridDriver
 		item.PerformClick()
 	End Sub
 
-	' Types text into a cell as a user does: clicks the cell, types (which opens its editor) and presses Enter.
+	' Types text into a cell as a user does: clicks the cell, types (which opens its editor) and presses Enter (unless told not to).
 	Public Sub TypeInto(view As GridView, rowHandle As Integer, field As String, text As String, Optional pressEnter As Boolean = True)
 		view.FocusedRowHandle = rowHandle
 		Application.DoEvents()
