@@ -329,13 +329,13 @@ Public Class AdminTests
 	Public Sub E14_RawAdminShowsReferencesByTextAndSavesEachRow()
 		Dim parent = UiDriver.Unique("E14 parent")
 		Dim child = UiDriver.Unique("E14 child")
-		Dim dealers = {UiDriver.Unique("E14 dealer"), UiDriver.Unique("E14 dealer")}
+		Dim dealers = {UiDriver.Unique("E14 dealer"), UiDriver.Unique("E14 dealer"), UiDriver.Unique("E14 dealer")}
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Dim p As New UserRole(s) With {.Title = parent}
 			Call New UserRole(s) With {.Title = child, .BaseRole = p}.Save(True, False, False)
 			For Each name In dealers
-				Dim client As New Entity(s) With {.TradingName = name & " client", .Dealer = New Dealer(s) With {.Code = name.Replace(" ", ""), .TradingName = name}}
+				Dim client As New Entity(s) With {.TradingName = name & " client", .Dealer = New Dealer(s) With {.Code = name.Replace(" ", ""), .TradingName = name, .AccountManager = s.GetObjectByKey(Of User)(Server.UserId)}}
 			Next
 			s.CommitChanges()
 		End Using
@@ -369,6 +369,19 @@ Public Class AdminTests
 			view.FocusedRowHandle = 0
 			view.SetFocusedRowCellValue("Title", child & " renamed")
 			view.UpdateCurrentRow()
+			' Two dealers' ABNs are typed in, Enter moving on to the next row: each row is stored as it is left, before the
+			' form closes. A wrong name typed into the second row's account manager is refused; the row keeps its manager.
+			show("Dealer")
+			view.ActiveFilterString = String.Join(" Or ", dealers.Select(Function(d) $"[TradingName] = '{d}'"))
+			Assert.True(ui.WaitFor(Function() view.RowCount = 3, 10))
+			GridDriver.TypeInto(view, 0, "ABN", "E14 ABN 0")
+			GridDriver.TypeInto(view, 1, "AccountManager!Key", "No such manager", False)
+			GridDriver.TypeInto(view, 1, "ABN", "E14 ABN 1")
+			For h = 0 To 1
+				Dim saved = Stored(Of Dealer)("Code = ?", view.GetRowCellValue(h, "Code"))
+				Assert.Equal("E14 ABN " & h, saved.ABN)
+				Assert.Equal(Server.UserId, saved.AccountManager.ID)
+			Next
 		End Using
 		Assert.Equal(parent, Stored(Of UserRole)("Title = ?", child & " renamed").BaseRole.Title)
 	End Sub

@@ -251,7 +251,14 @@ Public Class ClientPartnerJobTests
 		Dim login = UiDriver.Unique("u").Replace(" ", "")
 		Dim kept = UiDriver.Unique("Kept")
 		Dim groups = {UiDriver.Unique("Group"), UiDriver.Unique("Group")}
+		Dim role = UiDriver.Unique("Role")
+		Dim vendor = UiDriver.Unique("Vendor")
 		Using s = DataModule.CreateSession()
+			Call New UserRole(s) With {.Title = role}.Save()
+			Call New DealerManufacturer(s) With {.Title = vendor}.Save()
+			For Each name In {"Ann", "Bob"}
+				Call New User(s) With {.Username = login & name, .Fullname = name, .Dealer = s.GetObjectByKey(Of Dealer)(dealerId)}.Save()
+			Next
 			For Each name In groups
 				Dim g As New DealerGroup(s) With {.Name = name}
 			Next
@@ -289,6 +296,31 @@ Public Class ClientPartnerJobTests
 				GridDriver.TypeInto(partner.grdvDealer, partner.grdvDealer.FocusedRowHandle, "DealerGroup", name, name <> groups.Last())
 			Next
 			ClickBar(partner.BarManager, "Save")
+			' A role is typed into the first user, Enter moving on to the second, and into the second, focus then leaving
+			' the grid; a vendor is typed into the new row and the other vendor's row clicked; back in the users, the first
+			' is clicked. Each grid reports each row left updated once, for its RowUpdated to save.
+			Dim updated As New List(Of Object)
+			AddHandler partner.UserGridView.RowUpdated, Sub(sender, e) updated.Add(e.Row)
+			AddHandler partner.VendorGridView.RowUpdated, Sub(sender, e) updated.Add(e.Row)
+			Dim clickRow = Sub(grid As Control, row As Integer)
+							   Dim cells = grid.Controls.OfType(Of DataGridView)().First()
+							   Dim r = cells.GetCellDisplayRectangle(cells.CurrentCell.ColumnIndex, row, False)
+							   For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+								   GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cells, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 4, r.Y + 4, 0)})
+							   Next
+						   End Sub
+			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
+			GridDriver.TypeInto(partner.UserGridView, 0, "Role!Key", role)
+			Assert.Equal({partner.UserGridView.GetRow(0)}, updated)
+			GridDriver.TypeInto(partner.UserGridView, 1, "Role!Key", role, False)
+			partner.TabbedControlGroup1.SelectedTabPage = partner.tabVendors
+			Dim newVendor = partner.VendorGrid.Controls.OfType(Of LinkLabel)().First()
+			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(newVendor, {New LinkLabelLinkClickedEventArgs(newVendor.Links(0))})
+			GridDriver.TypeInto(partner.VendorGridView, partner.VendorGridView.FocusedRowHandle, "Manufacturer!Key", vendor)
+			clickRow(partner.VendorGrid, 0)
+			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
+			clickRow(partner.UserGrid, 0)
+			Assert.Equal({"Ann " & role, "Bob " & role, "V " & vendor}, updated.Select(Function(r) If(TypeOf r Is User, DirectCast(r, User).Fullname & " " & DirectCast(r, User).Role.Title, "V " & DirectCast(r, DealerVendor).Manufacturer.Title)))
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			partner.btnAddUser.PerformClick()
 			Dim form = ui.Shown(Of frmUser)()

@@ -35,6 +35,8 @@ Namespace DevExpress.XtraGrid.Internal
 			RowHeadersWidth = 24
 			EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
 			DoubleBuffered = True
+			' A row committed in any way (here or by the form) is no longer an edited row.
+			AddHandler fView.RowUpdated, Sub(s, e) fEditedRow = GridControl.InvalidRowHandle
 		End Sub
 
 		Public Sub RefreshView() Implements IViewPresenter.RefreshView
@@ -214,16 +216,15 @@ Namespace DevExpress.XtraGrid.Internal
 
 		Private fEditedRow As Integer = GridControl.InvalidRowHandle
 
-		' Leaving an edited row validates it (ValidateRow) and reports it updated (RowUpdated).
-		Protected Overrides Sub OnRowValidating(e As DataGridViewCellCancelEventArgs)
-			MyBase.OnRowValidating(e)
-			If fSyncing OrElse fEditedRow = GridControl.InvalidRowHandle OrElse HandleAt(e.RowIndex) <> fEditedRow Then Return
-			If fView.UpdateCurrentRow() Then
-				fEditedRow = GridControl.InvalidRowHandle
-			Else
-				e.Cancel = True
+		' Moving the current cell off an edited row validates it (ValidateRow) and reports it updated (RowUpdated);
+		' an invalid row keeps the current cell. Mono's grid raises no RowValidating, so this is done as the cell moves.
+		Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+			If Not fSyncing AndAlso CurrentCell IsNot Nothing AndAlso rowIndex <> CurrentCell.RowIndex Then
+				If IsCurrentCellInEditMode AndAlso Not EndEdit() Then Return False
+				If fEditedRow <> GridControl.InvalidRowHandle AndAlso HandleAt(CurrentCell.RowIndex) = fEditedRow AndAlso Not fView.UpdateCurrentRow() Then Return False
 			End If
-		End Sub
+			Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+		End Function
 
 		Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
 			Dim h = HandleAt(e.RowIndex)
