@@ -411,8 +411,13 @@ Public Class RecordsTests
 			Next
 			Assert.Equal(2, form.SelectedSaleCommissionForPaymentRun.Count)
 			Assert.True(form.Save(), Shown(ui))
+			' The one process button shows on both toolbars until the run is processed.
+			Dim processShown = Function() {form.bardockCommission, form.bardockLinked}.Select(Function(d) d.Controls.OfType(Of ToolStrip)().
+				SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)()).Any(Function(i) i.Text = "Process and Generate RCTI's" AndAlso i.Available))
+			Assert.Equal({True, True}, processShown())
 			ClickItem(form, "Process and Generate RCTI's")
 			Assert.True(ui.WaitFor(Function() form.PaymentRun.IsProcessed AndAlso Not form.ItemModified), Shown(ui))
+			Assert.Equal({False, False}, processShown())
 			Dim runId = form.PaymentRun.ID, rctiIds As Integer(), paymentIds As Integer()
 			' The Linked Commissions tab lists both with their type, base, amount and site.
 			Dim linked = form.gvLinkedCommissions, cell = Function(h As Integer, f As String) linked.GetRowCellDisplayText(h, f)

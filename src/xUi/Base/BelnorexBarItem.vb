@@ -89,11 +89,11 @@ Public Class BelnorexBarItem(Of T As {BarItem, New})
 
 	Public Sub Show()
 		fItem.Visibility = BarItemVisibility.Always
-		If BarLink IsNot Nothing Then BarLink.Visible = True
+		fItem.Links.ForEach(Sub(l) l.Visible = True)
 	End Sub
 
 	Public Sub Hide()
-		If BarLink IsNot Nothing Then BarLink.Visible = False Else fItem.Visibility = BarItemVisibility.Never
+		If BarLink IsNot Nothing Then fItem.Links.ForEach(Sub(l) l.Visible = False) Else fItem.Visibility = BarItemVisibility.Never
 	End Sub
 
 	''' <summary>Hides the item unless the session's user has the right.</summary>
