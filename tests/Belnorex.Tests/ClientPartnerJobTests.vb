@@ -255,7 +255,7 @@ Public Class ClientPartnerJobTests
 			For Each name In groups
 				Dim g As New DealerGroup(s) With {.Name = name}
 			Next
-			For Each title In {UiDriver.Unique("Removed"), kept}
+			For Each title In {kept, UiDriver.Unique("Removed")}
 				Dim v As New DealerVendor(s) With {.Dealer = s.GetObjectByKey(Of Dealer)(dealerId), .Manufacturer = New DealerManufacturer(s) With {.Title = title}}
 			Next
 			s.CommitChanges()
@@ -263,12 +263,16 @@ Public Class ClientPartnerJobTests
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			DefaultFormHandler.Handler.OpenDetailForm(Of Dealer)(dealerId)
 			Dim partner = ui.Shown(Of frmDealer)()
-			' The first vendor is removed with its row's button; the grid repaints as the message box closes.
+			' The last vendor is removed with its row's button, drawn at the cell's right edge; the grid repaints as the message box closes.
 			partner.TabbedControlGroup1.SelectedTabPage = partner.tabVendors
 			Dim rows = partner.VendorGrid.Controls.OfType(Of DataGridView)().First()
 			Assert.True(ui.WaitFor(Function() rows.RowCount = 2))
 			Dim action = rows.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Tag Is partner.colVendorAction)
-			Dim cell = rows.GetCellDisplayRectangle(action.Index, 0, False)
+			Dim cell = rows.GetCellDisplayRectangle(action.Index, 1, False)
+			Using shot As New Bitmap(rows.Width, rows.Height)
+				rows.DrawToBitmap(shot, New Rectangle(Point.Empty, rows.Size))
+				Assert.True(Enumerable.Range(cell.Right - 20, 18).Select(Function(x) shot.GetPixel(x, cell.Y + cell.Height \ 2)).Distinct().Count() > 1, "no button drawn")
+			End Using
 			Dim click As New MouseEventArgs(MouseButtons.Left, 1, cell.Right - 4, cell.Y + cell.Height \ 2, 0)
 			For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
 				GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {click})

@@ -174,7 +174,8 @@ Namespace DevExpress.XtraGrid.Internal
 		Protected Overrides Sub OnCellValueNeeded(e As DataGridViewCellValueEventArgs)
 			Dim h = HandleAt(e.RowIndex)
 			Dim c = ColumnAt(e.ColumnIndex)
-			If c Is Nothing Then Return
+			' A row gone before the grid is refreshed (removed from its own cell's click) has no value.
+			If c Is Nothing OrElse h = GridControl.InvalidRowHandle Then Return
 			If h < 0 AndAlso Not fView.IsNewItemRow(h) Then
 				e.Value = If(e.ColumnIndex = FirstDisplayedColumn(), fView.GetGroupRowText(h), Nothing)
 				Return
@@ -309,6 +310,15 @@ Namespace DevExpress.XtraGrid.Internal
 				Dim args As New RowCellCustomDrawEventArgs(cache, e.CellBounds, a, h, c, fView.GetRowCellValue(h, c), If(e.FormattedValue, "").ToString())
 				If fView.RaiseCustomDrawCell(args) Then e.Handled = True
 			End Using
+			' A button cell shows its first button in its last 22 pixels, where a click presses it (OnCellMouseClick).
+			Dim edit = TryCast(c.ColumnEdit, DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit)
+			If e.Handled OrElse h < 0 OrElse edit Is Nothing OrElse edit.Buttons.Count = 0 Then Return
+			Dim button As New Rectangle(e.CellBounds.Right - 22, e.CellBounds.Y, 22, e.CellBounds.Height - 1)
+			Dim side = Math.Min(16, button.Height - 4)
+			e.Paint(e.ClipBounds, DataGridViewPaintParts.All)
+			ButtonRenderer.DrawButton(e.Graphics, button, edit.Buttons(0).DisplayCaption(), Font, edit.Buttons(0).ImageOptions.GetImage(),
+				New Rectangle(button.X + (button.Width - side) \ 2, button.Y + (button.Height - side) \ 2, side, side), False, VisualStyles.PushButtonState.Normal)
+			e.Handled = True
 		End Sub
 
 		Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)
