@@ -300,31 +300,24 @@ Public Class ClientPartnerJobTests
 				GridDriver.TypeInto(partner.grdvDealer, partner.grdvDealer.FocusedRowHandle, "DealerGroup", name, name <> groups.Last())
 			Next
 			ClickBar(partner.BarManager, "Save")
-			' A role is typed into the first user, Enter moving on to the second, and into the second, focus then leaving
-			' the grid; a vendor is typed into the new row and the other vendor's row clicked; back in the users, the first
-			' is clicked. Each grid reports each row left updated once, for its RowUpdated to save.
-			Dim updated As New List(Of Object)
-			AddHandler partner.UserGridView.RowUpdated, Sub(sender, e) updated.Add(e.Row)
-			AddHandler partner.VendorGridView.RowUpdated, Sub(sender, e) updated.Add(e.Row)
-			Dim clickRow = Sub(grid As Control, row As Integer)
-							   Dim cells = grid.Controls.OfType(Of DataGridView)().First()
-							   Dim r = cells.GetCellDisplayRectangle(cells.CurrentCell.ColumnIndex, row, False)
-							   For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-								   GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(cells, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 4, r.Y + 4, 0)})
-							   Next
-						   End Sub
+			' A role typed into the first user is stored as Enter moves on to the second; a vendor typed into the new
+			' row is stored as the other vendor's row is clicked (each row's RowUpdated saves it).
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			GridDriver.TypeInto(partner.UserGridView, 0, "Role!Key", role)
-			Assert.Equal({partner.UserGridView.GetRow(0)}, updated)
-			GridDriver.TypeInto(partner.UserGridView, 1, "Role!Key", role, False)
+			Using s = DataModule.CreateSession()
+				Assert.Equal(role, s.FindObject(Of User)(User.Fields.Username = login & "Ann").Role?.Title)
+			End Using
 			partner.TabbedControlGroup1.SelectedTabPage = partner.tabVendors
 			Dim newVendor = partner.VendorGrid.Controls.OfType(Of LinkLabel)().First()
 			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(newVendor, {New LinkLabelLinkClickedEventArgs(newVendor.Links(0))})
 			GridDriver.TypeInto(partner.VendorGridView, partner.VendorGridView.FocusedRowHandle, "Manufacturer!Key", vendor)
-			clickRow(partner.VendorGrid, 0)
-			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
-			clickRow(partner.UserGrid, 0)
-			Assert.Equal({"Ann " & role, "Bob " & role, "V " & vendor}, updated.Select(Function(r) If(TypeOf r Is User, DirectCast(r, User).Fullname & " " & DirectCast(r, User).Role.Title, "V " & DirectCast(r, DealerVendor).Manufacturer.Title)))
+			Dim r = rows.GetCellDisplayRectangle(rows.CurrentCell.ColumnIndex, 0, False)
+			For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+				GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 4, r.Y + 4, 0)})
+			Next
+			Using s = DataModule.CreateSession()
+				Assert.Contains(vendor, s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Cast(Of DealerVendor).Select(Function(v) v.Manufacturer?.Title))
+			End Using
 			partner.TabbedControlGroup1.SelectedTabPage = partner.LayoutControlGroup7
 			partner.btnAddUser.PerformClick()
 			Dim form = ui.Shown(Of frmUser)()

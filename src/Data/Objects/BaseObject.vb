@@ -172,12 +172,12 @@ Namespace Data.Objects
 			fChangedMembers.Clear()
 		End Sub
 
-		''' <summary>Saves the object; with commit set, an object with errors is refused and the session's
-		''' changes are committed at once (callers read the new ID or reload lists from the store next).</summary>
+		''' <summary>Saves the object and commits the session's changes at once (callers read the new ID or
+		''' reload lists from the store next); with commit set, an object with errors is refused.</summary>
 		Public Overloads Sub Save(commit As Boolean, unused1 As Boolean, unused2 As Boolean)
 			If commit AndAlso HasErrors Then Throw New InvalidOperationException(GetErrorText())
 			Save()
-			If commit Then Session.CommitChanges()
+			Session.CommitChanges()
 		End Sub
 
 		''' <summary>Deletes the object; with save set, the session's changes (the deletion included) are committed at once.</summary>
