@@ -128,14 +128,25 @@ Public Class ClientPartnerJobTests
 	<Fact>
 	Public Sub D16_QuickAddedSiteIsSavedUnderItsParentWithItsAddress()
 		Dim parentName = UiDriver.Unique("Parent")
+		Dim dealerIds As Integer()
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim id = NewClient(parentName, "1 George St")
+			dealerIds = {NewDealer(), NewDealer()}
+			Using s = DataModule.CreateSession()
+				s.GetObjectByKey(Of Entity)(id).Dealer = s.GetObjectByKey(Of Dealer)(dealerIds(0))
+				s.CommitChanges()
+			End Using
 			DefaultFormHandler.Handler.OpenDetailForm(Of Entity)(id)
 			Dim form = ui.Shown(Of frmClient)()
 			form.tabgroupMain.SelectedTabPage = form.LayoutControlGroup9
 			CType(ButtonOf(form, "quickadd"), Button).PerformClick()
 			Assert.True(ui.WaitFor(Function() form.FlyoutPanel1.Visible), String.Join(" | ", ui.Messages))
 			form.editClient.Client.DisplayName = "Site A"
+			' The Dealer box shows the parent's dealer; another one picked there is the one saved.
+			Dim boxes = LoginTests.Find(Of TableLayoutPanel)(form.editClient).Controls
+			Dim dealerBox = CType(boxes(boxes.IndexOf(boxes.OfType(Of Label).Single(Function(l) l.Text = "Dealer")) + 1), ComboBox)
+			Assert.Equal(dealerIds(0), CType(dealerBox.SelectedItem, PickerItem).Id)
+			dealerBox.SelectedItem = dealerBox.Items.Cast(Of PickerItem).Single(Function(i) i.Id = dealerIds(1))
 			CType(ButtonOf(form.FlyoutPanel1, "Create"), Button).PerformClick()
 			ClickBar(form.BarManager, "Save")
 			Dim rows = form.gvLinkedClients
@@ -145,6 +156,7 @@ Public Class ClientPartnerJobTests
 			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = parentName And Entity.Fields.ParentEntity.IsNotNull())
 			Assert.Equal(parentName, site.ParentEntity.TradingName)
 			Assert.Equal("1 George St", site.Street)
+			Assert.Equal(dealerIds(1), site.Dealer.ID)
 		End Using
 	End Sub
 

@@ -245,10 +245,12 @@ Public Class BelnorexClientSimpleEdit
 					Dim combo As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Dock = DockStyle.Fill}
 					combo.Items.Add(New PickerItem(0, "", Nothing))
 					combo.Items.AddRange(PickerItems(p.PropertyType, session, Nothing).ToArray)
-					Dim current = p.GetValue(fClient, Nothing)
-					combo.SelectedItem = combo.Items.Cast(Of PickerItem).FirstOrDefault(Function(i) i.Value Is current)
-					Dim prop = p
-					AddHandler combo.SelectedIndexChanged, Sub() prop.SetValue(fClient, TryCast(combo.SelectedItem, PickerItem)?.Value, Nothing)
+					Dim prop = p, client = fClient
+					' Shows the field's record now and again whenever the field is set, as the text boxes' bindings do.
+					Dim showValue = Sub() combo.SelectedItem = combo.Items.Cast(Of PickerItem).FirstOrDefault(Function(i) i.Id = GetId(prop.GetValue(client, Nothing)))
+					showValue()
+					AddHandler client.PropertyChanged, Sub(s, e) If e.PropertyName = prop.Name Then showValue()
+					AddHandler combo.SelectedIndexChanged, Sub() prop.SetValue(client, TryCast(combo.SelectedItem, PickerItem)?.Value, Nothing)
 					editor = combo
 				Else
 					Dim box As New TextBox With {.Dock = DockStyle.Fill}
