@@ -127,7 +127,7 @@ Public Class ClientPartnerJobTests
 
 	<Fact>
 	Public Sub D16_QuickAddedSiteIsSavedUnderItsParentWithItsAddress()
-		Dim parentName = UiDriver.Unique("Parent")
+		Dim parentName = UiDriver.Unique("Parent"), siteName = UiDriver.Unique("Harbour Site")
 		Dim dealerIds As Integer()
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim id = NewClient(parentName, "1 George St")
@@ -142,18 +142,26 @@ Public Class ClientPartnerJobTests
 			CType(ButtonOf(form, "quickadd"), Button).PerformClick()
 			Assert.True(ui.WaitFor(Function() form.FlyoutPanel1.Visible), String.Join(" | ", ui.Messages))
 			form.editClient.Client.DisplayName = "Site A"
-			' The Dealer box shows the parent's dealer; another one picked there is the one saved.
 			Dim boxes = LoginTests.Find(Of TableLayoutPanel)(form.editClient).Controls
-			Dim dealerBox = CType(boxes(boxes.IndexOf(boxes.OfType(Of Label).Single(Function(l) l.Text = "Dealer")) + 1), ComboBox)
+			Dim boxOf = Function(caption As String) boxes(boxes.IndexOf(boxes.OfType(Of Label).Single(Function(l) l.Text = caption)) + 1)
+			' The boxes show the copied address, and a site name typed into Trading Name is the one saved.
+			Assert.Equal("1 George St", boxOf("Street").Text)
+			UiDriver.TypeInto(boxOf("Trading Name"), siteName)
+			' The Dealer box shows the parent's dealer; another one picked there is the one saved.
+			Dim dealerBox = CType(boxOf("Dealer"), ComboBox)
 			Assert.Equal(dealerIds(0), CType(dealerBox.SelectedItem, PickerItem).Id)
 			dealerBox.SelectedItem = dealerBox.Items.Cast(Of PickerItem).Single(Function(i) i.Id = dealerIds(1))
 			CType(ButtonOf(form.FlyoutPanel1, "Create"), Button).PerformClick()
 			ClickBar(form.BarManager, "Save")
 			Dim rows = form.gvLinkedClients
 			Assert.Equal(1, Enumerable.Range(0, rows.DataRowCount).Count(Function(i) CType(rows.GetRow(i), Entity).DisplayName = "Site A"))
+			' A second site quick-added on the same form shows the copied address too.
+			CType(ButtonOf(form, "quickadd"), Button).PerformClick()
+			Assert.Equal("1 George St", boxOf("Street").Text)
+			CType(ButtonOf(form.FlyoutPanel1, "Cancel"), Button).PerformClick()
 		End Using
 		Using s = DataModule.CreateSession()
-			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = parentName And Entity.Fields.ParentEntity.IsNotNull())
+			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = siteName And Entity.Fields.ParentEntity.IsNotNull())
 			Assert.Equal(parentName, site.ParentEntity.TradingName)
 			Assert.Equal("1 George St", site.Street)
 			Assert.Equal(dealerIds(1), site.Dealer.ID)

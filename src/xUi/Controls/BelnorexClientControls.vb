@@ -253,8 +253,11 @@ Public Class BelnorexClientSimpleEdit
 					AddHandler combo.SelectedIndexChanged, Sub() prop.SetValue(client, TryCast(combo.SelectedItem, PickerItem)?.Value, Nothing)
 					editor = combo
 				Else
-					Dim box As New TextBox With {.Dock = DockStyle.Fill}
-					box.DataBindings.Add("Text", fClient, name, True, DataSourceUpdateMode.OnPropertyChanged, "")
+					' Mono's binding connects only where the box finds a binding context when bound, so the box takes this
+					' editor's; as that binding watches no PropertyChanged, the box reads its field again when that changes.
+					Dim box As New TextBox With {.Dock = DockStyle.Fill, .BindingContext = BindingContext}
+					Dim b = box.DataBindings.Add("Text", fClient, name, True, DataSourceUpdateMode.OnPropertyChanged, "")
+					AddHandler fClient.PropertyChanged, Sub(s, e) If e.PropertyName = name Then b.ReadValue()
 					AddHandler box.TextChanged, Sub() CheckValid()
 					editor = box
 				End If
