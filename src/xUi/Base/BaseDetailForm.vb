@@ -360,7 +360,7 @@ Namespace xUi
 
 		Private Shared Sub PostGridEditors(controls As Control.ControlCollection)
 			For Each c As Control In controls
-				If TypeOf c Is DevExpress.XtraGrid.GridControl Then TryCast(CType(c, DevExpress.XtraGrid.GridControl).FocusedView, DevExpress.XtraGrid.Views.Base.ColumnView)?.PostEditor()
+				TryCast(TryCast(c, DevExpress.XtraGrid.GridControl)?.FocusedView, DevExpress.XtraGrid.Views.Base.ColumnView)?.PostEditor()
 				PostGridEditors(c.Controls)
 			Next
 		End Sub
