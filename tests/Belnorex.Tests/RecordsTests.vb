@@ -347,6 +347,22 @@ Public Class RecordsTests
 			form.tgMain.SelectedTabPage = form.tabBands
 			form.txtDefaultMultiplier.EditValue = 1.15D
 			form.txtWebsiteUsername.EditValue = "portal-user"
+			' A date the grid can't read keeps its cell in edit: the new-row link adds nothing until it is mended.
+			Dim link = form.gcBand.Controls.OfType(Of LinkLabel)().First()
+			Dim rows = form.gcBand.Controls.OfType(Of DataGridView)().First()
+			Dim clickLink = Sub() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+			Dim press = Sub(key As Keys) GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {key})
+			clickLink()
+			GridDriver.TypeInto(form.gvBand, form.gvBand.FocusedRowHandle, "Title", "Band A")
+			GridDriver.TypeInto(form.gvBand, form.gvBand.FocusedRowHandle, "EffectiveTill", "31/13/2027")
+			clickLink()
+			press(Keys.Tab)
+			Assert.Equal(1, form.gvBand.DataRowCount)
+			Assert.Equal("31/13/2027", rows.EditingControl?.Text)
+			rows.EditingControl.Text = New Date(2027, 12, 31).ToShortDateString()
+			press(Keys.Enter)
+			clickLink()
+			GridDriver.TypeInto(form.gvBand, form.gvBand.FocusedRowHandle, "Title", "Band B")
 			Assert.True(form.Save(), Shown(ui))
 			main.Close()
 		End Using
@@ -354,6 +370,8 @@ Public Class RecordsTests
 			Dim saved = s.FindObject(Of Supplier)(Supplier.Fields.Company = company)
 			Assert.Equal(1.15D, saved.DefaultVendorCommissionMultiplier)
 			Assert.Equal("portal-user", saved.WebsiteUsername)
+			Assert.Equal({"Band A", "Band B"}, saved.Bands.Select(Function(b) b.Title).OrderBy(Function(t) t))
+			Assert.Equal(New Date(2027, 12, 31), saved.Bands.First(Function(b) b.Title = "Band A").EffectiveTill)
 		End Using
 	End Sub
 

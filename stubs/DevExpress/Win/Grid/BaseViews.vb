@@ -894,8 +894,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
 #Region "Editing"
 		Public Function PostEditor() As Boolean
-			If GridControl IsNot Nothing Then GridControl.CommitEdit()
-			Return True
+			Return GridControl Is Nothing OrElse GridControl.CommitEdit()
 		End Function
 		Public Sub CloseEditor()
 			PostEditor()
@@ -946,7 +945,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 			Next
 		End Sub
 		Public Sub AddNewRow()
-			If fNewItem IsNot Nothing AndAlso Not UpdateCurrentRow() Then Return
+			If Not PostEditor() OrElse (fNewItem IsNot Nothing AndAlso Not UpdateCurrentRow()) Then Return
 			Dim bl = TryCast(List, IBindingList)
 			Dim row As Object = Nothing
 			If bl IsNot Nothing AndAlso bl.AllowNew Then

@@ -245,12 +245,12 @@ Namespace DevExpress.XtraGrid
 			If fDetailPresenter IsNot Nothing Then DirectCast(fDetailPresenter, Internal.IViewPresenter).RefreshView()
 		End Sub
 
-		Friend Sub CommitEdit()
+		Friend Function CommitEdit() As Boolean
 			Dim p = TryCast(fPresenter, Internal.GridViewPresenter)
-			If p IsNot Nothing AndAlso p.IsCurrentCellInEditMode Then p.EndEdit()
+			If p IsNot Nothing AndAlso p.IsCurrentCellInEditMode AndAlso Not p.EndEdit() Then Return False
 			p = TryCast(fDetailPresenter, Internal.GridViewPresenter)
-			If p IsNot Nothing AndAlso p.IsCurrentCellInEditMode Then p.EndEdit()
-		End Sub
+			Return p Is Nothing OrElse Not p.IsCurrentCellInEditMode OrElse p.EndEdit()
+		End Function
 
 		Friend Sub BeginEdit()
 			Dim p = TryCast(PresenterOf(FocusedView), Internal.GridViewPresenter)
