@@ -307,8 +307,34 @@ Public Class AdminTests
 	<Fact>
 	Public Sub E11_RoleIsSavedWithItsBaseRoleAndDeletedFromItsMenu()
 		Dim name = UiDriver.Unique("E11 role")
+		Dim kept = UiDriver.Unique("E11 kept")
+		Dim lines = "Sale.Access.View=1" & vbCrLf & "Sale.Access.Edit=1"
+		Server.Login()
+		Using s = DataModule.CreateSession()
+			Call New UserRole(s) With {.Title = kept, .Permissions = lines}.Save(True, False, False)
+			s.CommitChanges()
+		End Using
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of xUi.AdminUserRole)(ui, main, "Roles")
+			' The first role opened in the fresh form lists its lines and, untouched, keeps them; a line typed in (Enter) is added to them.
+			Dim grid = page.BelnorexRoleEditor1.Controls.OfType(Of DataGridView).Single()
+			Dim openKept = Sub()
+							   page.lstRoles.SelectedIndex = page.lstRoles.FindStringExact(kept)
+							   RaiseMouse(page.lstRoles, "OnMouseDoubleClick", MouseButtons.Left)
+							   Application.DoEvents()
+						   End Sub
+			openKept()
+			Assert.Equal({"Sale.Access.View", "Sale.Access.Edit"}, grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+			Assert.False(page.SelectedRole.IsModified)
+			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			Assert.Equal(lines, Stored(Of UserRole)("Title = ?", kept).Permissions)
+			openKept()
+			grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells(0)
+			grid.BeginEdit(True)
+			grid.EditingControl.Text = "Job.Access.View"
+			GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {Keys.Enter})
+			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			Assert.Equal({"Sale.Access.View=1", "Sale.Access.Edit=1", "Job.Access.View=1"}, Stored(Of UserRole)("Title = ?", kept).Permissions.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
 			Dim super = Stored(Of UserRole)("IsSuperUser = True")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name

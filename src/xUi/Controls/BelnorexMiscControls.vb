@@ -168,7 +168,8 @@ Namespace xUi
 			grid.Columns.Add("Value", "Value")
 			Controls.Add(grid)
 			AddHandler grid.CellValueChanged, Sub() If Not fLoading Then WriteBack()
-			AddHandler grid.UserDeletedRow, Sub() WriteBack()
+			AddHandler grid.UserDeletedRow, Sub() If Not fLoading Then WriteBack()
+			AddHandler grid.UserAddedRow, Sub() If Not fLoading Then WriteBack()
 		End Sub
 
 		Public Property IsReadOnly As Boolean
