@@ -102,8 +102,10 @@ Public Class RecordsTests
 			Using s = DataModule.CreateSession()
 				Dim dealer As New Dealer(s) With {.TradingName = "Untouched", .Code = UiDriver.Unique("U").Replace(" ", "")}
 				Dim client As New Entity(s) With {.TradingName = "Untouched", .Dealer = dealer}
+				Dim supplier As New Supplier(s) With {.Company = "Untouched"}
 				records = {client, dealer, New Sale(s) With {.Client = client, .Status = New SaleStatus(s) With {.Title = "Open"}},
-					New PurchaseOrder(s) With {.Supplier = New Supplier(s) With {.Company = "Untouched"}, .EtaComment = "Soon"},
+					New PurchaseOrder(s) With {.Supplier = supplier, .EtaComment = "Soon"}, supplier, New Job(s) With {.Client = client},
+					New DealerBandTemplate(s) With {.Title = "Untouched"}, New User(s) With {.Username = UiDriver.Unique("u").Replace(" ", ""), .Dealer = dealer},
 					New SupplierCommissionInvoice(s) With {.ReferenceNumber = "U1", .TotalAmountExGST = 100D, .ReceivedDate = Date.Today},
 					New Project(s) With {.Title = "Untouched", .CommencementDate = Date.Today}}
 				s.CommitChanges()
@@ -116,6 +118,13 @@ Public Class RecordsTests
 				form.Close()
 				Assert.True(form.IsDisposed AndAlso ui.Messages.Count = 0, record.GetType().Name & ": " & Shown(ui))
 				Assert.Equal(saved, row())
+			Next
+			' New records too: what a form makes as it opens (the new record, a partner's group) is no change to ask about.
+			For Each type In {GetType(Entity), GetType(Dealer), GetType(Sale), GetType(Supplier), GetType(DealerBandTemplate), GetType(User)}
+				Dim form = CType(xUi.DefaultFormHandler.Handler.OpenDetailForm(type, Nothing, Nothing), xUi.BaseDetailForm)
+				Assert.True(ui.WaitFor(Function() form.Visible AndAlso form.DetailItem IsNot Nothing), Shown(ui))
+				form.Close()
+				Assert.True(form.IsDisposed AndAlso ui.Messages.Count = 0, type.Name & ": " & Shown(ui))
 			Next
 			main.Close()
 		End Using
@@ -288,6 +297,10 @@ Public Class RecordsTests
 				ClickItem(form, "Supercede selected")
 			End Using
 			Assert.True(form.Save(), Shown(ui))
+			' A row added in the grid alone is asked about once as BMS closes (the partner's window, untouched, asks nothing); Yes stores it once.
+			view.AddNewRow()
+			GridDriver.TypeInto(view, view.FocusedRowHandle, "Multiplier", "1.4")
+			GridDriver.TypeInto(view, view.FocusedRowHandle, "Comment", "Band 1.4")
 			ClickItem(form.gridDealers, "Refresh")
 			Assert.True(ui.WaitFor(Function() form.gridDealers.GridView.DataRowCount = 1))
 			' The tab's first opening lists the dealer, with no error.
@@ -298,12 +311,13 @@ Public Class RecordsTests
 			DoubleClickRow(form.gridDealers.GridView, dealerId)
 			Assert.Equal(dealerId, OpenedForm(Of xWinClient.frmDealer)(ui).ID)
 			main.Close()
+			Assert.Single(ui.Messages, "Do you wish to save your changes?")
 		End Using
 		Using s = DataModule.CreateSession()
 			Dim saved = s.FindObject(Of DealerBandTemplate)(DealerBandTemplate.Fields.Title = title)
-			Assert.Equal({1.1D, 1.2D, 1.2D, 1.35D}, saved.Assignments.Select(Function(a) a.Multiplier).OrderBy(Function(m) m).ToArray())
+			Assert.Equal({1.1D, 1.2D, 1.2D, 1.35D, 1.4D}, saved.Assignments.Select(Function(a) a.Multiplier).OrderBy(Function(m) m).ToArray())
 			Assert.Equal(2, saved.Assignments.Where(Function(a) a.Comment = "For dealers").Count())
-			Assert.Equal({"Band 1.1", "Band 1.2"}, saved.Assignments.Select(Function(a) a.Comment).Where(Function(c) c.StartsWith("Band")).OrderBy(Function(c) c).ToArray())
+			Assert.Equal({"Band 1.1", "Band 1.2", "Band 1.4"}, saved.Assignments.Select(Function(a) a.Comment).Where(Function(c) c.StartsWith("Band")).OrderBy(Function(c) c).ToArray())
 		End Using
 	End Sub
 

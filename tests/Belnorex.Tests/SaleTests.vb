@@ -237,9 +237,16 @@ Public Class SaleTests
 			UiDriver.Pick(form.luSalePerson, $"Person2 {s.Name} (Dealer {s.Name})")
 			ok.PerformClick()
 			ClickBar(form.BarManager, "Save")
+			' A percent edited in the grid alone is asked about on close; No leaves it unsaved.
+			GridDriver.TypeInto(form.gvDealerAssignment, 0, "AssignmentPercent", "0.15")
+			ui.Messages.Clear()
+			ui.Answer = Function(text) DialogResult.No
+			form.Close()
+			Assert.Equal({"Do you wish to save your changes?"}, ui.Messages)
 		End Using
 		Using uow = DataModule.CreateSession()
 			Dim sale = uow.GetObjectByKey(Of Sale)(id)
+			Assert.DoesNotContain(0.15D, sale.DealerAssignments.Select(Function(a) a.AssignmentPercent))
 			Assert.Equal(s.Category2Id, sale.Category.ID)
 			Assert.Equal(other.DealerId, sale.PrimaryDealerAssignment.Dealer.ID)
 			Assert.Equal(other.PersonId, sale.PrimaryDealerAssignment.SalePerson.ID)

@@ -30,6 +30,7 @@ Namespace xUi
 		Private ReadOnly fID As Object
 		Private fDetailItem As BaseObject
 		Private fModified As Boolean
+		Private fHeldChanges As Integer
 		Private fLoaded As Boolean
 		Private fHoldsLock As Boolean
 		Private fReadOnly As Boolean
@@ -253,6 +254,12 @@ Namespace xUi
 			End Get
 		End Property
 
+		''' <summary>How many objects the form's session holds to save or delete (the record's and its child grids' rows);
+		''' more than when the record was loaded or last saved are changes to ask about on close.</summary>
+		Private Function HeldChanges() As Integer
+			Return Session.GetObjectsToSave().Count + Session.GetObjectsToDelete().Count
+		End Function
+
 		Private Sub SetModified(value As Boolean)
 			If fModified = value Then Return
 			fModified = value
@@ -465,6 +472,7 @@ Namespace xUi
 			SetModified(False)
 			RaiseEvent ItemSaved()
 			UpdateTitle()
+			fHeldChanges = HeldChanges()
 			Return True
 		End Function
 
@@ -473,11 +481,12 @@ Namespace xUi
 			If DesignMode OrElse IsDisposed OrElse fLoaded Then Return
 			fLoaded = True
 			LoadDetailItem()
+			fHeldChanges = HeldChanges()
 		End Sub
 
 		Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
 			MyBase.OnFormClosing(e)
-			If e.Cancel OrElse IgnoreChangesOnClose OrElse Not fModified OrElse fDetailItem Is Nothing OrElse fReadOnly Then Return
+			If e.Cancel OrElse IgnoreChangesOnClose OrElse fDetailItem Is Nothing OrElse fReadOnly OrElse Not (fModified OrElse HeldChanges() > fHeldChanges) Then Return
 			If AutoSaveChangesOnClose Then
 				e.Cancel = Not Save()
 				Return
