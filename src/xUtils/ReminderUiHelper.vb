@@ -49,7 +49,7 @@ Namespace xUtils
 		End Class
 
 		Public Shared Sub OpenReminder(handler As FormHandlerBase, args As OpenReminderArgs)
-			Dim actions As New FormActionCollection(New ActionView(ActionView.ItemTypeEnum.Note, args.NoteId))
+			Dim actions As New FormActionCollection(New ActionView(If(args.SaleId > 0, ActionView.ItemTypeEnum.Notes, ActionView.ItemTypeEnum.Note), args.NoteId))
 			If args.SaleId > 0 Then
 				handler.OpenDetailForm(Of Sale)(args.SaleId, actions)
 			ElseIf args.JobId > 0 Then

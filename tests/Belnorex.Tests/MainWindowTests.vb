@@ -164,8 +164,32 @@ Public Class MainWindowTests
 	Public Sub B13_ReminderManagerOpens()
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
+			Dim noteId As Integer
+			Using s = DataModule.CreateSession()
+				Dim sale As New Sale(s) With {.Client = New Entity(s) With {.TradingName = UiDriver.Unique("B13"), .Dealer = New Dealer(s) With {.TradingName = UiDriver.Unique("B13")}}}
+				sale.Notes.Add(New Note(s) With {.Notes = "B13 first"})
+				sale.Save()
+				s.CommitChanges()
+				Dim note As New Note(s) With {.Notes = "B13", .ReminderDue = Date.Now, .ReminderFor = s.GetObjectByKey(Of User)(Server.UserId)}
+				sale.Notes.Add(note)
+				s.CommitChanges()
+				noteId = note.ID
+			End Using
 			ClickIn(main.mnuMenu, main.mnuReminderManager)
-			Opened(Of frmReminderManager)(ui)
+			Dim reminders = Opened(Of frmReminderManager)(ui).GridNoteReminders1
+			Dim table = AllControls(reminders).OfType(Of DataGridView).Single()
+			Dim row As DataGridViewRow = Nothing
+			Assert.True(ui.WaitFor(Function()
+									   row = table.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) CType(r.Tag, Note).ID = noteId)
+									   Return row IsNot Nothing
+								   End Function))
+			table.CurrentCell = row.Cells(0)
+			AllControls(reminders).OfType(Of ToolStrip).Single().Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = "Edit").PerformClick()
+			' A sale's reminder opens the sale on its notes tab, the note selected.
+			Dim form = Opened(Of frmSale)(ui)
+			Assert.True(ui.WaitFor(Function() form.Sale IsNot Nothing))
+			Assert.Equal(form.tabNotesSale.Name, form.tabgroupMain.SelectedTabPage.Name)
+			Assert.Equal(noteId, CType(form.GridSaleNotes.SelectedRecord, Note).ID)
 			CloseMain(ui, main)
 		End Using
 	End Sub

@@ -237,6 +237,8 @@ Public Class BelnorexRecordGrid
 
 	''' <summary>Selects and scrolls to the record with the id (or the record itself).</summary>
 	Protected Function MakeRecordVisible(id As Integer, Optional record As Object = Nothing) As Boolean
+		' Mono moves a table to its first row when its handle is made (when first shown), so it is made first.
+		If Not Table.IsHandleCreated Then Table.Handle.ToInt64()
 		For Each row As DataGridViewRow In Table.Rows
 			If (record IsNot Nothing AndAlso row.Tag Is record) OrElse (id > 0 AndAlso GetId(row.Tag) = id) Then
 				Table.ClearSelection()
