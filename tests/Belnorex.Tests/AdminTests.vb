@@ -332,7 +332,7 @@ Public Class AdminTests
 			grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells(0)
 			grid.BeginEdit(True)
 			grid.EditingControl.Text = "Job.Access.View"
-			GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {Keys.Enter})
+			GridDriver.Press(grid, Keys.Enter)
 			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
 			Assert.Equal({"Sale.Access.View=1", "Sale.Access.Edit=1", "Job.Access.View=1"}, Stored(Of UserRole)("Title = ?", kept).Permissions.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
 			Dim super = Stored(Of UserRole)("IsSuperUser = True")

@@ -300,10 +300,7 @@ Public Class ClientPartnerJobTests
 				rows.DrawToBitmap(shot, New Rectangle(Point.Empty, rows.Size))
 				Assert.True(Enumerable.Range(cell.Right - 20, 18).Select(Function(x) shot.GetPixel(x, cell.Y + cell.Height \ 2)).Distinct().Count() > 1, "no button drawn")
 			End Using
-			Dim click As New MouseEventArgs(MouseButtons.Left, 1, cell.Right - 4, cell.Y + cell.Height \ 2, 0)
-			For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-				GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {click})
-			Next
+			GridDriver.ClickAt(rows, cell.Right - 4, cell.Y + cell.Height \ 2)
 			rows.Refresh()
 			Assert.Equal({"Are you sure you wish to remove this Vendor from this Partner?"}, ui.Messages)
 			ClickBar(partner.BarManager, "Save")
@@ -316,7 +313,7 @@ Public Class ClientPartnerJobTests
 			Dim link = partner.grdDealer.Controls.OfType(Of LinkLabel)().First()
 			Assert.True(ui.WaitFor(Function() link.Visible), String.Join(" | ", ui.Messages))
 			For Each name In groups
-				GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+				GridDriver.ClickLink(link)
 				GridDriver.TypeInto(partner.grdvDealer, partner.grdvDealer.FocusedRowHandle, "DealerGroup", name, name <> groups.Last())
 			Next
 			ClickBar(partner.BarManager, "Save")
@@ -329,12 +326,10 @@ Public Class ClientPartnerJobTests
 			End Using
 			partner.TabbedControlGroup1.SelectedTabPage = partner.tabVendors
 			Dim newVendor = partner.VendorGrid.Controls.OfType(Of LinkLabel)().First()
-			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(newVendor, {New LinkLabelLinkClickedEventArgs(newVendor.Links(0))})
+			GridDriver.ClickLink(newVendor)
 			GridDriver.TypeInto(partner.VendorGridView, partner.VendorGridView.FocusedRowHandle, "Manufacturer!Key", vendor)
 			Dim r = rows.GetCellDisplayRectangle(rows.CurrentCell.ColumnIndex, 0, False)
-			For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-				GetType(Control).GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(rows, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 4, r.Y + 4, 0)})
-			Next
+			GridDriver.ClickAt(rows, r.X + 4, r.Y + 4)
 			Using s = DataModule.CreateSession()
 				Assert.Contains(vendor, s.GetObjectByKey(Of Dealer)(dealerId).Vendors.Cast(Of DealerVendor).Select(Function(v) v.Manufacturer?.Title))
 			End Using
@@ -370,7 +365,7 @@ Public Class ClientPartnerJobTests
 			' The vendor is added in the grid's new row, its name typed into the Vendor cell.
 			Dim link = form.VendorGrid.Controls.OfType(Of LinkLabel)().First()
 			Assert.True(ui.WaitFor(Function() link.Visible), String.Join(" | ", ui.Messages))
-			GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+			GridDriver.ClickLink(link)
 			GridDriver.TypeInto(form.VendorGridView, form.VendorGridView.FocusedRowHandle, "Manufacturer!Key", "Vendor " & folder)
 			ClickBar(form.BarManager, "Save")
 			form.btnPRITETROUpdate.PerformClick()

@@ -335,10 +335,7 @@ Public Class MonitorTests
 		Dim presenter = GridDriver.AllControls(view.GridControl).OfType(Of DataGridView).First()
 		Dim cell = presenter(presenter.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Tag Is column).Index, presenter.CurrentCell.RowIndex)
 		Dim rect = presenter.GetCellDisplayRectangle(cell.ColumnIndex, cell.RowIndex, False)
-		For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-			GetType(Control).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(presenter,
-				{New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)})
-		Next
+		GridDriver.ClickAt(presenter, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2)
 		Application.DoEvents()
 	End Sub
 

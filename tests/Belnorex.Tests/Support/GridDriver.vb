@@ -64,17 +64,32 @@ Public Module GridDriver
 		Dim index = view.GetVisibleIndex(rowHandle)
 		presenter.FirstDisplayedScrollingRowIndex = index
 		Dim rect = presenter.GetCellDisplayRectangle(column.Index, index, False)
-		Dim click As New MouseEventArgs(MouseButtons.Left, 1, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2, 0)
-		For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-			GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {click})
-		Next
+		ClickAt(presenter, rect.X + rect.Width \ 2, rect.Y + rect.Height \ 2)
 		Application.DoEvents()
 		Assert.Equal(New Point(column.Index, index), presenter.CurrentCellAddress)
 		' A click on the cell already current opens its editor (Mono).
 		Assert.True(presenter.IsCurrentCellInEditMode OrElse presenter.BeginEdit(True), field & " takes no typing")
 		presenter.EditingControl.Text = text
-		If pressEnter Then GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {Keys.Enter})
+		If pressEnter Then Press(presenter, Keys.Enter)
 		Application.DoEvents()
+	End Sub
+
+	' Clicks the grid at the point with the left button, as the mouse does.
+	Public Sub ClickAt(presenter As DataGridView, x As Integer, y As Integer)
+		Dim click As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+		For Each handler In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+			GetType(Control).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {click})
+		Next
+	End Sub
+
+	' Presses a key (Enter, Tab) in the grid, as the keyboard does.
+	Public Sub Press(presenter As DataGridView, key As Keys)
+		GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(presenter, {key})
+	End Sub
+
+	' Clicks a link, such as a grid's "Click here to add a new row".
+	Public Sub ClickLink(link As LinkLabel)
+		GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
 	End Sub
 
 	' The row handle of the loaded row whose field has that value (-1 when none).

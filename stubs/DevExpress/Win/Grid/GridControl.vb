@@ -246,10 +246,10 @@ Namespace DevExpress.XtraGrid
 		End Sub
 
 		Friend Function CommitEdit() As Boolean
-			Dim p = TryCast(fPresenter, Internal.GridViewPresenter)
-			If p IsNot Nothing AndAlso p.IsCurrentCellInEditMode AndAlso Not p.EndEdit() Then Return False
-			p = TryCast(fDetailPresenter, Internal.GridViewPresenter)
-			Return p Is Nothing OrElse Not p.IsCurrentCellInEditMode OrElse p.EndEdit()
+			For Each p In {fPresenter, fDetailPresenter}.OfType(Of Internal.GridViewPresenter)()
+				If p.IsCurrentCellInEditMode AndAlso Not p.EndEdit() Then Return False
+			Next
+			Return True
 		End Function
 
 		Friend Sub BeginEdit()
