@@ -89,6 +89,9 @@ Public Class AdminCallplanProduct
 		fCollection.LoadAsync(Sub(results As ICollection(), ex As Exception)
 								  Me.grdAdmin.Show()
 								  Me.BelnorexLoading1.Stop()
+								  If ex IsNot Nothing Then
+									  XtraMessageBox.Show("On Load Error: " + ex.Message)
+								  End If
 							  End Sub)
 		Me.grdAdmin.DataSource = fCollection
 
