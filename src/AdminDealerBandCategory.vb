@@ -93,7 +93,7 @@ Public Class AdminDealerBandCategory
                     ' it keeps showing the list.
                     Dim sort = New List(Of String)(Me.SelectedDealerBandCategory.MultipliersAllowable)
                     sort.Add(s)
-                    sort.Sort()
+                    sort.Sort(Function(a, b) Decimal.Parse(a).CompareTo(Decimal.Parse(b)))
                     Me.SelectedDealerBandCategory.MultipliersAllowable.Clear()
                     For Each item In sort
                         Me.SelectedDealerBandCategory.MultipliersAllowable.Add(item)
