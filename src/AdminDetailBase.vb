@@ -154,6 +154,7 @@ Public Class AdminDetailBase
 					SaveSelectedRecord()
 					Return True
 				Case Windows.Forms.DialogResult.No
+					Session.ReloadChangedObjects()
 					Session.RollbackTransaction()
 					Return True
 				Case Windows.Forms.DialogResult.Cancel
