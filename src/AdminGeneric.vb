@@ -155,6 +155,9 @@ Public Class AdminGeneric
         fCollection.LoadAsync(Sub(results As ICollection(), ex As Exception)
                                   Me.grdAdmin.Show()
                                   Me.BelnorexLoading1.Stop()
+                                  If ex IsNot Nothing Then
+                                      XtraMessageBox.Show("On Load Error: " & ex.Message)
+                                  End If
                               End Sub)
         Me.grdAdmin.DataSource = fCollection
         Me.grdvAdmin.BestFitColumns()
@@ -240,6 +243,7 @@ Public Class AdminGeneric
             Dim _Entity = Me.Session.GetObjectByKey(Of Entity)(EntityID)
             If _Entity IsNot Nothing Then
                 arg.Value = _Entity
+                arg.Handled = True
             End If
         End If
     End Sub
