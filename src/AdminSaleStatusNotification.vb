@@ -51,6 +51,9 @@ Partial Public Class AdminSaleStatusNotification
         fCollection.LoadAsync(Sub(results, ex)
                                   grdAdmin.Show()
                                   BelnorexLoading1.Stop()
+                                  If ex IsNot Nothing Then
+                                      XtraMessageBox.Show("On Load Error: " & ex.Message)
+                                  End If
                               End Sub)
         grdAdmin.DataSource = fCollection
         grdvAdmin.BestFitColumns()
