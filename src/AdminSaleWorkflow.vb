@@ -292,6 +292,8 @@ Public Class AdminSaleWorkflow
             ' sets this property from SelectedRecord.
             If value Is SelectedWorkflow Then Exit Property
             fCurrentSelectedWorkflow = value
+            SelectedWorkflowActionProcess = Nothing
+            SelectedWorkflowAction = Nothing
             ' Keeps the base class's SelectedRecord in step when the workflow is chosen from this
             ' screen.
             If Not SelectedRecord Is SelectedWorkflow Then
