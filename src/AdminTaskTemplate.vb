@@ -47,8 +47,12 @@ Public Class AdminTaskTemplate
                                   grdAdmin.Show()
                                   grdAdmin.DataSource = fCollection
                                   BelnorexLoading1.Stop()
+                                  If ex IsNot Nothing Then
+                                      DevExpress.XtraEditors.XtraMessageBox.Show("On Load Error: " + ex.Message)
+                                  Else
+                                      grdvAdmin.BestFitColumns()
+                                  End If
                               End Sub)
-        grdvAdmin.BestFitColumns()
         SetupLookupEdit(Of ItemValue.ItemValueLinkTypeEnum)(luLinkType, Nothing, False, False)
         SetupLookupEdit(Of ItemValue.ItemValueLinkTypeEnum)(rluLinkType, Nothing, False, False)
     End Sub
