@@ -79,9 +79,12 @@ Public Class AdminTaskTypes
         fCollection.LoadAsync(Sub(results, ex)
                                   grdAdmin.Show()
                                   Me.BelnorexLoading1.Stop()
+                                  If ex IsNot Nothing Then
+                                      XtraMessageBox.Show("On Load Error: " + ex.Message)
+                                  End If
+                                  grdvAdmin.BestFitColumns()
                               End Sub)
         grdAdmin.DataSource = fCollection
-        grdvAdmin.BestFitColumns()
     End Sub
 
     Private Sub btnSave_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnSave.ItemClick
