@@ -79,11 +79,12 @@ Public Class AdminVendorServiceProducts
         ' The Show Obsolete check state is read only here, so it takes effect on the next reload.
         fCollection = Session.GetCollection(GetType(VendorServiceProduct), Nothing, btnShowObsolete.Checked, Nothing, False, False)
 
-        ' The callback ignores the exception, so the grid is shown again and the loader stopped
-        ' whether or not loading failed.
+        ' The grid is shown again and the loader stopped whether or not loading failed; a failure
+        ' is reported in a message box.
         fCollection.LoadAsync(Sub(results, ex)
                                   gcProduct.Show()
                                   BelnorexLoading1.Stop()
+                                  If ex IsNot Nothing Then XtraMessageBox.Show("On Load Error: " & ex.Message)
                               End Sub)
 
         gcProduct.DataSource = fCollection
