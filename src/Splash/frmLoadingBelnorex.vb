@@ -59,12 +59,12 @@ Public NotInheritable Class frmLoadingBelnorex
                                                 End If
                                                 If Me.Opacity < 11 Then
                                                     Me.Opacity = 0
+                                                    tmrHide.Stop()
+                                                    tmrHide.Dispose()
+                                                    tmrHide = Nothing
+                                                    IsCompleted = True
+                                                    Me.Invoke(Sub() Me.Close())
                                                 End If
-                                                tmrHide.Stop()
-                                                tmrHide.Dispose()
-                                                tmrHide = Nothing
-                                                IsCompleted = True
-                                                Me.Invoke(Sub() Me.Close())
                                             End Sub
                 tmrHide.Start()
             End If
