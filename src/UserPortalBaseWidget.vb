@@ -47,6 +47,7 @@ Public Class UserPortalBaseWidget
     ''' Session getter created earlier.
     ''' </summary>
     Public Overridable Sub LoadWidget()
+        Me.fSession?.Dispose()
         Me.fSession = Data.DataModule.CreateSession
     End Sub
 #End Region
