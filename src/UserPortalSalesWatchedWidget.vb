@@ -163,7 +163,10 @@ Public Class UserPortalSalesWatchedWidget
     ''' </summary>
     Private Async Sub lblNoSalesWatched_HyperlinkClick(sender As Object, e As DevExpress.Utils.HyperlinkClickEventArgs) Handles lblNoSalesWatched.HyperlinkClick
         Me.ShowBusyOverlay(True)
-        Await LoadData()
-        Me.HideBusyOverlay()
+        Try
+            Await LoadData()
+        Finally
+            Me.HideBusyOverlay()
+        End Try
     End Sub
 End Class
