@@ -42,7 +42,7 @@ Public Class UserPortalUserDetailedWidget
                     BindUser(selectedUser)
                     Me.FlyoutPanel1.ShowPopup()
                 Catch ex As Exception
-
+                    ex.Report("UserWidget EditUser Failed")
                 Finally
                     Me.HideBusyOverlay()
                 End Try
@@ -179,9 +179,8 @@ Public Class UserPortalUserDetailedWidget
     Private CurrentUser As Data.Objects.User
 
     ''' <summary>
-    ''' The password is one symbol, an adjective, a noun passed through ToCamelCase, and the current
-    ''' second padded to two digits. For example, second 7 gives "07". Only the first three parts
-    ''' are random.
+    ''' The password is one symbol, an adjective, a noun passed through ToCamelCase, and eight
+    ''' letters or digits. Every part is random.
     ''' </summary>
     Private Sub txtPassword_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtPassword.ButtonClick
 
@@ -203,7 +202,10 @@ Public Class UserPortalUserDetailedWidget
         str += chars.Chars(ran(chars.Length))
         str += adj(ran(adj.Length))
         str += (noun(ran(noun.Length)).ToCamelCase)
-        str += (Date.Now.Second.ToString.PadLeft(2, "0"c))
+        Dim tail As String = "ABCDEFGHJKLMNPQRSTUVWXYZabcdefghijkmnopqrstuvwxyz23456789"
+        For i As Integer = 1 To 8
+            str += tail.Chars(ran(tail.Length))
+        Next
 
         ' The lambda captures rng, so ran must not be called after this point.
         rng.Dispose()
