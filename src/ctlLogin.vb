@@ -5,6 +5,7 @@ Imports DevExpress.Utils
 
 Public Class ctlLogin
   Private ControlToFocus As Control
+  Private LogFileListener As TextWriterTraceListener
 
   Private Sub ctlLogin_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
     ' The layout control takes focus first, then its focus helper moves focus to the editor chosen
@@ -124,7 +125,7 @@ Public Class ctlLogin
       Application.DoEvents()
       RaiseEvent ForgotPassword(txtUsername.EditValue, Program.CurrentServerSetting)
     Catch ex As Exception
-
+      XtraMessageBox.Show(ex.Message, "Forgot password", MessageBoxButtons.OK, MessageBoxIcon.Error)
     Finally
       Cursor.Current = Cursors.Default
     End Try
@@ -220,13 +221,18 @@ Public Class ctlLogin
   Private Sub chkLogFile_CheckedChanged(sender As Object, e As EventArgs) Handles chkLogFile.CheckedChanged
     ' The listeners are rebuilt on every toggle so unchecking drops the file listener; any
     ' listener added elsewhere is dropped too.
+    If LogFileListener IsNot Nothing Then
+      LogFileListener.Close()
+      LogFileListener = Nothing
+    End If
     Diagnostics.Trace.Listeners.Clear()
     Diagnostics.Trace.Listeners.Add(New DefaultTraceListener)
     If chkLogFile.Checked Then
       ' The name only goes down to the minute, so two checks within one minute give the same file
       ' name.
       Dim fn As String = $"d:\log-{Date.Now.ToString("yyyy-MM-dd HH-mm")}.txt"
-      Diagnostics.Trace.Listeners.Add(New TextWriterTraceListener(fn))
+      LogFileListener = New TextWriterTraceListener(fn)
+      Diagnostics.Trace.Listeners.Add(LogFileListener)
     End If
     ' Without AutoFlush the file would stay empty until the listener is flushed or closed.
     Diagnostics.Trace.AutoFlush = True
