@@ -4,6 +4,7 @@ Public Class ctlLoginConfigure
     Private Sub ctlLoginConfigure_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lstServers.DataSource = Program.Settings.RemoteHosts
         lstServers.DisplayMember = "Title"
+        CheckEdit1.Checked = Program.Settings.Client.UseWebProxy
     End Sub
 
     Public ReadOnly Property SelectedServer As IRemoteSiteSetting
