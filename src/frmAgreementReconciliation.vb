@@ -22,9 +22,10 @@ Public Class frmAgreementReconciliation : Inherits BaseMonitor
     Protected Overrides Sub OnSessionChanged()
         MyBase.OnSessionChanged()
         ' Session is assumed to be a UnitOfWork; DirectCast throws for any other Session type.
-        ' These two events drive the Save and Cancel buttons through SessionStateChanged.
+        ' These three events drive the Save and Cancel buttons through SessionStateChanged.
         AddHandler DirectCast(Session, UnitOfWork).AfterBeginTransaction, AddressOf SessionStateChanged
         AddHandler DirectCast(Session, UnitOfWork).AfterCommitTransaction, AddressOf SessionStateChanged
+        AddHandler DirectCast(Session, UnitOfWork).AfterRollbackTransaction, AddressOf SessionStateChanged
     End Sub
 
     Private btnSave As BelnorexBarItem(Of BarButtonItem)
@@ -156,19 +157,19 @@ Public Class frmAgreementReconciliation : Inherits BaseMonitor
         result = result.AddWith(BelnorexFilterList1.GetCriteria(Data.Objects.Agreement.Fields.Sale.Status.ID), GroupOperatorType.And)
 
         If Not String.IsNullOrEmpty(txtPhone.EditValue) Then
-            ' The phone text is trimmed and each inner space becomes "?", so "021 555" is searched
-            ' as "021?555". That one value is tested against all eight client and contact phone
-            ' and fax fields.
-            Dim searchPhone As String = txtPhone.EditValue.ToString().Trim().Replace(" ", "?")
+            ' The phone text is trimmed and each inner space becomes a one-character wildcard, so
+            ' "021 555" also matches "021-555". That one pattern is tested against all eight client
+            ' and contact phone and fax fields.
+            Dim searchPhone As String = "%" & txtPhone.EditValue.ToString().Trim().Replace(" ", "_") & "%"
             result = result.AddWith(New GroupOperator(GroupOperatorType.Or,
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.MainPhone, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.MainFax, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.Contact1Phone, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.Contact1Fax, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.Contact1AltPhone, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.Contact2Phone, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.Contact2Fax, New OperandValue(searchPhone)),
-                                                      New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Agreement.Fields.Client.Contact2AltPhone, New OperandValue(searchPhone))), GroupOperatorType.And)
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.MainPhone, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.MainFax, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.Contact1Phone, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.Contact1Fax, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.Contact1AltPhone, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.Contact2Phone, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.Contact2Fax, New OperandValue(searchPhone), BinaryOperatorType.Like),
+                                                      New BinaryOperator(Data.Objects.Agreement.Fields.Client.Contact2AltPhone, New OperandValue(searchPhone), BinaryOperatorType.Like)), GroupOperatorType.And)
         End If
 
         If Not String.IsNullOrEmpty(txtClientReference.EditValue) Then
@@ -239,6 +240,7 @@ Public Class frmAgreementReconciliation : Inherits BaseMonitor
                 Case DialogResult.Yes
                     Session.CommitChanges()
                 Case DialogResult.No
+                    Session.This.RollbackTransaction()
                     Session.This.ReloadChangedObjects()
                 Case DialogResult.Cancel
                     Exit Sub
@@ -297,9 +299,9 @@ Public Class frmAgreementReconciliation : Inherits BaseMonitor
 
     Private Sub grdvPayments_PopupMenuShowing(sender As Object, e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles grdvPayments.PopupMenuShowing
         If e.HitInfo.InRow Then
-            ' The row is read from the grid's focused view and cast to AgreementPayment. The
+            ' The row is read from the view that raised the event and cast to AgreementPayment. The
             ' Delete item is added only when that row exists.
-            Dim paymentRecord As Data.Objects.AgreementPayment = grdCallplan.FocusedView.GetRow(e.HitInfo.RowHandle)
+            Dim paymentRecord As Data.Objects.AgreementPayment = DirectCast(sender, GridView).GetRow(e.HitInfo.RowHandle)
             If paymentRecord IsNot Nothing Then
                 DirectCast(e.Menu, DXSubMenuItem).Items.Add(New DevExpress.Utils.Menu.DXMenuItem("Delete", Sub(s, a) paymentRecord.Delete(False)))
             End If
