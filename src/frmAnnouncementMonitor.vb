@@ -59,7 +59,15 @@ Public Class frmAnnouncementMonitor
                 newAnnouncement = Cache(id)
             End If
             If newAnnouncement Is Nothing Then
-                Dim fromDb As Announcement = Data.DataModule.CreateSession("ShowAnnouncementTask").GetObjectByKey(Of Announcement)(id)
+                Dim fromDb As Announcement = AnnouncementSession.GetObjectByKey(Of Announcement)(id)
+                If fromDb Is Nothing Then
+                    Me.UIThreadInvoke(
+                        Sub()
+                            RichEditControl1.HideBusyOverlay()
+                            Me.HideBusyOverlay()
+                        End Sub)
+                    Exit Sub
+                End If
                 ' Content is read here, on the worker thread, before the object is cached; the
                 ' ShownAnnouncement setter reads it again on the UI thread.
                 Dim ensure As String = fromDb.Content
@@ -292,6 +300,9 @@ Public Class frmAnnouncementMonitor
         While Cache.Count <> 0
             Cache.Remove(Cache.Keys(0))
         End While
+        If fAnnouncementSession IsNot Nothing Then
+            fAnnouncementSession.This.Dispose()
+        End If
         Session.This.Dispose
     End Sub
 
@@ -452,7 +463,7 @@ Public Class frmAnnouncementMonitor
         If Me.AnnouncementGridView.IsDataRow(e.RowHandle) Then
             If Not Me.IsRowRead(e.RowHandle) Then
                 ' Unread rows are drawn bold.
-                e.Appearance.Font = New System.Drawing.Font(e.Appearance.Font, Drawing.FontStyle.Bold)
+                e.Appearance.FontStyleDelta = Drawing.FontStyle.Bold
             End If
         End If
     End Sub
@@ -500,10 +511,11 @@ Public Class frmAnnouncementMonitor
                         Else
                             Size = e.Bounds.Height
                         End If
-                        Dim icon As Drawing.Image = Svg.ToImage(Size)
-                        Dim rect As System.Drawing.Rectangle = New System.Drawing.Rectangle(New System.Drawing.Point(CInt(e.Bounds.Left + (e.Bounds.Width / 2) - (icon.Width / 2)), CInt(e.Bounds.Top + (e.Bounds.Height / 2) - (icon.Height / 2))), icon.Size)
+                        Using icon As Drawing.Image = Svg.ToImage(Size)
+                            Dim rect As System.Drawing.Rectangle = New System.Drawing.Rectangle(New System.Drawing.Point(CInt(e.Bounds.Left + (e.Bounds.Width / 2) - (icon.Width / 2)), CInt(e.Bounds.Top + (e.Bounds.Height / 2) - (icon.Height / 2))), icon.Size)
 
-                        e.Cache.DrawImage(icon, rect)
+                            e.Cache.DrawImage(icon, rect)
+                        End Using
                     End If
                 End If
             End If
