@@ -243,7 +243,7 @@ Partial Public Class frmClientMonitor
     ''' </summary>
     Protected Overrides Sub OnPopupMenuShowing(ByVal Senders As Object, ByVal e As PopupMenuShowingEventArgs)
         MyBase.OnPopupMenuShowing(Senders, e)
-        If e.HitInfo.InRow Then
+        If e.HitInfo.InRow AndAlso Not ClientGridView.IsGroupRow(e.HitInfo.RowHandle) Then
             ' The merge item is shown only to users with the merge permission.
             If Allowed(Security.SecuritySystem.Structure.Client.Merge, Session.UserID) Then
                 e.Menu.Items.Add(New DXMenuItem("Merge client to another client...",
