@@ -345,6 +345,7 @@ Public Class frmDealerMonitor
                 Dim bandTemplates As New DXSubMenuItem("Assign Band Template")
                 AddHandler bandTemplates.BeforePopup, Sub(o, eventarg)
                                                           Dim parentMenu As DXSubMenuItem = CType(o, DXSubMenuItem)
+                                                          parentMenu.Items.Clear()
                                                           Dim menus = New Dictionary(Of DealerBandCategoryGroupEnum, DevExpress.Utils.Menu.DXSubMenuItem)
                                                           ' A submenu is made for each group when its first
                                                           ' template appears. Because templates are sorted by
