@@ -39,21 +39,23 @@ Public Class frmInventoryMonitor
         Dim cri As CriteriaOperator = Nothing
         If Not String.IsNullOrEmpty(CStr(txtCode.EditValue)) Then
             Dim edValue As String = ""
+            Dim matchType As FunctionOperatorType = FunctionOperatorType.Contains
             If chkContains.Checked Then
                 edValue = CStr(txtCode.EditValue)
             Else
                 edValue = CStr(txtCode.EditValue)
+                matchType = FunctionOperatorType.StartsWith
             End If
             'get code
             If optType.EditValue = 0 Or optType.EditValue = 1 Then
                 ' Conditions are joined with Or, so option 0 matches a part whose code or
-                ' description contains the text, not one needing both.
-                cri = cri.AddWith(New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Part.Fields.Code, New OperandValue(edValue)), GroupOperatorType.Or)
+                ' description matches the text, not one needing both.
+                cri = cri.AddWith(New FunctionOperator(matchType, Data.Objects.Part.Fields.Code, New OperandValue(edValue)), GroupOperatorType.Or)
             End If
             ' Option 0 enters both blocks; option 1 adds only the code test and option 2 only the
             ' description test.
             If optType.EditValue = 0 Or optType.EditValue = 2 Then
-                cri = cri.AddWith(New FunctionOperator(FunctionOperatorType.Contains, Data.Objects.Part.Fields.Description, New OperandValue(edValue)), GroupOperatorType.Or)
+                cri = cri.AddWith(New FunctionOperator(matchType, Data.Objects.Part.Fields.Description, New OperandValue(edValue)), GroupOperatorType.Or)
             End If
 
 
