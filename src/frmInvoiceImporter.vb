@@ -103,10 +103,12 @@ Public Class frmInvoiceImporter
         btnStart.Enabled = False
         lblLastProgress.Text = "Loading importer..."
         lciLastProgress.SetVisible
+        Dim importerSession As BelnorexSession = Nothing
         Try
             ' A new importer and fresh bound lists on each run keep earlier rows and messages out
             ' of the grid.
-            Me.importer = New BelnorexTelstraInvoiceImporter(DataModule.CreateSession)
+            importerSession = DataModule.CreateSession
+            Me.importer = New BelnorexTelstraInvoiceImporter(importerSession)
             logs = New BindingList(Of ImportLogTelstraInvoice)
             gcLog.DataSource = logs
 
@@ -202,10 +204,12 @@ Public Class frmInvoiceImporter
                             invoice.SetLock(session.UserId, DateTime.Now)
                             session.CommitChanges()
                             txiLocalImporter.LoadFiles(ButtonEdit1.EditValue)
+                            Dim processed As Boolean = False
 
                             Try
 
                                 Await txiLocalImporter.ProcessImportAsync(False)
+                                processed = True
                             Catch ex As Exception
                                 messages.Add("Error in Invoice processing: " & ex.ToFullMessage)
                             End Try
@@ -214,7 +218,7 @@ Public Class frmInvoiceImporter
                             ' released either way.
                             Try
                                 invoice.ImportInProgress = False
-                                invoice.ImportSucceeded = True
+                                invoice.ImportSucceeded = processed
                                 invoice.ReleaseLock()
                                 session.CommitChanges()
                             Catch ex As Exception
@@ -224,6 +228,8 @@ Public Class frmInvoiceImporter
                             messages.Add("Error in Invoice setup: " & ex.ToFullMessage)
                         End Try
 
+                    ElseIf invoice.InvoiceAttachment Is Nothing Then
+                        lblLastProgress.Text = "Invoice file upload did not complete"
                     Else
                         ' Server path: only the invoice ID is sent. The file was uploaded above
                         ' and processing happens remotely.
@@ -239,6 +245,9 @@ Public Class frmInvoiceImporter
             ' Start is always re-enabled and Cancel hidden, even after a failure.
             btnStart.Enabled = True
             lciCancel.SetVisible(False)
+            If importerSession IsNot Nothing Then
+                importerSession.Dispose()
+            End If
         End Try
 
     End Function
