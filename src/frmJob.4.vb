@@ -266,7 +266,7 @@ Partial Public Class frmJob
         Try
             My.Computer.Clipboard.SetText(Job.GetSummaryText)
         Catch ex As Exception
-
+            ExceptionOccurred(Me, New ThreadExceptionEventArgs(ex))
         End Try
     End Sub
 
@@ -291,7 +291,7 @@ Partial Public Class frmJob
                 End If
             End If
         Catch ex As Exception
-
+            ExceptionOccurred(Me, New ThreadExceptionEventArgs(ex))
         End Try
     End Sub
 
