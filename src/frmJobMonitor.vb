@@ -227,7 +227,7 @@ Public Class frmJobMonitor
                     LastNoteViewerInit = True
                 End If
 
-                Panel.FloatSize = LastNoteViewerSize
+                Panel.FloatSize = LastNoteViewerFloatSize
                 Panel.FloatLocation = LastNoteViewerLocation
                 Panel.Dock = LastNoteViewerDockStyle
                 Panel.Size = LastNoteViewerSize
