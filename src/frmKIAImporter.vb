@@ -6,6 +6,7 @@ Public Class frmKIAImporter
     Private logs As BindingList(Of CommissionImportLog)
     Private messages As BindingList(Of String)
     Private importer As BelnorexTelstraBaseCommissionImporter
+    Private importRunning As Boolean
 
     Private Sub ButtonEdit1_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles ButtonEdit1.ButtonClick
         Using ofd As OpenFileDialog = New System.Windows.Forms.OpenFileDialog
@@ -13,8 +14,8 @@ Public Class frmKIAImporter
             ofd.Filter = "Excel File Export|*OIC*.zip"
             If ofd.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 ButtonEdit1.EditValue = ofd.FileName
-                ' Start stays disabled until a file has been chosen.
-                btnStart.Enabled = True
+                ' Start stays disabled until a file has been chosen and no import is running.
+                btnStart.Enabled = Not importRunning
             End If
         End Using
     End Sub
@@ -97,7 +98,12 @@ Public Class frmKIAImporter
         ' Products are processed only if the files load; either way Start is re-enabled
         ' afterwards.
         If importer.LoadFiles(CStr(ButtonEdit1.EditValue)) Then
-            Await importer.ProcessProductsAsync()
+            importRunning = True
+            Try
+                Await importer.ProcessProductsAsync()
+            Finally
+                importRunning = False
+            End Try
         End If
         btnStart.Enabled = True
         lciCancel.SetVisible(False)
