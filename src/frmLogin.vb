@@ -228,12 +228,12 @@ Public Class frmLogin
                     End If
                     Program.SetCurrentServerSetting(LocalArgs.Server)
                     NewMessage("Checking client version...")
-                    Dim TempClient As New BmsClient(Program.CurrentServerSetting, "<test-communication-user>", "<test-communication-password>", Nothing)
-                    UpgradeInfo = TempClient.CheckVersion(0)
+                    Using TempClient As New BmsClient(Program.CurrentServerSetting, "<test-communication-user>", "<test-communication-password>", Nothing)
+                        UpgradeInfo = TempClient.CheckVersion(0)
+                    End Using
                     If UpgradeInfo IsNot Nothing Then
                         Throw New ClientUpgradeRequiredException()
                     End If
-                    TempClient.Dispose()
                     UpdateLastMessage("BMS Client is current")
                     NewMessage("Bms Service Initialising...")
                     If CancelSource.IsCancellationRequested Then
@@ -282,7 +282,8 @@ Public Class frmLogin
                 AbortAction()
             Else
                 If TypeOf AgEx.InnerException Is ClientUpgradeRequiredException Then
-                    If XtraMessageBox.Show(String.Format("New version ({0}) available, do you wish to proceed with the update?", GetVersion(UpgradeInfo.VersionNumber)), "New Version", MessageBoxButtons.YesNoCancel) = DialogResult.Yes Then
+                    Me.Invoke(Sub()
+                    If XtraMessageBox.Show(Me, String.Format("New version ({0}) available, do you wish to proceed with the update?", GetVersion(UpgradeInfo.VersionNumber)), "New Version", MessageBoxButtons.YesNoCancel) = DialogResult.Yes Then
                         Dim SourceURL = UpgradeInfo.BaseDownloadUrl
                         If Not SourceURL.StartsWith("http://") And Not SourceURL.StartsWith("https://") And Not SourceURL.StartsWith("\\") And SourceURL.Substring(1, 1) <> ":" Then
                             SourceURL = "http://" + SourceURL
@@ -300,7 +301,7 @@ Public Class frmLogin
                         SourceURL = SourceURL + UpgradeInfo.FileName
                         Dim DestFile = IO.Path.GetTempFileName & ".exe"
                         Using DownloadForm As New Belnorex.xUi.frmDownloadFile(SourceURL, DestFile)
-                            If DownloadForm.ShowDialog() = DialogResult.OK Then
+                            If DownloadForm.ShowDialog(Me) = DialogResult.OK Then
                                 Process.Start(DestFile, "/SILENT")
                             Else
                                 XtraMessageBox.Show("An error occurred while trying to download the update, please contact your BMS Support", "Update failed")
@@ -311,6 +312,7 @@ Public Class frmLogin
                     Else
                         Me.CloseForm(DialogResult.Cancel)
                     End If
+                              End Sub)
                 Else
                     FailAction(AgEx.InnerException)
                 End If
