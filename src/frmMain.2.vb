@@ -23,6 +23,7 @@ Partial Public Class frmMain
 	Inherits xUi.BaseForm
 
 	Private DisposeOnClose As New List(Of IDisposable)
+	Private SkinStyleChangedHandler As EventHandler
 
 	Public ReadOnly Property Map As Mapping.BelnorexMapControl
 		Get
@@ -38,7 +39,7 @@ Partial Public Class frmMain
 				fMapForm = New frmMap
 				fMap = fMapForm.Map
 				fMapForm.MdiParent = Me
-				DefaultFormHandler.Handler.SetMap(frmMap.Map)
+				DefaultFormHandler.Handler.SetMap(fMapForm.Map)
 			End If
 			Return fMapForm
 		End Get
@@ -328,6 +329,7 @@ Partial Public Class frmMain
 			Program.Settings.Save()
 		Else
 			Program.Settings.Client.Skin = "DISABLED"
+			Program.Settings.Save()
 		End If
 		Program.UpdateUIVisuals()
 		UpdateSkinningMenu()
@@ -373,9 +375,13 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub frmMain_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+		If SkinStyleChangedHandler IsNot Nothing Then
+			RemoveHandler DevExpress.LookAndFeel.UserLookAndFeel.Default.StyleChanged, SkinStyleChangedHandler
+			SkinStyleChangedHandler = Nothing
+		End If
 		If DisposeOnClose.Count > 0 Then
 			For i = 0 To DisposeOnClose.Count - 1
-				DisposeOnClose(0).Dispose()
+				DisposeOnClose(i).Dispose()
 			Next
 			DisposeOnClose.Clear()
 		End If
@@ -418,9 +424,10 @@ Partial Public Class frmMain
 		If File.Exists(backgroundPath) Then BackgroundImage = Image.FromFile(backgroundPath)
 		' Keeps the skin menu in step with the look and feel whenever the skin changes, including
 		' changes made outside this form.
-		AddHandler DevExpress.LookAndFeel.UserLookAndFeel.Default.StyleChanged, Sub(o As Object, e As EventArgs)
-																					UpdateSkinningMenu()
-																				End Sub
+		SkinStyleChangedHandler = Sub(o As Object, e As EventArgs)
+									  UpdateSkinningMenu()
+								  End Sub
+		AddHandler DevExpress.LookAndFeel.UserLookAndFeel.Default.StyleChanged, SkinStyleChangedHandler
 
 		mnuUseSmallMenuIcons.Down = Program.Settings.Client.UseSmallMenuIcons
 		mnuUseLegacyTBSPTRDPClient.Down = Program.Settings.Client.UseLegacyRDPClient
