@@ -345,11 +345,11 @@ Partial Public Class frmMain
 	End Sub
 
 	Private Sub pnlTools_ClosingPanel(sender As Object, e As DockPanelCancelEventArgs) Handles pnlTools.ClosingPanel, ReminderPanel.ClosingPanel
-		' Closing is cancelled, and the tools panel is auto-hidden at the left edge instead.
+		' Closing is cancelled, and the closing panel is auto-hidden at the left edge instead.
 		e.Cancel = True
-		pnlTools.Dock = DockingStyle.Left
-		pnlTools.Visibility = DockVisibility.AutoHide
-		pnlTools.HideImmediately()
+		e.Panel.Dock = DockingStyle.Left
+		e.Panel.Visibility = DockVisibility.AutoHide
+		e.Panel.HideImmediately()
 
 	End Sub
 
