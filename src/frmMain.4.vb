@@ -203,8 +203,8 @@ Partial Public Class frmMain
         ' applies even when no tool was listed above.
         If SecuritySystem.Structure.Sale.Filter.Value(Session.UserId) > 3 Then
             Dim dbc As New BarButtonItem With {.Caption = "Open another dealer tool", .Tag = "dealer"}
-            mnuPRITETRO.AddItem(dbc)
-            mnuPRITETRO.Links(0).BeginGroup = True
+            Dim dbcLink = mnuPRITETRO.AddItem(dbc)
+            dbcLink.BeginGroup = True
             mnuPRITETRO.Visibility = BarItemVisibility.Always
             AddHandler dbc.ItemClick, AddressOf mnuPRITETRODealer_ItemClick
         End If
