@@ -40,6 +40,7 @@ Public Class frmMaintenance
             For Each dealer As Data.Objects.Dealer In dataSession.GetCollection(Of Data.Objects.Dealer)(Nothing, False, Nothing, False, False)
                 dealer.UpdateMultipliers()
             Next
+            dataSession.CommitChanges()
         End Using
     End Sub
 
@@ -110,7 +111,7 @@ Public Class frmMaintenance
                     CurrentRecord.GUID = Guid.Parse(sheet(i, FieldTempGUID).Value.TextValue)
                 End If
                 CurrentRecord.TradingName = sheet(i, FieldDealer).Value.TextValue
-                CurrentRecord.PostCode = sheet(i, FieldSuburb).Value.TextValue
+                CurrentRecord.Suburb = sheet(i, FieldSuburb).Value.TextValue
                 ' Industry is only set when the cell is numeric. CInt rounds the cell's number to
                 ' the key, so 12.0 looks up industry 12.
                 If sheet(i, FieldIndustry).Value.IsNumeric Then CurrentRecord.Industry = Session.GetObjectByKey(Of Data.Objects.EntityIndustry)(CInt(sheet(i, FieldIndustry).Value.NumericValue))
@@ -332,7 +333,7 @@ Public Class frmMaintenance
                     ThisParentNote.SendNotification(SendToList, "Due to a fault identified, ENS's did not send between the 23rd and 25th of October, this is a recovered ENS sent by the BMS Server, you may have already received or actioned this note. Please see the BMS record for more details.", "", False, False, Nothing)
                     dataSession.CommitChanges()
                 Catch ex As Exception
-
+                    dataSession.DropChanges()
                 End Try
             Next
 
@@ -414,7 +415,7 @@ Public Class frmMaintenance
                         InterestLevel.ProductGroup = ThisProductGroup50
                 End Select
 
-                InterestLevel.LeadSource = Session.GetObjectByKey(Of Data.Objects.LeadSource)(19)
+                InterestLevel.LeadSource = ThisLeadSource
                 InterestLevel.InterestLevel = ThisInterestLevelCool
                 InterestLevel.FollowUpOn = New DateTime(2019, 7, 1)
                 InterestLevel.Comment = "Imported from GPSi lead sheet"
