@@ -280,7 +280,13 @@ Public Class frmMergeClient
 
         ' MergeClient runs on a pool thread, so every UI update goes through Me.Invoke. Each
         ' Invoke blocks the worker until the UI thread has run it.
-        Await Task.Run(AddressOf MergeClient)
+        Try
+            Await Task.Run(AddressOf MergeClient)
+        Catch ex As Exception
+            ResetLocks()
+            ShowMessage("The merge could not be completed, error: " & ex.ToFullMessage, "Merge Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.Close()
+        End Try
 
     End Sub
 
@@ -321,6 +327,13 @@ Public Class frmMergeClient
         Log("Client Records Loaded")
 
         UpdateStatus("Checking Client Locks")
+
+        If SourceClient.LockedBy?.ID <> Session.UserId Then
+            UpdateStatus("Obtaining Client lock failed")
+            ShowMessage(SourceClient.LockedBy.Fullname & " currently has this client locked, please make sure no body is in the record before merging", "Cannot Merge", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            FinishMerge()
+            Exit Function
+        End If
 
         If DestinationClient IsNot Nothing _
             AndAlso DestinationClient.LockedBy?.ID <> Session.UserId Then
@@ -743,7 +756,9 @@ Public Class frmMergeClient
             ElseIf SourceClient.Sites.Count > 0 Then
 
                 For Each ent In SourceClient.Sites
-                    If DestinationClient.IsHeadSite Then
+                    If DestinationClient Is Nothing Then
+                        ent.ParentEntity = Nothing
+                    ElseIf DestinationClient.IsHeadSite Then
                         ent.ParentEntity = DestinationClient
                     Else
                         ent.ParentEntity = DestinationClient.ParentEntity
