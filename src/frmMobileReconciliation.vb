@@ -184,6 +184,7 @@ Public Class frmMobileReconciliation
         ' time the session is replaced.
         AddHandler CType(Session, UnitOfWork).AfterBeginTransaction, AddressOf SessionStateChanged
         AddHandler CType(Session, UnitOfWork).AfterCommitTransaction, AddressOf SessionStateChanged
+        AddHandler CType(Session, UnitOfWork).AfterRollbackTransaction, AddressOf SessionStateChanged
     End Sub
 
     ''' <summary>
@@ -198,6 +199,7 @@ Public Class frmMobileReconciliation
                 Case DialogResult.Yes
                     Session.CommitChanges()
                 Case DialogResult.No
+                    Session.This.RollbackTransaction()
                     Session.This.ReloadChangedObjects()
                 Case DialogResult.Cancel
                     Exit Sub
