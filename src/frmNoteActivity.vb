@@ -225,6 +225,7 @@ Public Class frmNoteActivity
             ElseIf cboDateFilter.EditValue = DateFilters.Custom Then
                 startDate = dteStartDate.EditValue
                 endDate = dteEndDate.EditValue
+                If endDate <> Date.MinValue Then endDate = endDate.Date.AddDays(1).AddSeconds(-1)
             End If
 
             ' Date.MinValue means no date range. It stays that way for Quarterly with no quarter
