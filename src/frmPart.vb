@@ -102,7 +102,7 @@ Public Class frmPart
                 txtBarcode.Properties.Buttons(1).Visible = False
                 ' The barcode joins the part's collection here and is stored with the part rather
                 ' than on its own.
-                Part.Barcodes.Add(New PartBarcode(Session) With{.Barcode = CStr(txtBarcode.EditValue)})
+                If Not String.IsNullOrEmpty(CStr(txtBarcode.EditValue)) Then Part.Barcodes.Add(New PartBarcode(Session) With{.Barcode = CStr(txtBarcode.EditValue)})
                 txtBarcode.EditValue = ""
             End If
         Else
