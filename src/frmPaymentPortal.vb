@@ -255,14 +255,13 @@ Public Class frmPaymentPortal
 
     ''' <summary>
     ''' Data is fetched only from the Refresh button. GetCriteria and the grid columns are read
-    ''' inside the Task.Run.
+    ''' on the calling thread before the Task.Run.
     ''' </summary>
     Private Async Sub LoadPaymentRunData()
 
         Me.gridSupplier.ShowBusyOverlay
 
-        Dim iQuery As Task(Of DevExpress.Xpo.XPView) = Task.Run(Of DevExpress.Xpo.XPView)(
-            Function()
+        Try
                 Dim view As XPView
                 Dim criteria As CriteriaOperator
 
@@ -314,6 +313,8 @@ Public Class frmPaymentPortal
                     view.AddProperty(strUnique)
                 End If
 
+        Dim iQuery As Task(Of DevExpress.Xpo.XPView) = Task.Run(Of DevExpress.Xpo.XPView)(
+            Function()
                 Dim iCount As Integer = view.Count
 
                 Return view
@@ -323,7 +324,11 @@ Public Class frmPaymentPortal
         ' After the Await this continues on the calling context, where the collection is assigned
         ' and the overlay is hidden.
         Me.gridSupplier.Collection = Await iQuery
-        Me.gridSupplier.HideBusyOverlay
+        Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message)
+        Finally
+            Me.gridSupplier.HideBusyOverlay
+        End Try
 
     End Sub
 
