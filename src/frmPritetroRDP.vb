@@ -64,9 +64,9 @@ Public Class frmPritetroRDP
         If toolText.Length >= 20 Then
             toolText = toolText.Substring(0, 17) & "..."
         End If
-        Text = QuoteTool.FolderLocation
-        ToolLabel.Text = QuoteTool.Title
-        RDPClient.Domain = "TBS"
+        Text = "PRITETRO:  " & QuoteTool.FolderLocation
+        ToolLabel.Text = toolText
+        RDPClient.Domain = Session.GetSetting().TBSPricingToolServerDomain
         RDPClient.Username = QuoteTool.FolderLocation
         ' The password is derived from the same folder location that serves as the username.
         RDPClient.Password = Helpers.PasswordHelper.GetDefaultUserPassword(QuoteTool.FolderLocation)
