@@ -41,7 +41,7 @@ Partial Public Class frmSale
 
             SetReadOnlyState(Me.dteProvisionedDate, True, True)
             ' The sale date stays editable until the status is sold.
-            If Sale.Status.IsSold Then SetReadOnlyState(Me.dteSaleDate, True, True)
+            If Sale.Status IsNot Nothing AndAlso Sale.Status.IsSold Then SetReadOnlyState(Me.dteSaleDate, True, True)
             SetReadOnlyState(Me.dteSubmissionDate, True, True)
             SetReadOnlyState(Me.dteInstallDate, True, True)
             SetReadOnlyState(Me.dteProvisionedDate, True, True)
@@ -78,6 +78,7 @@ Partial Public Class frmSale
             If Sale.Category Is Nothing OrElse Not Sale.Category.IsTBS Then
                 Me.btnPRITETROLink.Hide()
                 Me.btnPRITETROUpdate.Hide()
+                Me.btnPRITETROShow.Hide()
             ElseIf Sale.Category IsNot Nothing AndAlso Sale.Category.IsTBS Then
 
                 Me.btnPRITETROLink.Show()
@@ -153,7 +154,7 @@ Partial Public Class frmSale
             End If
 
             ' Only unsold sales can be removed.
-            If Not Sale.Status.IsSold Then
+            If Sale.Status Is Nothing OrElse Not Sale.Status.IsSold Then
                 Me.btnDeleteSale.Show("Remove Sale", Images.SaleSvg.AddOverlay(OverlayTypeEnum.Remove, ContentAlignment.BottomRight, 0.55))
             Else
                 Me.btnDeleteSale.Hide()
