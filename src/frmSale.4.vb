@@ -379,6 +379,7 @@ Partial Public Class frmSale
                     End If
 
                 Catch ex As Exception
+                    XtraMessageBox.Show(ex.Message, "Create Sale Job", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Finally
                     ' Runs on every path, including the early Returns for a missing client or sale
                     ' type.
@@ -419,6 +420,10 @@ Partial Public Class frmSale
     Private Sub btnNewProject_ItemClick(sender As Object, e As ItemClickEventArgs)
         ' The project is only added to the session here and is stored when the sale is saved. This
         ' line requires Sale.Client, since its TradingName becomes the title.
+        If Sale.Client Is Nothing Then
+            XtraMessageBox.Show("You require a client before proceeding")
+            Return
+        End If
         Dim project As New Project(Session)
         project.Sales.Add(Sale)
         project.PrimarySale = Sale
