@@ -146,8 +146,8 @@ Partial Public Class frmSale
 								If XtraMessageBox.Show(toolInfo.Title + " is not installed on your computer, would you like to open up your browser and install the application now?", "Application not found", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = DialogResult.Yes Then
 									' Open up their local browser to install the application
 									Process.Start(toolInfo.FileName)
-									Exit Sub
 								End If
+								Exit Sub
 							Else
 								XtraMessageBox.Show("Application is not installed on your computer, please contact your Account Manager to have the application installed", "Application not found", MessageBoxButtons.OK, MessageBoxIcon.Error)
 								Exit Sub
