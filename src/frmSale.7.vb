@@ -252,7 +252,8 @@ Partial Public Class frmSale
             Try
                 Program.PritetroServer.UpdateSale(Sale, 0)
             Catch ex As Exception
-
+                SplashScreenManager.CloseForm(False)
+                XtraMessageBox.Show($"Sale figures could not be updated: {ex.Message}", "Update Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 ' Closes the wait form even when UpdateSale throws.
                 SplashScreenManager.CloseForm(False)
@@ -313,6 +314,7 @@ Partial Public Class frmSale
                 ElseIf SecuritySystem.Structure.SaleCommission.Filter.Value = SecurityFilter.Admin Then
                     e.Visible = True
                 End If
+                If Not e.Visible Then e.Handled = True
             End If
         Catch ex As Exception
             xError($"gvCommission_CustomRowFilter {ex.ToFullMessage}")
@@ -357,6 +359,7 @@ Partial Public Class frmSale
                 ElseIf SecuritySystem.Structure.SaleCommission.Filter.Value = SecurityFilter.Admin Then
                     e.Visible = True
                 End If
+                If Not e.Visible Then e.Handled = True
             End If
         Catch ex As Exception
             xError($"gvDealerAssignment_CustomRowFilter {ex.ToFullMessage}")
