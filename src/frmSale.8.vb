@@ -108,7 +108,7 @@ Partial Public Class frmSale
                     Sale.EngagementType = chosenType
                 End If
             Catch ex As Exception
-
+                XtraMessageBox.Show(ex.Message, "Change Engagement Type", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
     End Sub
@@ -163,8 +163,8 @@ Partial Public Class frmSale
 
                 If sp IsNot Nothing Then
 
-                    ' Sale.Dealer must already be set at this point.
-                    Dim rm As DialogResult = XtraMessageBox.Show($"Do you wish to remove the {Sale.Dealer.TradingName} from the sale?", "Remove Dealer", MessageBoxButtons.YesNoCancel)
+                    ' Sale.Dealer may not be set yet at this point.
+                    Dim rm As DialogResult = XtraMessageBox.Show($"Do you wish to remove the {Sale.Dealer?.TradingName} from the sale?", "Remove Dealer", MessageBoxButtons.YesNoCancel)
                     ' Cancel aborts here, after both lookups, and no assignment is created.
                     If rm <> DialogResult.Cancel Then
                         ' The previous primary assignment is captured before the new one is added,
@@ -181,11 +181,11 @@ Partial Public Class frmSale
                         ' Yes deletes the previous assignment. No keeps it but takes away its
                         ' referral, delivery, contractor and authorised roles.
                         If rm = DialogResult.Yes Then
-                            pda.Delete(False)
+                            pda?.Delete(False)
                             Exit Sub
                         End If
 
-                        If rm = DialogResult.No Then
+                        If rm = DialogResult.No AndAlso pda IsNot Nothing Then
                             pda.IsReferral = False
                             pda.IsServiceDelivery = False
                             pda.IsServiceDeliveryContractor = False
