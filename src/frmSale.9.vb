@@ -121,17 +121,20 @@ Partial Public Class frmSale
         If e.Button.Index = 1 Or e.Button.Index = 2 Then
             If luQualSite.EditValue Is Nothing Then
                 XtraMessageBox.Show("No Site selected to edit")
+                Me.HideBusyOverlay()
                 Exit Sub
             End If
         End If
         Dim selectedSite = TryCast(luQualSite.EditValue, Entity)
         If selectedSite Is Nothing Then
             XtraMessageBox.Show("Unexpected value")
+            Me.HideBusyOverlay()
             Exit Sub
         End If
         Dim saleClient = Sale?.Client
         If saleClient Is Nothing Then
             XtraMessageBox.Show("Unexpected sale client value")
+            Me.HideBusyOverlay()
             Exit Sub
         End If
 
@@ -197,6 +200,7 @@ Partial Public Class frmSale
             Case Else
                 ns.DropChanges()
         End Select
+        ns.Dispose()
     End Sub
 
     Private Sub miReallocateSupplierPayment_Click(ByVal e As PopupMenuShowingEventArgs, ByVal obj As Object, ByVal arg As System.EventArgs)
