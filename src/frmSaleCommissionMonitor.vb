@@ -142,7 +142,7 @@ Public Class frmSaleCommissionMonitor
         filterDate.FilterBy.Add(Data.Objects.SaleCommission.Fields.VendorServiceCommission.VendorService.SubmissionDate)
         filterDate.FilterBy.Add(Data.Objects.SaleCommission.Fields.VendorServiceCommission.VendorService.SubmittedOn)
         filterDate.FilterBy.Add(Data.Objects.SaleCommission.Fields.VendorServiceCommission.VendorService.ProvisionedDate)
-        filterDate.FilterBy.Add(Data.Objects.SaleCommission.Fields.VendorService.Sale.SaleDate)
+        filterDate.FilterBy.Add(Data.Objects.SaleCommission.Fields.Sale.SaleDate)
         filterSaleStatus.LoadData(GetType(Data.Objects.SaleStatus))
         filterSaleCategory.LoadData(GetType(Data.Objects.SaleCategory))
         filterCommissionType.LoadData(GetType(Data.Objects.PaymentTypeEnum))
