@@ -146,8 +146,9 @@ Public Class frmSaleDynamicReport
             ' end.
             stream.Seek(0, SeekOrigin.Begin)
 
-            Dim metafile As New System.Drawing.Imaging.Metafile(stream)
-            ClipboardMetafileHelper.PutEnhMetafileOnClipboard(Me.Handle, metafile)
+            Using metafile As New System.Drawing.Imaging.Metafile(stream)
+                ClipboardMetafileHelper.PutEnhMetafileOnClipboard(Me.Handle, metafile)
+            End Using
         Finally
             stream.Close()
         End Try
