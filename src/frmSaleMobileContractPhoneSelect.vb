@@ -30,6 +30,7 @@ Public Class frmSaleMobileContractPhoneSelect
 Private fPhoneStockPart As Part
         Private fPhoneStockSelect As Boolean = False
         Private fPhonePlan As MobilePlan
+        Private fLoadVersion As Integer
 
 
         ''' <summary>
@@ -77,6 +78,8 @@ Private fPhoneStockPart As Part
 	End Sub
 
 	Private Sub LoadData()
+        fLoadVersion += 1
+        Dim iLoadVersion = fLoadVersion
         Dim iPhoneView As DevExpress.Xpo.XPView
         If PhoneStockSelect Then
             iPhoneView = Session.GetView(Of StockItem)( _
@@ -142,6 +145,10 @@ Private fPhoneStockPart As Part
         ' one is disposed, so the grid is never left bound to a disposed view.
         iPhoneView.LoadAsync(Sub(result As System.Collections.ICollection(), ex As System.Exception)
             If IsDisposed Or Disposing Then Return
+            If iLoadVersion <> fLoadVersion Then
+                iPhoneView.Dispose()
+                Return
+            End If
 
             If ex IsNot Nothing Then
                 XtraMessageBox.Show(String.Concat("An error occurred while loading data: ", ex.Message))
