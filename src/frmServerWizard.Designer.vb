@@ -164,7 +164,7 @@ Partial Class frmServerWizard
         Me.txtLocation.Location = New System.Drawing.Point(54, 150)
         Me.txtLocation.Name = "txtLocation"
         Me.txtLocation.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
-        Me.txtLocation.Properties.CharacterCasing = CharacterCasing.Lower
+        Me.txtLocation.Properties.CharacterCasing = CharacterCasing.Normal
         Me.txtLocation.Size = New System.Drawing.Size(298, 20)
         Me.txtLocation.TabIndex = 4
         Me.txtLocation.Visible = False
