@@ -27,9 +27,10 @@ Public Class frmServerWizard
     End Sub
     Private Sub WizardControl1_SelectedPageChanging(sender As Object, e As DevExpress.XtraWizard.WizardPageChangingEventArgs) Handles WizardControl1.SelectedPageChanging
         If e.PrevPage Is Me.pageLocation Then
-            ' Settings are only fetched while none are loaded. Once loaded, coming back to this
-            ' page and picking another option keeps the first settings.
-            If ServerSetting Is Nothing Then
+            ' Settings are fetched each time this page is left forward, so coming back to this
+            ' page and picking another option loads the new choice. In test mode the summary is
+            ' opened on the given setting, which is kept.
+            If e.Direction = Direction.Forward AndAlso Not TestSettingMode Then
                 If Not ObtainSettings() Then
                     ' Cancelling keeps the wizard on the location page, so the summary is never
                     ' shown without settings.
