@@ -137,10 +137,15 @@ Public Class frmTSFileBrowser
         ' The server listing runs off the UI thread. LoadList and ShowProgress marshal themselves
         ' back with Invoke.
         Task.Factory.StartNew(Sub()
-                                  Dim files = New BindingList(Of FolderFileInfo)(Program.FileServer.FileList(New PritetroFileInfo(quoteTool, CWD).GetRelativePath, 0))
+                                  Try
+                                      Dim files = New BindingList(Of FolderFileInfo)(Program.FileServer.FileList(New PritetroFileInfo(quoteTool, CWD).GetRelativePath, 0))
 
-                                  LoadList(files)
-                                  ShowProgress(False)
+                                      LoadList(files)
+                                  Catch ex As Exception
+                                      Invoke(New System.Action(Sub() XtraMessageBox.Show(ex.Message)))
+                                  Finally
+                                      ShowProgress(False)
+                                  End Try
 
                               End Sub)
 
