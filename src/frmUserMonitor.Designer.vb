@@ -79,7 +79,7 @@ Partial Class frmUserMonitor
         Me.UserGridView.Appearance.Row.Options.UseForeColor = True
         Me.UserGridView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colID, Me.colUserName, Me.colFullname, Me.colEmail, Me.colDealer, Me.colDealerGroup, Me.colInactive, Me.colIsSalesPerson, Me.colIsTechnician, Me.colAdmin, Me.colPosition, Me.colLastActivity})
         Me.UserGridView.GridControl = Me.UserGrid
-        Me.UserGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "ID", Nothing, "{0} Dealers")})
+        Me.UserGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "ID", Nothing, "{0} Users")})
         Me.UserGridView.Name = "UserGridView"
         Me.UserGridView.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.UserGridView.OptionsCustomization.AllowRowSizing = True
