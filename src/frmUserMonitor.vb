@@ -255,14 +255,14 @@ Public Class frmUserMonitor
         ' After the await, the loop continues on the thread that started it (the Load handler's UI
         ' thread), so adding bar and menu items here happens on the UI thread.
         For Each role In Await Task.Run(Function()
-                                            Dim roles As DevExpress.Xpo.XPCollection(Of Data.Objects.UserRole) = Data.DataModule.CreateSession().GetCollection(Of Data.Objects.UserRole)(Nothing, False, Nothing, False, False)
-                                            roles.Sorting.Add(New SortProperty(New DevExpress.Data.Filtering.OperandProperty("Title"), DevExpress.Xpo.DB.SortingDirection.Ascending))
-                                            ' Reading Count makes the collection load on the
-                                            ' worker thread. Without it, the query would run
-                                            ' later, when the loop enumerates the roles on the UI
-                                            ' thread.
-                                            Dim noop = roles.Count
-                                            Return roles
+                                            Using roleSession = Data.DataModule.CreateSession()
+                                                Dim roles As DevExpress.Xpo.XPCollection(Of Data.Objects.UserRole) = roleSession.GetCollection(Of Data.Objects.UserRole)(Nothing, False, Nothing, False, False)
+                                                roles.Sorting.Add(New SortProperty(New DevExpress.Data.Filtering.OperandProperty("Title"), DevExpress.Xpo.DB.SortingDirection.Ascending))
+                                                ' Reading Count makes the collection load on the
+                                                ' worker thread, while its session is still open.
+                                                Dim noop = roles.Count
+                                                Return New List(Of Data.Objects.UserRole)(roles)
+                                            End Using
                                         End Function)
             Dim thisRole = role
             Dim menuItem As New BarButtonItem(Me.BarManagerBase, thisRole.Title)
