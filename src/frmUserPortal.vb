@@ -248,7 +248,7 @@ Public Class frmUserPortal
             e.Cancel = True
             Me.viewUser.Controller.Restore(uservidget)
         End If
-        If Not e.Cancel Then
+        If Not e.Cancel AndAlso Me.currentCustomisationInfo IsNot Nothing Then
             ' Capture the current arrangement first so that GetXml writes the layout as it is now.
             Me.currentCustomisationInfo.UpdateViewInfo()
             Dim customisation As Data.Objects.UICustomisation = Await UICustomisationManager.Current.GetDefaultUserAsync("PartnerHub")
