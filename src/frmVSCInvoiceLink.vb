@@ -47,7 +47,7 @@ Public Class frmVSCInvoiceLink
         ' DataType tells each grid which persistent type it shows, before any results collection
         ' is assigned.
         gridSale.DataType = GetType(Sale)
-        gridVendorService.DataType = GetType(VendorService)
+        gridVendorService.DataType = GetType(VendorServiceCommission)
 
     End Sub
 
