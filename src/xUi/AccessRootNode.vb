@@ -7,7 +7,7 @@ Namespace xUi
     ''' <summary>
     ''' Root of the virtual tree for one role. The constructor builds every node up front, but
     ''' values are not cached. Each read of a Value cell runs a FindObject query against the
-    ''' session, so an edited cell shows the stored value on its next repaint.
+    ''' session, so a cell shows what that query returns on its next repaint.
     ''' </summary>
     Public Class AccessRootNode
         Implements DevExpress.XtraTreeList.TreeList.IVirtualTreeListData
@@ -39,7 +39,7 @@ Namespace xUi
                             ' Reads the role's single access record for this sale status. A
                             ' missing record reads as -1, the same value the setter treats as "no
                             ' record", so an empty cell and a deleted record look alike.
-                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                 Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                 Data.Objects.UserRoleObjectAccess.Fields.SaleStatus.ID = stat.ID _
                             )
@@ -52,7 +52,7 @@ Namespace xUi
                         End Function _
                         ,
                         Sub(stat, value)
-                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                Data.Objects.UserRoleObjectAccess.Fields.SaleStatus.ID = stat.ID _
                            )
@@ -101,7 +101,7 @@ Namespace xUi
                                      Nothing,
                          Function(stat)
                              ' Same lookup as for statuses, but matched on the SaleCategory link.
-                             Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                             Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                 Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                 Data.Objects.UserRoleObjectAccess.Fields.SaleCategory.ID = stat.ID _
                             )
@@ -116,7 +116,7 @@ Namespace xUi
                         Sub(stat, value)
                             ' Same create, update or delete rule as for statuses, keyed on
                             ' SaleCategory.
-                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                Data.Objects.UserRoleObjectAccess.Fields.SaleCategory.ID = stat.ID _
                            )
@@ -142,7 +142,7 @@ Namespace xUi
                     Function(itm)
                         ' Engagement type records follow the same -1 rule, matched on
                         ' SaleEngagementType.
-                        Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                        Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                            Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                            Data.Objects.UserRoleObjectAccess.Fields.SaleEngagementType.ID = itm.ID _
                        )
@@ -155,7 +155,7 @@ Namespace xUi
                     End Function _
                     ,
                     Sub(itm, value)
-                        Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                        Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                           Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                           Data.Objects.UserRoleObjectAccess.Fields.SaleEngagementType.ID = itm.ID _
                       )
@@ -171,11 +171,11 @@ Namespace xUi
                         End If
 
                     End Sub)
-
+                EngagementTypeRoot.Add(mytype)
             Next
 
-            ' The Sales branch always has two children in this order: "Statuses" then
-            ' "Categories".
+            ' The Sales branch always has three children in this order: "Statuses", then
+            ' "Categories", then "Engagement Types".
             Dim SaleCatRoots As New List(Of InfoNode)
             SaleCatRoots.Add(New InfoNode(
                       "Statuses",
@@ -187,6 +187,13 @@ Namespace xUi
                     "Categories",
                     CType(SaleCategoryRoot,
                           IEnumerable(Of ValueNode(Of Belnorex.Data.Objects.SaleCategory, Belnorex.Data.Objects.UserRoleObjectAccess.VisibilityEnum))).Cast(Of TreeList.IVirtualTreeListData)
+                    )
+            )
+
+            SaleCatRoots.Add(New InfoNode(
+                    "Engagement Types",
+                    CType(EngagementTypeRoot,
+                          IEnumerable(Of ValueNode(Of Belnorex.Data.Objects.SaleEngagementType, Belnorex.Data.Objects.UserRoleObjectAccess.VisibilityEnum))).Cast(Of TreeList.IVirtualTreeListData)
                     )
             )
 
@@ -205,7 +212,7 @@ Namespace xUi
                         Function(stat)
                             ' Same lookup as the sale status getter, matched on the JobStatus
                             ' link.
-                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                 Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                 Data.Objects.UserRoleObjectAccess.Fields.JobStatus.ID = stat.ID _
                             )
@@ -219,7 +226,7 @@ Namespace xUi
                         ,
                         Sub(stat, value)
                             ' Same create, update or delete rule, keyed on JobStatus.
-                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                Data.Objects.UserRoleObjectAccess.Fields.JobStatus.ID = stat.ID _
                            )
@@ -257,7 +264,7 @@ Namespace xUi
                          Function(stat)
                              ' Same lookup as the sale category getter, matched on the JobCategory
                              ' link.
-                             Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                             Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                 Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                 Data.Objects.UserRoleObjectAccess.Fields.JobCategory.ID = stat.ID _
                             )
@@ -271,7 +278,7 @@ Namespace xUi
                         ,
                         Sub(stat, value)
                             ' Same create, update or delete rule, keyed on JobCategory.
-                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)( _
+                            Dim item As Data.Objects.UserRoleObjectAccess = Session.FindObject(Of Belnorex.Data.Objects.UserRoleObjectAccess)(DevExpress.Xpo.PersistentCriteriaEvaluationBehavior.InTransaction, _
                                Data.Objects.UserRoleObjectAccess.Fields.Role.ID = New OperandValue(RoleId) And _
                                Data.Objects.UserRoleObjectAccess.Fields.JobCategory.ID = stat.ID _
                            )

@@ -79,6 +79,10 @@ Namespace DevExpress.Xpo
 			Return fParent.LoadAll(ci).Select(Function(p) CType(GetNestedObject(p), PersistentBase)).Where(Function(n) Not n.IsDeleted).ToList()
 		End Function
 
+		Friend Overrides Function NewObjects(ci As XPClassInfo) As List(Of PersistentBase)
+			Return fParent.NewObjects(ci).Select(Function(p) CType(GetNestedObject(p), PersistentBase)).Where(Function(n) Not n.IsDeleted).Concat(MyBase.NewObjects(ci)).ToList()
+		End Function
+
 		Friend Overrides Function LoadByKey(ci As XPClassInfo, key As Object) As PersistentBase
 			Dim found = FindInMap(ci, key)
 			If found IsNot Nothing Then Return If(found.IsDeleted, Nothing, found)

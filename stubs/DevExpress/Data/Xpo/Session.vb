@@ -8,6 +8,12 @@ Imports DevExpress.Xpo.DB
 Imports DevExpress.Xpo.Metadata
 
 Namespace DevExpress.Xpo
+	''' <summary>Which objects criteria are evaluated against: the stored ones, or those and the ones of the open transaction.</summary>
+	Public Enum PersistentCriteriaEvaluationBehavior
+		BeforeTransaction
+		InTransaction
+	End Enum
+
 	Public Class Session
 		Implements IDisposable
 
@@ -398,6 +404,19 @@ Namespace DevExpress.Xpo
 
 		Public Function FindObject(Of T)(criteria As CriteriaOperator) As T
 			Return CType(FindObject(GetType(T), criteria), T)
+		End Function
+
+		''' <summary>With InTransaction, the objects made in this transaction and not yet committed are searched too.</summary>
+		Public Function FindObject(Of T)(criteriaEvaluationBehavior As PersistentCriteriaEvaluationBehavior, criteria As CriteriaOperator) As T
+			Dim ci = GetClassInfo(GetType(T))
+			Dim found = QueryObjects(ci, criteria).FirstOrDefault()
+			If found Is Nothing AndAlso criteriaEvaluationBehavior = PersistentCriteriaEvaluationBehavior.InTransaction Then found = NewObjects(ci).FirstOrDefault(Function(o) ExpressionEvaluator.Fits(criteria, o))
+			Return CType(CObj(found), T)
+		End Function
+
+		''' <summary>The objects of a class made in this session and not yet committed (a nested unit adds its parent's).</summary>
+		Friend Overridable Function NewObjects(ci As XPClassInfo) As List(Of PersistentBase)
+			Return ToSave.Where(Function(o) o.IsNewObj AndAlso Not o.IsDeleted AndAlso o.ClassInfo.IsAssignableTo(ci)).ToList()
 		End Function
 
 		''' <summary>LINQ over the class's objects as loaded now.</summary>
