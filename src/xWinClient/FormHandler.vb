@@ -84,6 +84,9 @@ Public Class FormHandler
         ' Show comes first because a hidden form cannot take focus.
         Program.MainForm.MapForm.Focus()
         Dim currentState = Program.MainForm.MapForm.WindowState
+        If currentState = System.Windows.Forms.FormWindowState.Minimized Then
+            Program.MainForm.MapForm.WindowState = System.Windows.Forms.FormWindowState.Normal
+        End If
     End Sub
     Public Overrides Function GetAssociatedMonitorForm(ByVal DataType As System.Type) As System.Type
         ' Same rules as GetAssociatedDetailForm: form types pass through and records must match
