@@ -78,6 +78,7 @@ Public Class frmAdmin
                 Dim tmpd = TryCast(tmpc, AdminDetailBase)
                 If tmpd IsNot Nothing Then
                     tmpc = New AdminGeneric(tmpd.ListType)
+                    tmpd.Dispose()
                 End If
             End If
             ActiveAdminControl = CType(tmpc, AdminBase)
