@@ -69,7 +69,7 @@ Public Class frmAdministration
 				End If
 			End If
 		Next
-		DataServer = New DevExpress.Xpo.XPServerCollectionSource(Session, Ci)
+		DataServer = New DevExpress.Xpo.XPServerCollectionSource(Session, Ci) With {.AllowEdit = True, .AllowNew = True}
 		grdvAdministration.BestFitColumns()
 		grdvAdministration.ViewCaption = String.Format("Viewing all {0} items", CType(liClassNames.SelectedItem, Type).Name)
 		grdAdministration.Show()

@@ -365,15 +365,19 @@ Namespace DevExpress.Xpo
 			fPendingNew = Nothing
 		End Sub
 
+		''' <summary>False in the collection of a server-mode source that takes no edits or new rows.</summary>
+		Friend EditAllowed As Boolean = True
+		Friend NewAllowed As Boolean = True
+
 		Private ReadOnly Property AllowEdit As Boolean Implements IBindingList.AllowEdit
 			Get
-				Return True
+				Return EditAllowed
 			End Get
 		End Property
 
 		Private ReadOnly Property AllowNew As Boolean Implements IBindingList.AllowNew
 			Get
-				Return Not fClassInfo.ClassType.IsAbstract
+				Return NewAllowed AndAlso Not fClassInfo.ClassType.IsAbstract
 			End Get
 		End Property
 
@@ -581,12 +585,32 @@ Namespace DevExpress.Xpo
 		End Sub
 
 		Public Sub New(session As Session, classInfo As XPClassInfo, criteria As CriteriaOperator)
-			fCollection = New XPCollection(session, classInfo, criteria)
+			fCollection = New XPCollection(session, classInfo, criteria) With {.EditAllowed = False, .NewAllowed = False}
 		End Sub
 
 		Public Sub New(session As Session, objectType As Type, criteria As CriteriaOperator)
 			Me.New(session, XPClassInfo.Get(objectType), criteria)
 		End Sub
+
+		''' <summary>Whether bound rows may be edited; False by default, as a server-mode source is read-only.</summary>
+		Public Property AllowEdit As Boolean
+			Get
+				Return fCollection.EditAllowed
+			End Get
+			Set(value As Boolean)
+				fCollection.EditAllowed = value
+			End Set
+		End Property
+
+		''' <summary>Whether rows may be added; False by default.</summary>
+		Public Property AllowNew As Boolean
+			Get
+				Return fCollection.NewAllowed
+			End Get
+			Set(value As Boolean)
+				fCollection.NewAllowed = value
+			End Set
+		End Property
 
 		Public ReadOnly Property ContainsListCollection As Boolean Implements IListSource.ContainsListCollection
 			Get

@@ -234,7 +234,7 @@ Namespace DevExpress.XtraGrid
 			Dim p = TryCast(fPresenter, Internal.IViewPresenter)
 			If p IsNot Nothing Then p.RefreshView()
 			Dim gv = TryCast(fMainView, GridView)
-			fNewRow.Visible = gv IsNot Nothing AndAlso gv.OptionsView.NewItemRowPosition <> NewItemRowPosition.None AndAlso gv.OptionsBehavior.Editable AndAlso gv.OptionsBehavior.AllowAddRows <> DevExpress.Utils.DefaultBoolean.False AndAlso If(TryCast(DataSource, System.ComponentModel.IBindingList)?.AllowNew, True)
+			fNewRow.Visible = gv IsNot Nothing AndAlso gv.OptionsView.NewItemRowPosition <> NewItemRowPosition.None AndAlso gv.OptionsBehavior.Editable AndAlso gv.OptionsBehavior.AllowAddRows <> DevExpress.Utils.DefaultBoolean.False AndAlso If(Internal.ListData.BindingListOf(DataSource, DataMember)?.AllowNew, True)
 			If gv IsNot Nothing Then
 				fNewRow.Text = gv.NewItemRowText
 				fNewRow.Dock = If(gv.OptionsView.NewItemRowPosition = NewItemRowPosition.Bottom, DockStyle.Bottom, DockStyle.Top)

@@ -26,6 +26,11 @@ Namespace DevExpress.XtraGrid.Internal
 			Return New ArrayList From {source}
 		End Function
 
+		''' <summary>The IBindingList a data source is or, for a list source, gives; Nothing for other lists.</summary>
+		Public Function BindingListOf(source As Object, Optional member As String = Nothing) As IBindingList
+			Return TryCast(If(TypeOf source Is IListSource, ResolveList(source, member), source), IBindingList)
+		End Function
+
 		Public Function GetProperties(list As IList) As PropertyDescriptorCollection
 			If TypeOf list Is ITypedList Then Return DirectCast(list, ITypedList).GetItemProperties(Nothing)
 			Dim t = ItemType(list)

@@ -107,10 +107,11 @@ Namespace DevExpress.XtraGrid.Internal
 			Return t Is GetType(Boolean) OrElse t Is GetType(Boolean?)
 		End Function
 
-		' A column that takes no focus is not edited, nor is a bound column of a list that takes no edits (an XPView).
+		' A column that takes no focus is not edited, nor is a bound column of a list that takes no edits (an XPView, a read-only
+		' server-mode source).
 		Private Function CanEdit(c As GridColumn) As Boolean
 			Return fView.OptionsBehavior.Editable AndAlso Not fView.OptionsBehavior.ReadOnly AndAlso c.OptionsColumn.AllowEdit AndAlso Not c.OptionsColumn.ReadOnly AndAlso c.OptionsColumn.AllowFocus AndAlso
-				(c.UnboundType <> DevExpress.Data.UnboundColumnType.Bound OrElse If(TryCast(fView.GridControl?.DataSource, System.ComponentModel.IBindingList)?.AllowEdit, True))
+				(c.UnboundType <> DevExpress.Data.UnboundColumnType.Bound OrElse If(ListData.BindingListOf(fView.GridControl?.DataSource, fView.GridControl?.DataMember)?.AllowEdit, True))
 		End Function
 
 		Public Sub SyncFocus() Implements IViewPresenter.SyncFocus
