@@ -194,12 +194,12 @@ Public Class frmAnnouncement
                     Dim startPos = DevExpress.Office.Utils.Units.TwipsToCentimetersF(el.Bounds.Left)
                     Dim imageWidth = image.Size.Width
                     Dim endPos = startPos + imageWidth
-                    Dim pageFreeWidth = pageWidth - startPos - s.Margins.Right - s.Margins.Left
-                    ' Only images whose right edge passes the page width are shrunk. Both axes get
+                    Dim pageFreeWidth = pageWidth - startPos - s.Margins.Right
+                    ' Only images whose right edge passes the right margin are shrunk. Both axes get
                     ' the same ratio, so the aspect ratio is kept. Example: start 3 cm, width 20
-                    ' cm on a 21 cm page with 1 cm margins gives end 23 > 21, free width 21 - 3 -
-                    ' 1 - 1 = 16, ratio 0.8.
-                    If endPos > pageWidth Then
+                    ' cm on a 21 cm page with 1 cm margins gives end 23 > 20, free width 21 - 3 -
+                    ' 1 = 17, ratio 0.85.
+                    If endPos > pageWidth - s.Margins.Right Then
                         'shrink image
                         Dim ratio = pageFreeWidth / imageWidth
                         image.ScaleX *= ratio
