@@ -106,6 +106,7 @@ Namespace xWinClient
                     clientParent.Client = Client.ParentEntity
                     gcLinkedClients.DataSource = Client.ParentEntity.Sites
                 Else
+                    clientParent.Client = Nothing
                     gcLinkedClients.DataSource = Client.Sites
                 End If
                 BelnorexClientJob1.Client = Client
@@ -195,6 +196,7 @@ Namespace xWinClient
                 e.Handled = False
             Else
                 XtraMessageBox.Show("The email address seems to be invalid, please check the email address, correct it and try again", "Email Address invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                e.Handled = True
             End If
         End Sub
 
