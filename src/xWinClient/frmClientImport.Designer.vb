@@ -538,7 +538,7 @@ Partial Class frmClientImport
         Me.LabelControl4.AllowHtmlString = True
         Me.LabelControl4.Appearance.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.LabelControl4.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.LabelControl4.Location = New System.Drawing.Point(38, 6)
+        Me.LabelControl4.Location = New System.Drawing.Point(563, 6)
         Me.LabelControl4.Name = "LabelControl4"
         Me.LabelControl4.Size = New System.Drawing.Size(175, 28)
         Me.LabelControl4.TabIndex = 12
