@@ -364,7 +364,7 @@ Public Class frmClientImport
         Dim LogText As New System.Text.StringBuilder
 
         'start
-        Dim book As New Workbook()
+        Using book As New Workbook()
 
         'load excel
         book.LoadDocument(ButtonEdit1.EditValue)
@@ -636,6 +636,7 @@ Public Class frmClientImport
         ' ImportLog is assigned only here, so the save-failure exits above leave it holding its
         ' previous value.
         ImportLog = LogText.ToString
+        End Using
 
 
     End Sub
@@ -644,6 +645,9 @@ Public Class frmClientImport
         ' This is set before the task starts so FormClosing sees an import in progress from the
         ' first moment.
         IsImporting = True
+        Processed = 0
+        Success = 0
+        Failed = 0
         'discard any open transaction
         If Session.InTransaction Then Session.This.RollbackTransaction()
 
@@ -673,7 +677,7 @@ Public Class frmClientImport
 
     Private Sub ListSheets()
         'list sheets in the workbook
-        Dim sheetbook As New Workbook
+        Using sheetbook As New Workbook
         Try
             sheetbook.LoadDocument(ButtonEdit1.EditValue)
         Catch ex As Exception
@@ -687,6 +691,7 @@ Public Class frmClientImport
             XtraMessageBox.Show("Workbook was opened however could not list sheets, error occured:" & System.Environment.NewLine & System.Environment.NewLine & ex.Message)
             Exit Sub
         End Try
+        End Using
 
 
     End Sub
@@ -727,8 +732,7 @@ Public Class frmClientImport
 
     ''' <summary>
     ''' This rebuilds columns and mapping from scratch and resets all counters, so any hand-made
-    ''' mapping is lost. Header titles come from the sheet's first row, while the column count comes
-    ''' from the used range.
+    ''' mapping is lost. Header titles and the column count both come from the used range.
     ''' </summary>
     Private Sub SetupExcelColumns()
         'setup excel columns
@@ -752,13 +756,15 @@ Public Class frmClientImport
         UpdateImportLabel("loading")
 
         'load headers
-        Dim book As New Workbook()
+        Using book As New Workbook()
         book.LoadDocument(ButtonEdit1.EditValue)
         Dim sheet As Worksheet = book.Worksheets(luSheets.EditValue.ToString)
-        Dim headerRow As Row = sheet.Rows(0)
-        For i As Integer = 0 To sheet.GetUsedRange.ColumnCount - 1
-            ExcelColumns.Add(CType(headerRow.Item(i), CellRange).Value.TextValue)
+        Dim usedRange As CellRange = sheet.GetUsedRange
+        Dim headerRow As Row = sheet.Rows(usedRange.TopRowIndex)
+        For i As Integer = 0 To usedRange.ColumnCount - 1
+            ExcelColumns.Add(CType(headerRow.Item(usedRange.LeftColumnIndex + i), CellRange).Value.TextValue)
         Next
+        End Using
 
         'setup list
         Fields.Clear()
