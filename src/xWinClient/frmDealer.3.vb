@@ -137,7 +137,7 @@ Namespace xWinClient
         addr2.ExtendedAddress = Dealer.PostalAddress2
         addr2.Locality = Dealer.PostalSuburb
         addr2.Region = Dealer.PostalState
-        addr2.PostalCode = Dealer.PostCode
+        addr2.PostalCode = Dealer.PostalPostCode
         addr2.AddressTypes = 4
 
         myVCardMain.Addresses.Add(addr)
