@@ -122,8 +122,8 @@ Public Class frmDealerBand
                 lstMultipliers.SuspendLayout()
                 Dim newList = New List(Of String)(DealerBand.MultipliersAllowable)
                 newList.Add(strNew)
-                ' Sorting is by text, so "10.00" lands before "2.00".
-                newList.Sort()
+                ' Sorting is by numeric value, so "2.00" lands before "10.00".
+                newList.Sort(Function(a, b) Decimal.Parse(a).CompareTo(Decimal.Parse(b)))
                 ' The existing collection is refilled in place rather than replaced, so
                 ' lstMultipliers stays bound to the same list.
                 DealerBand.MultipliersAllowable.Clear()
