@@ -75,7 +75,7 @@ Public Class frmDealerBandTemplate
             ' for that row rather than aborting, so rows already added stay.
             For i = 0 To gridBand.Info.Selection.SelectedCount - 1
                 Dim existingAssignment = DirectCast(gridBand.Info.Selection.GetSelectedRow(i), DealerBandAssignment)
-                Dim newAssignment = New DealerBandAssignment(Session) With {.Band = existingAssignment.Band, _
+                Dim newAssignment = New DealerBandAssignment(Session) With {.Band = existingAssignment.Band, .BandCategory = existingAssignment.BandCategory, _
                                     .Comment = coment, .InternalComment = internalComment}
 
                 Dim Multiplier = XtraInputBoxHelper.ShowDecimal("Enter Multiplier",
@@ -115,7 +115,7 @@ Public Class frmDealerBandTemplate
             ' and a cancelled multiplier prompt keeps the old value.
             For i = 0 To gridBand.Info.Selection.SelectedCount - 1
                 Dim existingAssignment = DirectCast(gridBand.Info.Selection.GetSelectedRow(i), DealerBandAssignment)
-                Dim newAssignment = New DealerBandAssignment(Session) With {.Band = existingAssignment.Band,
+                Dim newAssignment = New DealerBandAssignment(Session) With {.Band = existingAssignment.Band, .BandCategory = existingAssignment.BandCategory,
                                     .Comment = coment, .InternalComment = internalComment}
 
                 Dim Multiplier = XtraInputBoxHelper.ShowDecimal("Enter Multiplier",
@@ -136,7 +136,7 @@ Public Class frmDealerBandTemplate
 
     Private Sub frmDealerBandTemplate_ItemChanged() Handles Me.ItemChanged
         If DetailItem Is Nothing Then Return
-        gridBand.Info.AllowDelete = True
+        gridBand.Info.AllowDelete = SecuritySystem.Structure.Dealer.ModifyDealerBandAssignments.Allowed(Session.UserId)
         gridBand.Collection = Template.Assignments
         ' New templates skip the load so LoadDealers' warning does not pop up whenever the form
         ' opens. A Nothing Template also skips, because Not Nothing is not True.
