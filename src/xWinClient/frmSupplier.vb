@@ -170,17 +170,21 @@ Public Class frmSupplier
         Select Case CInt(e.Button.Properties.Tag)
             Case 0
                 gcProduct.ShowBusyOverlay(True)
-                ' The commissions are prefetched off the UI thread so the form stays responsive.
-                ' The Commissions detail level then has its data when rows are expanded.
-                Await Task.Run(Sub()
-                                   Supplier.Products.PreFetch(VendorServiceProduct.Fields.Commissions.PropertyName)
-                               End Sub)
+                Try
+                    ' The commissions are prefetched off the UI thread so the form stays responsive.
+                    ' The Commissions detail level then has its data when rows are expanded.
+                    Await Task.Run(Sub()
+                                       Supplier.Products.PreFetch(VendorServiceProduct.Fields.Commissions.PropertyName)
+                                   End Sub)
 
-                ' Products are bound only on demand. The await resumes on the UI thread, so
-                ' setting DataSource here is allowed.
-                gcProduct.DataSource = Supplier.Products
-
-                gcProduct.HideBusyOverlay()
+                    ' Products are bound only on demand. The await resumes on the UI thread, so
+                    ' setting DataSource here is allowed.
+                    gcProduct.DataSource = Supplier.Products
+                Catch ex As Exception
+                    XtraMessageBox.Show(Me, ex.Message)
+                Finally
+                    gcProduct.HideBusyOverlay()
+                End Try
 
             Case 1
                 Using frm As New frmCommissionImporter(Supplier.ID)
