@@ -46,6 +46,9 @@ Public Class AdminFeeCategory
         fCollection.LoadAsync(Sub(results, ex)
                                   grdAdmin.Show()
                                   BelnorexLoading1.Stop()
+                                  If ex IsNot Nothing Then
+                                      DevExpress.XtraEditors.XtraMessageBox.Show("On Load Error: " & ex.Message)
+                                  End If
                               End Sub)
         grdAdmin.DataSource = fCollection
         grdvAdmin.BestFitColumns()
