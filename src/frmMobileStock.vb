@@ -98,6 +98,7 @@ Public Class frmMobileStock
                                                                 pnlLoading.Hide()
                                                                 dockMain.Show()
                                                                 grdStock.Show()
+                                                                If ex IsNot Nothing Then XtraMessageBox.Show(String.Concat("An error occurred while loading data: ", ex.Message))
                                                             End Sub))
 
         ' The new view is assigned before the old one is disposed, so the grid never points at a
