@@ -330,6 +330,8 @@ Public Class frmSaleNew : Inherits Belnorex.xUi.BaseForm
                                            End If
                                        Next
                                    End If
+                               Else
+                                   XtraMessageBox.Show(String.Concat("An error occurred while loading data: ", ex.Message))
                                End If
                                Me.lstSalePerson.HideBusyOverlay()
                            End Sub
