@@ -511,6 +511,8 @@ Public Class AdminTests
 				Dim newWorkflow = AllControls(page).OfType(Of Button).FirstOrDefault(Function(b) b.Text = "New Workflow" AndAlso b.Visible)
 				Assert.NotNull(newWorkflow)
 				newWorkflow.PerformClick()
+				' The new workflow opens without the action of the workflow before it.
+				Assert.Null(page.SelectedWorkflowAction)
 				UiDriver.Pick(page.luWorkflowStatus, status)
 				If title = category Then
 					ClickHeader(page.lcgWorkflowStatus)

@@ -253,7 +253,7 @@ Public Class RecordsTests
 			Dim form = OpenedForm(Of xWinClient.frmDealerBand)(ui)
 			form.txtCode.EditValue = code
 			form.txtTitle.EditValue = code & " title"
-			For Each typed In {"1.5", "abc", "0.9", "1.50"}
+			For Each typed In {"1.5", "abc", "10", "0.9", "1.50", "2"}
 				form.txtMultiplier.EditValue = typed
 				form.txtMultiplier.PerformClick(form.txtMultiplier.Properties.Buttons(0))
 				Assert.Equal(If(typed = "abc", typed, ""), form.txtMultiplier.EditValue)
@@ -262,7 +262,7 @@ Public Class RecordsTests
 			main.Close()
 		End Using
 		Using s = DataModule.CreateSession()
-			Assert.Equal({"0.90", "1.50"}, s.FindObject(Of DealerBand)(DealerBand.Fields.Code = code).MultipliersAllowable.ToArray())
+			Assert.Equal({"0.90", "1.50", "2.00", "10.00"}, s.FindObject(Of DealerBand)(DealerBand.Fields.Code = code).MultipliersAllowable.ToArray())
 		End Using
 	End Sub
 
