@@ -132,8 +132,9 @@ Public Class frmNoteDynamicReport
             ' The export leaves the position at the end; without rewinding, the Metafile would
             ' read from the end of the stream.
             stream.Seek(0, System.IO.SeekOrigin.Begin)
-            Dim metafile = New System.Drawing.Imaging.Metafile(stream)
-            ClipboardMetafileHelper.PutEnhMetafileOnClipboard(MyBase.Handle, metafile)
+            Using metafile = New System.Drawing.Imaging.Metafile(stream)
+                ClipboardMetafileHelper.PutEnhMetafileOnClipboard(MyBase.Handle, metafile)
+            End Using
         Finally
             ' Runs even if the export throws, so the stream is always closed.
             stream.Close()
