@@ -140,6 +140,17 @@ Public Class LinkSessionTests
 			End Using
 			Assert.Equal({"prices.txt", "Quotes"}, listed)
 			form.Close()
+			' The session logs into the site's own server domain, and a long tool title is cut short on the label.
+			Using uow = DataModule.CreateSession()
+				uow.GetSetting().TBSPricingToolServerDomain = "PRICING"
+				uow.CommitChanges()
+			End Using
+			tool.Title = "TBS Pricing Tool for Dealers"
+			form = open()
+			Assert.True(ui.WaitFor(Function() form.Visible))
+			Assert.Equal("PRICING", LoginTests.Find(Of AxMSTSCLib.AxMsRdpClient7NotSafeForScripting)(form).Domain)
+			Assert.Equal("TBS Pricing Tool ...", form.ToolLabel.Text)
+			form.Close()
 		End Using
 	End Sub
 

@@ -385,6 +385,11 @@ Public Class MonitorTests
 			form.RefreshButton.PerformClick()
 			GridDriver.DoubleClickRow(form.GridView, GridDriver.RowOf(form.GridView, "ID", commission))
 			Assert.Contains("Sale file could not be found for this commission", ui.Messages)
+			' By the sale's own date, both sold commissions are listed, though neither has a vendor service.
+			form.filterDate.SetFilterBy(form.filterDate.FilterBy.Last())
+			form.RefreshButton.PerformClick()
+			Assert.Contains(current, Ids(form))
+			Assert.Contains(old, Ids(form))
 		End Using
 	End Sub
 
