@@ -58,9 +58,10 @@ Public Class ImportReportTests
 		Dim book As New DevExpress.Spreadsheet.Workbook()
 		book.Worksheets(0).Name = "Wrong"
 		WriteSheet(book.Worksheets(0), {New Object() {"Business", "Main Phone"}, New Object() {"Somebody", "0299990000"}})
-		WriteSheet(book.Worksheets.Add("Clients"), {New Object() {"Trading Name", "ABN", "Phone", "Suburb"},
-			New Object() {name & " A", "11 111 111 111", "0299990001", "Parramatta"}, New Object() {name & " B", "22 222 222 222", "0299990002", "Penrith"},
-			New Object() {Nothing, "33 333 333 333", "0299990003", "Ryde"}})
+		' The clients' table begins at B2: the sheet's first row and first column are blank.
+		WriteSheet(book.Worksheets.Add("Clients"), {New Object() {}, New Object() {Nothing, "Trading Name", "ABN", "Phone", "Suburb"},
+			New Object() {Nothing, name & " A", "11 111 111 111", "0299990001", "Parramatta"}, New Object() {Nothing, name & " B", "22 222 222 222", "0299990002", "Penrith"},
+			New Object() {Nothing, Nothing, "33 333 333 333", "0299990003", "Ryde"}})
 		book.SaveDocument(file)
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
