@@ -555,6 +555,14 @@ Public Class MonitorTests
 		Using ui As New UiDriver, main = Server.ShowMain(ui)
 			Dim form = Open(Of frmNoteActivity)(ui, main.mnuNoteActivity)
 			Assert.Contains(note, Ids(form))
+			' A custom range of whole days: yesterday alone leaves out today's note, today alone lists it.
+			form.cboDateFilter.EditValue = "Custom"
+			For Each day In {Date.Today.AddDays(-1), Date.Today}
+				form.dteStartDate.EditValue = day
+				form.dteEndDate.EditValue = day
+				form.RefreshButton.PerformClick()
+				Assert.True(ui.WaitFor(Function() Ids(form).Contains(note) = (day = Date.Today)), day.ToString())
+			Next
 			form.BarManagerBase.Items.Cast(Of BarItem).First(Function(i) i.Caption = "Note Pivot").PerformClick()
 			Open(Of frmNoteDynamicReport)(ui, Nothing)
 		End Using
