@@ -141,16 +141,16 @@ Public Class frmMobileReconciliation
         End If
 
         If Not String.IsNullOrEmpty(txtMobileNumber.EditValue) Then
-            Dim Value As String = txtMobileNumber.EditValue.ToString().Trim().Replace(" ", "?")
-            crGeneral = crGeneral.AddWith(ReportFields.MobileNumber.Contains(Value), GroupOperatorType.And)
+            Dim Value As String = "%" & txtMobileNumber.EditValue.ToString().Trim().Replace(" ", "_") & "%"
+            crGeneral = crGeneral.AddWith(ReportFields.MobileNumber.Like(Value), GroupOperatorType.And)
         End If
 
         If Not String.IsNullOrEmpty(txtPhone.EditValue) Then
-            crGeneral = crGeneral.AddWith(ReportFields.Phone.Description.Contains(txtPhone.EditValue.ToString().Replace(" ", "?")), GroupOperatorType.And)
+            crGeneral = crGeneral.AddWith(ReportFields.Phone.Description.Like("%" & txtPhone.EditValue.ToString().Replace(" ", "_") & "%"), GroupOperatorType.And)
         End If
 
         If Not String.IsNullOrEmpty(txtSerial.EditValue) Then
-            crGeneral = crGeneral.AddWith(ReportFields.PhoneSerialNumber.Contains(txtSerial.EditValue.ToString().Replace(" ", "?")), GroupOperatorType.And)
+            crGeneral = crGeneral.AddWith(ReportFields.PhoneSerialNumber.Like("%" & txtSerial.EditValue.ToString().Replace(" ", "_") & "%"), GroupOperatorType.And)
         End If
 
         If Not String.IsNullOrEmpty(txtProduct.EditValue) Then
