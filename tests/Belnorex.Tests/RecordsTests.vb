@@ -285,12 +285,17 @@ Public Class RecordsTests
 			ClickItem(form, "Supercede selected")
 			Assert.Equal({"Nothing selected"}, ui.Messages)
 			Assert.True(form.Save(), Shown(ui))
+			Dim categoryId As Integer
 			Using s = DataModule.CreateSession()
 				Dim d = New Dealer(s) With {.TradingName = dealer, .Code = dealer, .BandComplexData = s.GetObjectByKey(Of DealerBandTemplate)(form.Template.ID)}
+				Dim category = New DealerBandCategory(s) With {.Title = title}
 				s.CommitChanges()
 				dealerId = d.ID
+				categoryId = category.ID
 			End Using
+			' Both rows are of one band category, which the superseding rows keep.
 			For h = 0 To 1
+				CType(view.GetRow(h), DealerBandAssignment).BandCategory = form.Session.GetObjectByKey(Of DealerBandCategory)(categoryId)
 				form.gridBand.Info.Selection.SelectRow(h, True)
 			Next
 			Using InputAnswers(Date.Today.ToString("d"), "For dealers", "Internal", "1.35", Nothing)
@@ -317,6 +322,7 @@ Public Class RecordsTests
 			Dim saved = s.FindObject(Of DealerBandTemplate)(DealerBandTemplate.Fields.Title = title)
 			Assert.Equal({1.1D, 1.2D, 1.2D, 1.35D, 1.4D}, saved.Assignments.Select(Function(a) a.Multiplier).OrderBy(Function(m) m).ToArray())
 			Assert.Equal(2, saved.Assignments.Where(Function(a) a.Comment = "For dealers").Count())
+			Assert.All(saved.Assignments.Where(Function(a) a.Comment = "For dealers"), Sub(a) Assert.Equal(title, a.BandCategory?.Title))
 			Assert.Equal({"Band 1.1", "Band 1.2", "Band 1.4"}, saved.Assignments.Select(Function(a) a.Comment).Where(Function(c) c.StartsWith("Band")).OrderBy(Function(c) c).ToArray())
 		End Using
 	End Sub
