@@ -420,13 +420,12 @@ Public Class LoginController
                                             Program.SetCurrentServerSetting(RemoteSetting)
                                             NewMessage("Checking client version...")
 
-                                            Dim TempBmsClient As New BmsClient(Program.CurrentServerSetting, "<COMMUNICATION_USER>", "<COMMUNICATION_PASSWORD>", Nothing)
-                                            UpgradeInfo = TempBmsClient.CheckVersion(BmsLicenseNumber.None)
+                                            Using TempBmsClient As New BmsClient(Program.CurrentServerSetting, "<COMMUNICATION_USER>", "<COMMUNICATION_PASSWORD>", Nothing)
+                                                UpgradeInfo = TempBmsClient.CheckVersion(BmsLicenseNumber.None)
+                                            End Using
                                             If Not UpgradeInfo Is Nothing Then
                                                 Throw New ClientUpgradeRequiredException()
                                             End If
-                                            TempBmsClient.Dispose()
-                                            TempBmsClient = Nothing
                                             UpdateLastMessage("BMS Client is current")
 
 
@@ -485,6 +484,7 @@ Public Class LoginController
             ElseIf TypeOf AggEx.InnerException Is TaskCanceledException Then
                 Cancelled.Invoke()
             ElseIf TypeOf AggEx.InnerException Is ClientUpgradeRequiredException Then
+                HostForm.Invoke(New MethodInvoker(Sub()
                 If XtraMessageBox.Show(String.Format("New version ({0}) available, do you wish to proceed with the update?", GetVersion(UpgradeInfo.VersionNumber)), "New Version", MessageBoxButtons.YesNoCancel) <> System.Windows.Forms.DialogResult.Yes Then
                     IsCancelled = True
                     CloseForm(System.Windows.Forms.DialogResult.Cancel)
@@ -523,6 +523,7 @@ Public Class LoginController
                     IsCancelled = True
                     CloseForm(System.Windows.Forms.DialogResult.Cancel)
                 End Using
+                End Sub))
             Else
                 Failed.Invoke(AggEx.InnerException)
             End If
