@@ -122,7 +122,7 @@ Partial Class frmAnnouncementMonitor
         Me.AnnouncementGridView.Appearance.Row.ForeColor = System.Drawing.Color.Black
         Me.AnnouncementGridView.Appearance.Row.Options.UseForeColor = True
         Me.AnnouncementGridView.GridControl = Me.AnnouncementGrid
-        Me.AnnouncementGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "ID", Nothing, "{0} Dealers")})
+        Me.AnnouncementGridView.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.Count, "ID", Nothing, "{0} Announcements")})
         Me.AnnouncementGridView.Name = "AnnouncementGridView"
         Me.AnnouncementGridView.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.AnnouncementGridView.OptionsCustomization.AllowRowSizing = True
