@@ -309,9 +309,14 @@ Public Class AdminTests
 		Dim name = UiDriver.Unique("E11 role")
 		Dim kept = UiDriver.Unique("E11 kept")
 		Dim lines = "Sale.Access.View=1" & vbCrLf & "Sale.Access.Edit=1"
+		Dim category = UiDriver.Unique("E11 category")
+		Dim status = UiDriver.Unique("E11 status")
+		Dim engagement = UiDriver.Unique("E11 type")
 		Server.Login()
 		Using s = DataModule.CreateSession()
 			Call New UserRole(s) With {.Title = kept, .Permissions = lines}.Save(True, False, False)
+			Call New SaleStatus(s) With {.Title = status, .Category = New SaleStatusCategory(s) With {.Title = category}}.Save(True, False, False)
+			Call New SaleEngagementType(s) With {.Title = engagement}.Save(True, False, False)
 			s.CommitChanges()
 		End Using
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
@@ -335,6 +340,28 @@ Public Class AdminTests
 			GridDriver.Press(grid, Keys.Enter)
 			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
 			Assert.Equal({"Sale.Access.View=1", "Sale.Access.Edit=1", "Job.Access.View=1"}, Stored(Of UserRole)("Title = ?", kept).Permissions.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries))
+			' In the Object Access tree a sale status set twice before saving shows and keeps the second value in one
+			' record; engagement types are listed under Sales.
+			openKept()
+			Dim row = Function(titles As String()) As DevExpress.XtraTreeList.Nodes.TreeListNode
+						  Dim found As DevExpress.XtraTreeList.Nodes.TreeListNode = Nothing
+						  For Each t In titles
+							  If found IsNot Nothing AndAlso Not found.HasChildren Then Return Nothing
+							  found = If(found Is Nothing, page.tlObject.Nodes, found.Nodes).FirstOrDefault(Function(n) CStr(n.GetValue("Title")) = t)
+							  If found Is Nothing Then Return Nothing
+						  Next
+						  Return found
+					  End Function
+			Dim statusRow = row({"Sales", "Statuses", category, status})
+			statusRow.SetValue(page.colAccessValue, UserRoleObjectAccess.VisibilityEnum.View)
+			statusRow.SetValue(page.colAccessValue, UserRoleObjectAccess.VisibilityEnum.Modify)
+			Assert.Equal(UserRoleObjectAccess.VisibilityEnum.Modify, statusRow.GetValue(page.colAccessValue))
+			Assert.NotNull(row({"Sales", "Engagement Types", engagement}))
+			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
+			Using s = DataModule.CreateSession()
+				Dim access = New DevExpress.Xpo.XPCollection(Of UserRoleObjectAccess)(s, CriteriaOperator.Parse("Role.Title = ? And SaleStatus.Title = ?", kept, status))
+				Assert.Equal(UserRoleObjectAccess.VisibilityEnum.Modify, access.Single().Visibility)
+			End Using
 			Dim super = Stored(Of UserRole)("IsSuperUser = True")
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = name
