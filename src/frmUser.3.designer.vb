@@ -1,4 +1,0 @@
-Partial Class frmUser
-    Inherits Belnorex.xUi.BaseDetailForm
-
-End Class

@@ -1,6 +1,0 @@
-Namespace xWinClient
-Partial Class frmDealer
-    Inherits xUi.BaseDetailForm
-
-End Class
-End Namespace
