@@ -474,7 +474,7 @@ Public Class AdminTests
 	End Sub
 
 	<Fact>
-	Public Sub Joined_MobileCategoryAndVendorServiceProductAreasOpenFromConfigure()
+	Public Sub MobileCategoryAndVendorServiceProductAreasOpenFromConfigure()
 		Dim name = UiDriver.Unique("Mobile category")
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminMobileCategory)(ui, main, "Contract Category")

@@ -654,7 +654,7 @@ Public Class MainWindowTests
 		End Try
 	End Sub
 
-	' Issue 11: frmMain's items that had no menu or no handler, each clicked in its menu.
+	' frmMain's menu items, each clicked in its menu, open their forms.
 	<Theory>
 	<InlineData("mnuSales", "mnuSaleMobileMonitor", GetType(frmSaleMobileMonitor))>
 	<InlineData("mnuSales", "BarButtonItem6", GetType(frmCallPlanMonitor))>
@@ -664,7 +664,7 @@ Public Class MainWindowTests
 	<InlineData("mnuMenu", "BarButtonItem34", GetType(frmMyStatistics))>
 	<InlineData("BarSubItem2", "BarButtonItem17", GetType(xWinClient.frmAnnouncement))>
 	<InlineData("mnuInventory", "BarButtonItem4", GetType(frmPurchaseMonitor))>
-	Public Sub Joined_MenuItemOpensItsForm(menu As String, item As String, form As Type)
+	Public Sub MenuItemOpensItsForm(menu As String, item As String, form As Type)
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			Dim member = Function(name As String) GetType(frmMain).GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(main)
@@ -675,7 +675,7 @@ Public Class MainWindowTests
 	End Sub
 
 	<Fact>
-	Public Sub Joined_PurchaseOrderNumberOpensTheOrder()
+	Public Sub PurchaseOrderNumberOpensTheOrder()
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
 			Dim id As Integer
