@@ -78,7 +78,7 @@ Public Class UserPortalDealerRateDetailedWidget : Inherits UserPortalBaseWidget
         gridBand.GridView.OptionsDetail.DetailMode = DetailMode.Default
         gridBand.GridView.OptionsDetail.EnableMasterViewMode = True
         gridBand.GridView.OptionsDetail.ShowEmbeddedDetailIndent = DefaultBoolean.True
-        gridBand.GridView.OptionsDetail.SmartDetailBelnorexButtonMode = DetailBelnorexButtonMode.CheckAllDetails
+        gridBand.GridView.OptionsDetail.SmartDetailExpandButtonMode = DetailExpandButtonMode.CheckAllDetails
         gridBand.GridControl.ShowOnlyPredefinedDetails = False
         gridBand.GridView.OptionsBehavior.AllowPixelScrolling = DefaultBoolean.False
         gridBand.GridView.OptionsDetail.AllowBelnorexEmptyDetails = True

@@ -232,7 +232,7 @@ Partial Class frmAgreementReconciliation
         Me.grdvCallplan.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.grdvCallplan.OptionsDetail.AllowBelnorexEmptyDetails = True
         Me.grdvCallplan.OptionsDetail.EnableMasterViewMode = False
-        Me.grdvCallplan.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.AlwaysEnabled
+        Me.grdvCallplan.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.AlwaysEnabled
         Me.grdvCallplan.OptionsLayout.Columns.StoreAllOptions = True
         Me.grdvCallplan.OptionsLayout.LayoutVersion = "5"
         Me.grdvCallplan.OptionsView.ShowAutoFilterRow = True

@@ -349,7 +349,7 @@ Partial Class frmClientMonitor
         Me.lcgDealer.CustomizationFormText = "House Account Filtering"
         Me.lcgDealer.BelnorexButtonVisible = True
         Me.lcgDealer.Expanded = False
-        Me.lcgDealer.BelnorexOnDoubleClick = True
+        Me.lcgDealer.ExpandOnDoubleClick = True
         Me.lcgDealer.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgDealer.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem9})
         Me.lcgDealer.Location = New System.Drawing.Point(0, 260)

@@ -259,7 +259,7 @@ Partial Class frmJob
         Me.LayoutControlGroup1.TextVisible = False
         Me.LayoutControlGroup19.CaptionImage = CType(resources.GetObject("LayoutControlGroup19.CaptionImage"), System.Drawing.Image)
         Me.LayoutControlGroup19.CustomizationFormText = "Job Related Information"
-        Me.LayoutControlGroup19.BelnorexOnDoubleClick = True
+        Me.LayoutControlGroup19.ExpandOnDoubleClick = True
         Me.LayoutControlGroup19.GroupBordersVisible = False
         Me.LayoutControlGroup19.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.tabgroupMain})
         Me.LayoutControlGroup19.Location = New System.Drawing.Point(0, 196)

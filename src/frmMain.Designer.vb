@@ -1330,7 +1330,7 @@ Partial Class frmMain
         Me.lvTools.Name = "lvTools"
         Me.lvTools.OptionsBehavior.AllowAddRows = DevExpress.Utils.DefaultBoolean.[False]
         Me.lvTools.OptionsBehavior.AllowDeleteRows = DevExpress.Utils.DefaultBoolean.[False]
-        Me.lvTools.OptionsBehavior.AllowBelnorexCollapse = False
+        Me.lvTools.OptionsBehavior.AllowExpandCollapse = False
         Me.lvTools.OptionsBehavior.AllowRuntimeCustomization = False
         Me.lvTools.OptionsBehavior.Editable = False
         Me.lvTools.OptionsCustomization.AllowFilter = False
@@ -1344,7 +1344,7 @@ Partial Class frmMain
         Me.lvTools.OptionsView.CardArrangeRule = DevExpress.XtraGrid.Views.Layout.LayoutCardArrangeRule.AllowPartialCards
         Me.lvTools.OptionsView.FocusRectStyle = DevExpress.XtraGrid.Views.Layout.FocusRectStyle.CardFocus
         Me.lvTools.OptionsView.ShowCardCaption = False
-        Me.lvTools.OptionsView.ShowCardBelnorexButton = False
+        Me.lvTools.OptionsView.ShowCardExpandButton = False
         Me.lvTools.OptionsView.ShowHeaderPanel = False
         Me.lvTools.OptionsView.ViewMode = DevExpress.XtraGrid.Views.Layout.LayoutViewMode.Column
         Me.lvTools.TemplateCard = Me.LayoutViewCard1

@@ -28,7 +28,7 @@ Public Class frmMobileStock
             .Add(DevExpress.Data.SummaryItemType.Sum, StockItem.Fields.Part.UnitSellPrice.PropertyName, colSellPrice, "{0:c2}")
         End With
 
-        grdvAdd.OptionsBehavior.AutoBelnorexAllGroups = True
+        grdvAdd.OptionsBehavior.AutoExpandAllGroups = True
 
         btnReceiptStock.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
 

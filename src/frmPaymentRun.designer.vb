@@ -185,7 +185,7 @@ Partial Class frmPaymentRun
         Me.gvSupplierPayments.GridControl = Me.gcSupplierPayments
         Me.gvSupplierPayments.GroupSummary.AddRange(New DevExpress.XtraGrid.GridSummaryItem() {New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.None, "", Nothing, ""), New DevExpress.XtraGrid.GridGroupSummaryItem(DevExpress.Data.SummaryItemType.None, "", Nothing, "")})
         Me.gvSupplierPayments.Name = "gvSupplierPayments"
-        Me.gvSupplierPayments.OptionsBehavior.AutoBelnorexAllGroups = True
+        Me.gvSupplierPayments.OptionsBehavior.AutoExpandAllGroups = True
         Me.gvSupplierPayments.OptionsView.ColumnAutoWidth = False
         Me.gvSupplierPayments.OptionsView.ShowGroupedColumns = True
         '

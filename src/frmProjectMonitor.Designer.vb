@@ -54,7 +54,7 @@ Partial Class frmProjectMonitor
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"
         Me.GridView1.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[False]
-        Me.GridView1.OptionsBehavior.AutoBelnorexAllGroups = True
+        Me.GridView1.OptionsBehavior.AutoExpandAllGroups = True
         Me.GridView1.OptionsDetail.EnableMasterViewMode = False
         Me.GridView1.OptionsLayout.Columns.StoreAllOptions = True
         Me.GridView1.OptionsLayout.LayoutVersion = "5"

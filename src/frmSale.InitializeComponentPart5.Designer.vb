@@ -164,7 +164,7 @@ Partial Class frmSale
         Me.LayoutControlGroup5.CaptionImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
         Me.LayoutControlGroup5.CustomizationFormText = "Sale Top Group"
         Me.LayoutControlGroup5.BelnorexButtonVisible = True
-        Me.LayoutControlGroup5.BelnorexOnDoubleClick = True
+        Me.LayoutControlGroup5.ExpandOnDoubleClick = True
         Me.LayoutControlGroup5.GroupStyle = DevExpress.Utils.GroupStyle.Card
         Me.LayoutControlGroup5.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup5.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.tgTop, Me.LayoutControlGroup16, Me.SplitterItem2})

@@ -472,10 +472,10 @@ Partial Class frmSaleMobileMonitor
     'LayoutControlGroup3
     '
     Me.LayoutControlGroup3.CustomizationFormText = "Details Filter"
-    Me.LayoutControlGroup3.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+    Me.LayoutControlGroup3.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
     Me.LayoutControlGroup3.BelnorexButtonVisible = True
     Me.LayoutControlGroup3.Expanded = False
-    Me.LayoutControlGroup3.BelnorexOnDoubleClick = True
+    Me.LayoutControlGroup3.ExpandOnDoubleClick = True
     Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4})
     Me.LayoutControlGroup3.Location = New System.Drawing.Point(0, 154)
     Me.LayoutControlGroup3.Name = "LayoutControlGroup3"
@@ -498,10 +498,10 @@ Partial Class frmSaleMobileMonitor
     'lcgRepDealerFilter
     '
     Me.lcgRepDealerFilter.CustomizationFormText = "Sale Rep/Dealer Filter"
-    Me.lcgRepDealerFilter.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+    Me.lcgRepDealerFilter.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
     Me.lcgRepDealerFilter.BelnorexButtonVisible = True
     Me.lcgRepDealerFilter.Expanded = False
-    Me.lcgRepDealerFilter.BelnorexOnDoubleClick = True
+    Me.lcgRepDealerFilter.ExpandOnDoubleClick = True
     Me.lcgRepDealerFilter.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.ltcMain})
     Me.lcgRepDealerFilter.Location = New System.Drawing.Point(0, 188)
     Me.lcgRepDealerFilter.Name = "lcgRepDealerFilter"

@@ -449,7 +449,7 @@ Partial Class frmSaleMonitor
         Me.lgFilterStatus.CaptionImageOptions.Padding = New DevExpress.XtraLayout.Utils.Padding(0, 0, 0, 0)
         Me.lgFilterStatus.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
         Me.lgFilterStatus.CustomizationFormText = "Status Filter"
-        Me.lgFilterStatus.BelnorexOnDoubleClick = True
+        Me.lgFilterStatus.ExpandOnDoubleClick = True
         Me.lgFilterStatus.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lgFilterStatus.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4})
         Me.lgFilterStatus.Location = New System.Drawing.Point(0, 216)
@@ -474,7 +474,7 @@ Partial Class frmSaleMonitor
         Me.lgFilterType.AppearanceGroup.Options.UseFont = True
         Me.lgFilterType.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
         Me.lgFilterType.CustomizationFormText = "Type Filter"
-        Me.lgFilterType.BelnorexOnDoubleClick = True
+        Me.lgFilterType.ExpandOnDoubleClick = True
         Me.lgFilterType.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lgFilterType.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5})
         Me.lgFilterType.Location = New System.Drawing.Point(0, 538)
@@ -500,7 +500,7 @@ Partial Class frmSaleMonitor
         Me.lgFilterUser.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions4, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, False, True, Nothing, -1)})
         Me.lgFilterUser.CustomizationFormText = "User/Dealer Filter"
         Me.lgFilterUser.Expanded = False
-        Me.lgFilterUser.BelnorexOnDoubleClick = True
+        Me.lgFilterUser.ExpandOnDoubleClick = True
         Me.lgFilterUser.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lgFilterUser.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem9})
         Me.lgFilterUser.Location = New System.Drawing.Point(0, 1036)
@@ -526,7 +526,7 @@ Partial Class frmSaleMonitor
         Me.lgFilterDetail.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions5, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, False, True, Nothing, -1)})
         Me.lgFilterDetail.CustomizationFormText = "Advanced Filtering"
         Me.lgFilterDetail.Expanded = False
-        Me.lgFilterDetail.BelnorexOnDoubleClick = True
+        Me.lgFilterDetail.ExpandOnDoubleClick = True
         Me.lgFilterDetail.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lgFilterDetail.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem6, Me.LayoutControlItem1})
         Me.lgFilterDetail.Location = New System.Drawing.Point(0, 183)

@@ -154,7 +154,7 @@ Partial Class frmSupplierCommissionInvoiceMonitor
         Me.gvInvoice.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.gvInvoice.OptionsDetail.AllowBelnorexEmptyDetails = True
         Me.gvInvoice.OptionsDetail.EnableMasterViewMode = False
-        Me.gvInvoice.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.CheckAllDetails
+        Me.gvInvoice.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckAllDetails
         Me.gvInvoice.OptionsLayout.Columns.StoreAllOptions = True
         Me.gvInvoice.OptionsLayout.LayoutVersion = "5"
         Me.gvInvoice.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]

@@ -126,8 +126,8 @@ Partial Class frmUserPortal
         Me.AccordionControl1.Name = "AccordionControl1"
         Me.AccordionControl1.OptionsMinimizing.NormalWidth = 260
         Me.AccordionControl1.OptionsMinimizing.State = DevExpress.XtraBars.Navigation.AccordionControlState.Normal
-        Me.AccordionControl1.ShowGroupBelnorexButtons = False
-        Me.AccordionControl1.ShowItemBelnorexButtons = False
+        Me.AccordionControl1.ShowGroupExpandButtons = False
+        Me.AccordionControl1.ShowItemExpandButtons = False
         Me.AccordionControl1.Size = New System.Drawing.Size(40, 585)
         Me.AccordionControl1.TabIndex = 5
         Me.AccordionControl1.Text = "AccordionControl1"

@@ -183,7 +183,7 @@ Partial Class frmVSCInvoiceItemMonitor
         Me.gvItem.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.gvItem.OptionsDetail.AllowBelnorexEmptyDetails = True
         Me.gvItem.OptionsDetail.EnableMasterViewMode = False
-        Me.gvItem.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.CheckDefaultDetail
+        Me.gvItem.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckDefaultDetail
         Me.gvItem.OptionsLayout.Columns.StoreAllOptions = True
         Me.gvItem.OptionsLayout.LayoutVersion = "5"
         Me.gvItem.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]

@@ -146,7 +146,7 @@ Partial Class frmVSCMonitor
         Me.gvCommission.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.gvCommission.OptionsDetail.AllowBelnorexEmptyDetails = True
         Me.gvCommission.OptionsDetail.EnableMasterViewMode = False
-        Me.gvCommission.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.CheckDefaultDetail
+        Me.gvCommission.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckDefaultDetail
         Me.gvCommission.OptionsLayout.Columns.StoreAllOptions = True
         Me.gvCommission.OptionsLayout.LayoutVersion = "5"
         Me.gvCommission.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]

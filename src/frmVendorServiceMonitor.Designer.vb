@@ -121,7 +121,7 @@ Partial Class frmVendorServiceMonitor
             Me.gvService.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
             Me.gvService.OptionsDetail.AllowBelnorexEmptyDetails = True
             Me.gvService.OptionsDetail.EnableMasterViewMode = False
-            Me.gvService.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.CheckAllDetails
+            Me.gvService.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckAllDetails
             Me.gvService.OptionsLayout.Columns.StoreAllOptions = True
             Me.gvService.OptionsLayout.LayoutVersion = "5"
             Me.gvService.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]

@@ -98,7 +98,7 @@ Partial Class frmVendorServiceQualificationMonitor
         Me.gvService.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
         Me.gvService.OptionsDetail.AllowBelnorexEmptyDetails = True
         Me.gvService.OptionsDetail.EnableMasterViewMode = False
-        Me.gvService.OptionsDetail.SmartDetailBelnorexButtonMode = DevExpress.XtraGrid.Views.Grid.DetailBelnorexButtonMode.AlwaysEnabled
+        Me.gvService.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.AlwaysEnabled
         Me.gvService.OptionsLayout.Columns.StoreAllOptions = True
         Me.gvService.OptionsLayout.LayoutVersion = "5"
         Me.gvService.OptionsMenu.ShowAddNewSummaryItem = DevExpress.Utils.DefaultBoolean.[True]

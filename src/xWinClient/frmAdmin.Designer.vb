@@ -66,7 +66,7 @@ Partial Class frmAdmin
         Me.nbItems.Margin = New System.Windows.Forms.Padding(5)
         Me.nbItems.Name = "nbItems"
         Me.nbItems.OptionsNavPane.ExpandedWidth = 140
-        Me.nbItems.OptionsNavPane.ShowBelnorexButton = False
+        Me.nbItems.OptionsNavPane.ShowExpandButton = False
         Me.nbItems.Padding = New System.Windows.Forms.Padding(5)
         Me.nbItems.Size = New System.Drawing.Size(174, 469)
         Me.nbItems.SkinExplorerBarViewScrollStyle = DevExpress.XtraNavBar.SkinExplorerBarViewScrollStyle.ScrollBar

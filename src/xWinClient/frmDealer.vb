@@ -146,7 +146,7 @@ Partial Public Class frmDealer
         gridBand.GridView.OptionsDetail.EnableMasterViewMode = True
         gridBand.GridView.OptionsDetail.ShowDetailTabs = False
         gridBand.GridView.OptionsDetail.ShowEmbeddedDetailIndent = DefaultBoolean.True
-        gridBand.GridView.OptionsDetail.SmartDetailBelnorexButtonMode = DetailBelnorexButtonMode.CheckAllDetails
+        gridBand.GridView.OptionsDetail.SmartDetailExpandButtonMode = DetailExpandButtonMode.CheckAllDetails
     End Sub
 
     Private Sub gridBand_RowStyle(sender As Object, e As RowStyleEventArgs)

@@ -408,7 +408,7 @@ Partial Class frmPurchase
         'LayoutControlGroup2
         '
         Me.LayoutControlGroup2.CustomizationFormText = "Bill To:"
-        Me.LayoutControlGroup2.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup2.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup2.BelnorexButtonVisible = True
         Me.LayoutControlGroup2.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem3, Me.LayoutControlGroup7, Me.LayoutControlGroup3})
         Me.LayoutControlGroup2.Location = New System.Drawing.Point(0, 116)
@@ -429,7 +429,7 @@ Partial Class frmPurchase
         'LayoutControlGroup7
         '
         Me.LayoutControlGroup7.CustomizationFormText = "Details"
-        Me.LayoutControlGroup7.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup7.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup7.BelnorexButtonVisible = True
         Me.LayoutControlGroup7.Expanded = False
         Me.LayoutControlGroup7.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem14, Me.LayoutControlItem13, Me.LayoutControlGroup4, Me.LayoutControlItem27})
@@ -462,7 +462,7 @@ Partial Class frmPurchase
         'LayoutControlGroup4
         '
         Me.LayoutControlGroup4.CustomizationFormText = "Contact Details"
-        Me.LayoutControlGroup4.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup4.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup4.BelnorexButtonVisible = True
         Me.LayoutControlGroup4.Expanded = False
         Me.LayoutControlGroup4.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem9, Me.LayoutControlItem11, Me.LayoutControlItem12, Me.BillToPhone})
@@ -525,7 +525,7 @@ Partial Class frmPurchase
         'LayoutControlGroup3
         '
         Me.LayoutControlGroup3.CustomizationFormText = "Address"
-        Me.LayoutControlGroup3.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup3.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup3.BelnorexButtonVisible = True
         Me.LayoutControlGroup3.Expanded = False
         Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4})
@@ -550,7 +550,7 @@ Partial Class frmPurchase
         'LayoutControlGroup5
         '
         Me.LayoutControlGroup5.CustomizationFormText = "Ship To:"
-        Me.LayoutControlGroup5.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup5.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup5.BelnorexButtonVisible = True
         Me.LayoutControlGroup5.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem2, Me.LayoutControlGroup8, Me.LayoutControlGroup6})
         Me.LayoutControlGroup5.Location = New System.Drawing.Point(394, 116)
@@ -571,7 +571,7 @@ Partial Class frmPurchase
         'LayoutControlGroup8
         '
         Me.LayoutControlGroup8.CustomizationFormText = "Details"
-        Me.LayoutControlGroup8.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup8.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup8.BelnorexButtonVisible = True
         Me.LayoutControlGroup8.Expanded = False
         Me.LayoutControlGroup8.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem15, Me.LayoutControlItem21, Me.LayoutControlItem22})
@@ -614,7 +614,7 @@ Partial Class frmPurchase
         'LayoutControlGroup6
         '
         Me.LayoutControlGroup6.CustomizationFormText = "Address"
-        Me.LayoutControlGroup6.BelnorexButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
+        Me.LayoutControlGroup6.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup6.BelnorexButtonVisible = True
         Me.LayoutControlGroup6.Expanded = False
         Me.LayoutControlGroup6.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5})

@@ -32,7 +32,7 @@ Namespace DevExpress.XtraEditors.Controls
 		Plus
 		Minus
 		Close
-		BelnorexDown
+		DropDown
 		Up
 		Search
 		SpinUp
@@ -221,7 +221,7 @@ Namespace DevExpress.XtraEditors.Controls
 		Public Function DisplayCaption() As String
 			If Not String.IsNullOrEmpty(fCaption) Then Return fCaption
 			Select Case Kind
-				Case ButtonPredefines.Combo, ButtonPredefines.BelnorexDown, ButtonPredefines.SpinDown : Return "v"
+				Case ButtonPredefines.Combo, ButtonPredefines.DropDown, ButtonPredefines.SpinDown : Return "v"
 				Case ButtonPredefines.Up, ButtonPredefines.SpinUp : Return "^"
 				Case ButtonPredefines.Clear, ButtonPredefines.Close, ButtonPredefines.Delete : Return "×"
 				Case ButtonPredefines.OK : Return "OK"

@@ -523,7 +523,7 @@ Namespace DevExpress.XtraEditors
 		End Property
 
 		Protected Overrides Function ShowsButton(b As EditorButton) As Boolean
-			Return b.Visible AndAlso b.Kind <> ButtonPredefines.Combo AndAlso b.Kind <> ButtonPredefines.BelnorexDown
+			Return b.Visible AndAlso b.Kind <> ButtonPredefines.Combo AndAlso b.Kind <> ButtonPredefines.DropDown
 		End Function
 
 		' The value the list entry at this index stands for.

@@ -121,8 +121,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 		Public Property AllowDeleteRows As DefaultBoolean = DefaultBoolean.Default
 		Public Property AllowPixelScrolling As DefaultBoolean = DefaultBoolean.Default
 		Public Property AutoExpandAllGroups As Boolean
-		Public Property AutoBelnorexAllGroups As Boolean
-		Public Property AllowBelnorexCollapse As Boolean = True
+		Public Property AllowExpandCollapse As Boolean = True
 		Public Property AllowRuntimeCustomization As Boolean = True
 		Public Property EditorShowMode As Integer
 		Public Property FocusLeaveOnTab As Boolean

@@ -28,7 +28,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 		Classic
 		Embedded
 	End Enum
-	Public Enum DetailBelnorexButtonMode
+	Public Enum DetailExpandButtonMode
 		[Default]
 		AlwaysEnabled
 		CheckDefaultDetail
@@ -67,7 +67,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 	Public Class GridOptionsDetail
 		Public Property EnableMasterViewMode As Boolean = True
 		Public Property AllowBelnorexEmptyDetails As Boolean
-		Public Property SmartDetailBelnorexButtonMode As DetailBelnorexButtonMode
+		Public Property SmartDetailExpandButtonMode As DetailExpandButtonMode
 		Public Property ShowDetailTabs As Boolean = True
 		Public Property AllowOnlyOneMasterRowExpanded As Boolean
 		Public Property DetailMode As DetailMode

@@ -92,7 +92,7 @@ Namespace DevExpress.XtraGrid.Views.Layout
 		Public Property CardArrangeRule As LayoutCardArrangeRule
 		Public Property FocusRectStyle As FocusRectStyle
 		Public Property ShowCardCaption As Boolean = True
-		Public Property ShowCardBelnorexButton As Boolean = True
+		Public Property ShowCardExpandButton As Boolean = True
 		Public Property ShowHeaderPanel As Boolean = True
 		Public Property ViewMode As LayoutViewMode = LayoutViewMode.MultiRow
 	End Class

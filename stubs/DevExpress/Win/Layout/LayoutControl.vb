@@ -246,7 +246,7 @@ Namespace DevExpress.XtraLayout
 		' A collapsed group shows only its caption where a user can expand it again (its expand button or
 		' a double-click on its caption); one that nothing can expand stays open.
 		Private Shared Function Collapsed(group As LayoutControlGroup) As Boolean
-			Return Not group.Expanded AndAlso (group.BelnorexButtonVisible OrElse group.BelnorexOnDoubleClick)
+			Return Not group.Expanded AndAlso (group.BelnorexButtonVisible OrElse group.ExpandOnDoubleClick)
 		End Function
 
 		' Shows or hides each item's control and caption label.
@@ -474,7 +474,7 @@ Namespace DevExpress.XtraLayout
 		Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
 			MyBase.OnMouseDoubleClick(e)
 			For Each kv In fFrames
-				If kv.Key.BelnorexOnDoubleClick AndAlso New Rectangle(kv.Value.Location + New Size(AutoScrollPosition), New Size(kv.Value.Width, CaptionHeight)).Contains(e.Location) Then
+				If kv.Key.ExpandOnDoubleClick AndAlso New Rectangle(kv.Value.Location + New Size(AutoScrollPosition), New Size(kv.Value.Width, CaptionHeight)).Contains(e.Location) Then
 					kv.Key.Expanded = Not kv.Key.Expanded
 					Return
 				End If

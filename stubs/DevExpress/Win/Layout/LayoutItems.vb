@@ -275,8 +275,8 @@ Namespace DevExpress.XtraLayout
 		Public Property CaptionImage As Image
 		Public Property ContentImage As Image
 		Public Property BelnorexButtonVisible As Boolean
-		Public Property BelnorexButtonLocation As GroupElementLocation
-		Public Property BelnorexOnDoubleClick As Boolean
+		Public Property ExpandButtonLocation As GroupElementLocation
+		Public Property ExpandOnDoubleClick As Boolean
 		Public ReadOnly Property CaptionImageOptions As New LayoutGroupCaptionImageOptions
 		Public ReadOnly Property CustomHeaderButtons As New XtraEditors.ButtonsPanelControl.HeaderButtonCollection
 		Public ReadOnly Property AppearanceGroup As New AppearanceObject

@@ -130,7 +130,7 @@ Namespace DevExpress.XtraNavBar
 
 	Public Class NavBarOptionsNavPane
 		Public Property ExpandedWidth As Integer
-		Public Property ShowBelnorexButton As Boolean = True
+		Public Property ShowExpandButton As Boolean = True
 	End Class
 
 	Public Class NavBarControl
@@ -335,8 +335,8 @@ Namespace DevExpress.XtraBars.Navigation
 			End Get
 		End Property
 		Public ReadOnly Property OptionsMinimizing As New AccordionOptionsMinimizing()
-		Public Property ShowGroupBelnorexButtons As Boolean = True
-		Public Property ShowItemBelnorexButtons As Boolean = True
+		Public Property ShowGroupExpandButtons As Boolean = True
+		Public Property ShowItemExpandButtons As Boolean = True
 		Public Property ViewType As AccordionControlViewType
 
 		Public Event ElementClick As ElementClickEventHandler
