@@ -10,7 +10,7 @@ Partial Public Class frmMain
 
 	Private fIsInitializing As Boolean
 
-	' Menu items the handlers of frmMain.2.vb name but the designer never made; linked in their menus there.
+	' Menu items the handlers of frmMain.Menus.vb name but the designer never made; linked in their menus there.
 	Friend WithEvents btnAgreementReconciliation As New BarButtonItem With {.Caption = "Agreement Reconciliation"}
 	Friend WithEvents btnMobileReconciliation As New BarButtonItem With {.Caption = "Mobile Reconciliation"}
 	Friend WithEvents BarButtonItem34 As New BarButtonItem With {.Caption = "My Statistics"}
