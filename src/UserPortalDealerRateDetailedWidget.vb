@@ -81,7 +81,7 @@ Public Class UserPortalDealerRateDetailedWidget : Inherits UserPortalBaseWidget
         gridBand.GridView.OptionsDetail.SmartDetailExpandButtonMode = DetailExpandButtonMode.CheckAllDetails
         gridBand.GridControl.ShowOnlyPredefinedDetails = False
         gridBand.GridView.OptionsBehavior.AllowPixelScrolling = DefaultBoolean.False
-        gridBand.GridView.OptionsDetail.AllowBelnorexEmptyDetails = True
+        gridBand.GridView.OptionsDetail.AllowExpandEmptyDetails = True
         gridBand.GridView.OptionsDetail.ShowDetailTabs = False
 
         ' The detail view is built once the default view has loaded, and before the handlers below

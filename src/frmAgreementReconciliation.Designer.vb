@@ -230,7 +230,7 @@ Partial Class frmAgreementReconciliation
         Me.grdvCallplan.GridControl = Me.grdCallplan
         Me.grdvCallplan.Name = "grdvCallplan"
         Me.grdvCallplan.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
-        Me.grdvCallplan.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.grdvCallplan.OptionsDetail.AllowExpandEmptyDetails = True
         Me.grdvCallplan.OptionsDetail.EnableMasterViewMode = False
         Me.grdvCallplan.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.AlwaysEnabled
         Me.grdvCallplan.OptionsLayout.Columns.StoreAllOptions = True

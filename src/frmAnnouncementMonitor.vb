@@ -269,7 +269,7 @@ Public Class frmAnnouncementMonitor
             Me.tokenAttachment.Visible = True
             Me.tokenAttachment.Properties.EditMode = DevExpress.XtraEditors.TokenEditMode.Manual
             Me.tokenAttachment.Properties.Tokens.Clear()
-            Me.tokenAttachment.Properties.TokenPopulateMode = DevExpress.XtraEditors.TokenEditTokenPopupateMode.NewTokens
+            Me.tokenAttachment.Properties.TokenPopulateMode = DevExpress.XtraEditors.TokenEditTokenPopulateMode.NewTokens
             Me.tokenAttachment.Properties.EditValueType = DevExpress.XtraEditors.TokenEditValueType.List
             Dim AttachmentIds As List(Of Integer) = New List(Of Integer)
             For Each attachment As Attachment In ShownAnnouncement.Attachments

@@ -104,7 +104,7 @@ Partial Class frmCallPlanMonitor
         Me.gvService.GridControl = Me.gcService
         Me.gvService.Name = "gvService"
         Me.gvService.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
-        Me.gvService.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvService.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvService.OptionsDetail.EnableMasterViewMode = False
         Me.gvService.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.AlwaysEnabled
         Me.gvService.OptionsLayout.Columns.StoreAllOptions = True
@@ -224,7 +224,7 @@ Partial Class frmCallPlanMonitor
         'lcgDate
         '
         Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.ExpandButtonVisible = True
         Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -247,7 +247,7 @@ Partial Class frmCallPlanMonitor
         'lcgSale
         '
         Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.ExpandButtonVisible = True
         Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2})

@@ -286,7 +286,7 @@ Partial Class frmClientMonitor
         Me.LayoutControlGroup2.AppearanceGroup.Options.UseTextOptions = True
         Me.LayoutControlGroup2.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.LayoutControlGroup2.CustomizationFormText = "Advanced Filter"
-        Me.LayoutControlGroup2.BelnorexButtonVisible = True
+        Me.LayoutControlGroup2.ExpandButtonVisible = True
         Me.LayoutControlGroup2.Expanded = False
         Me.LayoutControlGroup2.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup2.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -347,7 +347,7 @@ Partial Class frmClientMonitor
         Me.lcgDealer.AppearanceGroup.Options.UseTextOptions = True
         Me.lcgDealer.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.lcgDealer.CustomizationFormText = "House Account Filtering"
-        Me.lcgDealer.BelnorexButtonVisible = True
+        Me.lcgDealer.ExpandButtonVisible = True
         Me.lcgDealer.Expanded = False
         Me.lcgDealer.ExpandOnDoubleClick = True
         Me.lcgDealer.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
@@ -382,7 +382,7 @@ Partial Class frmClientMonitor
         Me.lgInterestLevels.AppearanceGroup.Options.UseFont = True
         Me.lgInterestLevels.AppearanceGroup.Options.UseTextOptions = True
         Me.lgInterestLevels.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
-        Me.lgInterestLevels.BelnorexButtonVisible = True
+        Me.lgInterestLevels.ExpandButtonVisible = True
         Me.lgInterestLevels.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lgInterestLevels.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.lciLeadSource, Me.lciProductGroup, Me.lciInterestLevel, Me.lciFollowUpOn})
         Me.lgInterestLevels.Location = New System.Drawing.Point(0, 79)

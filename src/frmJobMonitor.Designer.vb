@@ -408,7 +408,7 @@ Partial Class frmJobMonitor
         Me.lgFilterDate.AppearanceItemCaption.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.lgFilterDate.CustomizationFormText = "Date Filter"
         Me.lgFilterDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.lgFilterDate.BelnorexButtonVisible = True
+        Me.lgFilterDate.ExpandButtonVisible = True
         Me.lgFilterDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
         Me.lgFilterDate.Location = New System.Drawing.Point(0, 17)
         Me.lgFilterDate.Name = "lgFilterDate"
@@ -436,7 +436,7 @@ Partial Class frmJobMonitor
         Me.lgFilterDetail.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.lgFilterDetail.CustomizationFormText = "Detail Filter"
         Me.lgFilterDetail.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.lgFilterDetail.BelnorexButtonVisible = True
+        Me.lgFilterDetail.ExpandButtonVisible = True
         Me.lgFilterDetail.Expanded = False
         Me.lgFilterDetail.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem2})
         Me.lgFilterDetail.Location = New System.Drawing.Point(0, 183)
@@ -465,7 +465,7 @@ Partial Class frmJobMonitor
         Me.lgFilterStatus.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.lgFilterStatus.CustomizationFormText = "Status Filter"
         Me.lgFilterStatus.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.lgFilterStatus.BelnorexButtonVisible = True
+        Me.lgFilterStatus.ExpandButtonVisible = True
         Me.lgFilterStatus.Expanded = False
         Me.lgFilterStatus.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem3})
         Me.lgFilterStatus.Location = New System.Drawing.Point(0, 123)
@@ -494,7 +494,7 @@ Partial Class frmJobMonitor
         Me.lgFilterDealer.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.lgFilterDealer.CustomizationFormText = "Dealer Filter"
         Me.lgFilterDealer.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.lgFilterDealer.BelnorexButtonVisible = True
+        Me.lgFilterDealer.ExpandButtonVisible = True
         Me.lgFilterDealer.Expanded = False
         Me.lgFilterDealer.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4})
         Me.lgFilterDealer.Location = New System.Drawing.Point(0, 213)
@@ -545,7 +545,7 @@ Partial Class frmJobMonitor
         Me.lgFilterType.AppearanceGroup.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center
         Me.lgFilterType.CustomizationFormText = "Type Filter"
         Me.lgFilterType.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.lgFilterType.BelnorexButtonVisible = True
+        Me.lgFilterType.ExpandButtonVisible = True
         Me.lgFilterType.Expanded = False
         Me.lgFilterType.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem6})
         Me.lgFilterType.Location = New System.Drawing.Point(0, 153)

@@ -209,7 +209,7 @@ Partial Class frmMobileReconciliation
         Me.grdvMobile.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colClient, Me.colLegal, Me.colSale, Me.colMobileNumber, Me.colPlan, Me.colTerm, Me.colCallspend, Me.colPhone, Me.colIMEI, Me.colPlanGP, Me.colPlanGPPaid, Me.colPlanGPBalance, Me.colReimbursementAmount, Me.colReimbursementPaid, Me.colReimbursementBalance, Me.colUsageGPPaid, Me.colBonusGPPaid, Me.colTotalDue, Me.colTotalExpectedGPPaid, Me.colTotalBalance, Me.colTotalPayments})
         Me.grdvMobile.GridControl = Me.grdMobile
         Me.grdvMobile.Name = "grdvMobile"
-        Me.grdvMobile.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.grdvMobile.OptionsDetail.AllowExpandEmptyDetails = True
         Me.grdvMobile.OptionsLayout.Columns.StoreAllOptions = True
         Me.grdvMobile.OptionsLayout.LayoutVersion = "4.1"
         Me.grdvMobile.OptionsView.ColumnAutoWidth = False

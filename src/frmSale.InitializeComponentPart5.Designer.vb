@@ -163,7 +163,7 @@ Partial Class frmSale
         Me.LayoutControlGroup5.CaptionImageOptions.SvgImage = CType(resources.GetObject("LayoutControlGroup5.CaptionImageOptions.SvgImage"), DevExpress.Utils.Svg.SvgImage)
         Me.LayoutControlGroup5.CaptionImageOptions.SvgImageSize = New System.Drawing.Size(16, 16)
         Me.LayoutControlGroup5.CustomizationFormText = "Sale Top Group"
-        Me.LayoutControlGroup5.BelnorexButtonVisible = True
+        Me.LayoutControlGroup5.ExpandButtonVisible = True
         Me.LayoutControlGroup5.ExpandOnDoubleClick = True
         Me.LayoutControlGroup5.GroupStyle = DevExpress.Utils.GroupStyle.Card
         Me.LayoutControlGroup5.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText

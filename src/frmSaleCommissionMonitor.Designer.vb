@@ -322,7 +322,7 @@ Partial Class frmSaleCommissionMonitor
         'lcgDate
         '
         Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, GroupBoxButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.ExpandButtonVisible = True
         Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -345,7 +345,7 @@ Partial Class frmSaleCommissionMonitor
         'lcgSale
         '
         Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, GroupBoxButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.ExpandButtonVisible = True
         Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2, Me.SplitterItem1, Me.SplitterItem2})
@@ -397,7 +397,7 @@ Partial Class frmSaleCommissionMonitor
         'lcgCommission
         '
         Me.lcgCommission.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, GroupBoxButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgCommission.BelnorexButtonVisible = True
+        Me.lcgCommission.ExpandButtonVisible = True
         Me.lcgCommission.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgCommission.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgCommission.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5, Me.LayoutControlItem6, Me.LayoutControlItem8, Me.LayoutControlItem7})
@@ -428,7 +428,7 @@ Partial Class frmSaleCommissionMonitor
         'lcgService
         '
         Me.lcgService.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, GroupBoxButtonImageOptions4, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgService.BelnorexButtonVisible = True
+        Me.lcgService.ExpandButtonVisible = True
         Me.lcgService.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgService.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgService.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem12, Me.LayoutControlItem11, Me.LayoutControlItem10})

@@ -473,7 +473,7 @@ Partial Class frmSaleMobileMonitor
     '
     Me.LayoutControlGroup3.CustomizationFormText = "Details Filter"
     Me.LayoutControlGroup3.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-    Me.LayoutControlGroup3.BelnorexButtonVisible = True
+    Me.LayoutControlGroup3.ExpandButtonVisible = True
     Me.LayoutControlGroup3.Expanded = False
     Me.LayoutControlGroup3.ExpandOnDoubleClick = True
     Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4})
@@ -499,7 +499,7 @@ Partial Class frmSaleMobileMonitor
     '
     Me.lcgRepDealerFilter.CustomizationFormText = "Sale Rep/Dealer Filter"
     Me.lcgRepDealerFilter.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-    Me.lcgRepDealerFilter.BelnorexButtonVisible = True
+    Me.lcgRepDealerFilter.ExpandButtonVisible = True
     Me.lcgRepDealerFilter.Expanded = False
     Me.lcgRepDealerFilter.ExpandOnDoubleClick = True
     Me.lcgRepDealerFilter.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.ltcMain})

@@ -152,7 +152,7 @@ Partial Class frmSupplierCommissionInvoiceMonitor
         Me.gvInvoice.GridControl = Me.gcInvoice
         Me.gvInvoice.Name = "gvInvoice"
         Me.gvInvoice.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
-        Me.gvInvoice.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvInvoice.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvInvoice.OptionsDetail.EnableMasterViewMode = False
         Me.gvInvoice.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckAllDetails
         Me.gvInvoice.OptionsLayout.Columns.StoreAllOptions = True
@@ -392,7 +392,7 @@ Partial Class frmSupplierCommissionInvoiceMonitor
         'lcgDate
         '
         Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.ExpandButtonVisible = True
         Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -415,7 +415,7 @@ Partial Class frmSupplierCommissionInvoiceMonitor
         'lcgSale
         '
         Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.ExpandButtonVisible = True
         Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2, Me.SplitterItem1, Me.SplitterItem2})
@@ -477,7 +477,7 @@ Partial Class frmSupplierCommissionInvoiceMonitor
         'lcgCommission
         '
         Me.lcgCommission.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgCommission.BelnorexButtonVisible = True
+        Me.lcgCommission.ExpandButtonVisible = True
         Me.lcgCommission.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgCommission.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgCommission.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5, Me.LayoutControlItem6, Me.LayoutControlItem7, Me.LayoutControlItem8, Me.LayoutControlItem9})
@@ -535,7 +535,7 @@ Partial Class frmSupplierCommissionInvoiceMonitor
         'lcgService
         '
         Me.lcgService.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions4, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgService.BelnorexButtonVisible = True
+        Me.lcgService.ExpandButtonVisible = True
         Me.lcgService.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgService.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgService.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem12, Me.LayoutControlItem11, Me.LayoutControlItem10})

@@ -181,7 +181,7 @@ Partial Class frmVSCInvoiceItemMonitor
         Me.gvItem.GridControl = Me.gcItem
         Me.gvItem.Name = "gvItem"
         Me.gvItem.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
-        Me.gvItem.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvItem.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvItem.OptionsDetail.EnableMasterViewMode = False
         Me.gvItem.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckDefaultDetail
         Me.gvItem.OptionsLayout.Columns.StoreAllOptions = True
@@ -673,7 +673,7 @@ Partial Class frmVSCInvoiceItemMonitor
         'lcgDate
         '
         Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.ExpandButtonVisible = True
         Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -696,7 +696,7 @@ Partial Class frmVSCInvoiceItemMonitor
         'lcgSale
         '
         Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.ExpandButtonVisible = True
         Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2, Me.SplitterItem1, Me.SplitterItem2})
@@ -758,7 +758,7 @@ Partial Class frmVSCInvoiceItemMonitor
         'lcgCommission
         '
         Me.lcgCommission.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgCommission.BelnorexButtonVisible = True
+        Me.lcgCommission.ExpandButtonVisible = True
         Me.lcgCommission.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgCommission.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgCommission.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5, Me.LayoutControlItem6, Me.LayoutControlItem7, Me.LayoutControlItem8, Me.LayoutControlItem9})
@@ -816,7 +816,7 @@ Partial Class frmVSCInvoiceItemMonitor
         'lcgService
         '
         Me.lcgService.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions4, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgService.BelnorexButtonVisible = True
+        Me.lcgService.ExpandButtonVisible = True
         Me.lcgService.GroupStyle = DevExpress.Utils.GroupStyle.Title
         Me.lcgService.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgService.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem12, Me.LayoutControlItem11, Me.LayoutControlItem10})

@@ -144,7 +144,7 @@ Partial Class frmVSCMonitor
         Me.gvCommission.GridControl = Me.gcCommission
         Me.gvCommission.Name = "gvCommission"
         Me.gvCommission.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
-        Me.gvCommission.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvCommission.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvCommission.OptionsDetail.EnableMasterViewMode = False
         Me.gvCommission.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckDefaultDetail
         Me.gvCommission.OptionsLayout.Columns.StoreAllOptions = True
@@ -368,7 +368,7 @@ Partial Class frmVSCMonitor
         'lcgDate
         '
         Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgDate.BelnorexButtonVisible = True
+        Me.lcgDate.ExpandButtonVisible = True
         Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -391,7 +391,7 @@ Partial Class frmVSCMonitor
         'lcgSale
         '
         Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, False, True, Nothing, -1)})
-        Me.lcgSale.BelnorexButtonVisible = True
+        Me.lcgSale.ExpandButtonVisible = True
         Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2, Me.SplitterItem1})
@@ -439,7 +439,7 @@ Partial Class frmVSCMonitor
         'lcgCommission
         '
         Me.lcgCommission.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgCommission.BelnorexButtonVisible = True
+        Me.lcgCommission.ExpandButtonVisible = True
         Me.lcgCommission.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgCommission.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgCommission.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5, Me.LayoutControlItem6, Me.LayoutControlItem7, Me.LayoutControlItem8, Me.LayoutControlItem9})
@@ -497,7 +497,7 @@ Partial Class frmVSCMonitor
         'lcgService
         '
         Me.lcgService.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions4, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-        Me.lcgService.BelnorexButtonVisible = True
+        Me.lcgService.ExpandButtonVisible = True
         Me.lcgService.GroupStyle = DevExpress.Utils.GroupStyle.Light
         Me.lcgService.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.lcgService.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem12, Me.LayoutControlItem11, Me.LayoutControlItem10})

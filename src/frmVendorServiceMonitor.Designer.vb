@@ -119,7 +119,7 @@ Partial Class frmVendorServiceMonitor
             Me.gvService.GridControl = Me.gcService
             Me.gvService.Name = "gvService"
             Me.gvService.OptionsBehavior.AllowPixelScrolling = DevExpress.Utils.DefaultBoolean.[True]
-            Me.gvService.OptionsDetail.AllowBelnorexEmptyDetails = True
+            Me.gvService.OptionsDetail.AllowExpandEmptyDetails = True
             Me.gvService.OptionsDetail.EnableMasterViewMode = False
             Me.gvService.OptionsDetail.SmartDetailExpandButtonMode = DevExpress.XtraGrid.Views.Grid.DetailExpandButtonMode.CheckAllDetails
             Me.gvService.OptionsLayout.Columns.StoreAllOptions = True
@@ -278,7 +278,7 @@ Partial Class frmVendorServiceMonitor
             'lcgDate
             '
             Me.lcgDate.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions1, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-            Me.lcgDate.BelnorexButtonVisible = True
+            Me.lcgDate.ExpandButtonVisible = True
             Me.lcgDate.GroupStyle = DevExpress.Utils.GroupStyle.Light
             Me.lcgDate.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
             Me.lcgDate.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
@@ -301,7 +301,7 @@ Partial Class frmVendorServiceMonitor
             'lcgSale
             '
             Me.lcgSale.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions2, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-            Me.lcgSale.BelnorexButtonVisible = True
+            Me.lcgSale.ExpandButtonVisible = True
             Me.lcgSale.GroupStyle = DevExpress.Utils.GroupStyle.Light
             Me.lcgSale.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
             Me.lcgSale.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem3, Me.LayoutControlItem2})
@@ -342,7 +342,7 @@ Partial Class frmVendorServiceMonitor
             'lcgService
             '
             Me.lcgService.CustomHeaderButtons.AddRange(New DevExpress.XtraEditors.ButtonPanel.IBaseButton() {New DevExpress.XtraEditors.ButtonsPanelControl.GroupBoxButton("Filter On", True, ButtonImageOptions3, DevExpress.XtraBars.Docking2010.ButtonStyle.CheckButton, "", 1, True, Nothing, True, True, True, Nothing, -1)})
-            Me.lcgService.BelnorexButtonVisible = True
+            Me.lcgService.ExpandButtonVisible = True
             Me.lcgService.GroupStyle = DevExpress.Utils.GroupStyle.Light
             Me.lcgService.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
             Me.lcgService.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem12, Me.LayoutControlItem11, Me.LayoutControlItem10})

@@ -144,7 +144,7 @@ Partial Class frmSupplierVendorServiceProductEditor
         Me.gvProduct.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colID1, Me.colAllowMultiplePerOrderLine, Me.colIsAlias, Me.colIsCustom, Me.GridColumn13, Me.GridColumn14, Me.colAnnualRetailRevenue, Me.colCategory, Me.colComment, Me.colCommissionCode, Me.colCommissionRateGroup, Me.colCommissionsCount, Me.colData1, Me.colData2, Me.colData3, Me.colData4, Me.colData5, Me.colDescription1, Me.GridColumn15, Me.GridColumn16, Me.colEffectiveFrom, Me.colEffectiveTill, Me.colGroup, Me.colImportRef, Me.colIsAro, Me.colIsDevice, Me.colIsInstallation, Me.colIsMro, Me.colIsObsolete1, Me.colLookupCode1, Me.colMonthlyRetailRevenue, Me.colObsoleteOn, Me.colProductCode1, Me.colProductType, Me.colServiceType1, Me.GridColumn17, Me.GridColumn18, Me.colTerm, Me.colTitle, Me.colTotalBaseSaleCommission, Me.colTotalBaseVendorCommission, Me.colSaleCategoryId})
         Me.gvProduct.GridControl = Me.gcMain
         Me.gvProduct.Name = "gvProduct"
-        Me.gvProduct.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvProduct.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvProduct.OptionsView.ColumnAutoWidth = False
         Me.gvProduct.OptionsView.NewItemRowPosition = DevExpress.XtraGrid.Views.Grid.NewItemRowPosition.Top
         Me.gvProduct.OptionsView.ShowGroupPanel = False
@@ -456,7 +456,7 @@ Partial Class frmSupplierVendorServiceProductEditor
         Me.gvDescriptor.GridControl = Me.gcMain
         Me.gvDescriptor.Name = "gvDescriptor"
         Me.gvDescriptor.NewItemRowText = "Add new vendor service descriptor"
-        Me.gvDescriptor.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvDescriptor.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvDescriptor.OptionsView.ColumnAutoWidth = False
         Me.gvDescriptor.OptionsView.NewItemRowPosition = DevExpress.XtraGrid.Views.Grid.NewItemRowPosition.Top
         Me.gvDescriptor.OptionsView.ShowGroupPanel = False
@@ -566,7 +566,7 @@ Partial Class frmSupplierVendorServiceProductEditor
         Me.gvCommission.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colID2, Me.colBaseSaleCommission, Me.colBaseVendorCommission, Me.colInactive, Me.colPaymentType, Me.colComment1, Me.colCommissionCount, Me.colCommissionFirstPaymentMonthDelay, Me.colCommissionMonthInterval, Me.colCommissionPercent, Me.colHasMultipleCommissions, Me.colPricingVersion, Me.GridColumn25, Me.GridColumn26, Me.colBaseSaleCommissionPerInterval, Me.colTotalBaseSaleCommission1, Me.colTotalBaseVendorCommission1, Me.colBaseVendorCommissionPerInterval})
         Me.gvCommission.GridControl = Me.gcMain
         Me.gvCommission.Name = "gvCommission"
-        Me.gvCommission.OptionsDetail.AllowBelnorexEmptyDetails = True
+        Me.gvCommission.OptionsDetail.AllowExpandEmptyDetails = True
         Me.gvCommission.OptionsView.ColumnAutoWidth = False
         Me.gvCommission.OptionsView.NewItemRowPosition = DevExpress.XtraGrid.Views.Grid.NewItemRowPosition.Top
         Me.gvCommission.OptionsView.ShowGroupPanel = False

@@ -741,7 +741,7 @@ Partial Class frmCallplan
         'lgPayments
         '
         Me.lgPayments.CustomizationFormText = "Payments"
-        Me.lgPayments.BelnorexButtonVisible = True
+        Me.lgPayments.ExpandButtonVisible = True
         Me.lgPayments.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem15, Me.LayoutControlItem19})
         Me.lgPayments.Location = New System.Drawing.Point(0, 302)
         Me.lgPayments.Name = "lgPayments"

@@ -528,7 +528,7 @@ Partial Public Class frmDealer
         Me.txtMultiplierTBS.StyleController = Me.LayoutControl1
         Me.txtMultiplierTBS.TabIndex = 126
         Me.LayoutControlGroup5.CustomizationFormText = "Secondary Contact"
-        Me.LayoutControlGroup5.BelnorexButtonVisible = True
+        Me.LayoutControlGroup5.ExpandButtonVisible = True
         Me.LayoutControlGroup5.Expanded = False
         Me.LayoutControlGroup5.HeaderButtonsLocation = DevExpress.Utils.GroupElementLocation.AfterText
         Me.LayoutControlGroup5.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem21, Me.LayoutControlItem23, Me.LayoutControlItem22, Me.LayoutControlItem24, Me.LayoutControlItem34})

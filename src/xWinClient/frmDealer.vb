@@ -141,7 +141,7 @@ Partial Public Class frmDealer
         gridBand.GridControl.ShowOnlyPredefinedDetails = True
         ' This pairs with the empty-row handler so that rows with no nested assignments can still
         ' be expanded.
-        gridBand.GridView.OptionsDetail.AllowBelnorexEmptyDetails = True
+        gridBand.GridView.OptionsDetail.AllowExpandEmptyDetails = True
         gridBand.GridView.OptionsDetail.DetailMode = DetailMode.Embedded
         gridBand.GridView.OptionsDetail.EnableMasterViewMode = True
         gridBand.GridView.OptionsDetail.ShowDetailTabs = False

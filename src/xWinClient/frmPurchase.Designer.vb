@@ -409,7 +409,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup2.CustomizationFormText = "Bill To:"
         Me.LayoutControlGroup2.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup2.BelnorexButtonVisible = True
+        Me.LayoutControlGroup2.ExpandButtonVisible = True
         Me.LayoutControlGroup2.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem3, Me.LayoutControlGroup7, Me.LayoutControlGroup3})
         Me.LayoutControlGroup2.Location = New System.Drawing.Point(0, 116)
         Me.LayoutControlGroup2.Name = "LayoutControlGroup2"
@@ -430,7 +430,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup7.CustomizationFormText = "Details"
         Me.LayoutControlGroup7.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup7.BelnorexButtonVisible = True
+        Me.LayoutControlGroup7.ExpandButtonVisible = True
         Me.LayoutControlGroup7.Expanded = False
         Me.LayoutControlGroup7.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem14, Me.LayoutControlItem13, Me.LayoutControlGroup4, Me.LayoutControlItem27})
         Me.LayoutControlGroup7.Location = New System.Drawing.Point(0, 54)
@@ -463,7 +463,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup4.CustomizationFormText = "Contact Details"
         Me.LayoutControlGroup4.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup4.BelnorexButtonVisible = True
+        Me.LayoutControlGroup4.ExpandButtonVisible = True
         Me.LayoutControlGroup4.Expanded = False
         Me.LayoutControlGroup4.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem9, Me.LayoutControlItem11, Me.LayoutControlItem12, Me.BillToPhone})
         Me.LayoutControlGroup4.Location = New System.Drawing.Point(0, 72)
@@ -526,7 +526,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup3.CustomizationFormText = "Address"
         Me.LayoutControlGroup3.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup3.BelnorexButtonVisible = True
+        Me.LayoutControlGroup3.ExpandButtonVisible = True
         Me.LayoutControlGroup3.Expanded = False
         Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4})
         Me.LayoutControlGroup3.Location = New System.Drawing.Point(0, 24)
@@ -551,7 +551,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup5.CustomizationFormText = "Ship To:"
         Me.LayoutControlGroup5.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup5.BelnorexButtonVisible = True
+        Me.LayoutControlGroup5.ExpandButtonVisible = True
         Me.LayoutControlGroup5.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem2, Me.LayoutControlGroup8, Me.LayoutControlGroup6})
         Me.LayoutControlGroup5.Location = New System.Drawing.Point(394, 116)
         Me.LayoutControlGroup5.Name = "LayoutControlGroup5"
@@ -572,7 +572,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup8.CustomizationFormText = "Details"
         Me.LayoutControlGroup8.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup8.BelnorexButtonVisible = True
+        Me.LayoutControlGroup8.ExpandButtonVisible = True
         Me.LayoutControlGroup8.Expanded = False
         Me.LayoutControlGroup8.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem15, Me.LayoutControlItem21, Me.LayoutControlItem22})
         Me.LayoutControlGroup8.Location = New System.Drawing.Point(0, 54)
@@ -615,7 +615,7 @@ Partial Class frmPurchase
         '
         Me.LayoutControlGroup6.CustomizationFormText = "Address"
         Me.LayoutControlGroup6.ExpandButtonLocation = DevExpress.Utils.GroupElementLocation.AfterText
-        Me.LayoutControlGroup6.BelnorexButtonVisible = True
+        Me.LayoutControlGroup6.ExpandButtonVisible = True
         Me.LayoutControlGroup6.Expanded = False
         Me.LayoutControlGroup6.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem5})
         Me.LayoutControlGroup6.Location = New System.Drawing.Point(0, 24)

@@ -106,7 +106,7 @@ Public Class frmSupplier
 
                 ' Bands with no rates can still be expanded, so a first rate can be entered in the
                 ' new-item row.
-                gvBand.OptionsDetail.AllowBelnorexEmptyDetails = True
+                gvBand.OptionsDetail.AllowExpandEmptyDetails = True
                 gvRate.OptionsView.NewItemRowPosition = NewItemRowPosition.Bottom
 
             End With

@@ -382,7 +382,7 @@ Namespace DevExpress.XtraEditors.Repository
 		Public ReadOnly Property Separators As New List(Of String)
 		Public ReadOnly Property PopupPanelOptions As New TokenEditPopupPanelOptions
 		Public Property EditMode As TokenEditMode
-		Public Property TokenPopulateMode As TokenEditTokenPopupateMode
+		Public Property TokenPopulateMode As TokenEditTokenPopulateMode
 		Public Property EditValueType As TokenEditValueType
 		Public Property AutoHeightMode As TokenEditAutoHeightMode
 		Public Property DeleteTokenOnGlyphClick As DefaultBoolean = DefaultBoolean.Default
@@ -456,7 +456,7 @@ Namespace DevExpress.XtraEditors
 		TokenList
 		Manual
 	End Enum
-	Public Enum TokenEditTokenPopupateMode
+	Public Enum TokenEditTokenPopulateMode
 		[Default]
 		NewTokens
 		AllTokens

@@ -66,7 +66,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
 	Public Class GridOptionsDetail
 		Public Property EnableMasterViewMode As Boolean = True
-		Public Property AllowBelnorexEmptyDetails As Boolean
+		Public Property AllowExpandEmptyDetails As Boolean
 		Public Property SmartDetailExpandButtonMode As DetailExpandButtonMode
 		Public Property ShowDetailTabs As Boolean = True
 		Public Property AllowOnlyOneMasterRowExpanded As Boolean
@@ -216,7 +216,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 			If Not IsDataRow(rowHandle) OrElse GetRelationCount(rowHandle) = 0 Then Return True
 			Dim e As New MasterRowEmptyEventArgs(rowHandle, 0)
 			RaiseEvent MasterRowEmpty(Me, e)
-			Return e.IsEmpty AndAlso Not OptionsDetail.AllowBelnorexEmptyDetails
+			Return e.IsEmpty AndAlso Not OptionsDetail.AllowExpandEmptyDetails
 		End Function
 
 		Friend Function GetDetailList(rowHandle As Integer, relationIndex As Integer) As IList

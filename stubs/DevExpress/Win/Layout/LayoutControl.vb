@@ -246,7 +246,7 @@ Namespace DevExpress.XtraLayout
 		' A collapsed group shows only its caption where a user can expand it again (its expand button or
 		' a double-click on its caption); one that nothing can expand stays open.
 		Private Shared Function Collapsed(group As LayoutControlGroup) As Boolean
-			Return Not group.Expanded AndAlso (group.BelnorexButtonVisible OrElse group.ExpandOnDoubleClick)
+			Return Not group.Expanded AndAlso (group.ExpandButtonVisible OrElse group.ExpandOnDoubleClick)
 		End Function
 
 		' Shows or hides each item's control and caption label.
@@ -386,7 +386,7 @@ Namespace DevExpress.XtraLayout
 
 		Private Sub PlaceHeaderButtons(g As LayoutControlGroup, shown As Boolean, frame As Rectangle)
 			Dim panel As FlowLayoutPanel = Nothing
-			If g.CustomHeaderButtons.Count = 0 AndAlso Not g.BelnorexButtonVisible Then Return
+			If g.CustomHeaderButtons.Count = 0 AndAlso Not g.ExpandButtonVisible Then Return
 			If Not fHeaders.TryGetValue(g, panel) Then
 				panel = New FlowLayoutPanel With {.FlowDirection = FlowDirection.RightToLeft, .WrapContents = False, .BackColor = Color.Transparent, .Height = CaptionHeight - 2}
 				fHeaders(g) = panel
@@ -395,7 +395,7 @@ Namespace DevExpress.XtraLayout
 			panel.Visible = shown
 			If Not shown Then Return
 			XtraEditors.HeaderButtonsPanel.Fill(panel, g.CustomHeaderButtons, g)
-			If g.BelnorexButtonVisible Then
+			If g.ExpandButtonVisible Then
 				Dim b As New Button With {.Text = If(g.Expanded, "-", "+"), .Width = 20, .Height = CaptionHeight - 4, .FlatStyle = FlatStyle.Flat, .Margin = New System.Windows.Forms.Padding(1)}
 				AddHandler b.Click, Sub() g.Expanded = Not g.Expanded
 				panel.Controls.Add(b)

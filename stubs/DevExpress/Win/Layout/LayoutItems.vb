@@ -274,7 +274,7 @@ Namespace DevExpress.XtraLayout
 		Public Property MoveFocusDirection As MoveFocusDirectionGroup
 		Public Property CaptionImage As Image
 		Public Property ContentImage As Image
-		Public Property BelnorexButtonVisible As Boolean
+		Public Property ExpandButtonVisible As Boolean
 		Public Property ExpandButtonLocation As GroupElementLocation
 		Public Property ExpandOnDoubleClick As Boolean
 		Public ReadOnly Property CaptionImageOptions As New LayoutGroupCaptionImageOptions
