@@ -245,9 +245,7 @@ Public Class frmInvoiceImporter
             ' Start is always re-enabled and Cancel hidden, even after a failure.
             btnStart.Enabled = True
             lciCancel.SetVisible(False)
-            If importerSession IsNot Nothing Then
-                importerSession.Dispose()
-            End If
+            importerSession?.Dispose()
         End Try
 
     End Function

@@ -264,11 +264,6 @@ Partial Public Class frmUser
 
     End Sub
 
-    Private mPasswordChar As Char = ChrW(0)
-    Private mUseSystemPasswordChar As Boolean
-    Private mPasswordToolTip As String
-    Private mPasswordMaskStored As Boolean
-
     Private Sub frmUser_ItemModifiedStateChanged() Handles MyBase.ItemModifiedStateChanged
 
         ' Whenever the record is back to unmodified, for example after loading or saving, the
@@ -279,22 +274,14 @@ Partial Public Class frmUser
             Me.txtPassword.Properties.Buttons(0).Visible = True
             Me.txtPassword.Properties.Buttons(0).ImageOptions.SvgImage = Nothing
             Me.txtPassword.Properties.TextEditStyle = TextEditStyles.DisableTextEditor
-            If mPasswordMaskStored Then
-                Me.txtPassword.Properties.PasswordChar = mPasswordChar
-                Me.txtPassword.Properties.UseSystemPasswordChar = mUseSystemPasswordChar
-                Me.txtPassword.Properties.Buttons(0).ToolTip = mPasswordToolTip
-            End If
+            ' The designer's mask and the button's empty tooltip come back after a generated password.
+            Me.txtPassword.Properties.PasswordChar = "*"c
+            Me.txtPassword.Properties.Buttons(0).ToolTip = ""
         End If
 
     End Sub
     Private Sub txtPassword_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles txtPassword.ButtonClick
         ' Generates a random password and unlocks the box so it can also be edited by hand.
-        If Not mPasswordMaskStored Then
-            mPasswordChar = Me.txtPassword.Properties.PasswordChar
-            mUseSystemPasswordChar = Me.txtPassword.Properties.UseSystemPasswordChar
-            mPasswordToolTip = Me.txtPassword.Properties.Buttons(0).ToolTip
-            mPasswordMaskStored = True
-        End If
         Me.txtPassword.EditValue = PasswordHelper.GetRandomPassword()
         Me.txtPassword.Properties.TextEditStyle = TextEditStyles.Standard
         ' ChrW(0) together with UseSystemPasswordChar = False shows the new password in clear
