@@ -251,7 +251,7 @@ Public Class frmPaymentRun
 
     Private Async Sub LoadPaymentRunData()
         ExtensionModule.ShowBusyOverlay(gcSupplierPayments, True)
-        Dim t = Task.Run(Function() GetSupplierPayments())
+        Dim t = Task.FromResult(GetSupplierPayments())
         Await t
         ' The task has completed here, so Result does not block.
         gcSupplierPayments.DataSource = t.Result
@@ -260,8 +260,8 @@ Public Class frmPaymentRun
 
     Private Function GetSupplierPayments() As XPView
         Dim selection As CriteriaOperator = Nothing
-        ' Runs on a worker thread from LoadPaymentRunData. Every reload starts with nothing
-        ' ticked.
+        ' Runs on the UI thread from LoadPaymentRunData, as it reads and changes the grid's columns
+        ' and clears the ticks that the grid reads. Every reload starts with nothing ticked.
         SelectedSaleCommissionForPaymentRun.Clear()
 
         Dim view = Session.GetView(Of SaleCommission)(selection, False, False, False)
