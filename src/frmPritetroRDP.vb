@@ -148,13 +148,16 @@ Public Class frmPritetroRDP
     End Sub
 
     Private Sub DragDropProcess_ErrorOccurred(sender As Object, ex As Exception) Handles DragDropProcess.ErrorOccurred
-        ' Only IOExceptions whose lowercased message starts with this text produce a message.
+        ' IOExceptions whose lowercased message starts with this text get the reasons below. Any
+        ' other failure shows its own message.
         If TypeOf ex Is IO.IOException AndAlso ex.Message.ToLower.StartsWith("the process cannot access the file") Then
             DevExpress.XtraEditors.XtraMessageBox.Show("BMS cannot access the file to upload it, this is typically caused by;" & Environment.NewLine & Environment.NewLine &
                                                        "    The file is already in the process of being uploaded in another record" & Environment.NewLine &
                                                        "    The file is open in another application such as Office, Acrobat etc." & Environment.NewLine &
                                                        "    You don't have permission to read the file" & Environment.NewLine & Environment.NewLine &
                                                        "Please try again after you have checked for the above mentioned possible reasons", "Cannot access file", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Else
+            DevExpress.XtraEditors.XtraMessageBox.Show("BMS could not upload the dropped file:" & Environment.NewLine & Environment.NewLine & ex.Message, "Cannot upload file", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End If
     End Sub
 
