@@ -150,6 +150,11 @@ Public Class LinkSessionTests
 			Assert.True(ui.WaitFor(Function() form.Visible))
 			Assert.Equal("PRICING", LoginTests.Find(Of AxMSTSCLib.AxMsRdpClient7NotSafeForScripting)(form).Domain)
 			Assert.Equal("TBS Pricing Tool ...", form.ToolLabel.Text)
+			' A dropped file that cannot be read is reported, not dropped silently.
+			Dim missing = Path.Combine(Server.Folder, "missing-drop.txt")
+			GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(LoginTests.Find(Of AxMSTSCLib.AxMsRdpClient7NotSafeForScripting)(form),
+				{New DragEventArgs(New DataObject(DataFormats.FileDrop, {missing}), 0, 20, 40, DragDropEffects.Copy, DragDropEffects.Copy)})
+			Assert.True(ui.WaitFor(Function() ui.Messages.Any(Function(m) m.StartsWith("BMS could not upload the dropped file") AndAlso m.Contains("missing-drop.txt"))), String.Join(" | ", ui.Messages))
 			form.Close()
 		End Using
 	End Sub
