@@ -38,9 +38,9 @@ Partial Public Class frmClient
         ' top-level clients show no empty parent panel.
         lciParentClient.SetVisible(Client.ParentEntity IsNot Nothing)
 
-        ' Only the first header button that is visible right now is considered. If none is
-        ' visible, this method leaves every header button unchanged.
-        Dim headerButton = lcgLinkedClient.CustomHeaderButtons.Where(Function(hb) hb.Properties.Visible).FirstOrDefault
+        ' Only the "Link Existing Client as Parent Client" header button (tag linkparent) is
+        ' considered, shown or hidden. The other header buttons are left unchanged.
+        Dim headerButton = lcgLinkedClient.CustomHeaderButtons.Where(Function(hb) hb.Properties.Tag = "linkparent").FirstOrDefault
         If headerButton IsNot Nothing Then
             ' The button is shown only for a top-level client that has no sites: no parent entity
             ' and a Sites count of zero. For example, a client with a parent, or one with 2 sites,
