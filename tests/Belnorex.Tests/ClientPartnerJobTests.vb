@@ -159,6 +159,10 @@ Public Class ClientPartnerJobTests
 			CType(ButtonOf(form, "quickadd"), Button).PerformClick()
 			Assert.Equal("1 George St", boxOf("Street").Text)
 			CType(ButtonOf(form.FlyoutPanel1, "Cancel"), Button).PerformClick()
+			' Switched to the site, then to a top-level client with no sites, the form shows all three link buttons again.
+			form.Client = CType(rows.GetRow(0), Entity)
+			form.Client = form.Session.GetObjectByKey(Of Entity)(NewClient(UiDriver.Unique("Solo")))
+			Assert.All({"quickadd", "linksite", "linkparent"}, Sub(t) Assert.NotNull(ButtonOf(form, t)))
 		End Using
 		Using s = DataModule.CreateSession()
 			Dim site = s.FindObject(Of Entity)(Entity.Fields.DisplayName = "Site A" And Entity.Fields.TradingName = siteName And Entity.Fields.ParentEntity.IsNotNull())
