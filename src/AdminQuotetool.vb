@@ -42,6 +42,7 @@ Public Class AdminQuotetool
 
         ' Labels and visible fields depend on the tool type. The Database type also hides the
         ' manufacturer list.
+        lciManufacturer.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
         Select Case SelectedQuoteTool.ToolType
             Case QuoteTool.ToolTypeEnum.ApplicationLink
                 lciFilename.Text = "Download URL:"
@@ -251,8 +252,8 @@ Public Class AdminQuotetool
                                                                                                                                                                     ' An error while deleting the previous file is
                                                                                                                                                                     ' ignored, so the new name and size are still saved.
                                                                                                                                                                     Try
-                                                                                                                                                                        'delete previous file
-                                                                                                                                                                        If Not String.IsNullOrEmpty(previousFilename) Then
+                                                                                                                                                                        'delete previous file, unless the new one took its place
+                                                                                                                                                                        If Not String.IsNullOrEmpty(previousFilename) AndAlso Not String.Equals(previousFilename, SelectedQuoteTool.FileName, StringComparison.OrdinalIgnoreCase) Then
                                                                                                                                                                             FileServer.DeleteFile(New ToolFileInfo(SelectedQuoteTool.ID, previousFilename).GetRelativePath, 0)
                                                                                                                                                                         End If
                                                                                                                                                                     Catch ex As Exception
@@ -265,6 +266,8 @@ Public Class AdminQuotetool
                                                                                                                                                                              UpdateFileLabel()
                                                                                                                                                                          End Sub)
                     Catch ex As Exception
+                        SelectedQuoteTool.FileName = previousFilename
+                        SelectedQuoteTool.FileSize = previousFilesize
                         XtraMessageBox.Show("File could not be uploaded, " & ex.Message)
                     End Try
                 End If
