@@ -498,11 +498,15 @@ Public Class AdminTests
 		Dim document = UiDriver.Unique("E3 document")
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			Dim page = OpenArea(Of AdminQuotetool)(ui, main, "Quote Tools")
+			' A Database tool hides the manufacturer list; the next type shows it again.
+			page.btnAdd.PerformClick()
+			CType(page.CancelLayoutItem.Control, SimpleButton).PerformClick()
 			page.luTypeFilter.EditValue = QuoteTool.ToolTypeEnum.URL
 			AddAndSave(page, Sub()
 								 page.txtTitle.EditValue = link
 								 page.txtFilename.EditValue = "https://example.org/tool"
 							 End Sub)
+			Assert.False(page.lciManufacturer.IsHidden)
 			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
 			page.luTypeFilter.EditValue = QuoteTool.ToolTypeEnum.pdf
 			AddAndSave(page, Sub()
@@ -510,9 +514,27 @@ Public Class AdminTests
 								 page.txtTitle.EditValue = document
 							 End Sub)
 			Assert.Contains("This quote tool has not been save, please save before uploading a new file", ui.Messages)
+			' A new version under the same name stays on the server; a file that cannot be opened leaves the record as it was.
+			Dim file = IO.Path.Combine(Server.Folder, "E3.pdf"), locked = IO.Path.Combine(Server.Folder, "E3 locked.pdf")
+			For Each content In {"first", "second version"}
+				IO.File.WriteAllText(file, content)
+				Dim shown = page.lblFile.Text
+				Using New FileChooser(file)
+					page.btnUpload.PerformClick()
+				End Using
+				Assert.True(ui.WaitFor(Function() page.lblFile.Text <> shown))
+			Next
+			Assert.StartsWith("File is on the server", page.lblFile.Text)
+			IO.File.WriteAllText(locked, "locked")
+			Using held = IO.File.Open(locked, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None), chooser As New FileChooser(locked)
+				page.btnUpload.PerformClick()
+			End Using
+			Assert.Contains(ui.Messages, Function(m) m.StartsWith("File could not be uploaded"))
+			CType(page.SaveCloseLayoutItem.Control, SimpleButton).PerformClick()
 		End Using
 		Assert.Equal("https://example.org/tool", Stored(Of QuoteTool)("Title = ?", link).FileName)
 		Assert.Equal(QuoteTool.ToolTypeEnum.pdf, Stored(Of QuoteTool)("Title = ?", document).ToolType)
+		Assert.Equal("E3.pdf", Stored(Of QuoteTool)("Title = ?", document).FileName)
 	End Sub
 
 	<Fact>
