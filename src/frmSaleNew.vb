@@ -550,7 +550,9 @@ Public Class frmSaleNew : Inherits Belnorex.xUi.BaseForm
         Dim lst As CheckedListBoxControl = sender
         If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Return Then
             lst.SetItemChecked(lst.SelectedIndex, True)
-            If lst.CheckedItems.Count() Then
+            ' Checking a sale person with a preset client has already finished the sale in
+            ' lstSalePerson_ItemCheck, which sets fNewSaleId; it is not finished again.
+            If lst.CheckedItems.Count() AndAlso fNewSaleId = 0 Then
                 If (wizMain.SelectedPage Is pageSalePerson AndAlso ClientForNewSale > 0) OrElse (wizMain.SelectedPage Is pageClient OrElse wizMain.SelectedPage Is pageNewClient) Then
                     FinishNewSale()
                 Else
