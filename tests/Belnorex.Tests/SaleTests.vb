@@ -172,6 +172,18 @@ Public Class SaleTests
 				Assert.Equal(wizard.NewSaleId, form.Sale.ID)
 				made.Add(Tuple.Create(form.Sale.ID, chosen.Item2, chosen.Item4))
 			Next
+			' A client's own wizard ends on the sales person: Enter on an unticked one makes the sale once.
+			DefaultFormHandler.Handler.OpenForm(Of frmSaleNew)(True, Nothing, FormHandlerBase.OpenFormType.Normal, s.ClientId)
+			Dim preset = ui.Shown(Of frmSaleNew)()
+			DirectCast(preset.tcEngagement.Controls.Cast(Of Control).SelectMany(Function(r) r.Controls.Cast(Of Control)).First(Function(b) CType(b.Tag, DevExpress.XtraEditors.TileItem).Id = s.TypeId), Button).PerformClick()
+			Tick(preset.lstCategory, "Cat " & s.Name)
+			preset.wizMain.SetNextPage()
+			Assert.True(ui.WaitFor(Function() preset.lstSalePerson.ItemCount = 2))
+			preset.lstSalePerson.SelectedIndex = preset.lstSalePerson.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList().IndexOf("Person2 " & s.Name)
+			GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(preset.lstSalePerson, {New KeyEventArgs(Keys.Enter)})
+			Assert.True(ui.WaitFor(Function() Application.OpenForms.OfType(Of frmSale).Any(Function(f) f.Sale?.ID = preset.NewSaleId)), String.Join(" | ", ui.Messages))
+			Assert.Single(preset.NewSale.DealerAssignments)
+			made.Add(Tuple.Create(preset.NewSaleId, s.CategoryId, s.Person2Id))
 		End Using
 		Using uow = DataModule.CreateSession()
 			For Each m In made
