@@ -88,6 +88,27 @@ Public Class frmMyStatistics
 
         End With
 
+        ' Sold and lost sales are counted per SaleDate, for the same user and days as the created
+        ' sales. A lost sale has a closed status that is not sold.
+        With xpSale2
+            .AddProperty("Sold", New AggregateOperand(CStr(Nothing), [Aggregate].Count))
+            .AddProperty(Data.Objects.Sale.Fields.SaleDate.PropertyName, Data.Objects.Sale.Fields.SaleDate, True)
+            .Criteria = New GroupOperator(GroupOperatorType.And,
+                                          New BetweenOperator(Data.Objects.Sale.Fields.SaleDate, New OperandValue(Now.AddDays(0 - txtDays.EditValue).Date), New OperandValue((Now.AddDays(1)).Date)),
+                                            New BinaryOperator(Data.Objects.Sale.Fields.CreatedBy, New OperandValue(luUser.EditValue), BinaryOperatorType.Equal),
+                                            New BinaryOperator(Data.Objects.Sale.Fields.Status.IsSold, New OperandValue(True), BinaryOperatorType.Equal))
+        End With
+
+        With xpSale3
+            .AddProperty("Lost", New AggregateOperand(CStr(Nothing), [Aggregate].Count))
+            .AddProperty(Data.Objects.Sale.Fields.SaleDate.PropertyName, Data.Objects.Sale.Fields.SaleDate, True)
+            .Criteria = New GroupOperator(GroupOperatorType.And,
+                                          New BetweenOperator(Data.Objects.Sale.Fields.SaleDate, New OperandValue(Now.AddDays(0 - txtDays.EditValue).Date), New OperandValue((Now.AddDays(1)).Date)),
+                                            New BinaryOperator(Data.Objects.Sale.Fields.CreatedBy, New OperandValue(luUser.EditValue), BinaryOperatorType.Equal),
+                                            New BinaryOperator(Data.Objects.Sale.Fields.Status.IsClosed, New OperandValue(True), BinaryOperatorType.Equal),
+                                            New BinaryOperator(Data.Objects.Sale.Fields.Status.IsSold, New OperandValue(False), BinaryOperatorType.Equal))
+        End With
+
         ' Series are looked up by the Name set in the designer. Renaming one there breaks this
         ' lookup.
         With ChartControl1.Series("SaleCount")
