@@ -96,9 +96,9 @@ Public Class frmMaintenance
             Dim ThisInterestLevelWarm = Session.GetObjectByKey(Of Data.Objects.InterestLevel)(5)
             Dim ThisInterestLevelHot = Session.GetObjectByKey(Of Data.Objects.InterestLevel)(6)
             For i As Integer = 0 To usedRange.RowCount - 1
-                ' TextValue is read as is, so a cell stored as a number is not turned into its
-                ' digits here. btnImportGPSiLeads_Click converts numbers in its Field.
-                Dim Field = Function(column As Integer) sheet(i, column).Value.TextValue
+                ' A cell stored as a number, such as a phone number, is read as its digits, as in
+                ' btnImportGPSiLeads_Click; TextValue alone is Nothing for it.
+                Dim Field = Function(column As Integer) If(sheet(i, column).Value.IsNumeric, sheet(i, column).Value.NumericValue.ToString, sheet(i, column).Value.TextValue)
                 ' Row 0 is the header row.
                 If i = 0 Then Continue For
                 ' The GUID column ties a row to an existing entity, so re-running a sheet updates
