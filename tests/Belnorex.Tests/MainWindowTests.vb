@@ -675,6 +675,31 @@ Public Class MainWindowTests
 	End Sub
 
 	<Fact>
+	Public Sub MyStatisticsChartsTheUsersSoldAndLostSales()
+		Using ui As New UiDriver
+			Dim main = Server.OpenMain(ui)
+			Dim userId As Integer
+			Using s = DataModule.CreateSession()
+				Dim user As New User(s) With {.Username = "stats" & Guid.NewGuid().ToString("N"), .Fullname = "Stats User"}
+				For Each status In {New SaleStatus(s) With {.Title = "Stats won", .IsSold = True, .IsClosed = True}, New SaleStatus(s) With {.Title = "Stats lost", .IsClosed = True}, New SaleStatus(s) With {.Title = "Stats open"}}
+					Call New Sale(s) With {.SaleDate = Date.Today, .Status = status, .CreatedBy = user}.Save()
+				Next
+				s.CommitChanges()
+				userId = user.ID
+			End Using
+			ClickIn(main.mnuMenu, main.BarButtonItem34)
+			Dim form = Opened(Of frmMyStatistics)(ui)
+			form.luUser.EditValue = userId
+			form.SimpleButton1.PerformClick()
+			For Each name In {"Sold", "Lost"}
+				Dim view = CType(form.ChartControl1.Series("Sale" & name).DataSource, DevExpress.Xpo.XPView)
+				Assert.Equal(1, view.Cast(Of DevExpress.Xpo.ViewRecord)().Sum(Function(r) CInt(r(name))))
+			Next
+			CloseMain(ui, main)
+		End Using
+	End Sub
+
+	<Fact>
 	Public Sub PurchaseOrderNumberOpensTheOrder()
 		Using ui As New UiDriver
 			Dim main = Server.OpenMain(ui)
