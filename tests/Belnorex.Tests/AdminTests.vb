@@ -441,15 +441,27 @@ Public Class AdminTests
 
 	<Fact>
 	Public Sub E15_PasswordResetIsRefusedOnNonDemoData()
+		Dim lead = Guid.NewGuid()
 		Using ui As New UiDriver, main = Server.OpenMain(ui)
 			main.btnSUMaintenance.PerformClick()
 			Dim form = Program.OpenForms.OfType(Of frmMaintenance).Single()
 			form.SimpleButton5.PerformClick()
 			Assert.Contains("Cannot run on non demo data", ui.Messages)
+			' Import Leads: a phone the sheet stores as a number is saved as its digits.
+			Dim book As New DevExpress.Spreadsheet.Workbook(), file = IO.Path.Combine(Server.Folder, "leads.xlsm")
+			book.Worksheets(0).Name = "BMS Import Sheet"
+			book.Worksheets(0)(0, 0).Value = "Dealer"
+			book.Worksheets(0)(1, 21).Value = 299990001.0
+			book.Worksheets(0)(1, 29).Value = lead.ToString()
+			book.SaveDocument(file)
+			Using New FileChooser(file)
+				form.btnImportLeads.PerformClick()
+			End Using
 		End Using
 		Using s = DataModule.CreateSession()
 			Assert.Equal(BmsServerFixture.Password, s.GetObjectByKey(Of User)(Server.UserId).Password)
 		End Using
+		Assert.Equal("299990001", Stored(Of Entity)("GUID = ?", lead).Contact1Phone)
 	End Sub
 
 	<Fact>
