@@ -41,11 +41,17 @@ Public Class StartupManager
                             End Sub)
             Return
         End If
-        ' The continuation runs whether StartInternal succeeds or fails. Reading t.Exception marks
-        ' a failure as observed, but nothing here reports it.
+        ' The continuation runs whether StartInternal succeeds or fails. A failure is reported on
+        ' the host form's thread and then closes the start, as StartupComplete is never raised.
         Task.Run(AddressOf StartInternal).ContinueWith(
                 Sub(t)
                     Dim except As AggregateException = t.Exception
+                    If except IsNot Nothing Then
+                        HostForm.Invoke(Sub()
+                                            BmsErrorReport.Report(except.InnerException)
+                                            RaiseEvent CloseApplication()
+                                        End Sub)
+                    End If
                     HostForm = Nothing
                 End Sub)
     End Sub
