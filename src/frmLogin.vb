@@ -23,8 +23,8 @@ Public Class frmLogin
     Private Class ConnectThreadedArgs
         Public Property Username As String
         Public Property Password As String
-        Public Property Server As IRemoteSiteSetting
-        Public Sub New(ByVal Username As String, Password As String, Server As IRemoteSiteSetting)
+        Public Property Server As String
+        Public Sub New(ByVal Username As String, Password As String, Server As String)
             Me.Username = Username
             Me.Password = Password
             Me.Server = Server
@@ -226,7 +226,15 @@ Public Class frmLogin
                         AbortAction()
                         Return
                     End If
-                    Program.SetCurrentServerSetting(LocalArgs.Server)
+                    ' The server text names the host whose site settings are read from https://<server>/settings.
+                    Dim SettingAddress As String = LocalArgs.Server.TrimEnd("/"c) & "/settings"
+                    If Not SettingAddress.StartsWith("https://") Then SettingAddress = "https://" & SettingAddress
+                    Using SettingClient As New Net.WebClient
+                        If Not Program.Settings.Client.UseWebProxy Then SettingClient.Proxy = Nothing
+                        Using SettingStream As IO.Stream = SettingClient.OpenRead(SettingAddress)
+                            Program.SetCurrentServerSetting(MemoryRemoteSiteSetting.CreateFromXML(SettingStream))
+                        End Using
+                    End Using
                     NewMessage("Checking client version...")
                     Using TempClient As New BmsClient(Program.CurrentServerSetting, "<test-communication-user>", "<test-communication-password>", Nothing)
                         UpgradeInfo = TempClient.CheckVersion(0)
