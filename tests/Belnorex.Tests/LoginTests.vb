@@ -37,7 +37,33 @@ Public Class LoginTests
 			Assert.True(ui.WaitFor(Function() form.IsConnected), String.Join(" | ", ui.Messages))
 			Assert.True(CurrentBmsClient.IsConnected)
 			Assert.Equal(Server.UserId, CurrentBmsClient.CurrentUserID)
+			' frmLogin logs in from the same server text, reading that server's site settings.
+			Program.SetCurrentServerSetting(Nothing)
+			Dim seen = ui.Messages.Count
+			Using login As New frmLogin()
+				login.Show()
+				login.fLoginControl_PerformLogin(BmsServerFixture.UserName, BmsServerFixture.Password, Server.ServerText)
+				Assert.True(ui.WaitFor(Function() ui.Messages.Count > seen))
+				Assert.True(Program.CurrentServerSetting?.Http.Port = Server.HttpPort, String.Join(" | ", ui.Messages))
+			End Using
 		End Using
+		' A start whose set-up fails (a file where the dictionary folder goes) reports the error and closes.
+		Dim data = Environment.GetEnvironmentVariable("BELNOREX_DATA")
+		Environment.SetEnvironmentVariable("BELNOREX_DATA", IO.Path.Combine(Server.Folder, "blocked"))
+		IO.File.WriteAllText(IO.Path.Combine(Paths.GetBaseStoragePath(), "dictionary"), "")
+		Try
+			Using ui As New UiDriver
+				CurrentBmsClient = Nothing
+				Program.Startup = New Startup.StartupManager()
+				Using start As New frmStart()
+					start.Show()
+					Assert.True(ui.WaitFor(Function() start.IsCancelled), "the start hung")
+					Assert.StartsWith("An unexpected error occurred", ui.Messages.Single())
+				End Using
+			End Using
+		Finally
+			Environment.SetEnvironmentVariable("BELNOREX_DATA", data)
+		End Try
 	End Sub
 
 	<Fact>
