@@ -249,12 +249,9 @@ Public Class frmPaymentRun
         End If
     End Sub
 
-    Private Async Sub LoadPaymentRunData()
+    Private Sub LoadPaymentRunData()
         ExtensionModule.ShowBusyOverlay(gcSupplierPayments, True)
-        Dim t = Task.FromResult(GetSupplierPayments())
-        Await t
-        ' The task has completed here, so Result does not block.
-        gcSupplierPayments.DataSource = t.Result
+        gcSupplierPayments.DataSource = GetSupplierPayments()
         ExtensionModule.HideBusyOverlay(gcSupplierPayments)
     End Sub
 
